@@ -1,0 +1,61 @@
+''' <summary>
+''' Cache wrapper for RptPOSBill_GST_TI, and the viewer gets a new report instance from CreateReport
+''' each time.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedRptPOSBill_GST_TI
+    Inherits Global.System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    ''' <summary>
+    ''' The getter is fixed at True, and anything assigned through the setter is dropped.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            ' Always the engine's default timeout, and setting another TimeSpan has no effect.
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As System.TimeSpan)
+        End Set
+    End Property
+
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        rpt = New RptPOSBill_GST_TI()
+        ' Site is passed on so the report belongs to the same container as this component.
+        rpt.Site = Site
+        Return rpt
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String
+        'The key is typically based on the request context which includes information
+        'such as the report name and parameter values. There are a few cases when you
+        'don't want to base your key on these 2 items. You should return your own custom key
+        'if this is the case. By default return nothing (null) to let the CR Engine resolve
+        'the key.
+        key = Nothing
+        ' Nothing leaves the cache key to the engine.
+        Return key
+    End Function
+End Class

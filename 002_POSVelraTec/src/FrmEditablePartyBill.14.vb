@@ -1,0 +1,129 @@
+Imports System.Data.OleDb
+Imports System.Resources
+Imports System.Drawing.Font
+Imports System.Drawing.FontStyle
+Imports System.Drawing.FontFamily
+Imports System.Data.Sql
+Imports System.Data.SqlClient
+Imports DevComponents.DotNetBar
+
+
+Partial Public Class FrmEditablePartyBill
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Private Sub CmbCard_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbCard.LostFocus
+        If Flag = 1 Then
+            ' The Tag is set only for "CC" or "DB". For any other value the old Tag stays, while
+            ' the accessible name and caption still change.
+            If Trim(UCase(CmbCard.SelectedValue)) = "CC" Then
+                ChkBxDrCrCard.Tag = "Cr. Card"
+            Else
+                If Trim(UCase(CmbCard.SelectedValue)) = "DB" Then
+                    ChkBxDrCrCard.Tag = "Dr. Card"
+                End If
+            End If
+            ChkBxDrCrCard.AccessibleName = Trim(UCase(CmbCard.SelectedValue))
+            ChkBxDrCrCard.Text = "By Card (" & Trim(UCase(CmbCard.SelectedValue)) & ")"
+
+        End If
+
+    End Sub
+
+    Private Sub CmbCard_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbCard.SelectedIndexChanged
+        If Flag = 1 Then
+            ToolTip1.SetToolTip(sender, sender.Text)
+        End If
+    End Sub
+
+    Private Sub ChkBxBank_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkBxBank.MouseHover
+        ToolTip1.SetToolTip(sender, sender.text)
+    End Sub
+
+    Private Sub Set_Contorl_Captions()
+        Dim Total As String
+        Total = "Total "
+        LblTotalBV.Text = Total & "B.V."
+        LblTotalCV.Text = Total & "C.V."
+        LblTotalPV.Text = Total & "P.V."
+        LblTotalRP.Text = Total & "R.P."
+        LblTotalVDisc.Text = Total & "VDisc."
+        LblTotalFPoint.Text = Total & "FPoint"
+    End Sub
+
+    Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
+        Dim I As Short
+        For I = 1 To GridData.Rows
+            ' Column 31 holds the offer UID. Every row with a matching UID is removed, wherever it
+            ' sits in the grid.
+            If Trim(GridData.Cell(I, 31).IntegerValue) = OfferUId_ Then
+                GridData.Row(I).Delete()
+                I = I - 1
+            End If
+        Next
+    End Sub
+    Private Sub Load_OfferSubProd()
+        Dim Col As Integer
+        Dim MRow As Integer = 0
+        Dim DsOffDetail As New DataSet
+        Dim RowsCount As Integer = 0
+        ' Reset before each load; only the stock check below reads it.
+        IsChildStockAvailable = True
+        Dim BatchString As String
+        BatchString = ""
+        RowsCount = 0
+        Sql = "Select DISTINCT a.TransNo,a.SubProdId,a.SubBatchNo,a.SubBarcode,a.OfferId,a.ProductOfferId,a.SubProdQty,a.DP,a.FromDate,a.ToDate,a.IsCardIssue," & _
+                                "a.Scheme,a.TaxApplied,a.BvApplied,a.IsDiscount,a.Remarks,a.Company,a.ActiveStatus,a.UID,a.ParentType,a.MaxParent,a.DP1," & _
+                                "a.IsFlexible,a.TotalQty,a.TotalSubQty,a.DiscPer,a.ProdType,a.IsSallable,b.ProductName," & _
+                                 "b.MRP,b.DP as ProdDp,b.HSNCode,b.UOM FROM ChildProductRegistration as a,M_ProductMaster as b " & _
+                              "WHERE a.SubProdID=b.ProdID AND a.UID='" & Offer_UID_ & "' AND a.ActiveStatus='Y' AND ParentProdID='" & Replace(PProdId, "'", "''") & "'"
+        If DsOffDetail.Tables.Contains("OfferDetail") Then DsOffDetail.Tables("OfferDetail").Clear()
+        MyWs.RetrData(DsOffDetail, "OfferDetail", Sql, DsnName, UserName, Passw)
+        For MRow = 0 To DsOffDetail.Tables("OfferDetail").Rows.Count - 1
+            ' Each offer line goes into the last grid row, and a new row is added after it. The
+            ' bottom row is always the empty one waiting to be filled.
+            RowsCount = GridData.Rows - 1
+            ' White text on red marks the lines added by the offer.
+            For Col = 0 To GridData.Cols - 1
+                GridData.Cell(RowsCount, Col).ForeColor = Color.White
+                GridData.Cell(RowsCount, Col).BackColor = Color.Red
+            Next
+
+            GridData.Cell(RowsCount, 1).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubProdID")
+            GridData.Cell(RowsCount, 2).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("ProductName")
+            GridData.Cell(RowsCount, 3).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("MRP")
+            GridData.Cell(RowsCount, 6).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBatchNo")
+            GridData.Cell(RowsCount, 7).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBarcode")
+            GridData.Cell(RowsCount, 9).Text = "0"
+            GridData.Cell(RowsCount, 10).Text = "0"
+            GridData.Cell(RowsCount, 11).Text = "0"
+            GridData.Cell(RowsCount, 12).Text = "0"
+            GridData.Cell(RowsCount, 15).Text = "0"
+            GridData.Cell(RowsCount, 16).Text = "0"
+            GridData.Cell(RowsCount, 17).Text = "0"
+            GridData.Cell(RowsCount, 18).Text = "0"
+            GridData.Cell(RowsCount, 19).Text = "0"
+            GridData.Cell(RowsCount, 20).Text = "0"
+            GridData.Cell(RowsCount, 23).Text = "0"
+            GridData.Cell(RowsCount, 24).Text = "0"
+
+            BatchString = Trim(GridData.Cell(RowsCount, 7).Text)
+            ' The condition is always true, so the batch number replaces the barcode as the lookup
+            ' key.
+            If 1 = 1 Then BatchString = Trim(GridData.Cell(RowsCount, 6).Text)
+            GridData.Cell(RowsCount, ClmNo_HSNCode).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("HSNCode")
+            GridData.Cell(RowsCount, ClmNo_UOM).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("UOM")
+            GetSubProductDetail(RowsCount, Trim(GridData.Cell(RowsCount, 1).Text), Trim(BatchString))
+            ' One child line without stock removes the whole offer, including the lines loaded
+            ' before it. The UID comes from column 31 of the current row, then the totals are
+            ' recalculated.
+            If IsChildStockAvailable = False Then
+                Clear_OfferProduct(GridData.Cell(RowsCount, 31).Text)
+                Display_InvoiceAmount()
+                Exit Sub
+            End If
+            GridData.Rows += 1
+        Next
+    End Sub
+
+
+End Class

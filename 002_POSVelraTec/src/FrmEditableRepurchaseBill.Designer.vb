@@ -1,0 +1,914 @@
+Partial Class FrmEditableRepurchaseBill
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.PnlBorder = New System.Windows.Forms.Panel
+        Me.LnkLblAdrs = New System.Windows.Forms.LinkLabel
+        Me.PnlProdVoucher = New System.Windows.Forms.Panel
+        Me.LblMaxDiscount = New System.Windows.Forms.Label
+        Me.Label49 = New System.Windows.Forms.Label
+        Me.lblBillAmt = New System.Windows.Forms.Label
+        Me.Label51 = New System.Windows.Forms.Label
+        Me.lblVValue = New System.Windows.Forms.Label
+        Me.Label61 = New System.Windows.Forms.Label
+        Me.lblDisc = New System.Windows.Forms.Label
+        Me.Label62 = New System.Windows.Forms.Label
+        Me.Label63 = New System.Windows.Forms.Label
+        Me.lblAvalBal = New System.Windows.Forms.Label
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.TxtSearchBillNo = New NewTexBoxControl.BISPLTextBox
+        Me.CmbYear = New System.Windows.Forms.ComboBox
+        Me.LblSearchBill = New System.Windows.Forms.Label
+        Me.ChkBxGenGSTR = New System.Windows.Forms.CheckBox
+        Me.CmbProductType = New System.Windows.Forms.ComboBox
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.PnlPayMode = New System.Windows.Forms.Panel
+        Me.TxtCBRemBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.TxtCBAvailBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.TxtCBAmt = New NewTexBoxControl.BISPLTextBox
+        Me.ChkBxCashBack = New System.Windows.Forms.CheckBox
+        Me.TxtEPPRemBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label72 = New System.Windows.Forms.Label
+        Me.TxtEPPAvailBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label73 = New System.Windows.Forms.Label
+        Me.TxtEPPAmt = New NewTexBoxControl.BISPLTextBox
+        Me.ChkBxEPP = New System.Windows.Forms.CheckBox
+        Me.TxtVRemBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label43 = New System.Windows.Forms.Label
+        Me.Label65 = New System.Windows.Forms.Label
+        Me.TxtCouponAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label64 = New System.Windows.Forms.Label
+        Me.TxtNoOfCoupons = New NewTexBoxControl.BISPLTextBox
+        Me.ChkBxCouponDisc = New System.Windows.Forms.CheckBox
+        Me.CmbCard = New System.Windows.Forms.ComboBox
+        Me.Label56 = New System.Windows.Forms.Label
+        Me.TxtSCard = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalPay = New System.Windows.Forms.Label
+        Me.LblActvBankName = New System.Windows.Forms.Label
+        Me.LnkLblHide = New System.Windows.Forms.LinkLabel
+        Me.TxtNarration = New NewTexBoxControl.BISPLTextBox
+        Me.Label54 = New System.Windows.Forms.Label
+        Me.DTPDD = New System.Windows.Forms.DateTimePicker
+        Me.DTPChq = New System.Windows.Forms.DateTimePicker
+        Me.Label80 = New System.Windows.Forms.Label
+        Me.Label79 = New System.Windows.Forms.Label
+        Me.CmbDDBank = New System.Windows.Forms.ComboBox
+        Me.CmbChqBank = New System.Windows.Forms.ComboBox
+        Me.Label78 = New System.Windows.Forms.Label
+        Me.Label77 = New System.Windows.Forms.Label
+        Me.TxtDDNo = New NewTexBoxControl.BISPLTextBox
+        Me.Label76 = New System.Windows.Forms.Label
+        Me.TxtDrCrCardNo = New NewTexBoxControl.BISPLTextBox
+        Me.Label75 = New System.Windows.Forms.Label
+        Me.TxtVAvailBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label74 = New System.Windows.Forms.Label
+        Me.TxtWRemBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label71 = New System.Windows.Forms.Label
+        Me.TxtWAvailBal = New NewTexBoxControl.BISPLTextBox
+        Me.Label70 = New System.Windows.Forms.Label
+        Me.TxtChqNo = New NewTexBoxControl.BISPLTextBox
+        Me.Label69 = New System.Windows.Forms.Label
+        Me.TxtIFSCCode = New NewTexBoxControl.BISPLTextBox
+        Me.TxtAcNo = New NewTexBoxControl.BISPLTextBox
+        Me.Label68 = New System.Windows.Forms.Label
+        Me.Label67 = New System.Windows.Forms.Label
+        Me.TxtCreditAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtWalletAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtVoucherAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label57 = New System.Windows.Forms.Label
+        Me.TxtCrDrAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtDDAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtChqAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtBankAmt = New NewTexBoxControl.BISPLTextBox
+        Me.CmbBank = New System.Windows.Forms.ComboBox
+        Me.Label60 = New System.Windows.Forms.Label
+        Me.Label59 = New System.Windows.Forms.Label
+        Me.ChkBxWallet = New System.Windows.Forms.CheckBox
+        Me.ChkBxVoucher = New System.Windows.Forms.CheckBox
+        Me.ChkBxDrCrCard = New System.Windows.Forms.CheckBox
+        Me.ChkBxCredit = New System.Windows.Forms.CheckBox
+        Me.ChkBxDD = New System.Windows.Forms.CheckBox
+        Me.ChkBxChq = New System.Windows.Forms.CheckBox
+        Me.ChkBxBank = New System.Windows.Forms.CheckBox
+        Me.ChkBxUseCashBack = New System.Windows.Forms.CheckBox
+        Me.LblIGSTAmt = New System.Windows.Forms.Label
+        Me.TxtTotalIGSTAmt = New NewTexBoxControl.BISPLTextBox
+        Me.LblCGSTAmt = New System.Windows.Forms.Label
+        Me.TxtTotalCGSTAmt = New NewTexBoxControl.BISPLTextBox
+        Me.LblSGSTAmt = New System.Windows.Forms.Label
+        Me.TxtTotalTaxAmt = New NewTexBoxControl.BISPLTextBox
+        Me.LVItem = New System.Windows.Forms.ListView
+        Me.ClmHdrProdCode = New System.Windows.Forms.ColumnHeader
+        Me.ClmHdrProdName = New System.Windows.Forms.ColumnHeader
+        Me.ClmHdrPRate = New System.Windows.Forms.ColumnHeader
+        Me.ClmHdrMRP = New System.Windows.Forms.ColumnHeader
+        Me.ClmHdrDP = New System.Windows.Forms.ColumnHeader
+        Me.TxtCGSTAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtCGSTPer = New NewTexBoxControl.BISPLTextBox
+        Me.LblCGST = New System.Windows.Forms.Label
+        Me.TxtTtlTaxAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtTotalAmt = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalTaxAmt = New System.Windows.Forms.Label
+        Me.TxtIGSTAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtIGSTPer = New NewTexBoxControl.BISPLTextBox
+        Me.LblIGST = New System.Windows.Forms.Label
+        Me.TxtTaxAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtTaxPer = New NewTexBoxControl.BISPLTextBox
+        Me.LblSGST = New System.Windows.Forms.Label
+        Me.TxtUOM = New NewTexBoxControl.BISPLTextBox
+        Me.TxtHSNCode = New NewTexBoxControl.BISPLTextBox
+        Me.TxtTotalVProdAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label87 = New System.Windows.Forms.Label
+        Me.ChkBxUseCash = New System.Windows.Forms.CheckBox
+        Me.LblTotalRecords = New System.Windows.Forms.Label
+        Me.Label86 = New System.Windows.Forms.Label
+        Me.LblRetToCust = New System.Windows.Forms.Label
+        Me.Label85 = New System.Windows.Forms.Label
+        Me.TxtRecvAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label84 = New System.Windows.Forms.Label
+        Me.Label82 = New System.Windows.Forms.Label
+        Me.PnlPrint = New System.Windows.Forms.Panel
+        Me.BtnClose = New System.Windows.Forms.Button
+        Me.BtnPrint = New System.Windows.Forms.Button
+        Me.Label83 = New System.Windows.Forms.Label
+        Me.RbPOSBill = New System.Windows.Forms.RadioButton
+        Me.RbA4Bill = New System.Windows.Forms.RadioButton
+        Me.TxtProdName = New NewTexBoxControl.BISPLTextBox
+        Me.LblMsgMinBill = New System.Windows.Forms.Label
+        Me.ChkBxUseEPP = New System.Windows.Forms.CheckBox
+        Me.CmbBatchNo = New System.Windows.Forms.ComboBox
+        Me.Label81 = New System.Windows.Forms.Label
+        Me.Label66 = New System.Windows.Forms.Label
+        Me.TxtPassword = New NewTexBoxControl.BISPLTextBox
+        Me.LblAllowIdHeading = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.TxtMobileNo = New NewTexBoxControl.BISPLTextBox
+        Me.ChkBxSMS = New System.Windows.Forms.CheckBox
+        Me.Label42 = New System.Windows.Forms.Label
+        Me.TxtCommssnOn = New NewTexBoxControl.BISPLTextBox
+        Me.Label41 = New System.Windows.Forms.Label
+        Me.TxtCmmssnAsTDisc = New NewTexBoxControl.BISPLTextBox
+        Me.Label44 = New System.Windows.Forms.Label
+        Me.LblCommssnRecvdAmt = New System.Windows.Forms.Label
+        Me.LblCommssnRecvd = New System.Windows.Forms.Label
+        Me.LnkLblPayMode = New System.Windows.Forms.LinkLabel
+        Me.CmbBillType = New System.Windows.Forms.ComboBox
+        Me.Label40 = New System.Windows.Forms.Label
+        Me.TxtSType = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalBV = New System.Windows.Forms.Label
+        Me.TxtTotalBV = New NewTexBoxControl.BISPLTextBox
+        Me.BtnHoldBill = New System.Windows.Forms.Button
+        Me.BtnCancel = New System.Windows.Forms.Button
+        Me.BtnSave = New System.Windows.Forms.Button
+        Me.BtnReset = New System.Windows.Forms.Button
+        Me.TxtPartyCode = New NewTexBoxControl.BISPLTextBox
+        Me.TxtFormNo = New NewTexBoxControl.BISPLTextBox
+        Me.TxtDP1 = New NewTexBoxControl.BISPLTextBox
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.Label55 = New System.Windows.Forms.Label
+        Me.LblNetPayable = New System.Windows.Forms.Label
+        Me.TxtCashAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtDelvPlace = New NewTexBoxControl.BISPLTextBox
+        Me.Label58 = New System.Windows.Forms.Label
+        Me.Label53 = New System.Windows.Forms.Label
+        Me.LblAvailQty = New System.Windows.Forms.Label
+        Me.Label52 = New System.Windows.Forms.Label
+        Me.TxtTaxType = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalVDisc = New System.Windows.Forms.Label
+        Me.TxtTotalVDiscount = New NewTexBoxControl.BISPLTextBox
+        Me.Label50 = New System.Windows.Forms.Label
+        Me.TxtVDiscount = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalFPoint = New System.Windows.Forms.Label
+        Me.TxtTotalFPoint = New NewTexBoxControl.BISPLTextBox
+        Me.Label48 = New System.Windows.Forms.Label
+        Me.TxtFPoint = New NewTexBoxControl.BISPLTextBox
+        Me.CmbInvoiceType = New System.Windows.Forms.ComboBox
+        Me.Label47 = New System.Windows.Forms.Label
+        Me.Label46 = New System.Windows.Forms.Label
+        Me.TxtTaxExcldDP = New NewTexBoxControl.BISPLTextBox
+        Me.Label45 = New System.Windows.Forms.Label
+        Me.TxtCommssnAmt = New NewTexBoxControl.BISPLTextBox
+        Me.TxtTotalCommssn = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalPV = New System.Windows.Forms.Label
+        Me.TxtTotalRP = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalRP = New System.Windows.Forms.Label
+        Me.TxtTotalPV = New NewTexBoxControl.BISPLTextBox
+        Me.LblTotalCV = New System.Windows.Forms.Label
+        Me.TxtTotalCV = New NewTexBoxControl.BISPLTextBox
+        Me.Label39 = New System.Windows.Forms.Label
+        Me.TxtCommssn = New NewTexBoxControl.BISPLTextBox
+        Me.Label38 = New System.Windows.Forms.Label
+        Me.Label37 = New System.Windows.Forms.Label
+        Me.Label36 = New System.Windows.Forms.Label
+        Me.Label35 = New System.Windows.Forms.Label
+        Me.TxtRP = New NewTexBoxControl.BISPLTextBox
+        Me.TxtPV = New NewTexBoxControl.BISPLTextBox
+        Me.TxtCV = New NewTexBoxControl.BISPLTextBox
+        Me.TxtBV = New NewTexBoxControl.BISPLTextBox
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.TxtPartyStateCode = New NewTexBoxControl.BISPLTextBox
+        Me.ChkBxCForm = New System.Windows.Forms.CheckBox
+        Me.TxtPartyGroupId = New NewTexBoxControl.BISPLTextBox
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.BtnClear = New System.Windows.Forms.Button
+        Me.Label34 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.TxtDP = New NewTexBoxControl.BISPLTextBox
+        Me.TxtBarcode = New NewTexBoxControl.BISPLTextBox
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.TxtBillNo = New NewTexBoxControl.BISPLTextBox
+        Me.TxtMRP = New NewTexBoxControl.BISPLTextBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label32 = New System.Windows.Forms.Label
+        Me.Label31 = New System.Windows.Forms.Label
+        Me.TxtTotalQty = New NewTexBoxControl.BISPLTextBox
+        Me.Label29 = New System.Windows.Forms.Label
+        Me.TxtNetPayable = New NewTexBoxControl.BISPLTextBox
+        Me.Label27 = New System.Windows.Forms.Label
+        Me.TxtTotalAmount = New NewTexBoxControl.BISPLTextBox
+        Me.Label26 = New System.Windows.Forms.Label
+        Me.TxtRndOff = New NewTexBoxControl.BISPLTextBox
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.TxtTradeDisc = New NewTexBoxControl.BISPLTextBox
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.TxtAmount = New NewTexBoxControl.BISPLTextBox
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.TxtAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.TxtDiscAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.TxtDiscPer = New NewTexBoxControl.BISPLTextBox
+        Me.BtnAdd = New System.Windows.Forms.Button
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.LblPrdDltLine = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.DTPDate = New System.Windows.Forms.DateTimePicker
+        Me.LblPartyNm = New System.Windows.Forms.Label
+        Me.TxtPartyName = New NewTexBoxControl.BISPLTextBox
+        Me.LblRefNo = New System.Windows.Forms.Label
+        Me.TxtRefNo = New NewTexBoxControl.BISPLTextBox
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.TxtProdCode = New NewTexBoxControl.BISPLTextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.CmbBarcode = New System.Windows.Forms.ComboBox
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.TxtQty = New NewTexBoxControl.BISPLTextBox
+        Me.TxtPurRate = New NewTexBoxControl.BISPLTextBox
+        Me.GridData = New FlexCell.Grid
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.TxtRemarks = New NewTexBoxControl.BISPLTextBox
+        Me.Label30 = New System.Windows.Forms.Label
+        Me.TxtDiscLessAmt = New NewTexBoxControl.BISPLTextBox
+        Me.PnlAmtSmmryBrdr = New System.Windows.Forms.Panel
+        Me.TxtCashDiscAmt = New NewTexBoxControl.BISPLTextBox
+        Me.Label28 = New System.Windows.Forms.Label
+        Me.TxtCashDiscPer = New NewTexBoxControl.BISPLTextBox
+        Me.Label33 = New System.Windows.Forms.Label
+        Me.PnlHdr = New System.Windows.Forms.Panel
+        Me.Label24 = New System.Windows.Forms.Label
+        Me.Label25 = New System.Windows.Forms.Label
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.TmCard = New System.Windows.Forms.Timer(Me.components)
+        Me.PnlAddress = New System.Windows.Forms.Panel
+        Me.TxtShipToAdrs = New NewTexBoxControl.BISPLTextBox
+        Me.LnkLblHideAdrs = New System.Windows.Forms.LinkLabel
+        Me.TxtBillToAdrs = New NewTexBoxControl.BISPLTextBox
+        Me.Label88 = New System.Windows.Forms.Label
+        Me.Label89 = New System.Windows.Forms.Label
+        Me.Label90 = New System.Windows.Forms.Label
+        Me.PnlBorder.SuspendLayout()
+        Me.PnlProdVoucher.SuspendLayout()
+        Me.PnlPayMode.SuspendLayout()
+        Me.PnlPrint.SuspendLayout()
+        Me.PnlAmtSmmryBrdr.SuspendLayout()
+        Me.PnlAddress.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PnlBorder
+        '
+        Me.PnlBorder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnlBorder.Controls.Add(Me.LnkLblAdrs)
+        Me.PnlBorder.Controls.Add(Me.PnlProdVoucher)
+        Me.PnlBorder.Controls.Add(Me.Label23)
+        Me.PnlBorder.Controls.Add(Me.TxtSearchBillNo)
+        Me.PnlBorder.Controls.Add(Me.CmbYear)
+        Me.PnlBorder.Controls.Add(Me.LblSearchBill)
+        Me.PnlBorder.Controls.Add(Me.ChkBxGenGSTR)
+        Me.PnlBorder.Controls.Add(Me.CmbProductType)
+        Me.PnlBorder.Controls.Add(Me.Label20)
+        Me.PnlBorder.Controls.Add(Me.PnlPayMode)
+        Me.PnlBorder.Controls.Add(Me.ChkBxUseCashBack)
+        Me.PnlBorder.Controls.Add(Me.LblIGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalIGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.LblCGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalCGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.LblSGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalTaxAmt)
+        Me.PnlBorder.Controls.Add(Me.LVItem)
+        Me.PnlBorder.Controls.Add(Me.TxtCGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtCGSTPer)
+        Me.PnlBorder.Controls.Add(Me.LblCGST)
+        Me.PnlBorder.Controls.Add(Me.TxtTtlTaxAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalAmt)
+        Me.PnlBorder.Controls.Add(Me.LblTotalTaxAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtIGSTAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtIGSTPer)
+        Me.PnlBorder.Controls.Add(Me.LblIGST)
+        Me.PnlBorder.Controls.Add(Me.TxtTaxAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTaxPer)
+        Me.PnlBorder.Controls.Add(Me.LblSGST)
+        Me.PnlBorder.Controls.Add(Me.TxtUOM)
+        Me.PnlBorder.Controls.Add(Me.TxtHSNCode)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalVProdAmt)
+        Me.PnlBorder.Controls.Add(Me.Label87)
+        Me.PnlBorder.Controls.Add(Me.ChkBxUseCash)
+        Me.PnlBorder.Controls.Add(Me.LblTotalRecords)
+        Me.PnlBorder.Controls.Add(Me.Label86)
+        Me.PnlBorder.Controls.Add(Me.LblRetToCust)
+        Me.PnlBorder.Controls.Add(Me.Label85)
+        Me.PnlBorder.Controls.Add(Me.TxtRecvAmt)
+        Me.PnlBorder.Controls.Add(Me.Label84)
+        Me.PnlBorder.Controls.Add(Me.Label82)
+        Me.PnlBorder.Controls.Add(Me.PnlPrint)
+        Me.PnlBorder.Controls.Add(Me.TxtProdName)
+        Me.PnlBorder.Controls.Add(Me.LblMsgMinBill)
+        Me.PnlBorder.Controls.Add(Me.ChkBxUseEPP)
+        Me.PnlBorder.Controls.Add(Me.CmbBatchNo)
+        Me.PnlBorder.Controls.Add(Me.Label81)
+        Me.PnlBorder.Controls.Add(Me.Label66)
+        Me.PnlBorder.Controls.Add(Me.TxtPassword)
+        Me.PnlBorder.Controls.Add(Me.LblAllowIdHeading)
+        Me.PnlBorder.Controls.Add(Me.Label7)
+        Me.PnlBorder.Controls.Add(Me.TxtMobileNo)
+        Me.PnlBorder.Controls.Add(Me.ChkBxSMS)
+        Me.PnlBorder.Controls.Add(Me.Label42)
+        Me.PnlBorder.Controls.Add(Me.TxtCommssnOn)
+        Me.PnlBorder.Controls.Add(Me.Label41)
+        Me.PnlBorder.Controls.Add(Me.TxtCmmssnAsTDisc)
+        Me.PnlBorder.Controls.Add(Me.Label44)
+        Me.PnlBorder.Controls.Add(Me.LblCommssnRecvdAmt)
+        Me.PnlBorder.Controls.Add(Me.LblCommssnRecvd)
+        Me.PnlBorder.Controls.Add(Me.LnkLblPayMode)
+        Me.PnlBorder.Controls.Add(Me.CmbBillType)
+        Me.PnlBorder.Controls.Add(Me.Label40)
+        Me.PnlBorder.Controls.Add(Me.TxtSType)
+        Me.PnlBorder.Controls.Add(Me.LblTotalBV)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalBV)
+        Me.PnlBorder.Controls.Add(Me.BtnHoldBill)
+        Me.PnlBorder.Controls.Add(Me.BtnCancel)
+        Me.PnlBorder.Controls.Add(Me.BtnSave)
+        Me.PnlBorder.Controls.Add(Me.BtnReset)
+        Me.PnlBorder.Controls.Add(Me.TxtPartyCode)
+        Me.PnlBorder.Controls.Add(Me.TxtFormNo)
+        Me.PnlBorder.Controls.Add(Me.TxtDP1)
+        Me.PnlBorder.Controls.Add(Me.Label14)
+        Me.PnlBorder.Controls.Add(Me.Label13)
+        Me.PnlBorder.Controls.Add(Me.Label55)
+        Me.PnlBorder.Controls.Add(Me.LblNetPayable)
+        Me.PnlBorder.Controls.Add(Me.TxtCashAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtDelvPlace)
+        Me.PnlBorder.Controls.Add(Me.Label58)
+        Me.PnlBorder.Controls.Add(Me.Label53)
+        Me.PnlBorder.Controls.Add(Me.LblAvailQty)
+        Me.PnlBorder.Controls.Add(Me.Label52)
+        Me.PnlBorder.Controls.Add(Me.TxtTaxType)
+        Me.PnlBorder.Controls.Add(Me.LblTotalVDisc)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalVDiscount)
+        Me.PnlBorder.Controls.Add(Me.Label50)
+        Me.PnlBorder.Controls.Add(Me.TxtVDiscount)
+        Me.PnlBorder.Controls.Add(Me.LblTotalFPoint)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalFPoint)
+        Me.PnlBorder.Controls.Add(Me.Label48)
+        Me.PnlBorder.Controls.Add(Me.TxtFPoint)
+        Me.PnlBorder.Controls.Add(Me.CmbInvoiceType)
+        Me.PnlBorder.Controls.Add(Me.Label47)
+        Me.PnlBorder.Controls.Add(Me.Label46)
+        Me.PnlBorder.Controls.Add(Me.TxtTaxExcldDP)
+        Me.PnlBorder.Controls.Add(Me.Label45)
+        Me.PnlBorder.Controls.Add(Me.TxtCommssnAmt)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalCommssn)
+        Me.PnlBorder.Controls.Add(Me.LblTotalPV)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalRP)
+        Me.PnlBorder.Controls.Add(Me.LblTotalRP)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalPV)
+        Me.PnlBorder.Controls.Add(Me.LblTotalCV)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalCV)
+        Me.PnlBorder.Controls.Add(Me.Label39)
+        Me.PnlBorder.Controls.Add(Me.TxtCommssn)
+        Me.PnlBorder.Controls.Add(Me.Label38)
+        Me.PnlBorder.Controls.Add(Me.Label37)
+        Me.PnlBorder.Controls.Add(Me.Label36)
+        Me.PnlBorder.Controls.Add(Me.Label35)
+        Me.PnlBorder.Controls.Add(Me.TxtRP)
+        Me.PnlBorder.Controls.Add(Me.TxtPV)
+        Me.PnlBorder.Controls.Add(Me.TxtCV)
+        Me.PnlBorder.Controls.Add(Me.TxtBV)
+        Me.PnlBorder.Controls.Add(Me.Label12)
+        Me.PnlBorder.Controls.Add(Me.TxtPartyStateCode)
+        Me.PnlBorder.Controls.Add(Me.ChkBxCForm)
+        Me.PnlBorder.Controls.Add(Me.TxtPartyGroupId)
+        Me.PnlBorder.Controls.Add(Me.Label10)
+        Me.PnlBorder.Controls.Add(Me.BtnClear)
+        Me.PnlBorder.Controls.Add(Me.Label34)
+        Me.PnlBorder.Controls.Add(Me.Label11)
+        Me.PnlBorder.Controls.Add(Me.TxtDP)
+        Me.PnlBorder.Controls.Add(Me.TxtBarcode)
+        Me.PnlBorder.Controls.Add(Me.Label8)
+        Me.PnlBorder.Controls.Add(Me.TxtBillNo)
+        Me.PnlBorder.Controls.Add(Me.TxtMRP)
+        Me.PnlBorder.Controls.Add(Me.Label1)
+        Me.PnlBorder.Controls.Add(Me.Label32)
+        Me.PnlBorder.Controls.Add(Me.Label31)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalQty)
+        Me.PnlBorder.Controls.Add(Me.Label29)
+        Me.PnlBorder.Controls.Add(Me.TxtNetPayable)
+        Me.PnlBorder.Controls.Add(Me.Label27)
+        Me.PnlBorder.Controls.Add(Me.TxtTotalAmount)
+        Me.PnlBorder.Controls.Add(Me.Label26)
+        Me.PnlBorder.Controls.Add(Me.TxtRndOff)
+        Me.PnlBorder.Controls.Add(Me.Label22)
+        Me.PnlBorder.Controls.Add(Me.TxtTradeDisc)
+        Me.PnlBorder.Controls.Add(Me.Label21)
+        Me.PnlBorder.Controls.Add(Me.TxtAmount)
+        Me.PnlBorder.Controls.Add(Me.Label16)
+        Me.PnlBorder.Controls.Add(Me.TxtAmt)
+        Me.PnlBorder.Controls.Add(Me.Label6)
+        Me.PnlBorder.Controls.Add(Me.TxtDiscAmt)
+        Me.PnlBorder.Controls.Add(Me.Label4)
+        Me.PnlBorder.Controls.Add(Me.TxtDiscPer)
+        Me.PnlBorder.Controls.Add(Me.BtnAdd)
+        Me.PnlBorder.Controls.Add(Me.Label15)
+        Me.PnlBorder.Controls.Add(Me.LblPrdDltLine)
+        Me.PnlBorder.Controls.Add(Me.Label5)
+        Me.PnlBorder.Controls.Add(Me.DTPDate)
+        Me.PnlBorder.Controls.Add(Me.LblPartyNm)
+        Me.PnlBorder.Controls.Add(Me.TxtPartyName)
+        Me.PnlBorder.Controls.Add(Me.LblRefNo)
+        Me.PnlBorder.Controls.Add(Me.TxtRefNo)
+        Me.PnlBorder.Controls.Add(Me.Label9)
+        Me.PnlBorder.Controls.Add(Me.TxtProdCode)
+        Me.PnlBorder.Controls.Add(Me.Label2)
+        Me.PnlBorder.Controls.Add(Me.CmbBarcode)
+        Me.PnlBorder.Controls.Add(Me.Label17)
+        Me.PnlBorder.Controls.Add(Me.TxtQty)
+        Me.PnlBorder.Controls.Add(Me.TxtPurRate)
+        Me.PnlBorder.Controls.Add(Me.GridData)
+        Me.PnlBorder.Controls.Add(Me.Label3)
+        Me.PnlBorder.Controls.Add(Me.TxtRemarks)
+        Me.PnlBorder.Controls.Add(Me.Label30)
+        Me.PnlBorder.Controls.Add(Me.TxtDiscLessAmt)
+        Me.PnlBorder.Controls.Add(Me.PnlAmtSmmryBrdr)
+        Me.PnlBorder.Controls.Add(Me.PnlHdr)
+        Me.PnlBorder.Controls.Add(Me.Label24)
+        Me.PnlBorder.Controls.Add(Me.Label25)
+        Me.PnlBorder.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PnlBorder.Location = New System.Drawing.Point(0, 0)
+        Me.PnlBorder.Name = "PnlBorder"
+        Me.PnlBorder.Size = New System.Drawing.Size(1024, 688)
+        Me.PnlBorder.TabIndex = 1
+        '
+        'LnkLblAdrs
+        '
+        Me.LnkLblAdrs.AutoSize = True
+        Me.LnkLblAdrs.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LnkLblAdrs.Location = New System.Drawing.Point(467, 106)
+        Me.LnkLblAdrs.Name = "LnkLblAdrs"
+        Me.LnkLblAdrs.Size = New System.Drawing.Size(70, 12)
+        Me.LnkLblAdrs.TabIndex = 15210
+        Me.LnkLblAdrs.TabStop = True
+        Me.LnkLblAdrs.Tag = "Ad"
+        Me.LnkLblAdrs.Text = "Edit Address"
+        '
+        'PnlProdVoucher
+        '
+        Me.PnlProdVoucher.BackColor = System.Drawing.Color.Transparent
+        Me.PnlProdVoucher.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnlProdVoucher.Controls.Add(Me.LblMaxDiscount)
+        Me.PnlProdVoucher.Controls.Add(Me.Label49)
+        Me.PnlProdVoucher.Controls.Add(Me.lblBillAmt)
+        Me.PnlProdVoucher.Controls.Add(Me.Label51)
+        Me.PnlProdVoucher.Controls.Add(Me.lblVValue)
+        Me.PnlProdVoucher.Controls.Add(Me.Label61)
+        Me.PnlProdVoucher.Controls.Add(Me.lblDisc)
+        Me.PnlProdVoucher.Controls.Add(Me.Label62)
+        Me.PnlProdVoucher.Controls.Add(Me.Label63)
+        Me.PnlProdVoucher.Controls.Add(Me.lblAvalBal)
+        Me.PnlProdVoucher.Location = New System.Drawing.Point(800, 9)
+        Me.PnlProdVoucher.Name = "PnlProdVoucher"
+        Me.PnlProdVoucher.Size = New System.Drawing.Size(218, 127)
+        Me.PnlProdVoucher.TabIndex = 15093
+        Me.PnlProdVoucher.Visible = False
+        '
+        'LblMaxDiscount
+        '
+        Me.LblMaxDiscount.AutoSize = True
+        Me.LblMaxDiscount.BackColor = System.Drawing.Color.Transparent
+        Me.LblMaxDiscount.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblMaxDiscount.Location = New System.Drawing.Point(128, 8)
+        Me.LblMaxDiscount.Name = "LblMaxDiscount"
+        Me.LblMaxDiscount.Size = New System.Drawing.Size(15, 13)
+        Me.LblMaxDiscount.TabIndex = 15083
+        Me.LblMaxDiscount.Text = "0"
+        '
+        'Label49
+        '
+        Me.Label49.AutoSize = True
+        Me.Label49.BackColor = System.Drawing.Color.Transparent
+        Me.Label49.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label49.Location = New System.Drawing.Point(16, 8)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(93, 13)
+        Me.Label49.TabIndex = 15082
+        Me.Label49.Text = "Max Discount"
+        '
+        'lblBillAmt
+        '
+        Me.lblBillAmt.AutoSize = True
+        Me.lblBillAmt.BackColor = System.Drawing.Color.Transparent
+        Me.lblBillAmt.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblBillAmt.Location = New System.Drawing.Point(128, 80)
+        Me.lblBillAmt.Name = "lblBillAmt"
+        Me.lblBillAmt.Size = New System.Drawing.Size(15, 13)
+        Me.lblBillAmt.TabIndex = 15081
+        Me.lblBillAmt.Text = "0"
+        '
+        'Label51
+        '
+        Me.Label51.AutoSize = True
+        Me.Label51.BackColor = System.Drawing.Color.Transparent
+        Me.Label51.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label51.Location = New System.Drawing.Point(16, 80)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(83, 13)
+        Me.Label51.TabIndex = 15080
+        Me.Label51.Text = "Min.Bill Amt"
+        '
+        'lblVValue
+        '
+        Me.lblVValue.AutoSize = True
+        Me.lblVValue.BackColor = System.Drawing.Color.Transparent
+        Me.lblVValue.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblVValue.Location = New System.Drawing.Point(128, 56)
+        Me.lblVValue.Name = "lblVValue"
+        Me.lblVValue.Size = New System.Drawing.Size(15, 13)
+        Me.lblVValue.TabIndex = 15079
+        Me.lblVValue.Text = "0"
+        '
+        'Label61
+        '
+        Me.Label61.AutoSize = True
+        Me.Label61.BackColor = System.Drawing.Color.Transparent
+        Me.Label61.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label61.Location = New System.Drawing.Point(16, 56)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(100, 13)
+        Me.Label61.TabIndex = 15078
+        Me.Label61.Text = "Voucher Value"
+        '
+        'lblDisc
+        '
+        Me.lblDisc.AutoSize = True
+        Me.lblDisc.BackColor = System.Drawing.Color.Transparent
+        Me.lblDisc.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDisc.Location = New System.Drawing.Point(128, 32)
+        Me.lblDisc.Name = "lblDisc"
+        Me.lblDisc.Size = New System.Drawing.Size(15, 13)
+        Me.lblDisc.TabIndex = 15075
+        Me.lblDisc.Text = "0"
+        '
+        'Label62
+        '
+        Me.Label62.AutoSize = True
+        Me.Label62.BackColor = System.Drawing.Color.Transparent
+        Me.Label62.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label62.Location = New System.Drawing.Point(16, 32)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(100, 13)
+        Me.Label62.TabIndex = 15074
+        Me.Label62.Text = "Total Discount"
+        '
+        'Label63
+        '
+        Me.Label63.AutoSize = True
+        Me.Label63.BackColor = System.Drawing.Color.Transparent
+        Me.Label63.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label63.Location = New System.Drawing.Point(16, 104)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(96, 13)
+        Me.Label63.TabIndex = 15076
+        Me.Label63.Text = "Aval.Discount"
+        '
+        'lblAvalBal
+        '
+        Me.lblAvalBal.AutoSize = True
+        Me.lblAvalBal.BackColor = System.Drawing.Color.Transparent
+        Me.lblAvalBal.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAvalBal.Location = New System.Drawing.Point(128, 104)
+        Me.lblAvalBal.Name = "lblAvalBal"
+        Me.lblAvalBal.Size = New System.Drawing.Size(15, 13)
+        Me.lblAvalBal.TabIndex = 15077
+        Me.lblAvalBal.Text = "0"
+        Me.lblAvalBal.Visible = False
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Font = New System.Drawing.Font("Verdana", 6.75!)
+        Me.Label23.Location = New System.Drawing.Point(712, 16)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(140, 12)
+        Me.Label23.TabIndex = 15209
+        Me.Label23.Text = "Press F2 key to Jump Here"
+        '
+        'TxtSearchBillNo
+        '
+        Me.TxtSearchBillNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtSearchBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyNumbers
+        Me.TxtSearchBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtSearchBillNo.EnterColor = System.Drawing.Color.Yellow
+        Me.TxtSearchBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtSearchBillNo.Font = New System.Drawing.Font("Verdana", 9.0!)
+        Me.TxtSearchBillNo.LeaveColor = System.Drawing.Color.White
+        Me.TxtSearchBillNo.Location = New System.Drawing.Point(655, 11)
+        Me.TxtSearchBillNo.MaxLength = 5
+        Me.TxtSearchBillNo.MyText = Nothing
+        Me.TxtSearchBillNo.MyTextBoxColor = System.Drawing.Color.Empty
+        Me.TxtSearchBillNo.Name = "TxtSearchBillNo"
+        Me.TxtSearchBillNo.SecurityCode = Nothing
+        Me.TxtSearchBillNo.Size = New System.Drawing.Size(52, 22)
+        Me.TxtSearchBillNo.TabIndex = 12
+        Me.TxtSearchBillNo.Tag = "Search Bill No"
+        Me.ToolTip1.SetToolTip(Me.TxtSearchBillNo, "Please Enter Bill Number Value Only For Edit")
+        '
+        'CmbYear
+        '
+        Me.CmbYear.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbYear.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.CmbYear.FormattingEnabled = True
+        Me.CmbYear.Location = New System.Drawing.Point(578, 12)
+        Me.CmbYear.Name = "CmbYear"
+        Me.CmbYear.Size = New System.Drawing.Size(74, 21)
+        Me.CmbYear.TabIndex = 12
+        Me.CmbYear.Tag = "Year"
+        '
+        'LblSearchBill
+        '
+        Me.LblSearchBill.AutoSize = True
+        Me.LblSearchBill.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblSearchBill.Location = New System.Drawing.Point(513, 16)
+        Me.LblSearchBill.Name = "LblSearchBill"
+        Me.LblSearchBill.Size = New System.Drawing.Size(61, 12)
+        Me.LblSearchBill.TabIndex = 15208
+        Me.LblSearchBill.Text = "Search Bill:"
+        '
+        'ChkBxGenGSTR
+        '
+        Me.ChkBxGenGSTR.AutoSize = True
+        Me.ChkBxGenGSTR.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkBxGenGSTR.ForeColor = System.Drawing.Color.Firebrick
+        Me.ChkBxGenGSTR.Location = New System.Drawing.Point(421, 14)
+        Me.ChkBxGenGSTR.Name = "ChkBxGenGSTR"
+        Me.ChkBxGenGSTR.Size = New System.Drawing.Size(93, 17)
+        Me.ChkBxGenGSTR.TabIndex = 8
+        Me.ChkBxGenGSTR.Text = "GEN. GSTR"
+        Me.ToolTip1.SetToolTip(Me.ChkBxGenGSTR, "Generate GSTR Bill")
+        Me.ChkBxGenGSTR.UseVisualStyleBackColor = True
+        '
+        'CmbProductType
+        '
+        Me.CmbProductType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbProductType.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.CmbProductType.FormattingEnabled = True
+        Me.CmbProductType.Location = New System.Drawing.Point(312, 11)
+        Me.CmbProductType.Name = "CmbProductType"
+        Me.CmbProductType.Size = New System.Drawing.Size(102, 21)
+        Me.CmbProductType.TabIndex = 9
+        Me.CmbProductType.Tag = "BillType"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label20.Location = New System.Drawing.Point(234, 16)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(75, 12)
+        Me.Label20.TabIndex = 15203
+        Me.Label20.Text = "Product Type:"
+        '
+        'PnlPayMode
+        '
+        Me.PnlPayMode.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnlPayMode.Controls.Add(Me.TxtCBRemBal)
+        Me.PnlPayMode.Controls.Add(Me.Label18)
+        Me.PnlPayMode.Controls.Add(Me.TxtCBAvailBal)
+        Me.PnlPayMode.Controls.Add(Me.Label19)
+        Me.PnlPayMode.Controls.Add(Me.TxtCBAmt)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxCashBack)
+        Me.PnlPayMode.Controls.Add(Me.TxtEPPRemBal)
+        Me.PnlPayMode.Controls.Add(Me.Label72)
+        Me.PnlPayMode.Controls.Add(Me.TxtEPPAvailBal)
+        Me.PnlPayMode.Controls.Add(Me.Label73)
+        Me.PnlPayMode.Controls.Add(Me.TxtEPPAmt)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxEPP)
+        Me.PnlPayMode.Controls.Add(Me.TxtVRemBal)
+        Me.PnlPayMode.Controls.Add(Me.Label43)
+        Me.PnlPayMode.Controls.Add(Me.Label65)
+        Me.PnlPayMode.Controls.Add(Me.TxtCouponAmt)
+        Me.PnlPayMode.Controls.Add(Me.Label64)
+        Me.PnlPayMode.Controls.Add(Me.TxtNoOfCoupons)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxCouponDisc)
+        Me.PnlPayMode.Controls.Add(Me.CmbCard)
+        Me.PnlPayMode.Controls.Add(Me.Label56)
+        Me.PnlPayMode.Controls.Add(Me.TxtSCard)
+        Me.PnlPayMode.Controls.Add(Me.LblTotalPay)
+        Me.PnlPayMode.Controls.Add(Me.LblActvBankName)
+        Me.PnlPayMode.Controls.Add(Me.LnkLblHide)
+        Me.PnlPayMode.Controls.Add(Me.TxtNarration)
+        Me.PnlPayMode.Controls.Add(Me.Label54)
+        Me.PnlPayMode.Controls.Add(Me.DTPDD)
+        Me.PnlPayMode.Controls.Add(Me.DTPChq)
+        Me.PnlPayMode.Controls.Add(Me.Label80)
+        Me.PnlPayMode.Controls.Add(Me.Label79)
+        Me.PnlPayMode.Controls.Add(Me.CmbDDBank)
+        Me.PnlPayMode.Controls.Add(Me.CmbChqBank)
+        Me.PnlPayMode.Controls.Add(Me.Label78)
+        Me.PnlPayMode.Controls.Add(Me.Label77)
+        Me.PnlPayMode.Controls.Add(Me.TxtDDNo)
+        Me.PnlPayMode.Controls.Add(Me.Label76)
+        Me.PnlPayMode.Controls.Add(Me.TxtDrCrCardNo)
+        Me.PnlPayMode.Controls.Add(Me.Label75)
+        Me.PnlPayMode.Controls.Add(Me.TxtVAvailBal)
+        Me.PnlPayMode.Controls.Add(Me.Label74)
+        Me.PnlPayMode.Controls.Add(Me.TxtWRemBal)
+        Me.PnlPayMode.Controls.Add(Me.Label71)
+        Me.PnlPayMode.Controls.Add(Me.TxtWAvailBal)
+        Me.PnlPayMode.Controls.Add(Me.Label70)
+        Me.PnlPayMode.Controls.Add(Me.TxtChqNo)
+        Me.PnlPayMode.Controls.Add(Me.Label69)
+        Me.PnlPayMode.Controls.Add(Me.TxtIFSCCode)
+        Me.PnlPayMode.Controls.Add(Me.TxtAcNo)
+        Me.PnlPayMode.Controls.Add(Me.Label68)
+        Me.PnlPayMode.Controls.Add(Me.Label67)
+        Me.PnlPayMode.Controls.Add(Me.TxtCreditAmt)
+        Me.PnlPayMode.Controls.Add(Me.TxtWalletAmt)
+        Me.PnlPayMode.Controls.Add(Me.TxtVoucherAmt)
+        Me.PnlPayMode.Controls.Add(Me.Label57)
+        Me.PnlPayMode.Controls.Add(Me.TxtCrDrAmt)
+        Me.PnlPayMode.Controls.Add(Me.TxtDDAmt)
+        Me.PnlPayMode.Controls.Add(Me.TxtChqAmt)
+        Me.PnlPayMode.Controls.Add(Me.TxtBankAmt)
+        Me.PnlPayMode.Controls.Add(Me.CmbBank)
+        Me.PnlPayMode.Controls.Add(Me.Label60)
+        Me.PnlPayMode.Controls.Add(Me.Label59)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxWallet)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxVoucher)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxDrCrCard)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxCredit)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxDD)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxChq)
+        Me.PnlPayMode.Controls.Add(Me.ChkBxBank)
+        Me.PnlPayMode.Location = New System.Drawing.Point(-1, 242)
+        Me.PnlPayMode.Name = "PnlPayMode"
+        Me.PnlPayMode.Size = New System.Drawing.Size(855, 270)
+        Me.PnlPayMode.TabIndex = 1001
+        '
+        'TxtCBRemBal
+        '
+        Me.TxtCBRemBal.BackColor = System.Drawing.Color.White
+        Me.TxtCBRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtCBRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
+        Me.TxtCBRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBRemBal.Enabled = False
+        Me.TxtCBRemBal.EnterColor = System.Drawing.Color.Empty
+        Me.TxtCBRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
+        Me.TxtCBRemBal.LeaveColor = System.Drawing.Color.Empty
+        Me.TxtCBRemBal.Location = New System.Drawing.Point(499, 194)
+        Me.TxtCBRemBal.MaxLength = 10
+        Me.TxtCBRemBal.MyText = Nothing
+        Me.TxtCBRemBal.MyTextBoxColor = System.Drawing.Color.Empty
+        Me.TxtCBRemBal.Name = "TxtCBRemBal"
+        Me.TxtCBRemBal.SecurityCode = Nothing
+        Me.TxtCBRemBal.Size = New System.Drawing.Size(104, 22)
+        Me.TxtCBRemBal.TabIndex = 5948
+        Me.TxtCBRemBal.Tag = "CBRemBal"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label18.Location = New System.Drawing.Point(444, 199)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(52, 12)
+        Me.Label18.TabIndex = 5950
+        Me.Label18.Text = "Rem. Bal."
+        '
+        'TxtCBAvailBal
+        '
+        Me.TxtCBAvailBal.BackColor = System.Drawing.Color.White
+        Me.TxtCBAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtCBAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
+        Me.TxtCBAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBAvailBal.Enabled = False
+        Me.TxtCBAvailBal.EnterColor = System.Drawing.Color.Empty
+        Me.TxtCBAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
+        Me.TxtCBAvailBal.LeaveColor = System.Drawing.Color.Empty
+        Me.TxtCBAvailBal.Location = New System.Drawing.Point(311, 195)
+        Me.TxtCBAvailBal.MaxLength = 10
+        Me.TxtCBAvailBal.MyText = Nothing
+        Me.TxtCBAvailBal.MyTextBoxColor = System.Drawing.Color.Empty
+        Me.TxtCBAvailBal.Name = "TxtCBAvailBal"
+        Me.TxtCBAvailBal.SecurityCode = Nothing
+        Me.TxtCBAvailBal.Size = New System.Drawing.Size(109, 22)
+        Me.TxtCBAvailBal.TabIndex = 5947
+        Me.TxtCBAvailBal.Tag = "CBAvailBal"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label19.Location = New System.Drawing.Point(251, 199)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(56, 12)
+        Me.Label19.TabIndex = 5949
+        Me.Label19.Text = "Avail. Bal."
+        '
+        'TxtCBAmt
+        '
+        Me.TxtCBAmt.AccessibleName = "CB"
+        Me.TxtCBAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtCBAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
+        Me.TxtCBAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBAmt.EnterColor = System.Drawing.Color.Empty
+        Me.TxtCBAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
+        Me.TxtCBAmt.LeaveColor = System.Drawing.Color.Empty
+        Me.TxtCBAmt.Location = New System.Drawing.Point(125, 196)
+        Me.TxtCBAmt.MaxLength = 10
+        Me.TxtCBAmt.MyText = Nothing
+        Me.TxtCBAmt.MyTextBoxColor = System.Drawing.Color.Empty
+        Me.TxtCBAmt.Name = "TxtCBAmt"
+        Me.TxtCBAmt.SecurityCode = Nothing
+        Me.TxtCBAmt.Size = New System.Drawing.Size(110, 22)
+        Me.TxtCBAmt.TabIndex = 5946
+        Me.TxtCBAmt.Tag = "Cash Back"
+        '
+        'ChkBxCashBack
+        '
+        Me.ChkBxCashBack.AccessibleName = "CB"
+        Me.ChkBxCashBack.AutoSize = True
+        Me.ChkBxCashBack.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ChkBxCashBack.Location = New System.Drawing.Point(5, 199)
+        Me.ChkBxCashBack.Name = "ChkBxCashBack"
+        Me.ChkBxCashBack.Size = New System.Drawing.Size(116, 16)
+        Me.ChkBxCashBack.TabIndex = 5945
+        Me.ChkBxCashBack.Tag = "Cash Back"
+        Me.ChkBxCashBack.Text = "By Cash Back (CB)"
+        Me.ToolTip1.SetToolTip(Me.ChkBxCashBack, "By Cash Back (CB)")
+        Me.ChkBxCashBack.UseVisualStyleBackColor = True
+        '
+        'TxtEPPRemBal
+        '
+        Me.TxtEPPRemBal.BackColor = System.Drawing.Color.White
+        Me.TxtEPPRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtEPPRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
+        Me.TxtEPPRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtEPPRemBal.Enabled = False
+        Me.TxtEPPRemBal.EnterColor = System.Drawing.Color.Empty
+        Me.TxtEPPRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtEPPRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
+        Me.TxtEPPRemBal.LeaveColor = System.Drawing.Color.Empty
+        Me.TxtEPPRemBal.Location = New System.Drawing.Point(499, 172)
+        Me.TxtEPPRemBal.MaxLength = 10
+        Me.TxtEPPRemBal.MyText = Nothing
+        Me.TxtEPPRemBal.MyTextBoxColor = System.Drawing.Color.Empty
+        Me.TxtEPPRemBal.Name = "TxtEPPRemBal"
+        Me.TxtEPPRemBal.SecurityCode = Nothing
+        Me.TxtEPPRemBal.Size = New System.Drawing.Size(104, 22)
+        Me.TxtEPPRemBal.TabIndex = 5942
+        Me.TxtEPPRemBal.Tag = "EPPRemBal"
+        '
+        'Label72
+        '
+        Me.Label72.AutoSize = True
+        Me.Label72.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label72.Location = New System.Drawing.Point(444, 177)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(52, 12)
+        InitializeComponentPart2()
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+        InitializeComponentPart5()
+        InitializeComponentPart6()
+    End Sub
+
+End Class

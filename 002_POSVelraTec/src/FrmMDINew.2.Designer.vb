@@ -1,0 +1,62 @@
+Partial Class FrmMDINew
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents PnlHeader As System.Windows.Forms.Panel
+    Friend WithEvents LblCompName As System.Windows.Forms.Label
+    Friend WithEvents LblWelcome As System.Windows.Forms.Label
+    Friend WithEvents LblUNCption As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents LblUserName As System.Windows.Forms.Label
+    Friend WithEvents LblCDateNTime As System.Windows.Forms.Label
+    Friend WithEvents TmrCurrentTime As System.Windows.Forms.Timer
+    Friend WithEvents MenuStrip_Menu As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStrip_ToolBar As System.Windows.Forms.ToolStrip
+    Friend WithEvents TBtnProductMst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBtnCompName As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TBtnBatchMst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnJngSmmy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBtnPI As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBtnSaleBill As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TBtnExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LblCurrntSssn As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents LblShowSsnNo As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents PnlSearching As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TxtSearchValue As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents LblSearchValue As System.Windows.Forms.Label
+    Friend WithEvents CmbSearchType As System.Windows.Forms.ComboBox
+    Friend WithEvents LblSearchType As System.Windows.Forms.Label
+    Friend WithEvents GridData As FlexCell.Grid
+    Friend WithEvents UserMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PermissionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegistrationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewSupplierVendorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NewPartyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UtilityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WelcomeLetterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LblTRecords As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TmrCheckForm As System.Windows.Forms.Timer
+    Friend WithEvents LblCrntActvTblNm As System.Windows.Forms.Label
+    Friend WithEvents BtnGo As System.Windows.Forms.Button
+    Friend WithEvents TmrShwReLgnMsg As System.Windows.Forms.Timer
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StateMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CategoryMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubCategoryMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+
+End Class

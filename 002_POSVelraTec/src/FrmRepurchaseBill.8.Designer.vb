@@ -1,0 +1,4 @@
+Partial Class FrmRepurchaseBill
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+End Class
