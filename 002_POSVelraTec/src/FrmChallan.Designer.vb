@@ -92,7 +92,7 @@ Partial Class FrmChallan
     '
     Me.TxtContactNo.BackColor = System.Drawing.Color.White
     Me.TxtContactNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-    Me.TxtContactNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Is_Nothing
+    Me.TxtContactNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.TxtContactNo.EnterColor = System.Drawing.Color.Empty
     Me.TxtContactNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
     Me.TxtContactNo.Font = New System.Drawing.Font("Verdana", 9.0!)
@@ -119,7 +119,7 @@ Partial Class FrmChallan
     '
     Me.TxtAddress.BackColor = System.Drawing.Color.White
     Me.TxtAddress.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-    Me.TxtAddress.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Is_Nothing
+    Me.TxtAddress.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.TxtAddress.EnterColor = System.Drawing.Color.Empty
     Me.TxtAddress.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
     Me.TxtAddress.Font = New System.Drawing.Font("Verdana", 9.0!)
@@ -166,8 +166,8 @@ Partial Class FrmChallan
     'TxtTotalQty
     '
     Me.TxtTotalQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Should_Byte
-    Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Is_Nothing
+    Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+    Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.TxtTotalQty.Enabled = False
     Me.TxtTotalQty.EnterColor = System.Drawing.Color.Empty
     Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes
@@ -218,7 +218,7 @@ Partial Class FrmChallan
     'txtRndOff
     '
     Me.txtRndOff.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.txtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Number
+    Me.txtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
     Me.txtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.txtRndOff.Enabled = False
     Me.txtRndOff.EnterColor = System.Drawing.Color.Empty
@@ -268,7 +268,7 @@ Partial Class FrmChallan
     'txtTotalAmt
     '
     Me.txtTotalAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.txtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Number
+    Me.txtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
     Me.txtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.txtTotalAmt.Enabled = False
     Me.txtTotalAmt.EnterColor = System.Drawing.Color.Empty
@@ -322,7 +322,7 @@ Partial Class FrmChallan
     'TxtNetPayable
     '
     Me.TxtNetPayable.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Number
+    Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
     Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.TxtNetPayable.Enabled = False
     Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
@@ -350,7 +350,7 @@ Partial Class FrmChallan
     'txtTax
     '
     Me.txtTax.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.txtTax.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Number
+    Me.txtTax.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
     Me.txtTax.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.txtTax.EnterColor = System.Drawing.Color.Empty
     Me.txtTax.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -369,7 +369,7 @@ Partial Class FrmChallan
     '
     Me.txtRemarks.BackColor = System.Drawing.Color.White
     Me.txtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-    Me.txtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Is_Nothing
+    Me.txtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.txtRemarks.EnterColor = System.Drawing.Color.Empty
     Me.txtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
     Me.txtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
@@ -491,7 +491,7 @@ Partial Class FrmChallan
     'txtRefNo
     '
     Me.txtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-    Me.txtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Is_Nothing
+    Me.txtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
     Me.txtRefNo.EnterColor = System.Drawing.Color.Empty
     Me.txtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
     Me.txtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)

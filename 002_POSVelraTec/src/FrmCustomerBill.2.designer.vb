@@ -95,10 +95,10 @@ Partial Class FrmCustomerBill
         'TxtDDNo
         '
         Me.TxtDDNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDDNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDDNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDNo.Location = New System.Drawing.Point(285, 68)
@@ -124,10 +124,10 @@ Partial Class FrmCustomerBill
         'TxtDrCrCardNo
         '
         Me.TxtDrCrCardNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDrCrCardNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDrCrCardNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDrCrCardNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDrCrCardNo.Location = New System.Drawing.Point(285, 90)
@@ -153,10 +153,10 @@ Partial Class FrmCustomerBill
         'TxtVRemDisc
         '
         Me.TxtVRemDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVRemDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVRemDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVRemDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVRemDisc.Location = New System.Drawing.Point(635, 196)
@@ -172,10 +172,10 @@ Partial Class FrmCustomerBill
         'TxtVUsedDisc
         '
         Me.TxtVUsedDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVUsedDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVUsedDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVUsedDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVUsedDisc.Location = New System.Drawing.Point(456, 196)
@@ -211,10 +211,10 @@ Partial Class FrmCustomerBill
         'TxtVTtlDisc
         '
         Me.TxtVTtlDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVTtlDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtVTtlDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtVTtlDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVTtlDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVTtlDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVTtlDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtVTtlDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVTtlDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVTtlDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVTtlDisc.Location = New System.Drawing.Point(285, 196)
@@ -240,10 +240,10 @@ Partial Class FrmCustomerBill
         'TxtWRemBal
         '
         Me.TxtWRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWRemBal.Location = New System.Drawing.Point(456, 219)
@@ -269,10 +269,10 @@ Partial Class FrmCustomerBill
         'TxtWAvailBal
         '
         Me.TxtWAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWAvailBal.Location = New System.Drawing.Point(285, 219)
@@ -298,10 +298,10 @@ Partial Class FrmCustomerBill
         'TxtChqNo
         '
         Me.TxtChqNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtChqNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtChqNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqNo.Location = New System.Drawing.Point(285, 46)
@@ -327,10 +327,10 @@ Partial Class FrmCustomerBill
         'TxtIFSCCode
         '
         Me.TxtIFSCCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumberOnly
-        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIFSCCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtIFSCCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIFSCCode.LeaveColor = System.Drawing.Color.Empty
         Me.TxtIFSCCode.Location = New System.Drawing.Point(635, 24)
@@ -346,10 +346,10 @@ Partial Class FrmCustomerBill
         'TxtAcNo
         '
         Me.TxtAcNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAcNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAcNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAcNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtAcNo.Location = New System.Drawing.Point(456, 24)
@@ -386,10 +386,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtCreditAmt.AccessibleName = "T"
         Me.TxtCreditAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCreditAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCreditAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCreditAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCreditAmt.Location = New System.Drawing.Point(132, 112)
@@ -406,10 +406,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtWalletAmt.AccessibleName = "W"
         Me.TxtWalletAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWalletAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWalletAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWalletAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWalletAmt.Location = New System.Drawing.Point(132, 219)
@@ -426,10 +426,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtVoucherAmt.AccessibleName = "V"
         Me.TxtVoucherAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVoucherAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVoucherAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVoucherAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVoucherAmt.Location = New System.Drawing.Point(132, 196)
@@ -456,10 +456,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtCrDrAmt.AccessibleName = "R"
         Me.TxtCrDrAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCrDrAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCrDrAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCrDrAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCrDrAmt.Location = New System.Drawing.Point(132, 90)
@@ -476,10 +476,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtDDAmt.AccessibleName = "D"
         Me.TxtDDAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDDAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDDAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDAmt.Location = New System.Drawing.Point(132, 68)
@@ -496,10 +496,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtChqAmt.AccessibleName = "Q"
         Me.TxtChqAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtChqAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtChqAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqAmt.Location = New System.Drawing.Point(132, 46)
@@ -516,10 +516,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtBankAmt.AccessibleName = "B"
         Me.TxtBankAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBankAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBankAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBankAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBankAmt.Location = New System.Drawing.Point(132, 24)
@@ -664,10 +664,10 @@ Partial Class FrmCustomerBill
         '
         'TxtDelvPlace
         '
-        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NormalStyle
-        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDelvPlace.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDelvPlace.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDelvPlace.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDelvPlace.Location = New System.Drawing.Point(85, 465)
@@ -729,11 +729,11 @@ Partial Class FrmCustomerBill
         'TxtTaxType
         '
         Me.TxtTaxType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NormalStyle
-        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxType.Enabled = False
         Me.TxtTaxType.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxType.Location = New System.Drawing.Point(525, 124)
@@ -759,11 +759,11 @@ Partial Class FrmCustomerBill
         'TxtTotalVDiscount
         '
         Me.TxtTotalVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalVDiscount.Enabled = False
         Me.TxtTotalVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalVDiscount.Location = New System.Drawing.Point(234, 507)
@@ -791,11 +791,11 @@ Partial Class FrmCustomerBill
         'TxtVDiscount
         '
         Me.TxtVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVDiscount.Enabled = False
         Me.TxtVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtVDiscount.Location = New System.Drawing.Point(303, 124)
@@ -825,11 +825,11 @@ Partial Class FrmCustomerBill
         'TxtFPoint
         '
         Me.TxtFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtFPoint.Enabled = False
         Me.TxtFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtFPoint.Location = New System.Drawing.Point(251, 124)
@@ -881,11 +881,11 @@ Partial Class FrmCustomerBill
         'TxtTaxExcldDP
         '
         Me.TxtTaxExcldDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.GeneralStyle
-        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Optional
+        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxExcldDP.Enabled = False
         Me.TxtTaxExcldDP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxExcldDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxExcldDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxExcldDP.Location = New System.Drawing.Point(446, 124)

@@ -15,7 +15,7 @@ Partial Class FrmCustomerBill
         Me.ToolTip1.SetToolTip(Me.Label45, "R.P.")
         Me.Label45.Visible = False
         Me.TxtCommssnAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssnAmt.Enabled = False
         Me.TxtCommssnAmt.EnterColor = System.Drawing.Color.Empty
@@ -46,7 +46,7 @@ Partial Class FrmCustomerBill
         'TxtTotalCommssn
         '
         Me.TxtTotalCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCommssn.Enabled = False
         Me.TxtTotalCommssn.EnterColor = System.Drawing.Color.Empty
@@ -77,7 +77,7 @@ Partial Class FrmCustomerBill
         'TxtTotalRP
         '
         Me.TxtTotalRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalRP.Enabled = False
         Me.TxtTotalRP.EnterColor = System.Drawing.Color.Empty
@@ -107,7 +107,7 @@ Partial Class FrmCustomerBill
         'TxtTotalPV
         '
         Me.TxtTotalPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalPV.Enabled = False
         Me.TxtTotalPV.EnterColor = System.Drawing.Color.Empty
@@ -137,7 +137,7 @@ Partial Class FrmCustomerBill
         'TxtTotalCV
         '
         Me.TxtTotalCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCV.Enabled = False
         Me.TxtTotalCV.EnterColor = System.Drawing.Color.Empty
@@ -169,7 +169,7 @@ Partial Class FrmCustomerBill
         'TxtCommssn
         '
         Me.TxtCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssn.Enabled = False
         Me.TxtCommssn.EnterColor = System.Drawing.Color.Empty
@@ -202,7 +202,7 @@ Partial Class FrmCustomerBill
         'TxtRP
         '
         Me.TxtRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRP.Enabled = False
         Me.TxtRP.EnterColor = System.Drawing.Color.Empty
@@ -223,7 +223,7 @@ Partial Class FrmCustomerBill
         'TxtPV
         '
         Me.TxtPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPV.Enabled = False
         Me.TxtPV.EnterColor = System.Drawing.Color.Empty
@@ -244,7 +244,7 @@ Partial Class FrmCustomerBill
         'TxtCV
         '
         Me.TxtCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCV.Enabled = False
         Me.TxtCV.EnterColor = System.Drawing.Color.Empty
@@ -265,7 +265,7 @@ Partial Class FrmCustomerBill
         'TxtBV
         '
         Me.TxtBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBV.Enabled = False
         Me.TxtBV.EnterColor = System.Drawing.Color.Empty
@@ -297,7 +297,7 @@ Partial Class FrmCustomerBill
         'TxtPartyStateCode
         '
         Me.TxtPartyStateCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyStateCode.Enabled = False
         Me.TxtPartyStateCode.EnterColor = System.Drawing.Color.Empty
@@ -329,7 +329,7 @@ Partial Class FrmCustomerBill
         'TxtPartyGroupId
         '
         Me.TxtPartyGroupId.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyGroupId.Enabled = False
         Me.TxtPartyGroupId.EnterColor = System.Drawing.Color.Empty
@@ -395,7 +395,7 @@ Partial Class FrmCustomerBill
         '
         'TxtCashDiscPer
         '
-        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscPer.EnterColor = System.Drawing.Color.Empty
         Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -425,7 +425,7 @@ Partial Class FrmCustomerBill
         'TxtDP
         '
         Me.TxtDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDP.Enabled = False
         Me.TxtDP.EnterColor = System.Drawing.Color.Empty
@@ -445,7 +445,7 @@ Partial Class FrmCustomerBill
         'TxtBarcode
         '
         Me.TxtBarcode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric_Only
+        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBarcode.EnterColor = System.Drawing.Color.Empty
         Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -475,7 +475,7 @@ Partial Class FrmCustomerBill
         'TxtBillNo
         '
         Me.TxtBillNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric_Only
+        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBillNo.Enabled = False
         Me.TxtBillNo.EnterColor = System.Drawing.Color.Empty
@@ -495,7 +495,7 @@ Partial Class FrmCustomerBill
         'TxtMRP
         '
         Me.TxtMRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtMRP.Enabled = False
         Me.TxtMRP.EnterColor = System.Drawing.Color.Empty
@@ -548,7 +548,7 @@ Partial Class FrmCustomerBill
         'TxtTotalQty
         '
         Me.TxtTotalQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalQty.Enabled = False
         Me.TxtTotalQty.EnterColor = System.Drawing.Color.Empty
@@ -580,7 +580,7 @@ Partial Class FrmCustomerBill
         'TxtNetPayable
         '
         Me.TxtNetPayable.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtNetPayable.Enabled = False
         Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
@@ -612,7 +612,7 @@ Partial Class FrmCustomerBill
         'TxtCashDiscAmt
         '
         Me.TxtCashDiscAmt.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscAmt.EnterColor = System.Drawing.Color.Empty
         Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -642,7 +642,7 @@ Partial Class FrmCustomerBill
         'TxtTotalAmount
         '
         Me.TxtTotalAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmount.Enabled = False
         Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
@@ -672,7 +672,7 @@ Partial Class FrmCustomerBill
         'TxtRndOff
         '
         Me.TxtRndOff.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRndOff.Enabled = False
         Me.TxtRndOff.EnterColor = System.Drawing.Color.Empty
@@ -702,7 +702,7 @@ Partial Class FrmCustomerBill
         'TxtTradeDisc
         '
         Me.TxtTradeDisc.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTradeDisc.Enabled = False
         Me.TxtTradeDisc.EnterColor = System.Drawing.Color.Empty
@@ -732,7 +732,7 @@ Partial Class FrmCustomerBill
         'TxtAmount
         '
         Me.TxtAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmount.Enabled = False
         Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
@@ -762,7 +762,7 @@ Partial Class FrmCustomerBill
         'TxtAmt
         '
         Me.TxtAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmt.Enabled = False
         Me.TxtAmt.EnterColor = System.Drawing.Color.Empty
@@ -792,7 +792,7 @@ Partial Class FrmCustomerBill
         'TxtDiscAmt
         '
         Me.TxtDiscAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscAmt.Enabled = False
         Me.TxtDiscAmt.EnterColor = System.Drawing.Color.Empty
@@ -822,7 +822,7 @@ Partial Class FrmCustomerBill
         'TxtDiscPer
         '
         Me.TxtDiscPer.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Only
+        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscPer.Enabled = False
         Me.TxtDiscPer.EnterColor = System.Drawing.Color.Empty

@@ -53,10 +53,10 @@ Partial Class FrmCustomerBill
         Me.TxtPartyName.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyName.Enabled = False
         Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyName.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyName.Location = New System.Drawing.Point(354, 57)
@@ -83,10 +83,10 @@ Partial Class FrmCustomerBill
         'TxtRefNo
         '
         Me.TxtRefNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Int
-        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRefNo.Location = New System.Drawing.Point(110, 9)
@@ -114,10 +114,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtProdCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtProdCode.Enabled = False
         Me.TxtProdCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtProdCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtProdCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtProdCode.Location = New System.Drawing.Point(675, 130)
@@ -166,9 +166,9 @@ Partial Class FrmCustomerBill
         'TxtQty
         '
         Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtQty.Location = New System.Drawing.Point(110, 182)
@@ -185,10 +185,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtPurRate.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPurRate.Enabled = False
         Me.TxtPurRate.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPurRate.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPurRate.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPurRate.Location = New System.Drawing.Point(691, 155)
@@ -242,9 +242,9 @@ Partial Class FrmCustomerBill
         'TxtRemarks
         '
         Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRemarks.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRemarks.Location = New System.Drawing.Point(354, 103)
@@ -271,10 +271,10 @@ Partial Class FrmCustomerBill
         '
         Me.TxtDiscLessAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Mandatory
+        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDiscLessAmt.Enabled = False
         Me.TxtDiscLessAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDiscLessAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscLessAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscLessAmt.Location = New System.Drawing.Point(649, 231)

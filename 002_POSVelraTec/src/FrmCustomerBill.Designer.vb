@@ -575,11 +575,11 @@ Partial Class FrmCustomerBill
         'TxtUOM
         '
         Me.TxtUOM.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtUOM.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumericData
-        Me.TxtUOM.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtUOM.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtUOM.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtUOM.Enabled = False
         Me.TxtUOM.EnterColor = System.Drawing.Color.Empty
-        Me.TxtUOM.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtUOM.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtUOM.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtUOM.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtUOM.Location = New System.Drawing.Point(790, 112)
@@ -609,11 +609,11 @@ Partial Class FrmCustomerBill
         '
         Me.TxtHSNCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtHSNCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtHSNCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumericData
-        Me.TxtHSNCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtHSNCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtHSNCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtHSNCode.Enabled = False
         Me.TxtHSNCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtHSNCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtHSNCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtHSNCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtHSNCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtHSNCode.Location = New System.Drawing.Point(790, 95)
@@ -630,11 +630,11 @@ Partial Class FrmCustomerBill
         'TxtCommssnOn
         '
         Me.TxtCommssnOn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnOn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumericData
-        Me.TxtCommssnOn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCommssnOn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtCommssnOn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssnOn.Enabled = False
         Me.TxtCommssnOn.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnOn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCommssnOn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCommssnOn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssnOn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCommssnOn.Location = New System.Drawing.Point(810, 72)
@@ -650,11 +650,11 @@ Partial Class FrmCustomerBill
         'TxtCGSTAmt
         '
         Me.TxtCGSTAmt.BackColor = System.Drawing.Color.White
-        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCGSTAmt.Enabled = False
         Me.TxtCGSTAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCGSTAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCGSTAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCGSTAmt.Location = New System.Drawing.Point(156, 222)
@@ -671,11 +671,11 @@ Partial Class FrmCustomerBill
         'TxtCGSTPer
         '
         Me.TxtCGSTPer.BackColor = System.Drawing.Color.White
-        Me.TxtCGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtCGSTPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCGSTPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCGSTPer.Enabled = False
         Me.TxtCGSTPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCGSTPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCGSTPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCGSTPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCGSTPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCGSTPer.Location = New System.Drawing.Point(110, 222)
@@ -705,11 +705,11 @@ Partial Class FrmCustomerBill
         'TxtTtlTaxAmt
         '
         Me.TxtTtlTaxAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTtlTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtTtlTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTtlTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTtlTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTtlTaxAmt.Enabled = False
         Me.TxtTtlTaxAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTtlTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTtlTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTtlTaxAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTtlTaxAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTtlTaxAmt.Location = New System.Drawing.Point(501, 222)
@@ -726,11 +726,11 @@ Partial Class FrmCustomerBill
         'TxtTotalAmt
         '
         Me.TxtTotalAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmt.Enabled = False
         Me.TxtTotalAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalAmt.Location = New System.Drawing.Point(579, 222)
@@ -760,11 +760,11 @@ Partial Class FrmCustomerBill
         'TxtIGSTAmt
         '
         Me.TxtIGSTAmt.BackColor = System.Drawing.Color.White
-        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIGSTAmt.Enabled = False
         Me.TxtIGSTAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtIGSTAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIGSTAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtIGSTAmt.Location = New System.Drawing.Point(417, 222)
@@ -781,11 +781,11 @@ Partial Class FrmCustomerBill
         'TxtIGSTPer
         '
         Me.TxtIGSTPer.BackColor = System.Drawing.Color.White
-        Me.TxtIGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtIGSTPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtIGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtIGSTPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIGSTPer.Enabled = False
         Me.TxtIGSTPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIGSTPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtIGSTPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtIGSTPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIGSTPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtIGSTPer.Location = New System.Drawing.Point(368, 222)
@@ -815,11 +815,11 @@ Partial Class FrmCustomerBill
         'TxtTaxAmt
         '
         Me.TxtTaxAmt.BackColor = System.Drawing.Color.White
-        Me.TxtTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxAmt.Enabled = False
         Me.TxtTaxAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxAmt.Location = New System.Drawing.Point(284, 222)
@@ -836,11 +836,11 @@ Partial Class FrmCustomerBill
         'TxtTaxPer
         '
         Me.TxtTaxPer.BackColor = System.Drawing.Color.White
-        Me.TxtTaxPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtTaxPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTaxPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxPer.Enabled = False
         Me.TxtTaxPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTaxPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxPer.Location = New System.Drawing.Point(237, 222)
@@ -880,11 +880,11 @@ Partial Class FrmCustomerBill
         'TxtTotalIGSTAmt
         '
         Me.TxtTotalIGSTAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericData
-        Me.TxtTotalIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalIGSTAmt.Enabled = False
         Me.TxtTotalIGSTAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalIGSTAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalIGSTAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalIGSTAmt.Location = New System.Drawing.Point(795, 507)

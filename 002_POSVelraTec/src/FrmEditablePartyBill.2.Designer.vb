@@ -103,10 +103,10 @@ Partial Class FrmEditablePartyBill
         'TxtDDNo
         '
         Me.TxtDDNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDDNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDDNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDNo.Location = New System.Drawing.Point(286, 64)
@@ -132,10 +132,10 @@ Partial Class FrmEditablePartyBill
         'TxtDrCrCardNo
         '
         Me.TxtDrCrCardNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDrCrCardNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDrCrCardNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDrCrCardNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDrCrCardNo.Location = New System.Drawing.Point(286, 86)
@@ -161,10 +161,10 @@ Partial Class FrmEditablePartyBill
         'TxtVRemDisc
         '
         Me.TxtVRemDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVRemDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVRemDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVRemDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVRemDisc.Location = New System.Drawing.Point(636, 108)
@@ -180,10 +180,10 @@ Partial Class FrmEditablePartyBill
         'TxtVUsedDisc
         '
         Me.TxtVUsedDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVUsedDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVUsedDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVUsedDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVUsedDisc.Location = New System.Drawing.Point(457, 108)
@@ -219,10 +219,10 @@ Partial Class FrmEditablePartyBill
         'TxtVTtlDisc
         '
         Me.TxtVTtlDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVTtlDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtVTtlDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtVTtlDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVTtlDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVTtlDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVTtlDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtVTtlDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVTtlDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVTtlDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVTtlDisc.Location = New System.Drawing.Point(286, 108)
@@ -248,11 +248,11 @@ Partial Class FrmEditablePartyBill
         'TxtWRemBal
         '
         Me.TxtWRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWRemBal.Enabled = False
         Me.TxtWRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWRemBal.Location = New System.Drawing.Point(457, 130)
@@ -278,11 +278,11 @@ Partial Class FrmEditablePartyBill
         'TxtWAvailBal
         '
         Me.TxtWAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWAvailBal.Enabled = False
         Me.TxtWAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWAvailBal.Location = New System.Drawing.Point(286, 130)
@@ -308,10 +308,10 @@ Partial Class FrmEditablePartyBill
         'TxtChqNo
         '
         Me.TxtChqNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtChqNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtChqNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqNo.Location = New System.Drawing.Point(286, ClmNo_IGSTAmt)
@@ -337,10 +337,10 @@ Partial Class FrmEditablePartyBill
         'TxtIFSCCode
         '
         Me.TxtIFSCCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumericOnly
-        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIFSCCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtIFSCCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIFSCCode.LeaveColor = System.Drawing.Color.Empty
         Me.TxtIFSCCode.Location = New System.Drawing.Point(636, 20)
@@ -356,10 +356,10 @@ Partial Class FrmEditablePartyBill
         'TxtAcNo
         '
         Me.TxtAcNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAcNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAcNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAcNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtAcNo.Location = New System.Drawing.Point(457, 20)
@@ -396,10 +396,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtCreditAmt.AccessibleName = "T"
         Me.TxtCreditAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCreditAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCreditAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCreditAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCreditAmt.Location = New System.Drawing.Point(133, 152)
@@ -416,10 +416,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtWalletAmt.AccessibleName = "W"
         Me.TxtWalletAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtWalletAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtWalletAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWalletAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWalletAmt.Location = New System.Drawing.Point(133, 130)
@@ -436,10 +436,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtVoucherAmt.AccessibleName = "V"
         Me.TxtVoucherAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVoucherAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVoucherAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVoucherAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVoucherAmt.Location = New System.Drawing.Point(133, 108)
@@ -466,10 +466,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtCrDrAmt.AccessibleName = "R"
         Me.TxtCrDrAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCrDrAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCrDrAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCrDrAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCrDrAmt.Location = New System.Drawing.Point(133, 86)
@@ -486,10 +486,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtDDAmt.AccessibleName = "D"
         Me.TxtDDAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDDAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDDAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDAmt.Location = New System.Drawing.Point(133, 64)
@@ -506,10 +506,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtChqAmt.AccessibleName = "Q"
         Me.TxtChqAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtChqAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtChqAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqAmt.Location = New System.Drawing.Point(133, ClmNo_IGSTAmt)
@@ -526,10 +526,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtBankAmt.AccessibleName = "B"
         Me.TxtBankAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBankAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBankAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBankAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBankAmt.Location = New System.Drawing.Point(133, 20)
@@ -674,10 +674,10 @@ Partial Class FrmEditablePartyBill
         '
         'TxtDelvPlace
         '
-        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Anything
-        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDelvPlace.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDelvPlace.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDelvPlace.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDelvPlace.Location = New System.Drawing.Point(88, 465)
@@ -739,11 +739,11 @@ Partial Class FrmEditablePartyBill
         'TxtTaxType
         '
         Me.TxtTaxType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Anything
-        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxType.Enabled = False
         Me.TxtTaxType.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxType.Location = New System.Drawing.Point(525, 114)
@@ -771,11 +771,11 @@ Partial Class FrmEditablePartyBill
         'TxtVDiscount
         '
         Me.TxtVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVDiscount.Enabled = False
         Me.TxtVDiscount.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtVDiscount.Location = New System.Drawing.Point(303, 114)
@@ -805,11 +805,11 @@ Partial Class FrmEditablePartyBill
         'TxtFPoint
         '
         Me.TxtFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtFPoint.Enabled = False
         Me.TxtFPoint.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtFPoint.Location = New System.Drawing.Point(251, 114)
@@ -861,11 +861,11 @@ Partial Class FrmEditablePartyBill
         'TxtTaxExcldDP
         '
         Me.TxtTaxExcldDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxExcldDP.Enabled = False
         Me.TxtTaxExcldDP.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxExcldDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxExcldDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxExcldDP.Location = New System.Drawing.Point(446, 114)
@@ -894,11 +894,11 @@ Partial Class FrmEditablePartyBill
         'TxtCommssnAmt
         '
         Me.TxtCommssnAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumbersOnly
-        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotRequired
+        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssnAmt.Enabled = False
         Me.TxtCommssnAmt.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotRequired
+        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCommssnAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssnAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCommssnAmt.Location = New System.Drawing.Point(373, 114)

@@ -35,10 +35,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtPartyCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyCode.Enabled = False
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyCode.Location = New System.Drawing.Point(867, 61)
@@ -86,10 +86,10 @@ Partial Class FrmEditablePartyBill
         'TxtRefNo
         '
         Me.TxtRefNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.TransactionType
-        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRefNo.Location = New System.Drawing.Point(867, 128)
@@ -117,10 +117,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtProdCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtProdCode.Enabled = False
         Me.TxtProdCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtProdCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtProdCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtProdCode.Location = New System.Drawing.Point(675, 120)
@@ -168,10 +168,10 @@ Partial Class FrmEditablePartyBill
         '
         'TxtQty
         '
-        Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Quantity
-        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtQty.Location = New System.Drawing.Point(110, 172)
@@ -187,11 +187,11 @@ Partial Class FrmEditablePartyBill
         'TxtPurRate
         '
         Me.TxtPurRate.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Quantity
-        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPurRate.Enabled = False
         Me.TxtPurRate.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPurRate.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPurRate.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPurRate.Location = New System.Drawing.Point(469, 222)
@@ -244,9 +244,9 @@ Partial Class FrmEditablePartyBill
         'TxtRemarks
         '
         Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRemarks.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRemarks.Location = New System.Drawing.Point(111, 86)
@@ -272,11 +272,11 @@ Partial Class FrmEditablePartyBill
         'TxtDiscLessAmt
         '
         Me.TxtDiscLessAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Quantity
-        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDiscLessAmt.Enabled = False
         Me.TxtDiscLessAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscLessAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscLessAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscLessAmt.Location = New System.Drawing.Point(649, 221)

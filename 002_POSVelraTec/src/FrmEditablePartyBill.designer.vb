@@ -447,7 +447,7 @@ Partial Class FrmEditablePartyBill
         '
         'TxtShipToAdrs
         '
-        Me.TxtShipToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Simple
+        Me.TxtShipToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtShipToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtShipToAdrs.EnterColor = System.Drawing.Color.Empty
         Me.TxtShipToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -477,7 +477,7 @@ Partial Class FrmEditablePartyBill
         '
         'TxtBillToAdrs
         '
-        Me.TxtBillToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Simple
+        Me.TxtBillToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtBillToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBillToAdrs.EnterColor = System.Drawing.Color.Empty
         Me.TxtBillToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -538,7 +538,7 @@ Partial Class FrmEditablePartyBill
         'TxtSearchBillNo
         '
         Me.TxtSearchBillNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtSearchBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyNumber
+        Me.TxtSearchBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtSearchBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtSearchBillNo.EnterColor = System.Drawing.Color.Yellow
         Me.TxtSearchBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -658,7 +658,7 @@ Partial Class FrmEditablePartyBill
         'TxtTotalIGSTAmt
         '
         Me.TxtTotalIGSTAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtTotalIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalIGSTAmt.Enabled = False
         Me.TxtTotalIGSTAmt.EnterColor = System.Drawing.Color.Empty
@@ -688,7 +688,7 @@ Partial Class FrmEditablePartyBill
         'TxtTotalCGSTAmt
         '
         Me.TxtTotalCGSTAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtTotalCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCGSTAmt.Enabled = False
         Me.TxtTotalCGSTAmt.EnterColor = System.Drawing.Color.Empty
@@ -718,7 +718,7 @@ Partial Class FrmEditablePartyBill
         'TxtTotalTaxAmt
         '
         Me.TxtTotalTaxAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtTotalTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalTaxAmt.Enabled = False
         Me.TxtTotalTaxAmt.EnterColor = System.Drawing.Color.Empty
@@ -776,7 +776,7 @@ Partial Class FrmEditablePartyBill
         'TxtCGSTAmt
         '
         Me.TxtCGSTAmt.BackColor = System.Drawing.Color.White
-        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCGSTAmt.Enabled = False
         Me.TxtCGSTAmt.EnterColor = System.Drawing.Color.Empty
@@ -797,7 +797,7 @@ Partial Class FrmEditablePartyBill
         'TxtCGSTPer
         '
         Me.TxtCGSTPer.BackColor = System.Drawing.Color.White
-        Me.TxtCGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtCGSTPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCGSTPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCGSTPer.Enabled = False
         Me.TxtCGSTPer.EnterColor = System.Drawing.Color.Empty
@@ -831,7 +831,7 @@ Partial Class FrmEditablePartyBill
         'TxtTtlTaxAmt
         '
         Me.TxtTtlTaxAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTtlTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtTtlTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTtlTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTtlTaxAmt.Enabled = False
         Me.TxtTtlTaxAmt.EnterColor = System.Drawing.Color.Empty
@@ -852,7 +852,7 @@ Partial Class FrmEditablePartyBill
         'TxtTotalAmt
         '
         Me.TxtTotalAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmt.Enabled = False
         Me.TxtTotalAmt.EnterColor = System.Drawing.Color.Empty
@@ -886,7 +886,7 @@ Partial Class FrmEditablePartyBill
         'TxtIGSTAmt
         '
         Me.TxtIGSTAmt.BackColor = System.Drawing.Color.White
-        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
+        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIGSTAmt.Enabled = False
         Me.TxtIGSTAmt.EnterColor = System.Drawing.Color.Empty

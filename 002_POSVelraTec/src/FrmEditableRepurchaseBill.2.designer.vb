@@ -17,11 +17,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtEPPAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtEPPAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtEPPAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtEPPAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtEPPAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtEPPAvailBal.Enabled = False
         Me.TxtEPPAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtEPPAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtEPPAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtEPPAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtEPPAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtEPPAvailBal.Location = New System.Drawing.Point(311, 173)
@@ -48,10 +48,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtEPPAmt.AccessibleName = "EP"
         Me.TxtEPPAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtEPPAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtEPPAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtEPPAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtEPPAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtEPPAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtEPPAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtEPPAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtEPPAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtEPPAmt.Location = New System.Drawing.Point(125, 174)
@@ -83,11 +83,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtVRemBal.BackColor = System.Drawing.Color.White
         Me.TxtVRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtVRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtVRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVRemBal.Enabled = False
         Me.TxtVRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtVRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVRemBal.Location = New System.Drawing.Point(499, 129)
@@ -125,10 +125,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCouponAmt.BackColor = System.Drawing.Color.White
         Me.TxtCouponAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-        Me.TxtCouponAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtCouponAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCouponAmt.Enabled = False
         Me.TxtCouponAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCouponAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtCouponAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCouponAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCouponAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCouponAmt.Location = New System.Drawing.Point(499, 216)
@@ -153,11 +153,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtNoOfCoupons
         '
         Me.TxtNoOfCoupons.BackColor = System.Drawing.Color.White
-        Me.TxtNoOfCoupons.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Digits
-        Me.TxtNoOfCoupons.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtNoOfCoupons.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtNoOfCoupons.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtNoOfCoupons.Enabled = False
         Me.TxtNoOfCoupons.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNoOfCoupons.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Optional
+        Me.TxtNoOfCoupons.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtNoOfCoupons.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNoOfCoupons.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNoOfCoupons.Location = New System.Drawing.Point(311, 217)
@@ -208,10 +208,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtSCard.AccessibleName = "W"
         Me.TxtSCard.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtSCard.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtSCard.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtSCard.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtSCard.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtSCard.EnterColor = System.Drawing.Color.Empty
-        Me.TxtSCard.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtSCard.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtSCard.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSCard.LeaveColor = System.Drawing.Color.Empty
         Me.TxtSCard.Location = New System.Drawing.Point(711, 85)
@@ -260,9 +260,9 @@ Partial Class FrmEditableRepurchaseBill
         'TxtNarration
         '
         Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
-        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtNarration.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtNarration.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNarration.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNarration.Location = New System.Drawing.Point(311, 107)
@@ -372,10 +372,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtDDNo
         '
         Me.TxtDDNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDDNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDDNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDNo.Location = New System.Drawing.Point(311, 63)
@@ -401,10 +401,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtDrCrCardNo
         '
         Me.TxtDrCrCardNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDrCrCardNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDrCrCardNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDrCrCardNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDrCrCardNo.Location = New System.Drawing.Point(311, 151)
@@ -430,11 +430,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtVAvailBal
         '
         Me.TxtVAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtVAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtVAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVAvailBal.Enabled = False
         Me.TxtVAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtVAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVAvailBal.Location = New System.Drawing.Point(311, 129)
@@ -462,11 +462,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtWRemBal.BackColor = System.Drawing.Color.White
         Me.TxtWRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWRemBal.Enabled = False
         Me.TxtWRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWRemBal.Location = New System.Drawing.Point(499, 84)
@@ -493,11 +493,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtWAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtWAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWAvailBal.Enabled = False
         Me.TxtWAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWAvailBal.Location = New System.Drawing.Point(311, 85)
@@ -523,10 +523,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtChqNo
         '
         Me.TxtChqNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtChqNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtChqNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtChqNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtChqNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtChqNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqNo.Location = New System.Drawing.Point(311, ClmNo_CGST)
@@ -552,10 +552,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtIFSCCode
         '
         Me.TxtIFSCCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits_Hyphen
-        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtIFSCCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtIFSCCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtIFSCCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtIFSCCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtIFSCCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIFSCCode.LeaveColor = System.Drawing.Color.Empty
         Me.TxtIFSCCode.Location = New System.Drawing.Point(711, 19)
@@ -571,10 +571,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtAcNo
         '
         Me.TxtAcNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtAcNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtAcNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAcNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtAcNo.Location = New System.Drawing.Point(499, 19)
@@ -611,10 +611,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCreditAmt.AccessibleName = "T"
         Me.TxtCreditAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtCreditAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCreditAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCreditAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtCreditAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCreditAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCreditAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCreditAmt.Location = New System.Drawing.Point(125, 108)
@@ -631,10 +631,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtWalletAmt.AccessibleName = "W"
         Me.TxtWalletAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWalletAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWalletAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWalletAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWalletAmt.Location = New System.Drawing.Point(125, 86)
@@ -651,10 +651,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtVoucherAmt.AccessibleName = "V"
         Me.TxtVoucherAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVoucherAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVoucherAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVoucherAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVoucherAmt.Location = New System.Drawing.Point(125, 130)
@@ -681,10 +681,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCrDrAmt.AccessibleName = "R"
         Me.TxtCrDrAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtCrDrAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCrDrAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCrDrAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtCrDrAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCrDrAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCrDrAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCrDrAmt.Location = New System.Drawing.Point(125, 152)
@@ -701,10 +701,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtDDAmt.AccessibleName = "D"
         Me.TxtDDAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtDDAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDDAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDDAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtDDAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDDAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDAmt.Location = New System.Drawing.Point(125, 64)
@@ -721,10 +721,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtChqAmt.AccessibleName = "Q"
         Me.TxtChqAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtChqAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtChqAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtChqAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtChqAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtChqAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtChqAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtChqAmt.Location = New System.Drawing.Point(125, ClmNo_CGSTAmt)
@@ -741,10 +741,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtBankAmt.AccessibleName = "B"
         Me.TxtBankAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapsDigits
-        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtBankAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBankAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtBankAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Mandatory
+        Me.TxtBankAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtBankAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBankAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBankAmt.Location = New System.Drawing.Point(125, 20)

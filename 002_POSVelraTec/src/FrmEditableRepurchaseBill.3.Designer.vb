@@ -33,11 +33,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalBV
         '
         Me.TxtTotalBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalBV.Enabled = False
         Me.TxtTotalBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalBV.Location = New System.Drawing.Point(5, 531)
@@ -101,10 +101,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtPartyCode.BackColor = System.Drawing.Color.White
         Me.TxtPartyCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Data
-        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyCode.Location = New System.Drawing.Point(124, 58)
@@ -119,11 +119,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtFormNo
         '
         Me.TxtFormNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Data
-        Me.TxtFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtFormNo.Enabled = False
         Me.TxtFormNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtFormNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFormNo.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtFormNo.Location = New System.Drawing.Point(689, 115)
@@ -139,11 +139,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtDP1
         '
         Me.TxtDP1.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDP1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtDP1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtDP1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDP1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDP1.Enabled = False
         Me.TxtDP1.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDP1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtDP1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDP1.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDP1.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDP1.Location = New System.Drawing.Point(680, 149)
@@ -205,11 +205,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtCashAmt
         '
         Me.TxtCashAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashAmt.Enabled = False
         Me.TxtCashAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCashAmt.Location = New System.Drawing.Point(772, 531)
@@ -224,10 +224,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         'TxtDelvPlace
         '
-        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Data
-        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDelvPlace.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDelvPlace.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDelvPlace.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDelvPlace.Location = New System.Drawing.Point(85, 489)
@@ -289,11 +289,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTaxType
         '
         Me.TxtTaxType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Data
-        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxType.Enabled = False
         Me.TxtTaxType.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxType.Location = New System.Drawing.Point(539, 126)
@@ -320,11 +320,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalVDiscount
         '
         Me.TxtTotalVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalVDiscount.Enabled = False
         Me.TxtTotalVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalVDiscount.Location = New System.Drawing.Point(236, 663)
@@ -353,11 +353,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtVDiscount
         '
         Me.TxtVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtVDiscount.Enabled = False
         Me.TxtVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtVDiscount.Location = New System.Drawing.Point(317, 126)
@@ -386,11 +386,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalFPoint
         '
         Me.TxtTotalFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalFPoint.Enabled = False
         Me.TxtTotalFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalFPoint.Location = New System.Drawing.Point(159, 663)
@@ -419,11 +419,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtFPoint
         '
         Me.TxtFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtFPoint.Enabled = False
         Me.TxtFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtFPoint.Location = New System.Drawing.Point(265, 126)
@@ -475,11 +475,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTaxExcldDP
         '
         Me.TxtTaxExcldDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTaxExcldDP.Enabled = False
         Me.TxtTaxExcldDP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTaxExcldDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxExcldDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxExcldDP.Location = New System.Drawing.Point(460, 126)
@@ -508,11 +508,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtCommssnAmt
         '
         Me.TxtCommssnAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssnAmt.Enabled = False
         Me.TxtCommssnAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCommssnAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssnAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCommssnAmt.Location = New System.Drawing.Point(387, 126)
@@ -529,11 +529,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalCommssn
         '
         Me.TxtTotalCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCommssn.Enabled = False
         Me.TxtTotalCommssn.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCommssn.Location = New System.Drawing.Point(313, 663)
@@ -561,11 +561,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalRP
         '
         Me.TxtTotalRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalRP.Enabled = False
         Me.TxtTotalRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalRP.Location = New System.Drawing.Point(84, 531)
@@ -592,11 +592,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalPV
         '
         Me.TxtTotalPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalPV.Enabled = False
         Me.TxtTotalPV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalPV.Location = New System.Drawing.Point(82, 663)
@@ -624,11 +624,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtTotalCV
         '
         Me.TxtTotalCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCV.Enabled = False
         Me.TxtTotalCV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCV.Location = New System.Drawing.Point(5, 663)
@@ -657,11 +657,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtCommssn
         '
         Me.TxtCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssn.Enabled = False
         Me.TxtCommssn.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCommssn.Location = New System.Drawing.Point(352, 126)
@@ -726,11 +726,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtRP
         '
         Me.TxtRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRP.Enabled = False
         Me.TxtRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtRP.Location = New System.Drawing.Point(230, 126)
@@ -747,11 +747,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtPV
         '
         Me.TxtPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPV.Enabled = False
         Me.TxtPV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPV.Location = New System.Drawing.Point(195, 126)
@@ -768,11 +768,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtCV
         '
         Me.TxtCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCV.Enabled = False
         Me.TxtCV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCV.Location = New System.Drawing.Point(160, 126)
@@ -789,11 +789,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtBV
         '
         Me.TxtBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBV.Enabled = False
         Me.TxtBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtBV.Location = New System.Drawing.Point(125, 126)
@@ -821,11 +821,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtPartyStateCode
         '
         Me.TxtPartyStateCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyStateCode.Enabled = False
         Me.TxtPartyStateCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyStateCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyStateCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyStateCode.Location = New System.Drawing.Point(714, 33)
@@ -854,11 +854,11 @@ Partial Class FrmEditableRepurchaseBill
         'TxtPartyGroupId
         '
         Me.TxtPartyGroupId.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Data
-        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyGroupId.Enabled = False
         Me.TxtPartyGroupId.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyGroupId.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyGroupId.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyGroupId.Location = New System.Drawing.Point(760, 7)

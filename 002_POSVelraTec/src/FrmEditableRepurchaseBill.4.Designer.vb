@@ -42,11 +42,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtDP
       '
       Me.TxtDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtDP.Enabled = False
       Me.TxtDP.EnterColor = System.Drawing.Color.Empty
-      Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtDP.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtDP.Location = New System.Drawing.Point(604, 175)
@@ -62,10 +62,10 @@ Partial Class FrmEditableRepurchaseBill
       'TxtBarcode
       '
       Me.TxtBarcode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-      Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Text
-      Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+      Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtBarcode.EnterColor = System.Drawing.Color.Empty
-      Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtBarcode.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtBarcode.LeaveColor = System.Drawing.Color.Empty
       Me.TxtBarcode.Location = New System.Drawing.Point(139, 149)
@@ -92,11 +92,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtBillNo
       '
       Me.TxtBillNo.BackColor = System.Drawing.Color.White
-      Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Text
-      Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+      Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtBillNo.Enabled = False
       Me.TxtBillNo.EnterColor = System.Drawing.Color.Empty
-      Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtBillNo.Font = New System.Drawing.Font("Verdana", 7.0!)
       Me.TxtBillNo.LeaveColor = System.Drawing.Color.White
       Me.TxtBillNo.Location = New System.Drawing.Point(124, Me.ClmNo_ProdTye)
@@ -111,11 +111,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtMRP
       '
       Me.TxtMRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtMRP.Enabled = False
       Me.TxtMRP.EnterColor = System.Drawing.Color.Empty
-      Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtMRP.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtMRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtMRP.Location = New System.Drawing.Point(942, 167)
@@ -163,11 +163,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtTotalQty
       '
       Me.TxtTotalQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+      Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtTotalQty.Enabled = False
       Me.TxtTotalQty.EnterColor = System.Drawing.Color.Empty
-      Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtTotalQty.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtTotalQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtTotalQty.Location = New System.Drawing.Point(164, 531)
@@ -195,11 +195,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtNetPayable
       '
       Me.TxtNetPayable.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-      Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtNetPayable.Enabled = False
       Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
-      Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtNetPayable.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtNetPayable.LeaveColor = System.Drawing.Color.Empty
       Me.TxtNetPayable.Location = New System.Drawing.Point(31, 572)
@@ -226,11 +226,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtTotalAmount
       '
       Me.TxtTotalAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtTotalAmount.Enabled = False
       Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
-      Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtTotalAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtTotalAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtTotalAmount.Location = New System.Drawing.Point(690, 531)
@@ -257,11 +257,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtRndOff
       '
       Me.TxtRndOff.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtRndOff.Enabled = False
       Me.TxtRndOff.EnterColor = System.Drawing.Color.Empty
-      Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtRndOff.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtRndOff.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtRndOff.Location = New System.Drawing.Point(646, 531)
@@ -287,11 +287,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtTradeDisc
       '
       Me.TxtTradeDisc.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtTradeDisc.Enabled = False
       Me.TxtTradeDisc.EnterColor = System.Drawing.Color.Empty
-      Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtTradeDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtTradeDisc.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtTradeDisc.Location = New System.Drawing.Point(324, 531)
@@ -317,11 +317,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtAmount
       '
       Me.TxtAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtAmount.Enabled = False
       Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
-      Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtAmount.Location = New System.Drawing.Point(242, 531)
@@ -347,11 +347,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtAmt
       '
       Me.TxtAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtAmt.Enabled = False
       Me.TxtAmt.EnterColor = System.Drawing.Color.Empty
-      Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtAmt.Location = New System.Drawing.Point(743, 174)
@@ -377,11 +377,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtDiscAmt
       '
       Me.TxtDiscAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtDiscAmt.Enabled = False
       Me.TxtDiscAmt.EnterColor = System.Drawing.Color.Empty
-      Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtDiscAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtDiscAmt.Location = New System.Drawing.Point(472, 175)
@@ -407,11 +407,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtDiscPer
       '
       Me.TxtDiscPer.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtDiscPer.Enabled = False
       Me.TxtDiscPer.EnterColor = System.Drawing.Color.Empty
-      Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtDiscPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtDiscPer.Location = New System.Drawing.Point(302, 175)
@@ -495,11 +495,11 @@ Partial Class FrmEditableRepurchaseBill
       Me.TxtPartyName.AccessibleDescription = ""
       Me.TxtPartyName.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
       Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-      Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Text
-      Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+      Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtPartyName.Enabled = False
       Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-      Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtPartyName.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtPartyName.Location = New System.Drawing.Point(124, 81)
@@ -526,10 +526,10 @@ Partial Class FrmEditableRepurchaseBill
       'TxtRefNo
       '
       Me.TxtRefNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-      Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.IFSC_Code
-      Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+      Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-      Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
       Me.TxtRefNo.Location = New System.Drawing.Point(124, -12)
@@ -556,11 +556,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtProdCode
       '
       Me.TxtProdCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Text
-      Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+      Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtProdCode.Enabled = False
       Me.TxtProdCode.EnterColor = System.Drawing.Color.Empty
-      Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtProdCode.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtProdCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtProdCode.Location = New System.Drawing.Point(774, 123)
@@ -608,10 +608,10 @@ Partial Class FrmEditableRepurchaseBill
       '
       'TxtQty
       '
-      Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+      Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtQty.EnterColor = System.Drawing.Color.Empty
-      Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtQty.LeaveColor = System.Drawing.Color.Empty
       Me.TxtQty.Location = New System.Drawing.Point(124, 175)
@@ -627,11 +627,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtPurRate
       '
       Me.TxtPurRate.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtPurRate.Enabled = False
       Me.TxtPurRate.EnterColor = System.Drawing.Color.Empty
-      Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtPurRate.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtPurRate.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtPurRate.Location = New System.Drawing.Point(705, 149)
@@ -684,10 +684,10 @@ Partial Class FrmEditableRepurchaseBill
       '
       'TxtRemarks
       '
-      Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Text
-      Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+      Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
-      Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtRemarks.LeaveColor = System.Drawing.Color.Empty
       Me.TxtRemarks.Location = New System.Drawing.Point(124, 104)
@@ -713,11 +713,11 @@ Partial Class FrmEditableRepurchaseBill
       'TxtDiscLessAmt
       '
       Me.TxtDiscLessAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-      Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numbers_Only
-      Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotReq
+      Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+      Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
       Me.TxtDiscLessAmt.Enabled = False
       Me.TxtDiscLessAmt.EnterColor = System.Drawing.Color.Empty
-      Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+      Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
       Me.TxtDiscLessAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
       Me.TxtDiscLessAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
       Me.TxtDiscLessAmt.Location = New System.Drawing.Point(742, 201)

@@ -631,10 +631,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtSearchBillNo
         '
         Me.TxtSearchBillNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtSearchBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyNumbers
-        Me.TxtSearchBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtSearchBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtSearchBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtSearchBillNo.EnterColor = System.Drawing.Color.Yellow
-        Me.TxtSearchBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtSearchBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtSearchBillNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSearchBillNo.LeaveColor = System.Drawing.Color.White
         Me.TxtSearchBillNo.Location = New System.Drawing.Point(655, 11)
@@ -784,11 +784,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCBRemBal.BackColor = System.Drawing.Color.White
         Me.TxtCBRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
-        Me.TxtCBRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCBRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCBRemBal.Enabled = False
         Me.TxtCBRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCBRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCBRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCBRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCBRemBal.Location = New System.Drawing.Point(499, 194)
@@ -815,11 +815,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCBAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtCBAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
-        Me.TxtCBAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCBAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCBAvailBal.Enabled = False
         Me.TxtCBAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCBAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCBAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCBAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCBAvailBal.Location = New System.Drawing.Point(311, 195)
@@ -846,10 +846,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtCBAmt.AccessibleName = "CB"
         Me.TxtCBAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
-        Me.TxtCBAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtCBAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCBAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCBAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCBAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtCBAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCBAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCBAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCBAmt.Location = New System.Drawing.Point(125, 196)
@@ -880,11 +880,11 @@ Partial Class FrmEditableRepurchaseBill
         '
         Me.TxtEPPRemBal.BackColor = System.Drawing.Color.White
         Me.TxtEPPRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric_Number
-        Me.TxtEPPRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtEPPRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtEPPRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtEPPRemBal.Enabled = False
         Me.TxtEPPRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtEPPRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtEPPRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtEPPRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtEPPRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtEPPRemBal.Location = New System.Drawing.Point(499, 172)

@@ -150,10 +150,10 @@ Partial Class FrmLogin
         '
         'TxtPassword
         '
-        Me.TxtPassword.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.None
-        Me.TxtPassword.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Norequired
+        Me.TxtPassword.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPassword.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPassword.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPassword.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Norequired
+        Me.TxtPassword.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPassword.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPassword.LeaveColor = System.Drawing.Color.Empty
         Me.TxtPassword.Location = New System.Drawing.Point(142, 63)
@@ -168,10 +168,10 @@ Partial Class FrmLogin
         '
         'TxtUserName
         '
-        Me.TxtUserName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.None
-        Me.TxtUserName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Norequired
+        Me.TxtUserName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtUserName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtUserName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtUserName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Norequired
+        Me.TxtUserName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtUserName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtUserName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtUserName.Location = New System.Drawing.Point(142, 34)

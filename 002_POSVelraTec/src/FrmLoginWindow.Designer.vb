@@ -111,10 +111,10 @@ Partial Class FrmLoginWindow
         'TxtPassword
         '
         Me.TxtPassword.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.TxtPassword.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.WithoutSplChar
-        Me.TxtPassword.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtPassword.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPassword.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPassword.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPassword.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtPassword.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPassword.Font = New System.Drawing.Font("Verdana", 16.0!)
         Me.TxtPassword.LeaveColor = System.Drawing.Color.Empty
         Me.TxtPassword.Location = New System.Drawing.Point(114, 353)
@@ -132,10 +132,10 @@ Partial Class FrmLoginWindow
         'TxtUserName
         '
         Me.TxtUserName.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.TxtUserName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.WithoutSplChar
-        Me.TxtUserName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtUserName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtUserName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtUserName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtUserName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtUserName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtUserName.Font = New System.Drawing.Font("Verdana", 16.0!)
         Me.TxtUserName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtUserName.Location = New System.Drawing.Point(114, 293)

@@ -704,10 +704,10 @@ Partial Class FrmMDINew
         '
         'TxtSearchValue
         '
-        Me.TxtSearchValue.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Characters
-        Me.TxtSearchValue.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NOTRequired
+        Me.TxtSearchValue.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtSearchValue.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtSearchValue.EnterColor = System.Drawing.Color.Empty
-        Me.TxtSearchValue.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NOTRequired
+        Me.TxtSearchValue.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         resources.ApplyResources(Me.TxtSearchValue, "TxtSearchValue")
         Me.TxtSearchValue.LeaveColor = System.Drawing.Color.Empty
         Me.TxtSearchValue.MyText = Nothing
@@ -765,10 +765,10 @@ Partial Class FrmMDINew
         'TxtTopRcrds
         '
         Me.TxtTopRcrds.BackColor = System.Drawing.SystemColors.Info
-        Me.TxtTopRcrds.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numerics
-        Me.TxtTopRcrds.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NOTRequired
+        Me.TxtTopRcrds.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtTopRcrds.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTopRcrds.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTopRcrds.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NOTRequired
+        Me.TxtTopRcrds.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         resources.ApplyResources(Me.TxtTopRcrds, "TxtTopRcrds")
         Me.TxtTopRcrds.LeaveColor = System.Drawing.SystemColors.Info
         Me.TxtTopRcrds.MyText = Nothing

@@ -164,7 +164,7 @@
     'TxtPartyCode
     '
     Me.TxtPartyCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-    Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllText
+    Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
     Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
     Me.TxtPartyCode.Enabled = False
     Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
@@ -193,7 +193,7 @@
     '
     Me.TxtPartyName.AccessibleDescription = ""
     Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-    Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.CapitalText
+    Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
     Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
     Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
     Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes
@@ -272,7 +272,7 @@
     '
     'TxtNarration
     '
-    Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllText
+    Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
     Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
     Me.TxtNarration.EnterColor = System.Drawing.Color.Empty
     Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes

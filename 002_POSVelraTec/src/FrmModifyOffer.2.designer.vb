@@ -244,11 +244,11 @@ Partial Class FrmModifyOffer
         'TxtTotalFreeQty
         '
         Me.TxtTotalFreeQty.BackColor = System.Drawing.Color.Ivory
-        Me.TxtTotalFreeQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Number_Only
-        Me.TxtTotalFreeQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.TxtTotalFreeQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtTotalFreeQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalFreeQty.Enabled = False
         Me.TxtTotalFreeQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalFreeQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.TxtTotalFreeQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalFreeQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalFreeQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalFreeQty.Location = New System.Drawing.Point(382, 184)
@@ -335,11 +335,11 @@ Partial Class FrmModifyOffer
         'TxtUID
         '
         Me.TxtUID.BackColor = System.Drawing.Color.Ivory
-        Me.TxtUID.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.TxtUID.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.TxtUID.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtUID.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtUID.Enabled = False
         Me.TxtUID.EnterColor = System.Drawing.Color.Empty
-        Me.TxtUID.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.TxtUID.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtUID.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtUID.LeaveColor = System.Drawing.Color.Empty
         Me.TxtUID.Location = New System.Drawing.Point(682, 4)
@@ -443,10 +443,10 @@ Partial Class FrmModifyOffer
         'txtQty
         '
         Me.txtQty.BackColor = System.Drawing.Color.Ivory
-        Me.txtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Number_Only
-        Me.txtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.txtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtQty.EnterColor = System.Drawing.Color.Empty
-        Me.txtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Option
+        Me.txtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtQty.LeaveColor = System.Drawing.Color.Empty
         Me.txtQty.Location = New System.Drawing.Point(130, 184)
@@ -470,11 +470,11 @@ Partial Class FrmModifyOffer
         'txtBv
         '
         Me.txtBv.BackColor = System.Drawing.Color.Ivory
-        Me.txtBv.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.txtBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtBv.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.txtBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtBv.Enabled = False
         Me.txtBv.EnterColor = System.Drawing.Color.Empty
-        Me.txtBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.txtBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.txtBv.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtBv.LeaveColor = System.Drawing.Color.Empty
         Me.txtBv.Location = New System.Drawing.Point(382, 157)
@@ -500,11 +500,11 @@ Partial Class FrmModifyOffer
         'txtDp
         '
         Me.txtDp.BackColor = System.Drawing.Color.Ivory
-        Me.txtDp.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.txtDp.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtDp.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.txtDp.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtDp.Enabled = False
         Me.txtDp.EnterColor = System.Drawing.Color.Empty
-        Me.txtDp.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.txtDp.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.txtDp.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtDp.LeaveColor = System.Drawing.Color.Empty
         Me.txtDp.Location = New System.Drawing.Point(130, 157)
@@ -528,11 +528,11 @@ Partial Class FrmModifyOffer
         'txtMrp
         '
         Me.txtMrp.BackColor = System.Drawing.Color.Ivory
-        Me.txtMrp.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.txtMrp.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtMrp.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.txtMrp.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtMrp.Enabled = False
         Me.txtMrp.EnterColor = System.Drawing.Color.Empty
-        Me.txtMrp.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.txtMrp.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.txtMrp.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtMrp.LeaveColor = System.Drawing.Color.Empty
         Me.txtMrp.Location = New System.Drawing.Point(382, 129)
@@ -578,11 +578,11 @@ Partial Class FrmModifyOffer
         'txtProductName
         '
         Me.txtProductName.BackColor = System.Drawing.Color.Ivory
-        Me.txtProductName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.txtProductName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtProductName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.txtProductName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtProductName.Enabled = False
         Me.txtProductName.EnterColor = System.Drawing.Color.Empty
-        Me.txtProductName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Required
+        Me.txtProductName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.txtProductName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtProductName.LeaveColor = System.Drawing.Color.Empty
         Me.txtProductName.Location = New System.Drawing.Point(130, 129)
@@ -606,10 +606,10 @@ Partial Class FrmModifyOffer
         'txtProdId
         '
         Me.txtProdId.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtProdId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Char_Allow
-        Me.txtProdId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.My_Required
+        Me.txtProdId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.txtProdId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtProdId.EnterColor = System.Drawing.Color.Empty
-        Me.txtProdId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.My_Option
+        Me.txtProdId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtProdId.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtProdId.LeaveColor = System.Drawing.Color.Empty
         Me.txtProdId.Location = New System.Drawing.Point(130, 102)

@@ -28,9 +28,9 @@ Partial Class FrmPartyBill
         Label17.TabIndex = 5761
         Label17.Text = "Qty:"
         TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         TxtQty.EnterColor = System.Drawing.Color.Empty
-        TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         TxtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         TxtQty.LeaveColor = System.Drawing.Color.Empty
         TxtQty.Location = New System.Drawing.Point(110, 172)
@@ -47,10 +47,10 @@ Partial Class FrmPartyBill
         '
         TxtPurRate.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         TxtPurRate.Enabled = False
         TxtPurRate.EnterColor = System.Drawing.Color.Empty
-        TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         TxtPurRate.Font = New System.Drawing.Font("Verdana", 9.0!)
         TxtPurRate.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         TxtPurRate.Location = New System.Drawing.Point(469, 222)
@@ -101,10 +101,10 @@ Partial Class FrmPartyBill
         Label3.Text = "Remarks:"
         'TxtRemarks
         '
-        TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         TxtRemarks.EnterColor = System.Drawing.Color.Empty
-        TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
         TxtRemarks.LeaveColor = System.Drawing.Color.Empty
         TxtRemarks.Location = New System.Drawing.Point(111, 86)
@@ -131,10 +131,10 @@ Partial Class FrmPartyBill
         '
         TxtDiscLessAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
-        TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         TxtDiscLessAmt.Enabled = False
         TxtDiscLessAmt.EnterColor = System.Drawing.Color.Empty
-        TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         TxtDiscLessAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         TxtDiscLessAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         TxtDiscLessAmt.Location = New System.Drawing.Point(649, 221)

@@ -49,11 +49,11 @@ Partial Class FrmPartyBill
         '
         'BisplTextBox1
         Me.BisplTextBox1.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.BisplTextBox1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.BisplTextBox1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.BisplTextBox1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.BisplTextBox1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.BisplTextBox1.Enabled = False
         Me.BisplTextBox1.EnterColor = System.Drawing.Color.Empty
-        Me.BisplTextBox1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.BisplTextBox1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.BisplTextBox1.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.BisplTextBox1.LeaveColor = System.Drawing.Color.Empty
         Me.BisplTextBox1.Location = New System.Drawing.Point(490, 556)
@@ -82,11 +82,11 @@ Partial Class FrmPartyBill
         'TxtProdName
         Me.TxtProdName.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtProdName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtProdName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtProdName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtProdName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtProdName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtProdName.Enabled = False
         Me.TxtProdName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtProdName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtProdName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtProdName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtProdName.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtProdName.Location = New System.Drawing.Point(288, 146)
@@ -121,10 +121,10 @@ Partial Class FrmPartyBill
         'TxtPartyName
         Me.TxtPartyName.AccessibleDescription = ""
         Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtPartyName.Location = New System.Drawing.Point(111, 61)
@@ -177,11 +177,11 @@ Partial Class FrmPartyBill
         '
         'TxtTotalPV
         Me.TxtTotalPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalPV.Enabled = False
         Me.TxtTotalPV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalPV.Location = New System.Drawing.Point(121, 507)
@@ -226,11 +226,11 @@ Partial Class FrmPartyBill
         '
         'TxtTotalVDiscount
         Me.TxtTotalVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalVDiscount.Enabled = False
         Me.TxtTotalVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalVDiscount.Location = New System.Drawing.Point(196, 596)
@@ -257,11 +257,11 @@ Partial Class FrmPartyBill
         Me.TxtMobileNo.AccessibleDescription = ""
         Me.TxtMobileNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtMobileNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtMobileNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtMobileNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtMobileNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtMobileNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtMobileNo.Enabled = False
         Me.TxtMobileNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtMobileNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtMobileNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtMobileNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtMobileNo.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtMobileNo.Location = New System.Drawing.Point(594, 86)
@@ -276,11 +276,11 @@ Partial Class FrmPartyBill
         '
         'TxtTotalQty
         Me.TxtTotalQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalQty.Enabled = False
         Me.TxtTotalQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalQty.Location = New System.Drawing.Point(180, 507)
@@ -306,11 +306,11 @@ Partial Class FrmPartyBill
         '
         'TxtCommssnOn
         Me.TxtCommssnOn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnOn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtCommssnOn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtCommssnOn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtCommssnOn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCommssnOn.Enabled = False
         Me.TxtCommssnOn.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnOn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtCommssnOn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCommssnOn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssnOn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCommssnOn.Location = New System.Drawing.Point(586, 114)
@@ -336,11 +336,11 @@ Partial Class FrmPartyBill
         '
         'TxtCmmssnAsTDisc
         Me.TxtCmmssnAsTDisc.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCmmssnAsTDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtCmmssnAsTDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtCmmssnAsTDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtCmmssnAsTDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCmmssnAsTDisc.Enabled = False
         Me.TxtCmmssnAsTDisc.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCmmssnAsTDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtCmmssnAsTDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCmmssnAsTDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCmmssnAsTDisc.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCmmssnAsTDisc.Location = New System.Drawing.Point(556, 114)
@@ -408,11 +408,11 @@ Partial Class FrmPartyBill
         '
         'TxtTotalCV
         Me.TxtTotalCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalCV.Enabled = False
         Me.TxtTotalCV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCV.Location = New System.Drawing.Point(273, 596)
@@ -447,10 +447,10 @@ Partial Class FrmPartyBill
         '
         'TxtFormSTN
         Me.TxtFormSTN.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtFormSTN.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alfa_Numeric
-        Me.TxtFormSTN.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtFormSTN.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtFormSTN.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFormSTN.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFormSTN.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtFormSTN.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtFormSTN.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFormSTN.LeaveColor = System.Drawing.Color.Empty
         Me.TxtFormSTN.Location = New System.Drawing.Point(714, 95)
@@ -476,11 +476,11 @@ Partial Class FrmPartyBill
         '
         'TxtTotalFPoint
         Me.TxtTotalFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalFPoint.Enabled = False
         Me.TxtTotalFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalFPoint.Location = New System.Drawing.Point(426, 596)
@@ -507,11 +507,11 @@ Partial Class FrmPartyBill
         '
         'TxtCashAmt
         Me.TxtCashAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCashAmt.Enabled = False
         Me.TxtCashAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCashAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCashAmt.Location = New System.Drawing.Point(141, 551)
@@ -633,10 +633,10 @@ Partial Class FrmPartyBill
         Me.LnkLblHide.Text = "Hide"
         '
         'TxtNarration
-        Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Normal
-        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtNarration.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtNarration.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNarration.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNarration.Location = New System.Drawing.Point(286, 152)
@@ -736,10 +736,10 @@ Partial Class FrmPartyBill
         '
         'TxtDDNo
         Me.TxtDDNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtDDNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDDNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDDNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtDDNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDDNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDDNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDDNo.Location = New System.Drawing.Point(286, 64)
@@ -763,10 +763,10 @@ Partial Class FrmPartyBill
         '
         'TxtDrCrCardNo
         Me.TxtDrCrCardNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtDrCrCardNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDrCrCardNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDrCrCardNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtDrCrCardNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDrCrCardNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDrCrCardNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDrCrCardNo.Location = New System.Drawing.Point(286, 86)
@@ -790,10 +790,10 @@ Partial Class FrmPartyBill
         '
         'TxtVRemDisc
         Me.TxtVRemDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtVRemDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVRemDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVRemDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtVRemDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVRemDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVRemDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVRemDisc.Location = New System.Drawing.Point(636, 108)
@@ -808,10 +808,10 @@ Partial Class FrmPartyBill
         '
         'TxtVUsedDisc
         Me.TxtVUsedDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amunt
-        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Req
+        Me.TxtVUsedDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVUsedDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVUsedDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Req
+        Me.TxtVUsedDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVUsedDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVUsedDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtVUsedDisc.Location = New System.Drawing.Point(457, 108)

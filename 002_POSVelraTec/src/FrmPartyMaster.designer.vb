@@ -283,7 +283,7 @@ Partial Class FrmPartyMaster
         'TxtGSTIN
         '
         Me.TxtGSTIN.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtGSTIN.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Chr_No
+        Me.TxtGSTIN.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtGSTIN.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtGSTIN.EnterColor = System.Drawing.Color.LemonChiffon
         Me.TxtGSTIN.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -301,7 +301,7 @@ Partial Class FrmPartyMaster
         '
         'TxtOwnIDsFormNo
         '
-        Me.TxtOwnIDsFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtOwnIDsFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtOwnIDsFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtOwnIDsFormNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtOwnIDsFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -321,7 +321,7 @@ Partial Class FrmPartyMaster
         '
         'TxtIDsFormNo
         '
-        Me.TxtIDsFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtIDsFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtIDsFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIDsFormNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtIDsFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -351,7 +351,7 @@ Partial Class FrmPartyMaster
         '
         'TxtOwnIdNo
         '
-        Me.TxtOwnIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Chr_No
+        Me.TxtOwnIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtOwnIdNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtOwnIdNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtOwnIdNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -370,7 +370,7 @@ Partial Class FrmPartyMaster
         '
         'TxtIdNo
         '
-        Me.TxtIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Only_Chr_No
+        Me.TxtIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtIdNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtIdNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtIdNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -417,7 +417,7 @@ Partial Class FrmPartyMaster
         '
         'TxtCINNo
         '
-        Me.TxtCINNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtCINNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtCINNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCINNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtCINNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -436,7 +436,7 @@ Partial Class FrmPartyMaster
         'TxtUserPartyCode
         '
         Me.TxtUserPartyCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtUserPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtUserPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtUserPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtUserPartyCode.EnterColor = System.Drawing.Color.Empty
         Me.TxtUserPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -506,7 +506,7 @@ Partial Class FrmPartyMaster
         'TxtPCode
         '
         Me.TxtPCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtPCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtPCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPCode.Enabled = False
         Me.TxtPCode.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
@@ -544,7 +544,7 @@ Partial Class FrmPartyMaster
         '
         'TxtBankAcNo
         '
-        Me.TxtBankAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtBankAcNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtBankAcNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBankAcNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtBankAcNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -591,7 +591,7 @@ Partial Class FrmPartyMaster
         '
         'TxtFaxNo
         '
-        Me.TxtFaxNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtFaxNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtFaxNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtFaxNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtFaxNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -638,7 +638,7 @@ Partial Class FrmPartyMaster
         '
         'TxtMobNo
         '
-        Me.TxtMobNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtMobNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtMobNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtMobNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtMobNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -665,7 +665,7 @@ Partial Class FrmPartyMaster
         '
         'TxtPhNo
         '
-        Me.TxtPhNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtPhNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtPhNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPhNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtPhNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -692,7 +692,7 @@ Partial Class FrmPartyMaster
         '
         'TxtCPerson
         '
-        Me.TxtCPerson.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtCPerson.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtCPerson.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCPerson.EnterColor = System.Drawing.Color.Empty
         Me.TxtCPerson.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -719,7 +719,7 @@ Partial Class FrmPartyMaster
         '
         'TxtEMailAdd
         '
-        Me.TxtEMailAdd.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtEMailAdd.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Email
         Me.TxtEMailAdd.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtEMailAdd.EnterColor = System.Drawing.Color.Empty
         Me.TxtEMailAdd.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -746,7 +746,7 @@ Partial Class FrmPartyMaster
         '
         'TxtCSTNo
         '
-        Me.TxtCSTNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtCSTNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtCSTNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCSTNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtCSTNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -773,7 +773,7 @@ Partial Class FrmPartyMaster
         '
         'TxtSTaxNo
         '
-        Me.TxtSTaxNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtSTaxNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtSTaxNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtSTaxNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtSTaxNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -800,7 +800,7 @@ Partial Class FrmPartyMaster
         '
         'TxtTINNo
         '
-        Me.TxtTINNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtTINNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtTINNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTINNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtTINNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -827,7 +827,7 @@ Partial Class FrmPartyMaster
         '
         'TxtPANNo
         '
-        Me.TxtPANNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtPANNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtPANNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPANNo.EnterColor = System.Drawing.Color.Empty
         Me.TxtPANNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -854,7 +854,7 @@ Partial Class FrmPartyMaster
         '
         'TxtTehsil
         '
-        Me.TxtTehsil.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtTehsil.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtTehsil.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTehsil.EnterColor = System.Drawing.Color.Empty
         Me.TxtTehsil.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -901,7 +901,7 @@ Partial Class FrmPartyMaster
         '
         'TxtPinCode
         '
-        Me.TxtPinCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr_No
+        Me.TxtPinCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
         Me.TxtPinCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPinCode.EnterColor = System.Drawing.Color.Empty
         Me.TxtPinCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -970,7 +970,7 @@ Partial Class FrmPartyMaster
         '
         'TxtAdd2
         '
-        Me.TxtAdd2.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtAdd2.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtAdd2.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAdd2.EnterColor = System.Drawing.Color.Empty
         Me.TxtAdd2.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -1008,7 +1008,7 @@ Partial Class FrmPartyMaster
         '
         'TxtAdd1
         '
-        Me.TxtAdd1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtAdd1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtAdd1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAdd1.EnterColor = System.Drawing.Color.Empty
         Me.TxtAdd1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -1119,7 +1119,7 @@ Partial Class FrmPartyMaster
         '
         'TxtRemarks
         '
-        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
         Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -1138,7 +1138,7 @@ Partial Class FrmPartyMaster
         'TxtName
         '
         Me.TxtName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtName.EnterColor = System.Drawing.Color.Empty
         Me.TxtName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
@@ -1166,7 +1166,7 @@ Partial Class FrmPartyMaster
         'TxtCode
         '
         Me.TxtCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All_Chr
+        Me.TxtCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
         Me.TxtCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCode.Enabled = False
         Me.TxtCode.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))

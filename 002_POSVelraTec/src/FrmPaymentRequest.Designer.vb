@@ -147,10 +147,10 @@ Partial Class FrmPaymentRequest
         '
         Me.TxtPartyCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.ON
+        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyCode.Enabled = False
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.ON
+        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyCode.Location = New System.Drawing.Point(368, 57)
@@ -175,10 +175,10 @@ Partial Class FrmPaymentRequest
         '
         Me.TxtPartyName.AccessibleDescription = ""
         Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.MixedData
-        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.ON
+        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.ON
+        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtPartyName.Location = New System.Drawing.Point(153, 31)
@@ -213,10 +213,10 @@ Partial Class FrmPaymentRequest
         'TxtAmount
         '
         Me.TxtAmount.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NumericNoSpace
-        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.ON
+        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.ON
+        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmount.LeaveColor = System.Drawing.Color.Empty
         Me.TxtAmount.Location = New System.Drawing.Point(153, 134)
@@ -242,9 +242,9 @@ Partial Class FrmPaymentRequest
         'TxtRefNo
         '
         Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.ON
+        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.ON
+        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRefNo.Location = New System.Drawing.Point(153, 109)
@@ -337,9 +337,9 @@ Partial Class FrmPaymentRequest
         'TxtNarration
         '
         Me.TxtNarration.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
-        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.ON
+        Me.TxtNarration.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtNarration.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.ON
+        Me.TxtNarration.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtNarration.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNarration.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNarration.Location = New System.Drawing.Point(153, 186)

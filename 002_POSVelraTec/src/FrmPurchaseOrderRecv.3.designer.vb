@@ -238,10 +238,10 @@ Partial Class FrmPurchaseOrderRecv
         'TxtRefNo
         '
         Me.TxtRefNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongDataStyle
-        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRefNo.Location = New System.Drawing.Point(93, 105)
@@ -284,11 +284,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtSuppStateCode
         '
         Me.TxtSuppStateCode.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtSuppStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtSuppStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtSuppStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtSuppStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtSuppStateCode.Enabled = False
         Me.TxtSuppStateCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtSuppStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtSuppStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtSuppStateCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSuppStateCode.LeaveColor = System.Drawing.SystemColors.InactiveCaptionText
         Me.TxtSuppStateCode.Location = New System.Drawing.Point(555, 26)
@@ -336,10 +336,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtTaxPer.AccessibleDescription = ""
         Me.TxtTaxPer.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtTaxPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtTaxPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtTaxPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTaxPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtTaxPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTaxPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxPer.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTaxPer.Location = New System.Drawing.Point(667, 81)
@@ -398,11 +398,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtPartyCode
         '
         Me.TxtPartyCode.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyCode.Enabled = False
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyCode.LeaveColor = System.Drawing.SystemColors.InactiveCaptionText
         Me.TxtPartyCode.Location = New System.Drawing.Point(604, 70)
@@ -440,10 +440,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtPartyName.AccessibleDescription = ""
         Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtPartyName.Location = New System.Drawing.Point(93, 78)
@@ -501,11 +501,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtSuppCode
         '
         Me.TxtSuppCode.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtSuppCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtSuppCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtSuppCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtSuppCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtSuppCode.Enabled = False
         Me.TxtSuppCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtSuppCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtSuppCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtSuppCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSuppCode.LeaveColor = System.Drawing.SystemColors.InactiveCaptionText
         Me.TxtSuppCode.Location = New System.Drawing.Point(555, 49)
@@ -555,10 +555,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtSupplierName.AccessibleDescription = ""
         Me.TxtSupplierName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtSupplierName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtSupplierName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtSupplierName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtSupplierName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtSupplierName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtSupplierName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtSupplierName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtSupplierName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSupplierName.LeaveColor = System.Drawing.Color.Empty
         Me.TxtSupplierName.Location = New System.Drawing.Point(93, 52)
@@ -767,11 +767,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtIGSTAmt
         '
         Me.TxtIGSTAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtIGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtIGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtIGSTAmt.Enabled = False
         Me.TxtIGSTAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtIGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtIGSTAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIGSTAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtIGSTAmt.Location = New System.Drawing.Point(360, 136)
@@ -797,11 +797,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtCGSTAmt
         '
         Me.TxtCGSTAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtCGSTAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCGSTAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCGSTAmt.Enabled = False
         Me.TxtCGSTAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtCGSTAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCGSTAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCGSTAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCGSTAmt.Location = New System.Drawing.Point(211, 136)
@@ -827,11 +827,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtTaxAmt
         '
         Me.TxtTaxAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTaxAmt.Enabled = False
         Me.TxtTaxAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTaxAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxAmt.Location = New System.Drawing.Point(285, 136)
@@ -858,11 +858,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtTotalAmount
         '
         Me.TxtTotalAmount.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmount.Enabled = False
         Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmount.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalAmount.Location = New System.Drawing.Point(489, 136)
@@ -886,10 +886,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         'TxtCashDiscPer
         '
-        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCashDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCashDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscPer.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscPer.Location = New System.Drawing.Point(574, 136)
@@ -916,10 +916,10 @@ Partial Class FrmPurchaseOrderRecv
         'TxtCashDiscAmt
         '
         Me.TxtCashDiscAmt.BackColor = System.Drawing.Color.White
-        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCashDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCashDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscAmt.Location = New System.Drawing.Point(629, 136)
@@ -982,11 +982,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtTotalDedc
         '
         Me.TxtTotalDedc.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtTotalDedc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtTotalDedc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtTotalDedc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalDedc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalDedc.Enabled = False
         Me.TxtTotalDedc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalDedc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtTotalDedc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalDedc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalDedc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalDedc.Location = New System.Drawing.Point(791, 95)
@@ -1000,11 +1000,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtExpiredAmt
         '
         Me.TxtExpiredAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtExpiredAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtExpiredAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtExpiredAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtExpiredAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtExpiredAmt.Enabled = False
         Me.TxtExpiredAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtExpiredAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtExpiredAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtExpiredAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtExpiredAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtExpiredAmt.Location = New System.Drawing.Point(708, 95)
@@ -1018,11 +1018,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtDemageAmt
         '
         Me.TxtDemageAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtDemageAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtDemageAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtDemageAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDemageAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDemageAmt.Enabled = False
         Me.TxtDemageAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDemageAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtDemageAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDemageAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDemageAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDemageAmt.Location = New System.Drawing.Point(625, 95)
@@ -1036,11 +1036,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtShortAmt
         '
         Me.TxtShortAmt.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtShortAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtShortAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtShortAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtShortAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtShortAmt.Enabled = False
         Me.TxtShortAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtShortAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtShortAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtShortAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtShortAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtShortAmt.Location = New System.Drawing.Point(542, 95)
@@ -1065,11 +1065,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtShortQty
         '
         Me.TxtShortQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtShortQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtShortQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtShortQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtShortQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtShortQty.Enabled = False
         Me.TxtShortQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtShortQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtShortQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtShortQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtShortQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtShortQty.Location = New System.Drawing.Point(211, 95)
@@ -1096,10 +1096,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtOtherCharges.AccessibleDescription = ""
         Me.TxtOtherCharges.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtOtherCharges.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtOtherCharges.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtOtherCharges.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtOtherCharges.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtOtherCharges.EnterColor = System.Drawing.Color.Empty
-        Me.TxtOtherCharges.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtOtherCharges.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtOtherCharges.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtOtherCharges.LeaveColor = System.Drawing.Color.Empty
         Me.TxtOtherCharges.Location = New System.Drawing.Point(804, 136)
@@ -1127,10 +1127,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtFreightAmt.AccessibleDescription = ""
         Me.TxtFreightAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtFreightAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtFreightAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtFreightAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtFreightAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFreightAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFreightAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtFreightAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtFreightAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFreightAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtFreightAmt.Location = New System.Drawing.Point(711, 136)
@@ -1159,11 +1159,11 @@ Partial Class FrmPurchaseOrderRecv
         Me.TxtTradeDisc.AccessibleDescription = ""
         Me.TxtTradeDisc.BackColor = System.Drawing.Color.LightSteelBlue
         Me.TxtTradeDisc.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.StrongNumeric
-        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTradeDisc.Enabled = False
         Me.TxtTradeDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTradeDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTradeDisc.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTradeDisc.Location = New System.Drawing.Point(128, 136)
@@ -1213,11 +1213,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtRemQty
         '
         Me.TxtRemQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtRemQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtRemQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtRemQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtRemQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRemQty.Enabled = False
         Me.TxtRemQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRemQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtRemQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRemQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRemQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRemQty.Location = New System.Drawing.Point(459, 95)
@@ -1242,11 +1242,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtDemageQty
         '
         Me.TxtDemageQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtDemageQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtDemageQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtDemageQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtDemageQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDemageQty.Enabled = False
         Me.TxtDemageQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDemageQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtDemageQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDemageQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDemageQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDemageQty.Location = New System.Drawing.Point(294, 95)
@@ -1271,11 +1271,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtExpiredQty
         '
         Me.TxtExpiredQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtExpiredQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtExpiredQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtExpiredQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtExpiredQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtExpiredQty.Enabled = False
         Me.TxtExpiredQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtExpiredQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtExpiredQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtExpiredQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtExpiredQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtExpiredQty.Location = New System.Drawing.Point(376, 95)
@@ -1300,11 +1300,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtRecvQty
         '
         Me.TxtRecvQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtRecvQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtRecvQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtRecvQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtRecvQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRecvQty.Enabled = False
         Me.TxtRecvQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRecvQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtRecvQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRecvQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRecvQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRecvQty.Location = New System.Drawing.Point(128, 95)
@@ -1341,11 +1341,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtOrdQty
         '
         Me.TxtOrdQty.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtOrdQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtOrdQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtOrdQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtOrdQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtOrdQty.Enabled = False
         Me.TxtOrdQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtOrdQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtOrdQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtOrdQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtOrdQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtOrdQty.Location = New System.Drawing.Point(ClmNo_IGST, 95)
@@ -1390,10 +1390,10 @@ Partial Class FrmPurchaseOrderRecv
         'TxtTotKitBv
         '
         Me.TxtTotKitBv.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtTotKitBv.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtTotKitBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtTotKitBv.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotKitBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotKitBv.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotKitBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtTotKitBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotKitBv.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotKitBv.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotKitBv.Location = New System.Drawing.Point(985, 93)
@@ -1409,10 +1409,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtRemarks.AccessibleDescription = ""
         Me.TxtRemarks.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRemarks.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRemarks.Location = New System.Drawing.Point(463, 39)
@@ -1428,10 +1428,10 @@ Partial Class FrmPurchaseOrderRecv
         'TxtTotalBV
         '
         Me.TxtTotalBV.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalBV.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalBV.Location = New System.Drawing.Point(943, 93)
@@ -1469,10 +1469,10 @@ Partial Class FrmPurchaseOrderRecv
         '
         Me.TxtLRNo.AccessibleDescription = ""
         Me.TxtLRNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtLRNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtLRNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataRequired
+        Me.TxtLRNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtLRNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtLRNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtLRNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterRequired
+        Me.TxtLRNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtLRNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtLRNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtLRNo.Location = New System.Drawing.Point(98, 38)
@@ -1565,11 +1565,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtAmount
         '
         Me.TxtAmount.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmount.Enabled = False
         Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmount.LeaveColor = System.Drawing.Color.Empty
         Me.TxtAmount.Location = New System.Drawing.Point(ClmNo_IGST, 136)
@@ -1583,11 +1583,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtRndOff
         '
         Me.TxtRndOff.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRndOff.Enabled = False
         Me.TxtRndOff.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRndOff.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRndOff.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRndOff.Location = New System.Drawing.Point(434, 136)
@@ -1601,11 +1601,11 @@ Partial Class FrmPurchaseOrderRecv
         'TxtNetPayable
         '
         Me.TxtNetPayable.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.LooseDataStyle
-        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NoDataRequired
+        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtNetPayable.Enabled = False
         Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NoEnterRequired
+        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtNetPayable.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNetPayable.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNetPayable.Location = New System.Drawing.Point(891, 136)

@@ -598,7 +598,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtFPVoucherRemBal.BackColor = System.Drawing.Color.White
         Me.TxtFPVoucherRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtFPVoucherRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtFPVoucherRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtFPVoucherRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFPVoucherRemBal.Enabled = False
         Me.TxtFPVoucherRemBal.EnterColor = System.Drawing.Color.Empty
@@ -629,7 +629,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtFPVoucherAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtFPVoucherAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtFPVoucherAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtFPVoucherAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtFPVoucherAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFPVoucherAvailBal.Enabled = False
         Me.TxtFPVoucherAvailBal.EnterColor = System.Drawing.Color.Empty
@@ -660,7 +660,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtFPVoucherAmt.AccessibleName = "EP"
         Me.TxtFPVoucherAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtFPVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtFPVoucherAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtFPVoucherAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFPVoucherAmt.EnterColor = System.Drawing.Color.Empty
         Me.TxtFPVoucherAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes
@@ -695,7 +695,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtCBRemBal.BackColor = System.Drawing.Color.White
         Me.TxtCBRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtCBRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCBRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCBRemBal.Enabled = False
         Me.TxtCBRemBal.EnterColor = System.Drawing.Color.Empty
@@ -726,7 +726,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtCBAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtCBAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtCBAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCBAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCBAvailBal.Enabled = False
         Me.TxtCBAvailBal.EnterColor = System.Drawing.Color.Empty
@@ -757,7 +757,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtCBAmt.AccessibleName = "CB"
         Me.TxtCBAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCBAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtCBAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtCBAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCBAmt.EnterColor = System.Drawing.Color.Empty
         Me.TxtCBAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes
@@ -791,7 +791,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtEPPRemBal.BackColor = System.Drawing.Color.White
         Me.TxtEPPRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtEPPRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtEPPRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtEPPRemBal.Enabled = False
         Me.TxtEPPRemBal.EnterColor = System.Drawing.Color.Empty
@@ -823,7 +823,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtEPPAvailBal.BackColor = System.Drawing.Color.White
         Me.TxtEPPAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtEPPAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtEPPAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtEPPAvailBal.Enabled = False
         Me.TxtEPPAvailBal.EnterColor = System.Drawing.Color.Empty
@@ -856,7 +856,7 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtEPPAmt.AccessibleName = "EP"
         Me.TxtEPPAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtEPPAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAmount
+        Me.TxtEPPAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
         Me.TxtEPPAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtEPPAmt.EnterColor = System.Drawing.Color.Empty
         Me.TxtEPPAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Yes

@@ -64,9 +64,9 @@ Partial Class FrmRepurchaseBill
         Me.TxtSType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtSType.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TxtSType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.ALL
-        Me.TxtSType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtSType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtSType.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
-        Me.TxtSType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtSType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtSType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtSType.Location = New System.Drawing.Point(124, 149)
@@ -95,11 +95,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalBV
         '
         Me.TxtTotalBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalBV.Enabled = False
         Me.TxtTotalBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalBV.Location = New System.Drawing.Point(5, 531)
@@ -164,9 +164,9 @@ Partial Class FrmRepurchaseBill
         Me.TxtPartyCode.BackColor = System.Drawing.Color.White
         Me.TxtPartyCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.ALL
-        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyCode.Location = New System.Drawing.Point(124, 58)
@@ -182,10 +182,10 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtFormNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtFormNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.ALL
-        Me.TxtFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtFormNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFormNo.Enabled = False
         Me.TxtFormNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtFormNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtFormNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFormNo.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtFormNo.Location = New System.Drawing.Point(689, 115)
@@ -201,11 +201,11 @@ Partial Class FrmRepurchaseBill
         'TxtDP1
         '
         Me.TxtDP1.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDP1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtDP1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtDP1.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDP1.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDP1.Enabled = False
         Me.TxtDP1.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDP1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtDP1.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDP1.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDP1.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDP1.Location = New System.Drawing.Point(680, 149)
@@ -267,11 +267,11 @@ Partial Class FrmRepurchaseBill
         'TxtCashAmt
         '
         Me.TxtCashAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCashAmt.Enabled = False
         Me.TxtCashAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCashAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCashAmt.Location = New System.Drawing.Point(772, 531)
@@ -287,9 +287,9 @@ Partial Class FrmRepurchaseBill
         'TxtDelvPlace
         '
         Me.TxtDelvPlace.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.ALL
-        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtDelvPlace.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtDelvPlace.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtDelvPlace.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtDelvPlace.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDelvPlace.LeaveColor = System.Drawing.Color.Empty
         Me.TxtDelvPlace.Location = New System.Drawing.Point(85, 489)
@@ -352,10 +352,10 @@ Partial Class FrmRepurchaseBill
         '
         Me.TxtTaxType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTaxType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.ALL
-        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTaxType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTaxType.Enabled = False
         Me.TxtTaxType.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTaxType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTaxType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxType.Location = New System.Drawing.Point(539, 126)
@@ -382,11 +382,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalVDiscount
         '
         Me.TxtTotalVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalVDiscount.Enabled = False
         Me.TxtTotalVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalVDiscount.Location = New System.Drawing.Point(236, 663)
@@ -415,11 +415,11 @@ Partial Class FrmRepurchaseBill
         'TxtVDiscount
         '
         Me.TxtVDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtVDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtVDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtVDiscount.Enabled = False
         Me.TxtVDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtVDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtVDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtVDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtVDiscount.Location = New System.Drawing.Point(317, 126)
@@ -448,11 +448,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalFPoint
         '
         Me.TxtTotalFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalFPoint.Enabled = False
         Me.TxtTotalFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalFPoint.Location = New System.Drawing.Point(159, 663)
@@ -481,11 +481,11 @@ Partial Class FrmRepurchaseBill
         'TxtFPoint
         '
         Me.TxtFPoint.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtFPoint.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtFPoint.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtFPoint.Enabled = False
         Me.TxtFPoint.EnterColor = System.Drawing.Color.Empty
-        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtFPoint.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtFPoint.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtFPoint.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtFPoint.Location = New System.Drawing.Point(265, 126)
@@ -537,11 +537,11 @@ Partial Class FrmRepurchaseBill
         'TxtTaxExcldDP
         '
         Me.TxtTaxExcldDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTaxExcldDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTaxExcldDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTaxExcldDP.Enabled = False
         Me.TxtTaxExcldDP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTaxExcldDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTaxExcldDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTaxExcldDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTaxExcldDP.Location = New System.Drawing.Point(460, 126)
@@ -570,11 +570,11 @@ Partial Class FrmRepurchaseBill
         'TxtCommssnAmt
         '
         Me.TxtCommssnAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtCommssnAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssnAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCommssnAmt.Enabled = False
         Me.TxtCommssnAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtCommssnAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCommssnAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssnAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCommssnAmt.Location = New System.Drawing.Point(387, 126)
@@ -591,11 +591,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalCommssn
         '
         Me.TxtTotalCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalCommssn.Enabled = False
         Me.TxtTotalCommssn.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCommssn.Location = New System.Drawing.Point(313, 663)
@@ -622,11 +622,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalRP
         '
         Me.TxtTotalRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalRP.Enabled = False
         Me.TxtTotalRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalRP.Location = New System.Drawing.Point(79, 663)
@@ -655,11 +655,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalPV
         '
         Me.TxtTotalPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalPV.Enabled = False
         Me.TxtTotalPV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalPV.Location = New System.Drawing.Point(85, 531)
@@ -686,11 +686,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalCV
         '
         Me.TxtTotalCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtTotalCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtTotalCV.Enabled = False
         Me.TxtTotalCV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtTotalCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtTotalCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCV.Location = New System.Drawing.Point(5, 663)
@@ -719,11 +719,11 @@ Partial Class FrmRepurchaseBill
         'TxtCommssn
         '
         Me.TxtCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCommssn.Enabled = False
         Me.TxtCommssn.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCommssn.Location = New System.Drawing.Point(352, 126)
@@ -788,11 +788,11 @@ Partial Class FrmRepurchaseBill
         'TxtRP
         '
         Me.TxtRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtRP.Enabled = False
         Me.TxtRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtRP.Location = New System.Drawing.Point(230, 126)
@@ -809,11 +809,11 @@ Partial Class FrmRepurchaseBill
         'TxtPV
         '
         Me.TxtPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtPV.Enabled = False
         Me.TxtPV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPV.Location = New System.Drawing.Point(195, 126)
@@ -830,11 +830,11 @@ Partial Class FrmRepurchaseBill
         'TxtCV
         '
         Me.TxtCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCV.Enabled = False
         Me.TxtCV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCV.Location = New System.Drawing.Point(160, 126)
@@ -851,11 +851,11 @@ Partial Class FrmRepurchaseBill
         'TxtBV
         '
         Me.TxtBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtBV.Enabled = False
         Me.TxtBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtBV.Location = New System.Drawing.Point(125, 126)
@@ -883,8 +883,8 @@ Partial Class FrmRepurchaseBill
         'TxtPartyStateCode
         '
         Me.TxtPartyStateCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.NUMERIC_FLOAT
-        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Rwquired
+        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
     End Sub
 
 End Class

@@ -9,7 +9,7 @@ Partial Class FrmRepurchaseBill
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmRepurchaseBill))
         Me.TxtPartyStateCode.Enabled = False
         Me.TxtPartyStateCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyStateCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyStateCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyStateCode.Location = New System.Drawing.Point(714, 33)
@@ -38,11 +38,11 @@ Partial Class FrmRepurchaseBill
         'TxtPartyGroupId
         '
         Me.TxtPartyGroupId.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyGroupId.Enabled = False
         Me.TxtPartyGroupId.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyGroupId.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyGroupId.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyGroupId.Location = New System.Drawing.Point(714, 7)
@@ -104,11 +104,11 @@ Partial Class FrmRepurchaseBill
         'TxtDP
         '
         Me.TxtDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDP.Enabled = False
         Me.TxtDP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDP.Location = New System.Drawing.Point(604, 175)
@@ -124,10 +124,10 @@ Partial Class FrmRepurchaseBill
         'TxtBarcode
         '
         Me.TxtBarcode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Cedit_only
-        Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBarcode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBarcode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBarcode.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBarcode.Location = New System.Drawing.Point(139, 149)
@@ -154,11 +154,11 @@ Partial Class FrmRepurchaseBill
         'TxtBillNo
         '
         Me.TxtBillNo.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Cedit_only
-        Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBillNo.Enabled = False
         Me.TxtBillNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBillNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBillNo.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtBillNo.Location = New System.Drawing.Point(714, 60)
@@ -174,11 +174,11 @@ Partial Class FrmRepurchaseBill
         'TxtMRP
         '
         Me.TxtMRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtMRP.Enabled = False
         Me.TxtMRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtMRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtMRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtMRP.Location = New System.Drawing.Point(942, 167)
@@ -227,11 +227,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalQty
         '
         Me.TxtTotalQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtTotalQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtTotalQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalQty.Enabled = False
         Me.TxtTotalQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtTotalQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalQty.Location = New System.Drawing.Point(164, 531)
@@ -259,11 +259,11 @@ Partial Class FrmRepurchaseBill
         'TxtNetPayable
         '
         Me.TxtNetPayable.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtNetPayable.Enabled = False
         Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtNetPayable.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNetPayable.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNetPayable.Location = New System.Drawing.Point(31, 572)
@@ -290,11 +290,11 @@ Partial Class FrmRepurchaseBill
         'TxtTotalAmount
         '
         Me.TxtTotalAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmount.Enabled = False
         Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalAmount.Location = New System.Drawing.Point(690, 531)
@@ -321,11 +321,11 @@ Partial Class FrmRepurchaseBill
         'TxtRndOff
         '
         Me.TxtRndOff.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRndOff.Enabled = False
         Me.TxtRndOff.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRndOff.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRndOff.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtRndOff.Location = New System.Drawing.Point(646, 531)
@@ -351,11 +351,11 @@ Partial Class FrmRepurchaseBill
         'TxtTradeDisc
         '
         Me.TxtTradeDisc.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTradeDisc.Enabled = False
         Me.TxtTradeDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTradeDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTradeDisc.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTradeDisc.Location = New System.Drawing.Point(324, 531)
@@ -381,11 +381,11 @@ Partial Class FrmRepurchaseBill
         'TxtAmount
         '
         Me.TxtAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmount.Enabled = False
         Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtAmount.Location = New System.Drawing.Point(242, 531)
@@ -411,11 +411,11 @@ Partial Class FrmRepurchaseBill
         'TxtAmt
         '
         Me.TxtAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmt.Enabled = False
         Me.TxtAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtAmt.Location = New System.Drawing.Point(743, 174)
@@ -441,11 +441,11 @@ Partial Class FrmRepurchaseBill
         'TxtDiscAmt
         '
         Me.TxtDiscAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscAmt.Enabled = False
         Me.TxtDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscAmt.Location = New System.Drawing.Point(472, 175)
@@ -471,11 +471,11 @@ Partial Class FrmRepurchaseBill
         'TxtDiscPer
         '
         Me.TxtDiscPer.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscPer.Enabled = False
         Me.TxtDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscPer.Location = New System.Drawing.Point(302, 175)
@@ -561,11 +561,11 @@ Partial Class FrmRepurchaseBill
         Me.TxtPartyName.AccessibleDescription = ""
         Me.TxtPartyName.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Cedit_only
-        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtPartyName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPartyName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyName.Enabled = False
         Me.TxtPartyName.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtPartyName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyName.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyName.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyName.Location = New System.Drawing.Point(124, 81)
@@ -592,10 +592,10 @@ Partial Class FrmRepurchaseBill
         'TxtRefNo
         '
         Me.TxtRefNo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Customized_Alphnumeric
-        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtRefNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtRefNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRefNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtRefNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRefNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRefNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRefNo.Location = New System.Drawing.Point(124, -12)
@@ -622,11 +622,11 @@ Partial Class FrmRepurchaseBill
         'TxtProdCode
         '
         Me.TxtProdCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Cedit_only
-        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtProdCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtProdCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtProdCode.Enabled = False
         Me.TxtProdCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtProdCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtProdCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtProdCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtProdCode.Location = New System.Drawing.Point(774, 123)
@@ -674,10 +674,10 @@ Partial Class FrmRepurchaseBill
         '
         'TxtQty
         '
-        Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtQty.LeaveColor = System.Drawing.Color.Empty
         Me.TxtQty.Location = New System.Drawing.Point(124, 175)
@@ -693,11 +693,11 @@ Partial Class FrmRepurchaseBill
         'TxtPurRate
         '
         Me.TxtPurRate.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Pride_Integer_Only
-        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Noanycontrol
+        Me.TxtPurRate.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtPurRate.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPurRate.Enabled = False
         Me.TxtPurRate.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.WithoutOrder
+        Me.TxtPurRate.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPurRate.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPurRate.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPurRate.Location = New System.Drawing.Point(705, 149)

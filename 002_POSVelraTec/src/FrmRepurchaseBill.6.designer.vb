@@ -55,10 +55,10 @@ Partial Class FrmRepurchaseBill
         '
         'TxtRemarks
         '
-        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric_Data
-        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Allow
+        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRemarks.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotAllow
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRemarks.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRemarks.LeaveColor = System.Drawing.Color.Empty
         Me.TxtRemarks.Location = New System.Drawing.Point(124, 104)
@@ -84,11 +84,11 @@ Partial Class FrmRepurchaseBill
         'TxtDiscLessAmt
         '
         Me.TxtDiscLessAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Float_data
-        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Allow
+        Me.TxtDiscLessAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscLessAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscLessAmt.Enabled = False
         Me.TxtDiscLessAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotAllow
+        Me.TxtDiscLessAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscLessAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscLessAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscLessAmt.Location = New System.Drawing.Point(742, 201)
@@ -117,10 +117,10 @@ Partial Class FrmRepurchaseBill
         'TxtCashDiscAmt
         '
         Me.TxtCashDiscAmt.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Float_data
-        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Allow
+        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotAllow
+        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscAmt.Location = New System.Drawing.Point(457, 93)
@@ -147,10 +147,10 @@ Partial Class FrmRepurchaseBill
         '
         'TxtCashDiscPer
         '
-        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Float_data
-        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Allow
+        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotAllow
+        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscPer.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscPer.Location = New System.Drawing.Point(400, 93)

@@ -143,10 +143,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalAmount.BackColor = System.Drawing.Color.WhiteSmoke
         Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmount.Enabled = False
         Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmount.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalAmount.Location = New System.Drawing.Point(453, 34)
@@ -160,11 +160,11 @@ Partial Class FrmStockiestOrderRecv
         'TxtCashAmt
         '
         Me.TxtCashAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
-        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtCashAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtCashAmt.Enabled = False
         Me.TxtCashAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtCashAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtCashAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtCashAmt.Location = New System.Drawing.Point(651, 7)
@@ -190,11 +190,11 @@ Partial Class FrmStockiestOrderRecv
         'TxtWRemBal
         '
         Me.TxtWRemBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
-        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWRemBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWRemBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWRemBal.Enabled = False
         Me.TxtWRemBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtWRemBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWRemBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWRemBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWRemBal.Location = New System.Drawing.Point(453, 6)
@@ -220,11 +220,11 @@ Partial Class FrmStockiestOrderRecv
         'TxtWAvailBal
         '
         Me.TxtWAvailBal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
-        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWAvailBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWAvailBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWAvailBal.Enabled = False
         Me.TxtWAvailBal.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtWAvailBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWAvailBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWAvailBal.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWAvailBal.Location = New System.Drawing.Point(267, 6)
@@ -251,10 +251,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtWalletAmt.AccessibleName = "W"
         Me.TxtWalletAmt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Amount
-        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtWalletAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtWalletAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtWalletAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Required
+        Me.TxtWalletAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtWalletAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtWalletAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtWalletAmt.Location = New System.Drawing.Point(115, 6)
@@ -295,10 +295,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalAmt.BackColor = System.Drawing.Color.WhiteSmoke
         Me.TxtTotalAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmt.Enabled = False
         Me.TxtTotalAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalAmt.Location = New System.Drawing.Point(115, 33)
@@ -324,10 +324,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalTaxAmt.BackColor = System.Drawing.Color.WhiteSmoke
         Me.TxtTotalTaxAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalTaxAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalTaxAmt.Enabled = False
         Me.TxtTotalTaxAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalTaxAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalTaxAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalTaxAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtTotalTaxAmt.Location = New System.Drawing.Point(267, 32)
@@ -342,10 +342,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.txtRndOff.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.txtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.txtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.txtRndOff.Enabled = False
         Me.txtRndOff.EnterColor = System.Drawing.Color.Empty
-        Me.txtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.txtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtRndOff.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtRndOff.LeaveColor = System.Drawing.Color.Empty
         Me.txtRndOff.Location = New System.Drawing.Point(651, 34)
@@ -360,10 +360,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtNetPayable.BackColor = System.Drawing.Color.WhiteSmoke
         Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtNetPayable.Enabled = False
         Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtNetPayable.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNetPayable.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNetPayable.Location = New System.Drawing.Point(690, 34)
@@ -389,10 +389,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalRP.Enabled = False
         Me.TxtTotalRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalRP.Location = New System.Drawing.Point(915, 503)
@@ -430,10 +430,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalRemQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalRemQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalRemQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalRemQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalRemQty.Enabled = False
         Me.TxtTotalRemQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalRemQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalRemQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalRemQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalRemQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalRemQty.Location = New System.Drawing.Point(779, 581)
@@ -460,10 +460,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalDispQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalDispQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalDispQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalDispQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalDispQty.Enabled = False
         Me.TxtTotalDispQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalDispQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalDispQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalDispQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalDispQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalDispQty.Location = New System.Drawing.Point(779, 555)
@@ -490,10 +490,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalOrdQty.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalOrdQty.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalOrdQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalOrdQty.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalOrdQty.Enabled = False
         Me.TxtTotalOrdQty.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalOrdQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalOrdQty.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalOrdQty.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalOrdQty.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalOrdQty.Location = New System.Drawing.Point(779, 529)
@@ -520,10 +520,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalDiscount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalDiscount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalDiscount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalDiscount.Enabled = False
         Me.TxtTotalDiscount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalDiscount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalDiscount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalDiscount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalDiscount.Location = New System.Drawing.Point(779, 503)
@@ -563,10 +563,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.TxtTotalBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalBV.Enabled = False
         Me.TxtTotalBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtTotalBV.Location = New System.Drawing.Point(915, 477)
@@ -622,10 +622,10 @@ Partial Class FrmStockiestOrderRecv
         '
         Me.txtTotKitBv.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.txtTotKitBv.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.txtTotKitBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotRequired
+        Me.txtTotKitBv.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.txtTotKitBv.Enabled = False
         Me.txtTotKitBv.EnterColor = System.Drawing.Color.Empty
-        Me.txtTotKitBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.txtTotKitBv.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtTotKitBv.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtTotKitBv.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.txtTotKitBv.Location = New System.Drawing.Point(779, 477)
@@ -725,9 +725,9 @@ Partial Class FrmStockiestOrderRecv
         Me.txtAvalBal.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtAvalBal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtAvalBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.txtAvalBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.txtAvalBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtAvalBal.EnterColor = System.Drawing.Color.Empty
-        Me.txtAvalBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.txtAvalBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtAvalBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtAvalBal.LeaveColor = System.Drawing.Color.Empty
         Me.txtAvalBal.Location = New System.Drawing.Point(80, 72)
@@ -753,9 +753,9 @@ Partial Class FrmStockiestOrderRecv
         Me.txtCrLimit.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtCrLimit.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtCrLimit.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.txtCrLimit.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.txtCrLimit.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtCrLimit.EnterColor = System.Drawing.Color.Empty
-        Me.txtCrLimit.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.txtCrLimit.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtCrLimit.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtCrLimit.LeaveColor = System.Drawing.Color.Empty
         Me.txtCrLimit.Location = New System.Drawing.Point(80, 40)
@@ -781,9 +781,9 @@ Partial Class FrmStockiestOrderRecv
         Me.txtBal.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtBal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtBal.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Alphanumeric
-        Me.txtBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.txtBal.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.txtBal.EnterColor = System.Drawing.Color.Empty
-        Me.txtBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotRequired
+        Me.txtBal.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.txtBal.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.txtBal.LeaveColor = System.Drawing.Color.Empty
         Me.txtBal.Location = New System.Drawing.Point(80, 8)

@@ -298,10 +298,10 @@ Partial Class FrmViewProductRequestDetail
         '
         'TxtIdNo
         '
-        Me.TxtIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.OnlyAplhabets
-        Me.TxtIdNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Required
+        Me.TxtIdNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
+        Me.TxtIdNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
         Me.TxtIdNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtIdNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.Normal
+        Me.TxtIdNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtIdNo.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtIdNo.LeaveColor = System.Drawing.Color.Empty
         Me.TxtIdNo.Location = New System.Drawing.Point(138, 26)

@@ -31,11 +31,11 @@ Partial Class FrmEditablePartyBill
         'TxtTotalCommssn
         '
         Me.TxtTotalCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtTotalCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalCommssn.Enabled = False
         Me.TxtTotalCommssn.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtTotalCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalCommssn.Location = New System.Drawing.Point(348, 596)
@@ -62,11 +62,11 @@ Partial Class FrmEditablePartyBill
         'TxtTotalRP
         '
         Me.TxtTotalRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtTotalRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalRP.Enabled = False
         Me.TxtTotalRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtTotalRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalRP.Location = New System.Drawing.Point(62, 507)
@@ -92,11 +92,11 @@ Partial Class FrmEditablePartyBill
         'TxtTotalBV
         '
         Me.TxtTotalBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtTotalBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalBV.Enabled = False
         Me.TxtTotalBV.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtTotalBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalBV.Location = New System.Drawing.Point(3, 507)
@@ -124,11 +124,11 @@ Partial Class FrmEditablePartyBill
         'TxtCommssn
         '
         Me.TxtCommssn.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtCommssn.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCommssn.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCommssn.Enabled = False
         Me.TxtCommssn.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtCommssn.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCommssn.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCommssn.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCommssn.Location = New System.Drawing.Point(338, 114)
@@ -193,11 +193,11 @@ Partial Class FrmEditablePartyBill
         'TxtRP
         '
         Me.TxtRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRP.Enabled = False
         Me.TxtRP.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtRP.Location = New System.Drawing.Point(216, 114)
@@ -214,11 +214,11 @@ Partial Class FrmEditablePartyBill
         'TxtPV
         '
         Me.TxtPV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtPV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtPV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPV.Enabled = False
         Me.TxtPV.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtPV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPV.Location = New System.Drawing.Point(181, 114)
@@ -235,11 +235,11 @@ Partial Class FrmEditablePartyBill
         'TxtCV
         '
         Me.TxtCV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtCV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCV.Enabled = False
         Me.TxtCV.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtCV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtCV.Location = New System.Drawing.Point(146, 114)
@@ -256,11 +256,11 @@ Partial Class FrmEditablePartyBill
         'TxtBV
         '
         Me.TxtBV.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtBV.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtBV.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBV.Enabled = False
         Me.TxtBV.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtBV.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBV.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBV.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtBV.Location = New System.Drawing.Point(111, 114)
@@ -288,11 +288,11 @@ Partial Class FrmEditablePartyBill
         'TxtPartyStateCode
         '
         Me.TxtPartyStateCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtPartyStateCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyStateCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyStateCode.Enabled = False
         Me.TxtPartyStateCode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtPartyStateCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyStateCode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyStateCode.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyStateCode.Location = New System.Drawing.Point(971, 15)
@@ -321,11 +321,11 @@ Partial Class FrmEditablePartyBill
         'TxtPartyGroupId
         '
         Me.TxtPartyGroupId.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtPartyGroupId.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtPartyGroupId.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtPartyGroupId.Enabled = False
         Me.TxtPartyGroupId.EnterColor = System.Drawing.Color.Empty
-        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtPartyGroupId.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtPartyGroupId.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtPartyGroupId.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtPartyGroupId.Location = New System.Drawing.Point(904, 11)
@@ -386,10 +386,10 @@ Partial Class FrmEditablePartyBill
         '
         'TxtCashDiscPer
         '
-        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscPer.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscPer.Location = New System.Drawing.Point(2, 551)
@@ -406,10 +406,10 @@ Partial Class FrmEditablePartyBill
         '
         Me.TxtSType.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtSType.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtSType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AnyData
-        Me.TxtSType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtSType.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtSType.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtSType.EnterColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
-        Me.TxtSType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtSType.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtSType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtSType.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtSType.Location = New System.Drawing.Point(110, 146)
@@ -437,11 +437,11 @@ Partial Class FrmEditablePartyBill
         'TxtDP
         '
         Me.TxtDP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtDP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDP.Enabled = False
         Me.TxtDP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtDP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDP.Location = New System.Drawing.Point(288, 172)
@@ -457,10 +457,10 @@ Partial Class FrmEditablePartyBill
         'TxtBarcode
         '
         Me.TxtBarcode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AnyData
-        Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtBarcode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtBarcode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBarcode.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtBarcode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBarcode.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtBarcode.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBarcode.Location = New System.Drawing.Point(125, 146)
@@ -488,11 +488,11 @@ Partial Class FrmEditablePartyBill
         'TxtBillNo
         '
         Me.TxtBillNo.BackColor = System.Drawing.Color.White
-        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AnyData
-        Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtBillNo.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtBillNo.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBillNo.Enabled = False
         Me.TxtBillNo.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtBillNo.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBillNo.Font = New System.Drawing.Font("Verdana", 8.0!)
         Me.TxtBillNo.LeaveColor = System.Drawing.Color.White
         Me.TxtBillNo.Location = New System.Drawing.Point(111, ClmNo_HSNCode)
@@ -508,11 +508,11 @@ Partial Class FrmEditablePartyBill
         'TxtMRP
         '
         Me.TxtMRP.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtMRP.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtMRP.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtMRP.Enabled = False
         Me.TxtMRP.EnterColor = System.Drawing.Color.Empty
-        Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtMRP.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtMRP.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtMRP.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtMRP.Location = New System.Drawing.Point(545, 224)
@@ -562,11 +562,11 @@ Partial Class FrmEditablePartyBill
         'TxtNetPayable
         '
         Me.TxtNetPayable.BackColor = System.Drawing.SystemColors.InactiveCaptionText
-        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtNetPayable.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtNetPayable.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtNetPayable.Enabled = False
         Me.TxtNetPayable.EnterColor = System.Drawing.Color.Empty
-        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtNetPayable.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtNetPayable.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtNetPayable.LeaveColor = System.Drawing.Color.Empty
         Me.TxtNetPayable.Location = New System.Drawing.Point(217, 551)
@@ -593,10 +593,10 @@ Partial Class FrmEditablePartyBill
         'TxtCashDiscAmt
         '
         Me.TxtCashDiscAmt.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscAmt.Location = New System.Drawing.Point(59, 551)
@@ -622,11 +622,11 @@ Partial Class FrmEditablePartyBill
         'TxtTotalAmount
         '
         Me.TxtTotalAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtTotalAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTotalAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTotalAmount.Enabled = False
         Me.TxtTotalAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtTotalAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTotalAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTotalAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTotalAmount.Location = New System.Drawing.Point(660, 507)
@@ -653,11 +653,11 @@ Partial Class FrmEditablePartyBill
         'TxtRndOff
         '
         Me.TxtRndOff.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtRndOff.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtRndOff.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtRndOff.Enabled = False
         Me.TxtRndOff.EnterColor = System.Drawing.Color.Empty
-        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtRndOff.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtRndOff.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtRndOff.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtRndOff.Location = New System.Drawing.Point(616, 507)
@@ -683,11 +683,11 @@ Partial Class FrmEditablePartyBill
         'TxtTradeDisc
         '
         Me.TxtTradeDisc.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtTradeDisc.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtTradeDisc.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtTradeDisc.Enabled = False
         Me.TxtTradeDisc.EnterColor = System.Drawing.Color.Empty
-        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtTradeDisc.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtTradeDisc.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtTradeDisc.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtTradeDisc.Location = New System.Drawing.Point(321, 507)
@@ -713,11 +713,11 @@ Partial Class FrmEditablePartyBill
         'TxtAmount
         '
         Me.TxtAmount.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtAmount.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmount.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmount.Enabled = False
         Me.TxtAmount.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtAmount.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAmount.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmount.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtAmount.Location = New System.Drawing.Point(239, 507)
@@ -743,11 +743,11 @@ Partial Class FrmEditablePartyBill
         'TxtAmt
         '
         Me.TxtAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtAmt.Enabled = False
         Me.TxtAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtAmt.Location = New System.Drawing.Point(624, 172)
@@ -774,11 +774,11 @@ Partial Class FrmEditablePartyBill
         'TxtDiscAmt
         '
         Me.TxtDiscAmt.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscAmt.Enabled = False
         Me.TxtDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtDiscAmt.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscAmt.Location = New System.Drawing.Point(485, 172)
@@ -804,11 +804,11 @@ Partial Class FrmEditablePartyBill
         'TxtDiscPer
         '
         Me.TxtDiscPer.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.DecimalData
-        Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.NotNecessary
+        Me.TxtDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtDiscPer.Enabled = False
         Me.TxtDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.NotNecessary
+        Me.TxtDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtDiscPer.LeaveColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.TxtDiscPer.Location = New System.Drawing.Point(435, 172)

@@ -26,10 +26,10 @@ Partial Class FrmEditableRepurchaseBill
         'TxtCashDiscAmt
         '
         Me.TxtCashDiscAmt.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllowonlyNumbers
-        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotReq
+        Me.TxtCashDiscAmt.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscAmt.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscAmt.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotReq
+        Me.TxtCashDiscAmt.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscAmt.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscAmt.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscAmt.Location = New System.Drawing.Point(457, 93)
@@ -56,10 +56,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         'TxtCashDiscPer
         '
-        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllowonlyNumbers
-        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotReq
+        Me.TxtCashDiscPer.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.FloatingPoint
+        Me.TxtCashDiscPer.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtCashDiscPer.EnterColor = System.Drawing.Color.Empty
-        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotReq
+        Me.TxtCashDiscPer.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtCashDiscPer.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.TxtCashDiscPer.LeaveColor = System.Drawing.Color.Empty
         Me.TxtCashDiscPer.Location = New System.Drawing.Point(400, 93)
@@ -135,10 +135,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         'TxtShipToAdrs
         '
-        Me.TxtShipToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllAllow
-        Me.TxtShipToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotReq
+        Me.TxtShipToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtShipToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtShipToAdrs.EnterColor = System.Drawing.Color.Empty
-        Me.TxtShipToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotReq
+        Me.TxtShipToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtShipToAdrs.Font = New System.Drawing.Font("Verdana", 8.0!)
         Me.TxtShipToAdrs.LeaveColor = System.Drawing.Color.Empty
         Me.TxtShipToAdrs.Location = New System.Drawing.Point(81, 77)
@@ -165,10 +165,10 @@ Partial Class FrmEditableRepurchaseBill
         '
         'TxtBillToAdrs
         '
-        Me.TxtBillToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AllAllow
-        Me.TxtBillToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.DataNotReq
+        Me.TxtBillToAdrs.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtBillToAdrs.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
         Me.TxtBillToAdrs.EnterColor = System.Drawing.Color.Empty
-        Me.TxtBillToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.EnterNotReq
+        Me.TxtBillToAdrs.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.no
         Me.TxtBillToAdrs.Font = New System.Drawing.Font("Verdana", 8.0!)
         Me.TxtBillToAdrs.LeaveColor = System.Drawing.Color.Empty
         Me.TxtBillToAdrs.Location = New System.Drawing.Point(81, 24)
