@@ -1,0 +1,34 @@
+''' <summary>
+''' Typed wrapper over the embedded RptPOSBill_GST_BOS_Old.rpt, the earlier POS bill of
+''' supply layout; only CachedRptPOSBill_GST_BOS_Old creates it.
+''' </summary>
+Public Class RptPOSBill_GST_BOS_Old
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "RptPOSBill_GST_BOS_Old.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "POS_VelraTec.RptPOSBill_GST_BOS_Old.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+End Class
