@@ -3,7 +3,6 @@ Imports System
 Imports System.Drawing.Color
 Imports System.Net.Dns
 Imports System.Object
-Imports System.String
 Imports System.Windows.Forms
 Imports EscPosEPSON.Epson.POS
 Imports System.Drawing.Printing

@@ -76,7 +76,7 @@ Partial Public Class FrmCustomerBill
 
         If Used_PayModePrefix <> "" Then
             ' The trailing comma is dropped, so "Bank,Wallet," becomes "Bank,Wallet".
-            Used_PayModePrefix = Left(Used_PayModePrefix, Len(Used_PayModePrefix) - 1)
+            Used_PayModePrefix = Strings.Left(Used_PayModePrefix, Len(Used_PayModePrefix) - 1)
             LnkLblPayMode.Text = LnkLblPayMode.Tag & "..USED..(" & Used_PayModePrefix & ")"
         Else
             LnkLblPayMode.Text = LnkLblPayMode.Tag

@@ -7,10 +7,6 @@ Partial Public Class FrmEditablePartyBill
 
 #Region "Declarations: Fields & Structures"
 #Region "Fields"
-    ''' <summary>
-    ''' Column index of the quantity in GridData.
-    ''' </summary>
-    Public Const ClmNo_Qty As Int32 = 13
 #End Region
 #End Region
 #Region "Check Offer"

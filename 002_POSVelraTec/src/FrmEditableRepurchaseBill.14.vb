@@ -5,14 +5,6 @@ Imports DevComponents.DotNetBar
 Imports Microsoft.Win32
 Partial Public Class FrmEditableRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
-    Public Const ClmNo_IsKit As Integer = 34
-    Public Const ClmNo_ProdTye As Integer = 35
-    Public Const ClmNo_IsCommssnAsTDisc As Integer = 36
-    Public Const ClmNo_CommssnOn As Integer = 37
-    Public Const ClmNo_HSNCode As Integer = 39
-    Public Const ClmNo_UOM As Integer = 40
-    Public Const ClmNo_CGST As Integer = 41
-    Public Const ClmNo_IGST As Integer = 43
     ''' <summary>
     ''' Adds one grid row for each active child registered under the current offer UID and parent
     ''' product. It stops at the first child without enough stock, removes that offer's rows and

@@ -2,12 +2,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class FrmEditableRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Public Const ClmNo_Qty As Integer = 13
-
-    Public Const ClmNo_IsVoucherProd As Integer = 38
-    Public Const ClmNo_CGSTAmt As Integer = 42
-    Public Const ClmNo_IGSTAmt As Integer = 44
-
     Private Sub Calculate_ProdWiseTaxAmt()
         ' Tax is charged on the discounted amount, rounded to 2 decimals. For example, 500 at 18%
         ' gives 90 and a total of 590.

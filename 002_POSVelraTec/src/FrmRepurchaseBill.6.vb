@@ -1,3 +1,4 @@
+Imports System.Math
 Partial Public Class FrmRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 

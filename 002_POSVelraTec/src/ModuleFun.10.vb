@@ -242,6 +242,69 @@ Partial Module ModuleFun
 
     End Sub
 
+    ''' <summary>
+    ''' Builds the database menu on FrmMDINew: every active row of Inv_M_MenuMaster becomes an item
+    ''' under the top item its MenuGroup names (the menu strip's item of that text, or a new one
+    ''' put before Exit), in SeqNo order. An admin gets every row, any other user only the rows
+    ''' his Inv_M_UserPermissionMaster entries allow. An item opens the form named in FormName.
+    ''' </summary>
+    Public Sub MasteRMenus()
+        Dim Ds As New DataSet, MnuSql As String, GrpItem As ToolStripMenuItem, MnuItem As ToolStripMenuItem
+        Try
+            MnuSql = "SELECT a.MenuId,a.MenuName,a.FormName,a.MenuGroup FROM " & Tbl_MenuMstr & " as a WHERE a.ActiveStatus='Y' " & _
+                     "AND (@IsAdmin='Y' OR a.MenuId IN(SELECT b.MenuId FROM " & Tbl_UserPermMstr & " as b WHERE b.UserId=@UserId AND b.ActiveStatus='Y')) ORDER BY a.SeqNo,a.MenuId"
+            Dim Cmd As New SqlCommand(MnuSql, Cnn)
+            Cmd.Parameters.AddWithValue("@IsAdmin", IIf(It_HasAdminRights, "Y", "N"))
+            Cmd.Parameters.AddWithValue("@UserId", UserId)
+            If Cnn.State = ConnectionState.Closed Or Cnn.State = ConnectionState.Broken Then Cnn.Open()
+            Dim DAdp As New SqlDataAdapter(Cmd)
+            DAdp.Fill(Ds, Tbl_MenuMstr)
+            With FrmMDINew.MenuStrip_Menu
+                For Each Rw As DataRow In Ds.Tables(Tbl_MenuMstr).Rows
+                    GrpItem = Nothing
+                    For Each TopItem As ToolStripItem In .Items
+                        If TypeOf TopItem Is ToolStripMenuItem AndAlso LCase(Trim(Replace(TopItem.Text, "&", ""))) = LCase(Trim(Rw("MenuGroup"))) Then GrpItem = TopItem : Exit For
+                    Next
+                    If GrpItem Is Nothing Then
+                        GrpItem = New ToolStripMenuItem(Trim(Rw("MenuGroup")))
+                        .Items.Insert(.Items.IndexOf(FrmMDINew.ExitToolStripMenuItem), GrpItem)
+                    End If
+                    MnuItem = New ToolStripMenuItem(Trim(Rw("MenuName")))
+                    MnuItem.Name = "DBMenu" & Rw("MenuId")
+                    MnuItem.Tag = Trim(Rw("FormName"))
+                    AddHandler MnuItem.Click, AddressOf DBMenuItem_Click
+                    GrpItem.DropDownItems.Add(MnuItem)
+                Next
+            End With
+        Catch ex As Exception
+            MsgBox(ex.Message & " - MstrMnu")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the form named in the menu item's Tag as a child of FrmMDINew, created by name through
+    ''' ObjectFinder. While Allow_OpenTransForm_Multiple is False an open one is brought forward
+    ''' instead.
+    ''' </summary>
+    Private Sub DBMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim FormName_ As String = sender.Tag
+        If Allow_OpenTransForm_Multiple = False Then
+            For Each ChildFrm As Form In FrmMDINew.MdiChildren
+                If LCase(ChildFrm.GetType.Name) = LCase(FormName_) Then
+                    ChildFrm.Activate()
+                    Exit Sub
+                End If
+            Next
+        End If
+        Dim ObjFrm As Form = ObjectFinder.CreateForm(FormName_)
+        If ObjFrm Is Nothing Then
+            MsgBox("Form Not Found: " & FormName_, MsgBoxStyle.Critical, Msg_Err_Captn)
+            Exit Sub
+        End If
+        ObjFrm.MdiParent = FrmMDINew
+        ObjFrm.Show()
+    End Sub
+
     Public Function Get_NumValue_FromString(ByVal String_ As String)
         Dim Chr As String
         Dim I, K As Int16

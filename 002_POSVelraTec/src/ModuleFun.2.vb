@@ -374,7 +374,6 @@ Partial Module ModuleFun
         End Try
     End Sub
 
-    Public Const Clm_FiscalMstr_Dis As String = "FSeries", Clm_FiscalMstr_Val As String = "FSessId"
     Public Function Get_MaxSessId(ByVal FldName As String, ByVal TblName As String) As Integer
         Dim MaxSes As New DataSet, Str As String
         Str = "Select Max(" + FldName + ") as MaxSessId From " + TblName

@@ -347,4 +347,14 @@ Partial Module ModuleFun
             MsgBox(ex.Message)
         End Try
     End Function
+
+    ''' <summary>
+    ''' Prints a report whose options come as one '@'-separated string, laid out as Print_PI
+    ''' returns it: query@table name@parameter names@parameter values@report key (Report_Name).
+    ''' </summary>
+    Public Sub Print_ReportOption(ByVal Rpt_ParaString As String, ByVal PrintType_IsDirectPrint As Boolean, Optional ByVal ExportTo1Wrd2Excl3PDF As Short = 0, Optional ByVal FileNameWithPath As String = "")
+        Dim RptOptions() As String = Rpt_ParaString.Split("@")
+        Dim ReportDs As New DataSet
+        Print_Report(RptOptions(0), ReportDs, RptOptions(1), Report_Name(RptOptions(4)), RptOptions(2), RptOptions(3), DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), PrintType_IsDirectPrint)
+    End Sub
 End Module

@@ -1,5 +1,4 @@
 Imports Interop.BisplSobmSCard
-Imports FlexCell.Grid
 Imports System.Drawing.Printing
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared

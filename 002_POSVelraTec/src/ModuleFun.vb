@@ -531,6 +531,7 @@ Partial Module ModuleFun
     Public OfferPartyCode As String
     Public PProdId As String
     Public Const MultiOffer As Boolean = True
+    Public Const Offer_IdentifyBy_Sbarcode As Boolean = True 'True = offer sub-product stock is looked up by its batch no.
 
 #End Region
 
@@ -598,6 +599,7 @@ Partial Module ModuleFun
     Public Const PrtBill_CalcCmmssnAsTDisc As Boolean = True
     Public Const RepurchBill_CalcCmmssnAsTDisc As Boolean = True
     Public Const PrtBill_CalcCmmssn As Boolean = True
+    Public Const ApplyCmmssn As Boolean = True
     Public Const RepurchBill_CalcCmmssn As Boolean = False
     Public Const CustBill_CalcCmmssn As Boolean = False
     Public Const PrtBill_CalcTDisc As Boolean = True
@@ -606,6 +608,7 @@ Partial Module ModuleFun
     Public Const PrtBill_STNOnPurRate As Boolean = False
     Public Const PrtBill_BillingOnMRP As Boolean = False
     Public Const RepurchBill_BillingOnMRP As Boolean = False
+    Public Const CustBill_BillingOnBtPr As Boolean = True 'True = stock is checked by batch no., not by barcode
 
     Public Const PrtBill_SmartCardByWallet As Boolean = False
     Public Const RepurchBill_SmartCardByWallet As Boolean = False
@@ -902,6 +905,15 @@ Partial Module ModuleFun
     Public OfferCalc_IGST As Boolean = False
     Public OfferInvoiceType As String = "BOS"
     Public OfferFlagForm As Integer = 0
+    ''' <summary>
+    ''' The values OfferFlagForm takes: which bill or challan form opened the offer.
+    ''' </summary>
+    Public Enum OfferFlagForms
+        PartyBill = 1
+        PurchaseBill = 2 'Repurchase, discount and customer bills
+        NoTax = 4
+        Challan = 5
+    End Enum
     Public OfferUniqueID As Integer = 0
     Public OfferMaxProdQty As Integer = 0
     Public Voucher_SingleVValue_ As Double = 0
