@@ -15,7 +15,15 @@ Partial Public Class FrmPurchaseOrderRecv
     Dim CScnd As Integer
 #End Region
 
+    Const ClmNo_HSNCode As Integer = 41
+
+    Const ClmNo_UOM As Integer = 42
+
+    Const ClmNo_CGST As Integer = 43
+
     Const ClmNo_CGSTAmt As Integer = 44
+
+    Const ClmNo_IGST As Integer = 45
 
     Const ClmNo_IGSTAmt As Integer = 46
 

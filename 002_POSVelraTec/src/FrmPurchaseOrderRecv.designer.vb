@@ -1,6 +1,27 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmPurchaseOrderRecv
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents TxtSuppCode As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents LblTRecords As System.Windows.Forms.Label
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents LnkLblInvWs As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblPartyNm As System.Windows.Forms.Label
+    Friend WithEvents LblBckAll As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents GridData As FlexCell.Grid
     Friend WithEvents LblIGSTAmt As System.Windows.Forms.Label
     Friend WithEvents TxtIGSTAmt As NewTexBoxControl.BISPLTextBox
