@@ -66,7 +66,7 @@ Partial Public Class FrmCustomerBill
                 TxtChqNo.Text = 0
                 ' Format gives a string, which is converted back to a Date for the picker, so the
                 ' time part is dropped.
-                DTPChq.Value = Format(ServerDate(), "dd-MMM-yyyy")
+                DTPChq.Value = Format(ServerDate, "dd-MMM-yyyy")
             End If
         End If
         If Trim(UCase(UCase_PayMode)) = "DD" Then
@@ -82,7 +82,7 @@ Partial Public Class FrmCustomerBill
             Else
                 TxtDDAmt.Text = 0
                 TxtDDNo.Text = 0
-                DTPDD.Value = Format(ServerDate(), "dd-MMM-yyyy")
+                DTPDD.Value = Format(ServerDate, "dd-MMM-yyyy")
             End If
         End If
         If Trim(UCase(UCase_PayMode)) = "CD" Then

@@ -12,7 +12,7 @@ Partial Public Class FrmModifyOffer
         Set_OfferTypeStatus()
         Load_OfferType(cmbOfferType)
         LoadOfferProductType(cmbProductType)
-        Clear_()
+        Clear_ProdDtl()
         ' The combos are filled above before Get_OfferDetail runs, because it picks items through
         ' SelectedValue, and that finds nothing in a combo with no data source.
         Modify_UID = ModifyOfferUID

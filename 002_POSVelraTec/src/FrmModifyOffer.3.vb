@@ -59,7 +59,7 @@ Partial Public Class FrmModifyOffer
         ' Disabled while saving so a second click cannot start another save.
         BtnSave.Enabled = False
         Me.Cursor = Cursors.WaitCursor
-        SaveRecord()
+        Save_Record()
         BtnSave.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
@@ -90,7 +90,7 @@ Partial Public Class FrmModifyOffer
     End Sub
     Private Sub BtnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReset.Click
         BtnReset.Enabled = False
-        Clear_()
+        Clear_ProdDtl()
         BtnReset.Enabled = True
     End Sub
     '---------Not Change Cell Type In Free Product GRID
