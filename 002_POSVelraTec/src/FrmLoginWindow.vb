@@ -270,7 +270,7 @@ InvalidUser:
     Private Sub LblDownload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblDownload.Click
         LblDownload.Enabled = False
         Dim myStr As String = My.Application.Info.AssemblyName
-        Process.Start(Application.StartupPath & "\" & myStr & "_AutoDownload.exe")
+        Process.Start(IO.Path.Combine(Application.StartupPath, myStr & "_AutoDownload.exe"))
         LblDownload.Enabled = True
         Application.Exit()
     End Sub

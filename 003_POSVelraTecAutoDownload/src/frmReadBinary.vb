@@ -54,7 +54,7 @@ Public Class frmReadBinary
                 Next
 
                 MsgBox("Software has been Updated Successfully.", vbInformation, "Updated!!!")
-                System.Diagnostics.Process.Start(Application.StartupPath & "\" & Exe_Nm)
+                System.Diagnostics.Process.Start(Path.Combine(Application.StartupPath, Exe_Nm))
                 Application.Exit()
                 Exit Do
 
