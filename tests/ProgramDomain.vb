@@ -1,0 +1,114 @@
+' Starts one of the suite's programs (POS_VelraTec.exe, the updater) as a user starts it, through its
+' own Main, in an application domain of its own, so that Assembly.GetEntryAssembly is that program as
+' FetchIP and ObjectFinder expect; test code then runs inside that domain (Run) and acts on the
+' program's UI thread (Ui), answering the message boxes it shows.
+Imports System.Threading
+
+Public NotInheritable Class ProgramDomain
+    Private ReadOnly domain As AppDomain
+    Private ReadOnly main As Thread
+    Public Shared ReadOnly OutDir As String = IO.Path.GetDirectoryName(GetType(ProgramDomain).Assembly.Location)
+
+    Private Shared pos_ As ProgramDomain
+    ''' <summary>The POS, started once for the tests that use it.</summary>
+    Public Shared ReadOnly Property Pos As ProgramDomain
+        Get
+            If pos_ Is Nothing Then pos_ = New ProgramDomain(IO.Path.Combine(OutDir, "POS_VelraTec.exe"))
+            Return pos_
+        End Get
+    End Property
+
+    Public Sub New(exe As String)
+        Dim dir = IO.Path.GetDirectoryName(exe)
+        Dim setup As New AppDomainSetup With {.ApplicationBase = dir, .ConfigurationFile = exe & ".config", .PrivateBinPath = OutDir}
+        domain = AppDomain.CreateDomain(IO.Path.GetFileNameWithoutExtension(exe), Nothing, setup)
+        main = New Thread(Sub() domain.ExecuteAssembly(exe))
+        main.SetApartmentState(ApartmentState.STA)
+        main.IsBackground = True
+        main.Start()
+        For i = 1 To 600
+            If Not main.IsAlive Then Return
+            domain.DoCallBack(AddressOf ProbeStarted)
+            If CBool(domain.GetData("started")) Then Return
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException(exe & " did not show a form")
+    End Sub
+
+    Private Shared Sub ProbeStarted()
+        AppDomain.CurrentDomain.SetData("started", Application.OpenForms.Count > 0 AndAlso Application.OpenForms(0).Visible)
+    End Sub
+
+    ''' <summary>Runs body (a Shared method of the tests) in the program's domain; a failure there fails the test.</summary>
+    Public Sub Run(body As CrossAppDomainDelegate)
+        domain.SetData("error", Nothing)
+        domain.DoCallBack(body)
+        Dim err = CStr(domain.GetData("error"))
+        If err IsNot Nothing Then Throw New Xunit.Sdk.XunitException(err)
+    End Sub
+
+    ''' <summary>Waits for the program to end by itself.</summary>
+    Public Function WaitForExit(seconds As Integer) As Boolean
+        Return main.Join(seconds * 1000)
+    End Function
+
+    ''' <summary>In the program's domain: records a failure for Run to raise in the test.</summary>
+    Public Shared Sub Check(body As Action)
+        Try
+            body()
+        Catch ex As Exception
+            AppDomain.CurrentDomain.SetData("error", ex.ToString())
+        End Try
+    End Sub
+
+    ''' <summary>In the program's domain: texts of the message boxes the program showed, in order, and
+    ''' the buttons to answer the next ones with (else each gets its first button).</summary>
+    Public Shared ReadOnly Messages As New List(Of String)
+    Public Shared ReadOnly Answers As New Queue(Of String)
+
+    ''' <summary>In the program's domain: runs f on the UI thread as a user's action, answering the
+    ''' message boxes it shows, and lets the message loop settle.</summary>
+    Public Shared Function Ui(Of T)(f As Func(Of T)) As T
+        Dim main = Application.OpenForms(0)
+        Dim call_ = main.BeginInvoke(f)
+        While Not call_.IsCompleted
+            Thread.Sleep(50)
+            AnswerMessageBoxes()
+        End While
+        Dim result = CType(main.EndInvoke(call_), T)
+        Settle()
+        Return result
+    End Function
+
+    Public Shared Sub Ui(a As Action)
+        Ui(Function()
+               a()
+               Return True
+           End Function)
+    End Sub
+
+    Private Shared ReadOnly answered As New HashSet(Of Form)
+
+    ''' <summary>In the program's domain: answers the message boxes that are open now.</summary>
+    Public Shared Sub AnswerMessageBoxes()
+        Dim boxes As New List(Of Form)
+        Dim forms = Application.OpenForms
+        If forms.Count = 0 Then Return
+        forms(0).Invoke(New Action(Sub() boxes.AddRange(Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm"))))
+        For Each box In boxes
+            If answered.Add(box) Then
+                Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                Dim want = If(Answers.Count > 0, Answers.Dequeue(), "")
+                Dim buttons = box.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
+                Dim btn = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = want), buttons(0))
+                box.BeginInvoke(New Action(AddressOf btn.PerformClick))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>In the program's domain: waits until the UI thread has handled what was queued.</summary>
+    Public Shared Sub Settle(Optional ms As Integer = 300)
+        Thread.Sleep(ms)
+        If Application.OpenForms.Count > 0 Then Application.OpenForms(0).Invoke(New Action(Sub() Application.DoEvents()))
+    End Sub
+End Class
