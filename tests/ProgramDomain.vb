@@ -1,7 +1,7 @@
 ' Starts one of the suite's programs (POS_VelraTec.exe, the updater) as a user starts it, through its
 ' own Main, in an application domain of its own, so that Assembly.GetEntryAssembly is that program as
 ' FetchIP and ObjectFinder expect; test code then runs inside that domain (Run) and acts on the
-' program's UI thread (Ui), answering the message boxes it shows.
+' program's UI thread (Ui), while a thread there answers the message boxes the program shows.
 Imports System.Threading
 
 Public NotInheritable Class ProgramDomain
@@ -18,10 +18,21 @@ Public NotInheritable Class ProgramDomain
         End Get
     End Property
 
+    ' Mono's Application.StartupPath is the folder of the process's first command-line argument: that is
+    ' made the program's exe while the program is started and driven, as when it runs by itself.
+    <Runtime.InteropServices.DllImport("__Internal")>
+    Private Shared Function mono_runtime_set_main_args(argc As Integer, argv() As String) As Integer
+    End Function
+
+    Private ReadOnly exe As String
+
     Public Sub New(exe As String)
+        Me.exe = exe
+        mono_runtime_set_main_args(1, {exe})
         Dim dir = IO.Path.GetDirectoryName(exe)
         Dim setup As New AppDomainSetup With {.ApplicationBase = dir, .ConfigurationFile = exe & ".config", .PrivateBinPath = OutDir}
         domain = AppDomain.CreateDomain(IO.Path.GetFileNameWithoutExtension(exe), Nothing, setup)
+        domain.DoCallBack(AddressOf StartAnswering)
         main = New Thread(Sub() domain.ExecuteAssembly(exe))
         main.SetApartmentState(ApartmentState.STA)
         main.IsBackground = True
@@ -41,6 +52,7 @@ Public NotInheritable Class ProgramDomain
 
     ''' <summary>Runs body (a Shared method of the tests) in the program's domain; a failure there fails the test.</summary>
     Public Sub Run(body As CrossAppDomainDelegate)
+        mono_runtime_set_main_args(1, {exe})
         domain.SetData("error", Nothing)
         domain.DoCallBack(body)
         Dim err = CStr(domain.GetData("error"))
@@ -66,15 +78,12 @@ Public NotInheritable Class ProgramDomain
     Public Shared ReadOnly Messages As New List(Of String)
     Public Shared ReadOnly Answers As New Queue(Of String)
 
-    ''' <summary>In the program's domain: runs f on the UI thread as a user's action, answering the
-    ''' message boxes it shows, and lets the message loop settle.</summary>
+    ''' <summary>In the program's domain: runs f on the UI thread as a user's action and lets the
+    ''' message loop settle.</summary>
     Public Shared Function Ui(Of T)(f As Func(Of T)) As T
         Dim main = Application.OpenForms(0)
         Dim call_ = main.BeginInvoke(f)
-        While Not call_.IsCompleted
-            Thread.Sleep(50)
-            AnswerMessageBoxes()
-        End While
+        call_.AsyncWaitHandle.WaitOne()
         Dim result = CType(main.EndInvoke(call_), T)
         Settle()
         Return result
@@ -87,9 +96,29 @@ Public NotInheritable Class ProgramDomain
            End Function)
     End Sub
 
+    ''' <summary>In the program's domain: waits until the UI thread has handled what was queued.</summary>
+    Public Shared Sub Settle(Optional ms As Integer = 300)
+        Thread.Sleep(ms)
+        If Application.OpenForms.Count > 0 Then Application.OpenForms(0).Invoke(New Action(Sub() Application.DoEvents()))
+    End Sub
+
+    Private Shared Sub StartAnswering()
+        Dim t As New Thread(Sub()
+                                Do
+                                    Thread.Sleep(100)
+                                    Try
+                                        AnswerMessageBoxes()
+                                    Catch
+                                    End Try
+                                Loop
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
     Private Shared ReadOnly answered As New HashSet(Of Form)
 
-    ''' <summary>In the program's domain: answers the message boxes that are open now.</summary>
+    ''' <summary>Answers the message boxes that are open now, recording their texts.</summary>
     Public Shared Sub AnswerMessageBoxes()
         Dim boxes As New List(Of Form)
         Dim forms = Application.OpenForms
@@ -97,18 +126,15 @@ Public NotInheritable Class ProgramDomain
         forms(0).Invoke(New Action(Sub() boxes.AddRange(Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm"))))
         For Each box In boxes
             If answered.Add(box) Then
-                Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                SyncLock Messages
+                    Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                End SyncLock
                 Dim want = If(Answers.Count > 0, Answers.Dequeue(), "")
                 Dim buttons = box.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).ToList()
                 Dim btn = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = want), buttons(0))
-                box.BeginInvoke(New Action(AddressOf btn.PerformClick))
+                ' PerformClick needs a focusable button, which Mono's message box doesn't give: raise Click.
+                box.BeginInvoke(New Action(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, New Object() {EventArgs.Empty})))
             End If
         Next
-    End Sub
-
-    ''' <summary>In the program's domain: waits until the UI thread has handled what was queued.</summary>
-    Public Shared Sub Settle(Optional ms As Integer = 300)
-        Thread.Sleep(ms)
-        If Application.OpenForms.Count > 0 Then Application.OpenForms(0).Invoke(New Action(Sub() Application.DoEvents()))
     End Sub
 End Class

@@ -51,7 +51,7 @@ INSERT INTO M_LedgerMaster(PartyCode,PartyName,UserPartyCode,PCode,GroupId,PGrou
     CityCode,CityName,PinCode,StateCode,PhoneNo,MobileNo,E_MailAdd,TinNo,CSTNo,PANNo,NewFld1,GSTIN,GSTRegType,
     GSTINPartyCode,PartyIdNo,PartyOwnIdNo,PartyFormNo,PartyOwnFormNo,AllowSTN,AllowBillType,POSBillHeader,ActiveStatus)
 VALUES('WR','VelraTec Head Office','WR',1,0,0,'','Head Office','',1,'Mumbai','400001',1,'','','','','','','','',
-    'R','WR','','','0','0','N','','VelraTec','Y')
+    'R','WR','','','0','0','N','A','VelraTec','Y')
 GO
 
 -- The head-office user (password admin123), an administrator.

@@ -349,6 +349,7 @@ Partial Public Class FrmChallan
 
                 If True Then
                     ObjOffer = New FrmOffer
+                    ObjChallan = Me
                     PProdId = GridData.Cell(rw, ClmNoProdId_).Text
                     Dim PBatchNo As String = GridData.Cell(rw, ClmNoBatchNo_).Text
                     PQty = GridData.Cell(rw, ClmNoQty_).DoubleValue

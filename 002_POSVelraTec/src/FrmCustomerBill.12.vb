@@ -184,7 +184,7 @@ Partial Public Class FrmCustomerBill
         If PnlPayMode.Visible = True Then PnlPayMode.Visible = False
     End Sub
 
-    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs)
+    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs) Handles GridData.RowColChange
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
 
@@ -196,7 +196,7 @@ Partial Public Class FrmCustomerBill
         End If
     End Sub
 
-    Private Sub TxtPartyCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyCode.LostFocus
 
         Dim AcCode As String
         AcCode = sender.text

@@ -85,7 +85,7 @@ Partial Public Class FrmCustomerBill
 
 #Region "TxtAmount Events"
 
-    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
         LblCommssnRecvdAmt.Text = Calc_RecvdCommssnOnSale(Val(TxtAmount.Text), "V") 'Added Commssn On Sale Recvd
     End Sub
 

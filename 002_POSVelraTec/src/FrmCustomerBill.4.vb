@@ -228,6 +228,7 @@ Partial Public Class FrmCustomerBill
         ' Offers start only for a newly added row, never for a merged one.
         If True And i1 = 0 Then
             ObjOffer = New FrmOffer
+            ObjGeneralBill = Me
             ' Batch and quantity come from the row just written, so a merged total or edited value
             ' is what the offer sees.
             Dim AMCPBatch_ As String = GridData.Cell(i, 6).Text
@@ -258,11 +259,11 @@ Partial Public Class FrmCustomerBill
 
     End Sub
 
-    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles GridData.DoubleClick
         Edit_ProductQty()
     End Sub
 
-    Private Sub GridData_GotFocus(sender As Object, e As EventArgs)
+    Private Sub GridData_GotFocus(sender As Object, e As EventArgs) Handles GridData.GotFocus
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         Me.ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & _
@@ -271,7 +272,7 @@ Partial Public Class FrmCustomerBill
                 Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
 
-    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A value above 0 in column 31 ties the row to an offer. The whole offer group is
@@ -321,11 +322,11 @@ Partial Public Class FrmCustomerBill
         BtnAdd.Text = "  A&DD"
     End Sub
 
-    Private Sub BtnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReset.Click
         Reset_Form(True, True)
     End Sub
 
-    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves to the main window grid's showing column, and only when that grid
             ' has rows.
@@ -338,7 +339,7 @@ Partial Public Class FrmCustomerBill
         End If
     End Sub
 
-    Private Sub TxtParty_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TxtParty_TextChanged(sender As Object, e As EventArgs) Handles TxtPartyName.TextChanged
 
     End Sub
 

@@ -74,7 +74,7 @@ Partial Public Class FrmCustomerBill
         TxtNetPayable.Text = Val(TxtCashAmt.Text)
 
     End Sub
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtCashDiscAmt.TextChanged
         CashDis_Status = "Start..."
         Dim Cashsub As Double
         ' Val treats empty or non-numeric text as 0. Writing "0" raises this handler once more,
@@ -99,10 +99,10 @@ Partial Public Class FrmCustomerBill
         End If
         CashDis_Status = ""
     End Sub
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBarcode.SelectedIndexChanged
         Me.ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtNetPayable.TextChanged
         LblNetPayable.Text = Val(TxtNetPayable.Text)
         ' Val drops trailing zeros, so zero is written out as "0.00".
         If Val(LblNetPayable.Text) = 0 Then LblNetPayable.Text = "0.00"

@@ -12,7 +12,7 @@ Partial Public Class FrmCustomerBill
 
 #Region "All Events"
 
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.VisibleChanged
         If TxtPartyName.Visible = True Then
             TxtPartyName.Text = ""
             TxtPartyCode.Text = ""
@@ -186,7 +186,7 @@ Partial Public Class FrmCustomerBill
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
 
-    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
 

@@ -6,7 +6,7 @@ Imports System.Object
 Partial Public Class FrmDiscountBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub CmbCard_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbCard_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbCard.LostFocus
         If Flag = 1 Then
             ' Matching ignores case and surrounding spaces, so " cc" also counts as CC. Any code
             ' other than CC or DB leaves Tag at its previous value, but the label below still
@@ -21,7 +21,7 @@ Partial Public Class FrmDiscountBill
             ChkBxDrCrCard.Text = "By Card (" & Trim(UCase(CmbCard.SelectedValue)) & ")"
         End If
     End Sub
-    Private Sub CmbCard_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbCard_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCard.SelectedIndexChanged
         If Flag = 1 Then
             ToolTip1.SetToolTip(sender, sender.Text)
         End If

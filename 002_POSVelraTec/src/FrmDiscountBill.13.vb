@@ -184,7 +184,7 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
         LblCommssnRecvdAmt.Text = Calc_RecvdCommssnOnSale(Val(TxtAmount.Text), "V")
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class FrmDiscountBill
         LblCommssnRecvdAmt.Visible = Commssn_RecvdOnSale
     End Sub
 
-    Private Sub LblCommssnRecvdAmt_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LblCommssnRecvdAmt_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblCommssnRecvdAmt.MouseHover
         ' The tooltip is cleared first so an old amount does not stay shown when the amount is 0.
         ToolTip1.SetToolTip(LblCommssnRecvdAmt, "")
         If Val(TxtAmount.Text) > 0 Then

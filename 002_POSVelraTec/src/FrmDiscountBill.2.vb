@@ -34,7 +34,7 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub TxtProdName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtProdName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtProdName.TextChanged
         Find_Product()
     End Sub
 
@@ -217,11 +217,11 @@ Partial Public Class FrmDiscountBill
     End Sub
 
 
-    Private Sub GridData_DoubleClick(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GridData_DoubleClick(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles GridData.DoubleClick
         Edit_ProductQty()
     End Sub
 
-    Private Sub GridData_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridData_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridData.GotFocus
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(sender, "Active Row Status:- " & Chr(13) & Chr(10) & _
@@ -230,7 +230,7 @@ Partial Public Class FrmDiscountBill
                         "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
 
-    Private Sub GridData_KeyDown(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A value in column 32 marks a row tied to an offer. The whole offer is cleared
@@ -270,11 +270,11 @@ Partial Public Class FrmDiscountBill
         TxtQty.SelectAll() : TxtQty.Focus()
     End Sub
 
-    Private Sub BtnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReset.Click
         Reset_Form(True, False)
     End Sub
 
-    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             If FrmMDINew.GridData.Rows > 0 Then
                 FrmMDINew.GridData.Focus()
@@ -285,11 +285,11 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPartyName.TextChanged
         
     End Sub
 
-    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
         ' A lone "." is left alone so a decimal can be typed. A zero is shown as 0 and selected so
         ' the next key replaces it.
         If Not TxtDiscPer.Text = "." Then
@@ -307,7 +307,7 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscAmt.LostFocus
         ' A discount equal to the amount is accepted.
         If Val(sender.Text) > Val(TxtAmt.Text) Then
             MsgBox("Discount Can't be Greater than Amount.", MsgBoxStyle.Critical, "Incorrect!!!") : sender.SelectAll() : sender.focus()

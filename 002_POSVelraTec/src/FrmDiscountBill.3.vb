@@ -2,7 +2,7 @@ Imports System.Data
 Partial Public Class FrmDiscountBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
         ' Val turns empty or non-numeric text into 0.
         Calculate_AmountQtyWise(Val(TxtDP.Text), Val(TxtCommssn.Text), Val(TxtDiscPer.Text), Val(TxtTaxPer.Text), Val(TxtQty.Text))
 

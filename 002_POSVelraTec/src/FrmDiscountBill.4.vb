@@ -96,7 +96,7 @@ Partial Public Class FrmDiscountBill
 
     End Sub
 
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
         ' CashDis_Status holds "Start..." only while this handler runs and is cleared at the end.
         CashDis_Status = "Start..."
         ' Blank or non-numeric text counts as zero and is rewritten as 0.
@@ -125,7 +125,7 @@ Partial Public Class FrmDiscountBill
     End Sub
 #End Region
 
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbBarcode.SelectedIndexChanged
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 

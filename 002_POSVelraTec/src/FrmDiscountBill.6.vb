@@ -8,7 +8,7 @@ Partial Public Class FrmDiscountBill
 #End Region
 
 #Region "Set Party Text"
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.VisibleChanged
         ' When the party fields are hidden, the bill falls back to SoldBy_Name and SoldBy.
         If TxtPartyName.Visible = True Then
             TxtPartyName.Text = "" : TxtPartyCode.Text = ""
@@ -176,7 +176,7 @@ Partial Public Class FrmDiscountBill
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & _
         Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
-    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & _
         Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
         Exit Sub

@@ -153,7 +153,7 @@ Partial Public Class FrmDiscountBill
         If PnlPayMode.Visible = True Then PnlPayMode.Visible = False
     End Sub
 
-    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As Grid.RowColChangeEventArgs)
+    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As Grid.RowColChangeEventArgs) Handles GridData.RowColChange
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
 
@@ -163,7 +163,7 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub TxtPartyCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyCode.LostFocus
         Dim xMemCode As String = sender.text
         If Trim(xMemCode) <> "" Then
             MemKitId_ = 0
@@ -293,7 +293,7 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
-    Private Sub BtnHoldBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnHoldBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHoldBill.Click
     End Sub
 
     Private Sub TxtRecvAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRecvAmt.TextChanged
@@ -307,7 +307,7 @@ Partial Public Class FrmDiscountBill
 
     End Sub
 
-    Private Sub CmbCard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CmbCard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbCard.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter moves focus on as Tab does.
             SendKeys.Send("{Tab}")

@@ -101,7 +101,7 @@ Partial Public Class FrmEditableRepurchaseBill
         If Val = True Then TxtCashDiscPer.SelectAll() : TxtCashDiscPer.Focus()
     End Sub
 
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         If (MsgBox("Are you sure, do you want to close window!", MsgBoxStyle.YesNo, "Sure!!!") = MsgBoxResult.Yes) Then Me.Close()
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class FrmEditableRepurchaseBill
         FrmMDINew.Load_GridProperty()
     End Sub
 
-    Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         BtnSave.Enabled = False : Cursor = Cursors.WaitCursor
         If Check_IsValidateForSave() = True Then Save_Record()
         BtnSave.Enabled = True : Cursor = Cursors.Default

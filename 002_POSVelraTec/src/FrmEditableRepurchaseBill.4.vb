@@ -253,10 +253,10 @@ Partial Public Class FrmEditableRepurchaseBill
         Call Display_InvoiceAmount()
         Exit Sub
     End Sub
-    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles GridData.DoubleClick
         Call Edit_ProductQty()
     End Sub
-    Private Sub GridData_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub GridData_GotFocus(sender As Object, e As System.EventArgs) Handles GridData.GotFocus
         ' ActiveRw is captured on focus; delete and edit read the row from it.
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
@@ -266,7 +266,7 @@ Partial Public Class FrmEditableRepurchaseBill
                             "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
         Exit Sub
     End Sub
-    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
         Dim Flg As Boolean = False
         ' Needs Ctrl alone; Ctrl+Shift+Delete does nothing.
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
@@ -316,7 +316,7 @@ Partial Public Class FrmEditableRepurchaseBill
         TxtQty.Focus()
         Exit Sub
     End Sub
-    Private Sub BtnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReset.Click
         Call Reset_Form(True, False, True)
     End Sub
 End Class

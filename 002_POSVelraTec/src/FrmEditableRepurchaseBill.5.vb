@@ -1,7 +1,7 @@
 Partial Public Class FrmEditableRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the lookup grid only when it has rows; otherwise focus stays
             ' here.
@@ -14,13 +14,13 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtPartyName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.LostFocus
     End Sub
 
-    Private Sub TxtParty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.TextChanged
     End Sub
 
-    Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
         ' A lone "." is left alone so a decimal can be typed; any other zero value is reset to 0
         ' and selected so the next key replaces it.
         If TxtDiscPer.Text <> "." Then
@@ -45,7 +45,7 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscAmt.LostFocus
         If Val(sender.Text) > Val(TxtAmt.Text) Then
             MsgBox("Discount Can't be Greater than Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
             sender.SelectAll()
@@ -58,7 +58,7 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
         Calculate_AmountQtyWise(Val(TxtDP.Text), Val(TxtCommssn.Text), Val(TxtDiscPer.Text), Val(TxtTaxPer.Text), Val(TxtQty.Text), Val(TxtCGSTPer.Text), Val(TxtIGSTPer.Text))
     End Sub
 

@@ -118,7 +118,7 @@ Partial Public Class FrmEditableRepurchaseBill
 
     End Sub
 
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
         ' This holds "Start..." while the handler runs and is blank otherwise.
         CashDis_Status = "Start..."
         Dim CashAmt As Double
@@ -142,11 +142,11 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
         CashDis_Status = ""
     End Sub
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBarcode.SelectedIndexChanged
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNetPayable.TextChanged
         LblNetPayable.Text = Val(TxtNetPayable.Text)
         If Val(LblNetPayable.Text) = 0 Then
             LblNetPayable.Text = "0.00"

@@ -7,7 +7,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class FrmEditableRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.VisibleChanged
         If TxtPartyName.Visible Then
             TxtPartyName.Text = "" : TxtPartyCode.Text = ""
         Else
@@ -175,7 +175,7 @@ Partial Public Class FrmEditableRepurchaseBill
                             "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
 
-    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(TxtProdCode.Text)) & vbCrLf & _
                              "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub

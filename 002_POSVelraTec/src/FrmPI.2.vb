@@ -176,7 +176,7 @@ StatusCheck:
 
     End Sub
 
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
 
         CashDis_Status = "Start..."   'Purpose :Check Status Otherwise Leave Event
 
@@ -209,7 +209,7 @@ StatusCheck:
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNetPayable.TextChanged
         LblNetPayable.Text = Val(TxtNetPayable.Text)
         ' A zero amount shows as "0.00" rather than "0".
         If Val(LblNetPayable.Text) = 0 Then LblNetPayable.Text = "0.00"
@@ -257,7 +257,7 @@ StatusCheck:
 
     End Function
 
-    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
 
     End Sub
 

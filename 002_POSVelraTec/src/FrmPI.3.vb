@@ -112,20 +112,20 @@ Partial Public Class FrmPI
 #End Region
 
 #Region "Txt Barcode Key Down"
-    Private Sub TxtBarcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtBarcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtBarcode.KeyDown
         If e.KeyCode = 13 Then
             Get_ProductDetail(True, True)
         End If
     End Sub
 #End Region
 
-    Private Sub TxtSType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtSType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSType.KeyDown
         If e.KeyCode = 40 Or e.KeyCode = 38 Or e.KeyCode = 37 Or e.KeyCode = 39 Then
             Set_ProdSearchingType()
         End If
     End Sub
 
-    Private Sub TxtSType_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSType_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSType.DoubleClick
         Set_ProdSearchingType()
     End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class FrmPI
 #End Region
 
 #Region "Cash Discount Per Text Changed"
-    Private Sub TxtCashDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCashDiscPer.TextChanged
         If Trim(CashDis_Status) = "" Then
             If TxtCashDiscPer.Text <> "." Then
                 If Val(TxtCashDiscPer.Text) < 0 Then
@@ -191,7 +191,7 @@ Partial Public Class FrmPI
 
 #End Region
 
-    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
         Clear_ProdDtl()
     End Sub
 
@@ -216,7 +216,7 @@ Partial Public Class FrmPI
     End Sub
 #End Region
 
-    Private Sub CmbTaxType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbTaxType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbTaxType.SelectedIndexChanged
         If Flag = 1 Then
             Clear_ProdDtl()
             GridData.Rows = 1
@@ -225,14 +225,14 @@ Partial Public Class FrmPI
     End Sub
 
 #Region "Barcode Focus Lost"
-    Private Sub CmbBatchNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbBatchNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBatchNo.LostFocus
         If CmbBatchNo.Text <> "" And UCase(CmbBatchNo.Text).Contains("NONE") = False Then
             Get_ProductDetail(False, False)
         End If
     End Sub
 #End Region
 
-    Private Sub TxtFreightAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtFreightAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtFreightAmt.TextChanged, TxtOtherCharges.TextChanged
         Calc_Charges()
     End Sub
     Private Sub Calc_Charges()

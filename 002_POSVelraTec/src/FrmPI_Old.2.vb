@@ -50,7 +50,7 @@ Partial Public Class FrmPI_Old
 
 #Region " Cash Discount On Total Amount "
 
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
         CashDis_Status = "Start..."
         If Val(TxtCashDiscAmt.Text) = 0 Then
             TxtCashDiscAmt.Text = 0
@@ -72,11 +72,11 @@ Partial Public Class FrmPI_Old
 #End Region
 
 
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBarcode.SelectedIndexChanged
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNetPayable.TextChanged
         LblNetPayable.Text = Val(TxtNetPayable.Text)
         If Val(LblNetPayable.Text) = 0 Then
             LblNetPayable.Text = "0.00"
@@ -118,7 +118,7 @@ Partial Public Class FrmPI_Old
         Return True
     End Function
 #End Region
-    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
 
     End Sub
 
@@ -221,11 +221,11 @@ Partial Public Class FrmPI_Old
     End Sub
 #End Region
 
-    Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label21.Click
 
     End Sub
 
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPartyName.VisibleChanged
         If TxtPartyName.Visible = True Then
             TxtPartyName.Text = ""
             TxtPartyCode.Text = ""
@@ -267,7 +267,7 @@ Partial Public Class FrmPI_Old
     End Sub
 
 #Region " Barcode Scanning "
-    Private Sub TxtBarcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtBarcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtBarcode.KeyDown
         If e.KeyCode = Keys.Enter Then
             Get_ProductDetail(True)
         End If
@@ -276,13 +276,13 @@ Partial Public Class FrmPI_Old
 
 #Region " Manage Search String For Product "
 
-    Private Sub TxtSType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtSType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSType.KeyDown
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Up Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right Then
             Set_ProdSearchingType()
         End If
     End Sub
 
-    Private Sub TxtSType_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSType_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSType.DoubleClick
         Set_ProdSearchingType()
     End Sub
 
@@ -319,7 +319,7 @@ Partial Public Class FrmPI_Old
 
 #End Region
 
-    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label20.Click
         If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
             GridData.Row(GridData.ActiveCell.Row).Delete()
             Display_InvoiceAmount()

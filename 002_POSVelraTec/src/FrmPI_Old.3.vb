@@ -1,7 +1,7 @@
 Partial Public Class FrmPI_Old
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtCashDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCashDiscPer.TextChanged
         ' Recalculation runs only while CashDis_Status is blank or Nothing, so other code can set
         ' it to suppress updates.
         If Trim(CashDis_Status) = "" Then
@@ -28,11 +28,11 @@ Partial Public Class FrmPI_Old
 
     End Sub
 
-    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
         Clear_ProdDtl()
     End Sub
 
-    Private Sub TxtPurRate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtPurRate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPurRate.TextChanged
         ' Val reads blank or non-numeric text as 0, so the amount stays 0 until both fields hold
         ' numbers.
         TxtAmt.Text = Val(TxtPurRate.Text) * Val(TxtQty.Text)

@@ -150,10 +150,10 @@ Partial Public Class FrmPartyBill
         PnlPayMode.Visible = False
     End Sub
 
-    Private Sub GridData_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GridData_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridData.KeyPress
     End Sub
 
-    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs)
+    Private Sub GridData_RowColChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs) Handles GridData.RowColChange
         ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
         ' A tooltip is set only for rows with a product code in column 1. Column 2 is read as the
         ' name and ClmNo_Qty as the quantity.

@@ -169,7 +169,7 @@ Partial Public Class FrmPartyBill
         GridData.Cell(Rw, 27).Text = Trim(TaxType)
     End Function
 
-    Private Sub DTPDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DTPDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPDate.Validated
         ' Fixed-width yyyy-MM-dd strings compare in date order and drop the time of day, so
         ' today's date passes and only earlier days are refused.
         If Format(DTPDate.Value, "yyyy-MM-dd") < Format(ServerDate, "yyyy-MM-dd") Then
@@ -183,7 +183,7 @@ Partial Public Class FrmPartyBill
         Reset_Form(True, True)
     End Sub
 
-    Private Sub TxtAmount_TextChanged(sender As Object, ByVal e As EventArgs)
+    Private Sub TxtAmount_TextChanged(sender As Object, ByVal e As EventArgs) Handles TxtAmount.TextChanged
         ' Val turns a non-numeric amount into 0 before the commission is worked out.
         LblCommssnRecvdAmt.Text = Calc_RecvdCommssnOnSale(Val(TxtAmount.Text), Trim(CmbInvoiceType.SelectedValue))
     End Sub

@@ -160,6 +160,7 @@ Partial Public Class FrmPartyBill
             ' existing row.
             If EditRow = 0 Then
                 ObjOffer = New FrmOffer
+                ObjBilling = Me
                 Dim OfferBatchNo As String = GridData.Cell(i, 6).Text
                 PProdId = GridData.Cell(i, 1).Text
                 PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
@@ -183,10 +184,10 @@ Partial Public Class FrmPartyBill
             Display_InvoiceAmount()
         End If
     End Sub
-    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs) Handles GridData.DoubleClick
         Edit_ProductQty()
     End Sub
-    Private Sub GridData_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridData_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridData.GotFocus
         ' The cached row is what Ctrl+Delete uses to decide between an offer and a single row.
         ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & _
@@ -194,7 +195,7 @@ Partial Public Class FrmPartyBill
                             "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbCrLf & _
                             "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
-    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 Is_ProductDeleting = True
@@ -226,7 +227,7 @@ Partial Public Class FrmPartyBill
         ' The ampersand makes Alt+D the shortcut key.
         BtnAdd.Text = "  A&DD"
     End Sub
-    Private Sub BtnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReset.Click
         Reset_Form(True, True)
     End Sub
 End Class

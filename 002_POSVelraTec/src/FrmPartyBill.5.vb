@@ -8,7 +8,7 @@ Imports System.Math
 Partial Public Class FrmPartyBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the search results only when there are rows.
             If FrmMDINew.GridData.Rows > 0 Then
@@ -20,7 +20,7 @@ Partial Public Class FrmPartyBill
 
         End If
     End Sub
-    Private Sub TxtPartyName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.LostFocus
         ' Clearing the name also clears the party code and GSTIN so no stale party stays selected.
         If TxtPartyName.Text = "" Then
             TxtPartyCode.Text = ""
@@ -43,7 +43,7 @@ Partial Public Class FrmPartyBill
         Return Get_PartyWalletBalance(Trim(TxtPartyCode.Text), Trim(WalletType))
     End Function
 
-    Private Sub TxtParty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.TextChanged
         Dim SldByHOsearchCriteria As String = ""
         Dim ApplyGrpCondition As String = ">="
         Dim sqlstr As String = ""
@@ -84,7 +84,7 @@ Partial Public Class FrmPartyBill
         Call FrmMDINew.Get_ActiveFormDtl(True, Nothing)
     End Sub
 
-    Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
         ' A lone "." is left alone so a decimal can be typed. A zero value is selected so the next
         ' keystroke replaces it.
         If TxtDiscPer.Text <> "." Then
@@ -110,7 +110,7 @@ Partial Public Class FrmPartyBill
 
     End Sub
 
-    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscAmt.LostFocus
         If Val(sender.Text) > Val(TxtAmt.Text) Then
             MsgBox("Discount Can't be Greater than Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
 
@@ -124,7 +124,7 @@ Partial Public Class FrmPartyBill
         Calculate_ProdWiseTaxAmt()
     End Sub
 
-    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
         Call Me.Calculate_AmountQtyWise(Val(TxtDP.Text), Val(TxtCommssn.Text), Val(TxtDiscPer.Text), Val(TxtTaxPer.Text), Val(TxtQty.Text), Val(TxtCGSTPer.Text), Val(TxtIGSTPer.Text))
     End Sub
 

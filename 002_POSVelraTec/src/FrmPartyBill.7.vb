@@ -105,7 +105,7 @@ Partial Public Class FrmPartyBill
 #End Region
 
 #Region "Cash discount per status"
-    Private Sub TxtCashDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.LostFocus
         ' CashDis_Status is non-empty only while this handler runs, since both branches reach the
         ' reset below.
         CashDis_Status = "Start..."
@@ -145,11 +145,11 @@ Partial Public Class FrmPartyBill
 
 #Region " Invoice Total Calculation "
 
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBarcode.SelectedIndexChanged
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNetPayable.TextChanged
         LblNetPayable.Text = Val(TxtNetPayable.Text)
 
         ' Zero is shown as "0.00" rather than "0".

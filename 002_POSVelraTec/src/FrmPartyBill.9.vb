@@ -1,7 +1,7 @@
 Partial Public Class FrmPartyBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.VisibleChanged
         ' A visible party box is emptied for entry; when hidden, the bill is billed against
         ' SoldBy.
         If TxtPartyName.Visible = True Then
@@ -212,7 +212,7 @@ Partial Public Class FrmPartyBill
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
 
-    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
         ToolTip1.SetToolTip(sender, "Stock Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(TxtProdCode.Text)) & vbCrLf & "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
     Private Sub TxtProdName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LVItem.GotFocus

@@ -37,7 +37,7 @@ Partial Public Class FrmPartyMaster
         If e.KeyChar = "'" Or e.KeyChar = "=" Or e.KeyChar = "-" Or e.KeyChar = ";" Or e.KeyChar = "%" Or e.KeyChar = "\" Then e.Handled = True
     End Sub
 
-    Private Sub FrmPartyMaster_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub FrmPartyMaster_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click, PnlBorder.Click
         CmbState.SelectAll() : CmbState.Focus()
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class FrmProductMaster
     Private Const Sv_ValFld_3 As String = "ProductCode"
     Private Const Sv_ValFld_4 As String = "BID"
 
-    Private Sub FrmProductMaster_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub FrmProductMaster_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click, PnlBorder.Click
         TxtProdName.SelectAll()
         TxtProdName.Focus()
     End Sub

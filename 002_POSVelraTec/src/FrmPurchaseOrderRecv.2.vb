@@ -153,7 +153,7 @@ Partial Public Class FrmPurchaseOrderRecv
         If Val(LblNetPayable.Text) = 0 Then LblNetPayable.Text = "0.00"
     End Sub
 
-    Private Sub ChkDateWs_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChkDateWs_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkDateWs.CheckedChanged
         DTPFrom.Enabled = ChkDateWs.Checked
         DTPTo.Enabled = ChkDateWs.Checked
     End Sub
@@ -186,13 +186,13 @@ Partial Public Class FrmPurchaseOrderRecv
         If LblImgMsg.Text = "" Then TmrMsg.Stop() Else TmrMsg.Start()
     End Sub
 
-    Private Sub LnkLblInvWs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LnkLblInvWs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LnkLblInvWs.Click
         Me.Cursor = Cursors.WaitCursor
         Load_Order()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ChkBxAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChkBxAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkBxAll.CheckedChanged
         ' The name is cleared before the check state is applied, so unticking leaves an empty box
         ' ready for a new search.
         TxtSupplierName.Text = ""
@@ -313,7 +313,7 @@ Partial Public Class FrmPurchaseOrderRecv
         Return True
     End Function
 
-    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         ' The button stays disabled while validation and saving run, which blocks a second click.
         ' It is re-enabled whether or not the save went ahead.
         BtnSave.Enabled = 0
@@ -330,7 +330,7 @@ Partial Public Class FrmPurchaseOrderRecv
         Reset_Form("DF")
     End Sub
 
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         Me.Close()
     End Sub
 

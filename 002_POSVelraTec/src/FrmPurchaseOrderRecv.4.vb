@@ -61,7 +61,7 @@ Partial Public Class FrmPurchaseOrderRecv
         ' blocks nothing.
         sender.text = Math.Round(Val(sender.text), 0)
     End Sub
-    Private Sub GridDetail_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub GridDetail_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridDetail.KeyPress
         ' Columns 11 and 17 to 20 take digits and backspace, column 23 also takes a decimal point,
         ' and columns 7 and 8 accept no typed keys. All other columns are unrestricted.
         If cl = 11 Or cl = 17 Or cl = 18 Or cl = 19 Or cl = 20 Then
@@ -117,7 +117,7 @@ Partial Public Class FrmPurchaseOrderRecv
     Private Sub LblIGST_MouseHover(sender As Object, e As EventArgs) Handles LblIGSTAmt.MouseHover
         ToolTip1.SetToolTip(sender, "Integrated Goods And Service Tax")
     End Sub
-    Private Sub CmbGST_LostFocus(sender As Object, e As EventArgs)
+    Private Sub CmbGST_LostFocus(sender As Object, e As EventArgs) Handles CmbGST.LostFocus
         Call Reset_Form("TP")
         ' The message timer runs only while the label has text to show.
         If LblImgMsg.Text = "" Then
@@ -126,7 +126,7 @@ Partial Public Class FrmPurchaseOrderRecv
             TmrMsg.Start()
         End If
     End Sub
-    Private Sub CmbGST_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CmbGST_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbGST.SelectedIndexChanged
         If Flag_ = 1 Then
             Me.TxtTaxPer.Text = CmbGST.SelectedValue
             ' The GST combo is locked only for a zero rate on an "S" invoice.
@@ -139,6 +139,6 @@ Partial Public Class FrmPurchaseOrderRecv
     End Sub
     Private Sub GridDetail_Load(sender As Object, e As EventArgs)
     End Sub
-    Private Sub GridDetail_Invalidated(sender As Object, e As InvalidateEventArgs)
+    Private Sub GridDetail_Invalidated(sender As Object, e As InvalidateEventArgs) Handles GridDetail.Invalidated
     End Sub
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class FrmPurchaseOrderRecv
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub FrmPurchaseOrderRecv_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmPurchaseOrderRecv_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
         Me.AccessibleDescription = Me.Name & ":" & Me.Text
         ' The format is "TRN;table;value field,display field".
@@ -54,7 +54,7 @@ Partial Public Class FrmPurchaseOrderRecv
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub FrmPurchaseOrderRecv_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FrmPurchaseOrderRecv_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so these characters are swallowed in every control on the form. ";" is
         ' also the field separator in Tag and AccessibleName.
         If e.KeyChar = "'" Or e.KeyChar = "=" Or e.KeyChar = "-" Or _
@@ -63,7 +63,7 @@ Partial Public Class FrmPurchaseOrderRecv
         End If
     End Sub
 
-    Private Sub FrmPurchaseOrderRecv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmPurchaseOrderRecv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to the next control like Tab.
             SendKeys.Send("{Tab}")
@@ -283,7 +283,7 @@ Partial Public Class FrmPurchaseOrderRecv
         Flag_ = 1
     End Sub
 
-    Private Sub TxtSupplierName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtSupplierName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSupplierName.KeyDown
         If (e.KeyCode = Keys.Down) Then
             ' The Down key moves into the lookup grid on the MDI form only when it has rows.
             If FrmMDINew.GridData.Rows > 0 Then
@@ -295,14 +295,14 @@ Partial Public Class FrmPurchaseOrderRecv
         End If
     End Sub
 
-    Private Sub TxtSupplierName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSupplierName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSupplierName.LostFocus
         If Me.TxtSupplierName.Text = "" Then Me.TxtSuppCode.Text = "" Else Get_PartyDetail(Me.TxtSuppCode.Text) : Me.TxtSuppStateCode.Text = Val(Get_PartyDetail_StateCode).ToString
         ' The trailing ";N" differs from the ";Y" set in TextChanged.
         If Not (Me.TxtSuppCode.Text = "") Then Me.AccessibleName = "M_LedgerMaster;GroupId='" & (Val(ModuleFun.GrpId_Supplr).ToString) & "' And PartyName Like '%" & Replace(Trim(sender.Text), "'", "''") & "%';PartyName;" & (0) & ";N"
         If Not (Me.TxtSuppCode.Text = "") Then FrmMDINew.Active_ModifyMode(True)
     End Sub
 
-    Private Sub TxtSupplierName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSupplierName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSupplierName.TextChanged
         GrpId_TempActive = GrpId_Supplr
         Me.AccessibleName = "M_LedgerMaster;GroupId='" & (Val(GrpId_TempActive).ToString) & "' And PartyName Like '%" & Replace(Trim(sender.Text), "'", "''") & "%';PartyName;" & (GrpId_TempActive) & ";Y"
         FrmMDINew.Get_ActiveFormDtl(True, Nothing)

@@ -253,7 +253,7 @@ Partial Public Class FrmRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAmount.TextChanged
         ' The commission shown is recalculated from the amount on every text change. A blank
         ' amount is passed as 0.
         Me.LblCommssnRecvdAmt.Text = Calc_RecvdCommssnOnSale(Val(TxtAmount.Text), "V")

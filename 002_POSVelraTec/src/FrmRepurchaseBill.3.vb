@@ -197,7 +197,7 @@ Partial Public Class FrmRepurchaseBill
         End If
 
     End Sub
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         If MsgBox("Are you sure, do you want to close window!", MsgBoxStyle.YesNo, "Sure!!!") = MsgBoxResult.Yes Then Me.Close()
     End Sub
     Private Sub Reload_DataOnSearchingGrid()
@@ -208,7 +208,7 @@ Partial Public Class FrmRepurchaseBill
         FrmMDINew.GridData.DataSource = Load_FastData_OnGrid(Mstr_DS, Sv_TblNm, Str, Sv_DisFld, False, "")
         FrmMDINew.Load_GridProperty()
     End Sub
-    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         ' Disabled while validating and saving so a second click cannot start another save. It is
         ' re-enabled when the call returns.
         BtnSave.Enabled = False

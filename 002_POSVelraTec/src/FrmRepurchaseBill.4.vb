@@ -244,6 +244,7 @@ Partial Public Class FrmRepurchaseBill
         ' re-triggers them.
         If 1 And ClmIdx = 0 Then
             ObjOffer = New FrmOffer
+            ObjFrmNewRepurchBilling = Me
 
             Dim PScheme_Name As String = GridData.Cell(i, 6).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
@@ -276,11 +277,11 @@ Partial Public Class FrmRepurchaseBill
         Display_InvoiceAmount()
     End Sub
 
-    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As EventArgs)
+    Private Sub GridData_DoubleClick(ByVal Sender As Object, ByVal e As EventArgs) Handles GridData.DoubleClick
         Edit_ProductQty()
     End Sub
 
-    Private Sub GridData_GotFocus(sender As Object, e As EventArgs)
+    Private Sub GridData_GotFocus(sender As Object, e As EventArgs) Handles GridData.GotFocus
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
 
@@ -288,7 +289,7 @@ Partial Public Class FrmRepurchaseBill
 
     End Sub
 
-    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal Sender As Object, ByVal e As KeyEventArgs) Handles GridData.KeyDown
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A nonzero value in column 32 ties the row to an offer, and Clear_OfferProduct
@@ -341,7 +342,7 @@ Partial Public Class FrmRepurchaseBill
         End If
     End Sub
 
-    Private Sub BtnReset_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReset_Click(sender As Object, e As EventArgs) Handles BtnReset.Click
         Reset_Form(True, False, True)
     End Sub
 

@@ -2,7 +2,7 @@ Partial Public Class FrmRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "Textbox Events"
-    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         ' The Down arrow moves into the first row of the main grid only when it has rows.
         If e.KeyCode = Keys.Down Then
             If FrmMDINew.GridData.Rows > 0 Then
@@ -14,13 +14,13 @@ Partial Public Class FrmRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtPartyName_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtPartyName_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPartyName.LostFocus
     End Sub
 
-    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtPartyName.TextChanged
     End Sub
 
-    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
         ' A lone "." is left alone so a decimal can be typed. Empty or zero text becomes 0 and is
         ' selected, so the next keystroke replaces it.
         If TxtDiscPer.Text <> "." Then
@@ -44,7 +44,7 @@ Partial Public Class FrmRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtDiscAmt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscAmt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscAmt.LostFocus
         If Val(sender.Text) > Val(TxtAmt.Text) Then
             MsgBox("Discount Can't be Greater than Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
             sender.SelectAll()
@@ -57,7 +57,7 @@ Partial Public Class FrmRepurchaseBill
         End If
     End Sub
 
-    Private Sub TxtQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
         Calculate_AmountQtyWise(Val(TxtDP.Text), Val(TxtCommssn.Text), Val(TxtDiscPer.Text), Val(TxtTaxPer.Text), Val(TxtQty.Text), Val(TxtCGSTPer.Text), Val(TxtIGSTPer.Text))
     End Sub
 

@@ -96,7 +96,7 @@ Partial Public Class FrmRepurchaseBill
         Me.TxtTotalVProdAmt.Text = Val(TotalVProdAmt_)
     End Sub
 
-    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
         CashDis_Status = "Start..."
 
         ' Empty or non-numeric text becomes 0.
@@ -124,12 +124,12 @@ Partial Public Class FrmRepurchaseBill
         CashDis_Status = ""
     End Sub
 
-    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmbBarcode_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CmbBarcode.SelectedIndexChanged
         ToolTip1.SetToolTip(sender, sender.Text)
     End Sub
 
 
-    Private Sub TxtNetPayable_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtNetPayable_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNetPayable.TextChanged
         Me.LblNetPayable.Text = Val(Me.TxtNetPayable.Text)
         ' A zero net payable is shown as "0.00".
         If (Val(Me.LblNetPayable.Text) = 0) Then Me.LblNetPayable.Text = "0.00"

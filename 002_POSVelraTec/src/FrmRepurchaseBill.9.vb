@@ -1,7 +1,7 @@
 Partial Public Class FrmRepurchaseBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtParty_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPartyName.VisibleChanged
 
         ' When the party boxes are hidden, the bill defaults to the SoldBy party.
         If TxtPartyName.Visible = True Then
@@ -207,7 +207,7 @@ Partial Public Class FrmRepurchaseBill
           "     Available Stock: " & Val(LblAvailQty.Text))
     End Sub
 
-    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
         ToolTip1.SetToolTip(sender, "Stock Status:- " + vbNewLine + _
           "     Product Code: " + Trim(UCase(TxtProdCode.Text)) + vbNewLine + _
           "     Available Stock: " & Val(LblAvailQty.Text))

@@ -275,7 +275,7 @@ Partial Public Class FrmStockiestOrderRecv
         End If
     End Sub
 
-    Private Sub GridDetail_RowColChange(ByVal Sender As System.Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs)
+    Private Sub GridDetail_RowColChange(ByVal Sender As System.Object, ByVal e As FlexCell.Grid.RowColChangeEventArgs) Handles GridDetail.RowColChange
         cl = e.Col
         rw = e.Row
     End Sub

@@ -1,7 +1,7 @@
 Partial Public Class FrmCustomerBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
         ' A lone "." is left alone so the user can type a leading decimal point. Val(".") is 0, so
         ' without this check it would be reset to 0.
         If TxtDiscPer.Text <> "." Then
@@ -20,7 +20,7 @@ Partial Public Class FrmCustomerBill
         End If
     End Sub
 
-    Private Sub TxtDiscAmt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDiscAmt_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscAmt.LostFocus
         ' A discount equal to the amount is allowed; only a larger one is rejected.
         If Val(sender.Text) > Val(TxtAmt.Text) Then
             MsgBox("Discount Can't be Greater than Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
@@ -36,7 +36,7 @@ Partial Public Class FrmCustomerBill
         End If
     End Sub
 
-    Private Sub TxtQty_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TxtQty_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtQty.TextChanged
         ' Val turns empty or non-numeric text into 0, so those fields count as zero.
         Calculate_AmountQtyWise(Val(TxtDP.Text), Val(TxtCommssn.Text), Val(TxtDiscPer.Text), Val(TxtTaxPer.Text), Val(TxtQty.Text), Val(TxtCGSTPer.Text), Val(TxtIGSTPer.Text))
     End Sub

@@ -187,7 +187,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Private Shared Function CellText(ByVal Value As Object) As String
             If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
             If TypeOf Value Is Byte() Then Return "(" & CType(Value, Byte()).Length & " bytes)"
-            Return Replace(Replace(CStr(Value), vbCr, " "), vbLf, " ")
+            Return CStr(Value).Replace(vbCr, " ").Replace(vbLf, " ")
         End Function
     End Class
 

@@ -186,7 +186,9 @@ Namespace FlexCell
                 Return mColList.Count
             End Get
             Set(ByVal value As Integer)
-                SetCols(value)
+                ' A grid bound to a DataSource keeps the source's columns (the MDI's search grid
+                ' sets Cols = 3 after binding and still reads every column of the row).
+                If ViewOf(mDataSource) Is Nothing Then SetCols(value)
             End Set
         End Property
 

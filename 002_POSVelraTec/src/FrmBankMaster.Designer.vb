@@ -1,0 +1,175 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FrmBankMaster
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PnlBorder = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TxtCode = New NewTexBoxControl.BISPLTextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtName = New NewTexBoxControl.BISPLTextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.TxtRemarks = New NewTexBoxControl.BISPLTextBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.CmbStatus = New System.Windows.Forms.ComboBox
+        Me.BtnSave = New System.Windows.Forms.Button
+        Me.BtnCancel = New System.Windows.Forms.Button
+        Me.PnlBorder.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PnlBorder
+        '
+        Me.PnlBorder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnlBorder.Controls.Add(Me.Label1)
+        Me.PnlBorder.Controls.Add(Me.TxtCode)
+        Me.PnlBorder.Controls.Add(Me.Label2)
+        Me.PnlBorder.Controls.Add(Me.TxtName)
+        Me.PnlBorder.Controls.Add(Me.Label3)
+        Me.PnlBorder.Controls.Add(Me.TxtRemarks)
+        Me.PnlBorder.Controls.Add(Me.Label4)
+        Me.PnlBorder.Controls.Add(Me.CmbStatus)
+        Me.PnlBorder.Controls.Add(Me.BtnSave)
+        Me.PnlBorder.Controls.Add(Me.BtnCancel)
+        Me.PnlBorder.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PnlBorder.Name = "PnlBorder"
+        Me.PnlBorder.TabIndex = 0
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(40, 33)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Bank Code:"
+        '
+        'TxtCode
+        '
+        Me.TxtCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtCode.Enabled = False
+        Me.TxtCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtCode.Location = New System.Drawing.Point(180, 30)
+        Me.TxtCode.Name = "TxtCode"
+        Me.TxtCode.Size = New System.Drawing.Size(100, 22)
+        Me.TxtCode.TabIndex = 0
+        Me.TxtCode.Tag = "BankCode"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(40, 65)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Bank Name:"
+        '
+        'TxtName
+        '
+        Me.TxtName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtName.Location = New System.Drawing.Point(180, 62)
+        Me.TxtName.MaxLength = 100
+        Me.TxtName.Name = "TxtName"
+        Me.TxtName.Size = New System.Drawing.Size(360, 22)
+        Me.TxtName.TabIndex = 1
+        Me.TxtName.Tag = "BankName"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(40, 97)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Remarks:"
+        '
+        'TxtRemarks
+        '
+        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtRemarks.Location = New System.Drawing.Point(180, 94)
+        Me.TxtRemarks.MaxLength = 500
+        Me.TxtRemarks.Name = "TxtRemarks"
+        Me.TxtRemarks.Size = New System.Drawing.Size(360, 22)
+        Me.TxtRemarks.TabIndex = 2
+        Me.TxtRemarks.Tag = "Remarks"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(40, 129)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Status:"
+        '
+        'CmbStatus
+        '
+        Me.CmbStatus.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbStatus.Location = New System.Drawing.Point(180, 126)
+        Me.CmbStatus.Name = "CmbStatus"
+        Me.CmbStatus.Size = New System.Drawing.Size(100, 21)
+        Me.CmbStatus.TabIndex = 3
+        Me.CmbStatus.Tag = "ActiveStatus"
+        '
+        'BtnSave
+        '
+        Me.BtnSave.Location = New System.Drawing.Point(180, 166)
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.Size = New System.Drawing.Size(75, 24)
+        Me.BtnSave.TabIndex = 4
+        Me.BtnSave.Text = "&Save "
+        Me.BtnSave.UseVisualStyleBackColor = True
+        '
+        'BtnCancel
+        '
+        Me.BtnCancel.Location = New System.Drawing.Point(260, 166)
+        Me.BtnCancel.Name = "BtnCancel"
+        Me.BtnCancel.Size = New System.Drawing.Size(75, 24)
+        Me.BtnCancel.TabIndex = 5
+        Me.BtnCancel.Text = "&Cancel"
+        Me.BtnCancel.UseVisualStyleBackColor = True
+        '
+        'FrmBankMaster
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(560, 216)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PnlBorder)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.KeyPreview = True
+        Me.Name = "FrmBankMaster"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Bank Master"
+        Me.PnlBorder.ResumeLayout(False)
+        Me.PnlBorder.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents PnlBorder As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtCode As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtName As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtRemarks As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents CmbStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,244 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FrmUserMaster
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PnlBorder = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TxtCode = New NewTexBoxControl.BISPLTextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.TxtName = New NewTexBoxControl.BISPLTextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.TxtPassword = New NewTexBoxControl.BISPLTextBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.CmbBranch = New System.Windows.Forms.ComboBox
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.CmbIsAdmin = New System.Windows.Forms.ComboBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.TxtRemarks = New NewTexBoxControl.BISPLTextBox
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.CmbStatus = New System.Windows.Forms.ComboBox
+        Me.BtnSave = New System.Windows.Forms.Button
+        Me.BtnCancel = New System.Windows.Forms.Button
+        Me.PnlBorder.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PnlBorder
+        '
+        Me.PnlBorder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PnlBorder.Controls.Add(Me.Label1)
+        Me.PnlBorder.Controls.Add(Me.TxtCode)
+        Me.PnlBorder.Controls.Add(Me.Label2)
+        Me.PnlBorder.Controls.Add(Me.TxtName)
+        Me.PnlBorder.Controls.Add(Me.Label3)
+        Me.PnlBorder.Controls.Add(Me.TxtPassword)
+        Me.PnlBorder.Controls.Add(Me.Label4)
+        Me.PnlBorder.Controls.Add(Me.CmbBranch)
+        Me.PnlBorder.Controls.Add(Me.Label5)
+        Me.PnlBorder.Controls.Add(Me.CmbIsAdmin)
+        Me.PnlBorder.Controls.Add(Me.Label6)
+        Me.PnlBorder.Controls.Add(Me.TxtRemarks)
+        Me.PnlBorder.Controls.Add(Me.Label7)
+        Me.PnlBorder.Controls.Add(Me.CmbStatus)
+        Me.PnlBorder.Controls.Add(Me.BtnSave)
+        Me.PnlBorder.Controls.Add(Me.BtnCancel)
+        Me.PnlBorder.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PnlBorder.Name = "PnlBorder"
+        Me.PnlBorder.TabIndex = 0
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(40, 33)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "User Id:"
+        '
+        'TxtCode
+        '
+        Me.TxtCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.Numeric
+        Me.TxtCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtCode.Enabled = False
+        Me.TxtCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtCode.Location = New System.Drawing.Point(180, 30)
+        Me.TxtCode.Name = "TxtCode"
+        Me.TxtCode.Size = New System.Drawing.Size(100, 22)
+        Me.TxtCode.TabIndex = 0
+        Me.TxtCode.Tag = "UserId"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(40, 65)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "User Name:"
+        '
+        'TxtName
+        '
+        Me.TxtName.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtName.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtName.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtName.Location = New System.Drawing.Point(180, 62)
+        Me.TxtName.MaxLength = 100
+        Me.TxtName.Name = "TxtName"
+        Me.TxtName.Size = New System.Drawing.Size(250, 22)
+        Me.TxtName.TabIndex = 1
+        Me.TxtName.Tag = "UserName"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(40, 97)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Password:"
+        '
+        'TxtPassword
+        '
+        Me.TxtPassword.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtPassword.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtPassword.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtPassword.Location = New System.Drawing.Point(180, 94)
+        Me.TxtPassword.MaxLength = 100
+        Me.TxtPassword.Name = "TxtPassword"
+        Me.TxtPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.TxtPassword.Size = New System.Drawing.Size(250, 22)
+        Me.TxtPassword.TabIndex = 2
+        Me.TxtPassword.Tag = "Passw"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(40, 129)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Branch:"
+        '
+        'CmbBranch
+        '
+        Me.CmbBranch.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbBranch.Location = New System.Drawing.Point(180, 126)
+        Me.CmbBranch.Name = "CmbBranch"
+        Me.CmbBranch.Size = New System.Drawing.Size(360, 21)
+        Me.CmbBranch.TabIndex = 3
+        Me.CmbBranch.Tag = "BranchCode"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(40, 161)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "Is Admin:"
+        '
+        'CmbIsAdmin
+        '
+        Me.CmbIsAdmin.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbIsAdmin.Location = New System.Drawing.Point(180, 158)
+        Me.CmbIsAdmin.Name = "CmbIsAdmin"
+        Me.CmbIsAdmin.Size = New System.Drawing.Size(100, 21)
+        Me.CmbIsAdmin.TabIndex = 4
+        Me.CmbIsAdmin.Tag = "IsAdmin"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(40, 193)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Text = "Remarks:"
+        '
+        'TxtRemarks
+        '
+        Me.TxtRemarks.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.All
+        Me.TxtRemarks.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.No
+        Me.TxtRemarks.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.No
+        Me.TxtRemarks.Location = New System.Drawing.Point(180, 190)
+        Me.TxtRemarks.MaxLength = 500
+        Me.TxtRemarks.Name = "TxtRemarks"
+        Me.TxtRemarks.Size = New System.Drawing.Size(360, 22)
+        Me.TxtRemarks.TabIndex = 5
+        Me.TxtRemarks.Tag = "Remarks"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(40, 225)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Text = "Status:"
+        '
+        'CmbStatus
+        '
+        Me.CmbStatus.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbStatus.Location = New System.Drawing.Point(180, 222)
+        Me.CmbStatus.Name = "CmbStatus"
+        Me.CmbStatus.Size = New System.Drawing.Size(100, 21)
+        Me.CmbStatus.TabIndex = 6
+        Me.CmbStatus.Tag = "ActiveStatus"
+        '
+        'BtnSave
+        '
+        Me.BtnSave.Location = New System.Drawing.Point(180, 262)
+        Me.BtnSave.Name = "BtnSave"
+        Me.BtnSave.Size = New System.Drawing.Size(75, 24)
+        Me.BtnSave.TabIndex = 7
+        Me.BtnSave.Text = "&Save "
+        Me.BtnSave.UseVisualStyleBackColor = True
+        '
+        'BtnCancel
+        '
+        Me.BtnCancel.Location = New System.Drawing.Point(260, 262)
+        Me.BtnCancel.Name = "BtnCancel"
+        Me.BtnCancel.Size = New System.Drawing.Size(75, 24)
+        Me.BtnCancel.TabIndex = 8
+        Me.BtnCancel.Text = "&Cancel"
+        Me.BtnCancel.UseVisualStyleBackColor = True
+        '
+        'FrmUserMaster
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(560, 312)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PnlBorder)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.KeyPreview = True
+        Me.Name = "FrmUserMaster"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "User Master"
+        Me.PnlBorder.ResumeLayout(False)
+        Me.PnlBorder.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents PnlBorder As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtCode As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TxtName As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtPassword As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents CmbBranch As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CmbIsAdmin As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TxtRemarks As NewTexBoxControl.BISPLTextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents CmbStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+End Class

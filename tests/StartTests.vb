@@ -1,0 +1,47 @@
+' The start (issue 16): the program's own Main, the login window, the main window and its menus.
+Imports POS_VelraTec
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub Login_opens_the_main_window_with_the_database_menu()
+        ProgramDomain.Pos.Run(AddressOf LoginAndOpenMenu)
+    End Sub
+
+    Private Shared Sub LoginAndOpenMenu()
+        ProgramDomain.Check(
+            Sub()
+                Dim main = Mdi()
+                Assert.True(main.Visible)
+                Dim seeded = Db.Table("SELECT FormName FROM Inv_M_MenuMaster WHERE ActiveStatus='Y'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)).Trim()).ToList()
+                Dim tags = MenuItems(main).Select(Function(i) CStr(i.Tag)).ToList()
+                Assert.Equal(seeded.OrderBy(Function(x) x), tags.OrderBy(Function(x) x))
+                Dim bill = OpenFromMenu("FrmCustomerBill")
+                Assert.Same(main, ProgramDomain.Ui(Function() bill.MdiParent))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_wrong_password_keeps_the_login_window_open()
+        ProgramDomain.Pos.Run(AddressOf WrongPassword)
+    End Sub
+
+    Private Shared Sub WrongPassword()
+        ProgramDomain.Check(
+            Sub()
+                Dim login = LoginForm()
+                If Not ProgramDomain.Ui(Function() login.Visible) Then
+                    ' Already logged in by another test: a second login window, as the program's.
+                    login = ProgramDomain.Ui(Function()
+                                                 Dim f As New FrmLoginWindow
+                                                 f.Show()
+                                                 Return f
+                                             End Function)
+                End If
+                Dim before = ProgramDomain.Messages.Count
+                TypeLogin(login, "admin", "not-the-password")
+                Assert.Equal("Invalid Password.", ProgramDomain.Messages.Skip(before).Last())
+                Assert.True(ProgramDomain.Ui(Function() login.Visible))
+            End Sub)
+    End Sub
+End Class
