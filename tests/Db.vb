@@ -3,7 +3,14 @@
 Imports System.Data.SqlClient
 
 Public Module Db
-    Public Const ConnectionString As String = "data source=127.0.0.1;initial catalog=VelraTec;user id=velra;password=Velra@2025"
+    ''' <summary>The SQL Server stand-in as its settings (out/SqlServer.exe.config) place it.</summary>
+    Public ReadOnly ConnectionString As String = "data source=127.0.0.1," & Setting("TdsPort") & ";initial catalog=VelraTec;user id=" & Setting("Login") & ";password=" & Setting("Password")
+
+    Private Function Setting(key As String) As String
+        Dim cfg As New Xml.XmlDocument
+        cfg.Load(IO.Path.Combine(ProgramDomain.OutDir, "SqlServer.exe.config"))
+        Return cfg.SelectSingleNode("//add[@key='" & key & "']/@value").Value
+    End Function
 
     Private Function Command(cnn As SqlConnection, sql As String, args() As Object) As SqlCommand
         Dim cmd As New SqlCommand(sql, cnn)
