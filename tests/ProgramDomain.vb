@@ -13,7 +13,12 @@ Public NotInheritable Class ProgramDomain
     ''' <summary>The POS, started once for the tests that use it.</summary>
     Public Shared ReadOnly Property Pos As ProgramDomain
         Get
-            If pos_ Is Nothing Then pos_ = New ProgramDomain(IO.Path.Combine(OutDir, "POS_VelraTec.exe"))
+            If pos_ Is Nothing Then
+                ' The text boxes are registered as FrmLoginWindow's constructor registers them, which
+                ' on a new machine happens only after the login window's own boxes were created.
+                SaveSetting("WindowXp1.0", "Parameters", "SC", "ax100x10")
+                pos_ = New ProgramDomain(IO.Path.Combine(OutDir, "POS_VelraTec.exe"))
+            End If
             Return pos_
         End Get
     End Property
