@@ -5,8 +5,7 @@
 set -e
 cd "$(dirname "$0")"
 for p in 001_NewTexBoxControl/src/NewTexBoxControl.vbproj 002_POSVelraTec/src/POSVelraTec.vbproj 003_POSVelraTecAutoDownload/src/POSVelraTecAutoDownload.vbproj stubs/SqlServer/SqlServer.vbproj stubs/WebService/WebService.vbproj; do
-  [ -f out/POS_VelraTec.exe ] && [ -f out/SqlServer.exe ] && [ -f out/WebService.exe ] && [ -f out/POS_VelraTec_AutoDownload.exe ] && break
-  dotnet build "$p" -nologo -v q >/dev/null
+  dotnet build "$p" -nologo -v q >/dev/null || { echo "build failed: $p" >&2; exit 1; }
 done
 bash stubs/SqlServer/start.sh
 bash stubs/WebService/start.sh
