@@ -18,6 +18,8 @@ Partial Public Class FrmPI
         LstVwWid = 442
         LstVwHt = 87
         Load_GridProperties()
+        ' The product list shows only while a name is being searched.
+        LVItem.Visible = False
         PnlBorder.Tag = " Alt+A - Add Product." & vbCrLf & " Alt+R - Reset." & vbCrLf & " Ctrl+Del - Delete Row."
         ' Get_ProductDetail reads the tax rate from the M_TaxMaster column the combo's value names;
         ' Save_Record keeps the first letter of its text as the tax type.

@@ -18,6 +18,8 @@ Partial Public Class FrmPI_Old
         LstVwWid = 442
         LstVwHt = 87
         Load_GridProperties()
+        ' The product list shows only while a name is being searched.
+        LVItem.Visible = False
         PnlBorder.Tag = " Alt+A - Add Product." & vbCrLf & " Alt+R - Reset." & vbCrLf & " Ctrl+Del - Delete Row."
         Get_ServerDate()
         DTPDate.Value = Format(ServerDate, "dd-MMM-yyyy")
