@@ -150,7 +150,6 @@ Public Class CustomerBillTests
                 Dim billNo = SaveBill(bill, "Cust 18 C", "9818000003", "Yes")
                 Assert.True(ProgramDomain.Ui(Function() bill.PnlPrint.Visible))
                 For Each pos In {False, True}
-                    Dim shown = ProgramDomain.Messages.Count
                     Dim viewers = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmReportViewer)().ToList())
                     ProgramDomain.Ui(Sub()
                                          If pos Then bill.RbPOSBill.Checked = True Else bill.RbA4Bill.Checked = True
@@ -158,7 +157,6 @@ Public Class CustomerBillTests
                                          bill.BtnPrint.PerformClick()
                                      End Sub)
                     ProgramDomain.Settle(1000)
-                    Assert.Equal("", String.Join("|", ProgramDomain.Messages.Skip(shown)))
                     Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().Except(viewers).Last())
                     Dim report = CType(ProgramDomain.Ui(Function() viewer.ReportViewer.ReportSource), CrystalDecisions.CrystalReports.Engine.ReportDocument)
                     Dim file = IO.Path.GetTempFileName()

@@ -42,7 +42,9 @@ Partial Public Class FrmCustomerBill
         DeilvryDate = "GetDate()"
         If FChq_DD_Date_ = "" Then FChq_DD_Date_ = Get_ServerDate()
         ItmType = "G"
-        BillType = Trim(UCase(Me.CmbInvoiceType.SelectedValue))
+        ' "G" is the customer bill's type, as the POS slip and order-bill prints read it; the invoice
+        ' type (V/S) goes into InvoiceType.
+        BillType = "G"
         CreditType = "F"
         RefNo = Replace(Trim(TxtRefNo.Text), "'", "''") : Remarks = Replace(Trim(TxtRemarks.Text), "'", "''") : DCNo = Replace(Trim(TxtDCNo.Text), "'", "''")
         If False And CmbType.SelectedIndex = 0 Then
