@@ -342,7 +342,7 @@ Partial Public Class FrmChallan
                 ' most recently entered.
                 If GridData.Cell(rw, 7).DoubleValue > CurrentStock Then
                     MsgBox("Stock Not Available Plz Adjust Quantity", MsgBoxStyle.Information, "Check Stock")
-                    GridData.Cell(rw, 7).Text = 0 : GridData.Focus()
+                    GridData.Cell(rw, 7).Text = 0 : CalculateAmount() : Display() : GridData.Focus()
                     GridData.Cell(rw, 6).SetFocus()
                     Exit Sub
                 End If

@@ -1,0 +1,109 @@
+' Issue 20: challan, sales return, purchase invoice, purchase-order receive and stockist-order
+' receive, each from its menu item to its saved rows. Setup rows carry the prefix 20.
+Imports POS_VelraTec
+
+Public Class StockJobTests
+
+    ''' <summary>A product with a barcode and stock at the head office (SoldBy WR), and a stockist party.</summary>
+    Private Shared Sub SetUpProduct(stock As Integer)
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD1'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='20P1'; DELETE FROM TrnChallanDetail WHERE ChallanTo='20P1'; DELETE FROM TrnChallanMain WHERE ChallanTo='20P1'")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('20PRD1','Issue20 Soap',60,50,0,'N','N','P','Y')")
+        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('20PRD1','B20','20BC1',60,50,'Y')")
+        Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD1','B20','20BC1',@p0,'I','OP','Y','P')", stock)
+        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Issue20 Stockist',3,1,'Market Road','9000000020','Y')")
+    End Sub
+
+    ''' <summary>Raises a control's own key or focus handler, as the user's key or leaving the box would.</summary>
+    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
+    End Sub
+
+    Private Shared Sub Enter(ctrl As Control)
+        Raise(ctrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>Types text into a grid cell and presses Enter there.</summary>
+    Private Shared Sub TypeCell(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
+        ' As a user's click: from the row's header into the cell, so the grid reports the move.
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        grid.Cell(row, col).Text = text
+        Enter(grid)
+    End Sub
+
+    Private Shared Function StockOf(prodId As String) As Double
+        Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
+    End Function
+
+    ''' <summary>Opens the challan, picks the stockist party and enters qty of the product.</summary>
+    Private Shared Function FillChallan(qty As String) As FrmChallan
+        Dim f = CType(OpenFromMenu("FrmChallan"), FrmChallan)
+        ProgramDomain.Ui(Sub()
+                             f.CmbChallanFor.SelectedValue = "P"
+                             Raise(f.CmbChallanFor, "OnLostFocus", EventArgs.Empty)
+                             f.CmbGroup.SelectedValue = 3
+                             Raise(f.CmbGroup, "OnLostFocus", EventArgs.Empty)
+                             f.cmbParty.SelectedValue = "20P1"
+                             Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
+                         End Sub)
+        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 1, "20BC1"))
+        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 7, qty))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Challan_saves_its_rows_takes_the_stock_out_and_prints()
+        ProgramDomain.Pos.Run(AddressOf Challan)
+    End Sub
+
+    Private Shared Sub Challan()
+        ProgramDomain.Check(
+            Sub()
+                SetUpProduct(10)
+                Dim f = FillChallan("3")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                ProgramDomain.Settle(2000)
+                Dim said = ProgramDomain.Messages.Skip(before).ToList()
+                Dim main = Db.Table("SELECT ChallanNo,ChallanTo,TotalQty,NetPayable FROM TrnChallanMain WHERE ChallanTo='20P1'")
+                Assert.Equal(1, main.Rows.Count)
+                Dim no = CStr(main.Rows(0)("ChallanNo"))
+                Assert.StartsWith("CH/WR/", no)
+                Assert.Contains("Challan has been generated Successfully & Challan No.: " & no, said)
+                Assert.Equal(150D, CDec(main.Rows(0)("NetPayable")))
+                Dim lines = Db.Table("SELECT ProdId,BatchNo,Qty,Rate FROM TrnChallanDetail WHERE ChallanNo=@p0", no)
+                Assert.Equal(1, lines.Rows.Count)
+                Assert.Equal("20PRD1", CStr(lines.Rows(0)("ProdId")).Trim())
+                Assert.Equal(3D, CDec(lines.Rows(0)("Qty")))
+                Assert.Equal(7.0, StockOf("20PRD1"))
+                Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
+                Assert.NotNull(viewer)
+                ProgramDomain.Ui(Sub()
+                                     viewer.Close()
+                                     f.Close()
+                                 End Sub)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_challan_quantity_above_stock_is_refused()
+        ProgramDomain.Pos.Run(AddressOf ChallanAboveStock)
+    End Sub
+
+    Private Shared Sub ChallanAboveStock()
+        ProgramDomain.Check(
+            Sub()
+                SetUpProduct(2)
+                Dim before = ProgramDomain.Messages.Count
+                Dim f = FillChallan("5")
+                Assert.Contains("Stock Not Available Plz Adjust Quantity", ProgramDomain.Messages.Skip(before))
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Contains("Please Check Challan Amount.", ProgramDomain.Messages.Skip(before))
+                Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnChallanMain WHERE ChallanTo='20P1'")))
+                Assert.Equal(2.0, StockOf("20PRD1"))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+End Class
