@@ -106,4 +106,56 @@ Public Class StockJobTests
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
+
+    ''' <summary>The program's own load of its master lists (as at login), so the rows set up here are in them.</summary>
+    Private Shared Sub ReloadMasters()
+        ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+    End Sub
+
+    <Fact>
+    Public Sub Purchase_invoice_saves_the_inward_rows()
+        ProgramDomain.Pos.Run(AddressOf PurchaseInvoice)
+    End Sub
+
+    Private Shared Sub PurchaseInvoice()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
+                ' A product already in stock (the batch list offers batches with stock), bought again.
+                Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD2','B20P','20BC2',2,'I','OP','Y','P')")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD2','Issue20 Oil',60,50,40,0,'N','N','P','P','Y')")
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('20PRD2','B20P','20BC2',40,60,50,'Y')")
+                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ProdName,VatTax,CSTTax,ActiveStatus) VALUES('20PRD2',1,'Issue20 Oil',5,2,'Y')")
+                Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('20S1','Issue20 Supplier',5,1,'Y')")
+                ReloadMasters()
+                Dim f = CType(OpenFromMenu("FrmPI"), FrmPI)
+                Dim main = Mdi()
+                ProgramDomain.Ui(Sub() f.TxtSupplierName.Text = "Issue20 Supplier")
+                ProgramDomain.Ui(Sub() Raise(f.TxtSupplierName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+                ProgramDomain.Ui(Sub() Enter(main.GridData))
+                Assert.Equal("20S1", ProgramDomain.Ui(Function() f.TxtSuppCode.Text))
+                ProgramDomain.Ui(Sub() f.TxtPartyName.Text = "VelraTec Head Office")
+                ProgramDomain.Ui(Sub() Raise(f.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+                ProgramDomain.Ui(Sub() Enter(main.GridData))
+                Assert.Equal("WR", ProgramDomain.Ui(Function() f.TxtPartyCode.Text))
+                ProgramDomain.Ui(Sub() f.TxtProdName.Text = "Issue20 Oil")
+                ProgramDomain.Ui(Sub() Enter(f.TxtProdName))
+                ProgramDomain.Ui(Sub() f.TxtQty.Text = "4")
+                ProgramDomain.Ui(Sub() f.BtnAdd.PerformClick())
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Contains("Purchase Invoice Generated Successfully.", ProgramDomain.Messages.Skip(before))
+                Dim rows = Db.Table("SELECT GrNo,InwardNo,ProdCode,BatchNo,Qty,PRate,Tax,TotalAmt,NetPayable FROM M_InwardData WHERE SupplierCode='20S1'")
+                Assert.Equal(1, rows.Rows.Count)
+                Assert.Equal("20PRD2", CStr(rows.Rows(0)("ProdCode")).Trim())
+                Assert.Equal("B20P", CStr(rows.Rows(0)("BatchNo")).Trim())
+                Assert.Equal(4D, CDec(rows.Rows(0)("Qty")))
+                Assert.Equal(40D, CDec(rows.Rows(0)("PRate")))
+                Assert.Equal(5D, CDec(rows.Rows(0)("Tax")))
+                Assert.Equal(168D, CDec(rows.Rows(0)("TotalAmt")))
+                Assert.StartsWith("PI/WR/", CStr(rows.Rows(0)("InwardNo")))
+                Assert.Equal(6.0, StockOf("20PRD2"))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
 End Class
