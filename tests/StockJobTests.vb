@@ -31,6 +31,22 @@ Public Class StockJobTests
         Enter(grid)
     End Sub
 
+    ''' <summary>Ticks a CheckBox cell with the space bar, as a user does.</summary>
+    Private Shared Sub Tick(grid As FlexCell.Grid, row As Integer, col As Integer)
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        Raise(grid, "OnKeyPress", New KeyPressEventArgs(" "c))
+    End Sub
+
+    ''' <summary>Types text into a grid cell through the grid's editor; moving on commits it (CellChange).</summary>
+    Private Shared Sub TypeEdit(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        Raise(grid, "OnKeyPress", New KeyPressEventArgs(text(0)))
+        grid.Controls.Cast(Of Control)().First(Function(x) x.Visible).Text = text
+        grid.Cell(row, 0).SetFocus()
+    End Sub
+
     Private Shared Function StockOf(prodId As String) As Double
         Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
     End Function
@@ -156,6 +172,56 @@ Public Class StockJobTests
                 Assert.StartsWith("PI/WR/", CStr(rows.Rows(0)("InwardNo")))
                 Assert.Equal(6.0, StockOf("20PRD2"))
                 ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Stockist_order_is_billed_marked_and_printed()
+        ProgramDomain.Pos.Run(AddressOf StockistOrder)
+    End Sub
+
+    Private Shared Sub StockistOrder()
+        ProgramDomain.Check(
+            Sub()
+                SetUpProduct(10)
+                Dim fs = CInt(Db.Scalar("SELECT TOP 1 FSessId FROM M_FiscalMaster ORDER BY FSessId DESC"))
+                Db.Exec("DELETE FROM M_CourierMaster WHERE CourierId=2020; DELETE FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'; DELETE FROM TrnPartyOrderDetail WHERE OrderNo='20ORD1'; DELETE FROM TrnBillData WHERE OrderNo='20ORD1'")
+                Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) VALUES(2020,'Issue20 Courier','Y')")
+                Db.Exec("INSERT INTO TrnPartyOrderMain(OrderNo,SOrderNo,OrderBy,OrderTo,OrderDate,FSessId,GroupId,IsConfirm,Status,TotalAmount,ChNo,ChDate,ChAmt,BankName,PartyName,StateCode) VALUES('20ORD1','1','20P1','WR',GETDATE(),@p0,3,'Y','P',150,'',GETDATE(),0,'','Issue20 Stockist',1)", fs)
+                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Issue20 Soap',3,0,50,0,'V','N',60,50,0,'N','P',0,'P')")
+                ReloadMasters()
+                Dim f = CType(OpenFromMenu("FrmStockiestOrderRecv"), FrmStockiestOrderRecv)
+                Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "20ORD1"))
+                ProgramDomain.Ui(Sub() Tick(f.GridData, row, 1))
+                ProgramDomain.Ui(Sub() Tick(f.GridDetail, 1, 1))
+                ProgramDomain.Ui(Sub()
+                                     f.GridDetail.Cell(1, 5).SetFocus()
+                                     Enter(f.GridDetail)
+                                 End Sub)
+                ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 8, "3"))
+                ProgramDomain.Ui(Sub() f.CmbCourier.SelectedValue = 2020)
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                ProgramDomain.Settle(2000)
+                Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
+                Dim bill = Db.Table("SELECT BillNo,FCode,ProductId,BatchNo,Qty,NetPayable FROM TrnBillData WHERE OrderNo='20ORD1'")
+                Assert.Equal(1, bill.Rows.Count)
+                Assert.Equal("20P1", CStr(bill.Rows(0)("FCode")).Trim())
+                Assert.Equal("B20", CStr(bill.Rows(0)("BatchNo")).Trim())
+                Assert.Equal(3D, CDec(bill.Rows(0)("Qty")))
+                Assert.Equal(150D, CDec(bill.Rows(0)("NetPayable")))
+                Dim order = Db.Table("SELECT BillNo,Status FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'")
+                Assert.Equal(CStr(bill.Rows(0)("BillNo")), CStr(order.Rows(0)("BillNo")))
+                Assert.Equal("C", CStr(order.Rows(0)("Status")).Trim())
+                Assert.Equal(7.0, StockOf("20PRD1"))
+                Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
+                Assert.NotNull(viewer)
+                ProgramDomain.Ui(Sub()
+                                     viewer.Close()
+                                     f.Close()
+                                 End Sub)
             End Sub)
     End Sub
 End Class

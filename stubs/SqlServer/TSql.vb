@@ -263,6 +263,7 @@ Namespace SqlServerStandIn
             If t.Count > 1 AndAlso t(0).IsW("INSERT") AndAlso Not t(1).IsW("INTO") Then t.Insert(1, New Tok(TK.Word, "INTO"))
             t = Funcs(t, types)
             If types IsNot Nothing Then KeyOrder(t, types)
+            UnionOrder(t)
             NullsFirst(t)
             Tops(t)
             If types IsNot Nothing Then EmptyLiterals(t, types)
@@ -494,6 +495,33 @@ Namespace SqlServerStandIn
                 Next
                 t.InsertRange(e, ob)
             Next
+        End Sub
+
+        ''' <summary>The ORDER BY of a UNION may name a column of the first SELECT with its table (a.BillId) in SQL Server;
+        ''' PostgreSQL takes only the output name, so the qualifier is dropped there.</summary>
+        Private Sub UnionOrder(t As List(Of Tok))
+            Dim d = 0, union = False, i = -1
+            While i + 2 < t.Count
+                i += 1
+                If t(i).IsOp("(") Then d += 1
+                If t(i).IsOp(")") Then d -= 1
+                If d <> 0 Then Continue While
+                If t(i).IsOp(";") OrElse (t(i).IsW("SELECT") AndAlso i > 0 AndAlso Not t(i - 1).IsW("ALL", "UNION", "EXCEPT", "INTERSECT")) Then union = False
+                If t(i).IsW("UNION", "EXCEPT", "INTERSECT") Then union = True
+                If Not (union AndAlso t(i).IsW("ORDER") AndAlso t(i + 1).IsW("BY")) Then Continue While
+                Dim dd = 0, j = i + 2
+                While j + 2 < t.Count
+                    If t(j).IsOp("(") Then dd += 1
+                    If t(j).IsOp(")") Then
+                        If dd = 0 Then Exit While
+                        dd -= 1
+                    End If
+                    If dd = 0 AndAlso t(j).IsOp(";") Then Exit While
+                    If dd = 0 AndAlso (j = i + 2 OrElse t(j - 1).IsOp(",")) AndAlso t(j).Kind = TK.Word AndAlso t(j + 1).IsOp(".") AndAlso t(j + 2).Kind = TK.Word Then t.RemoveRange(j, 2)
+                    j += 1
+                End While
+                union = False
+            End While
         End Sub
 
         ''' <summary>SQL Server sorts NULL before every value: ORDER BY x -> x NULLS FIRST, x DESC -> x DESC NULLS LAST.</summary>
