@@ -47,6 +47,15 @@ Public Class StockJobTests
         grid.Cell(row, 0).SetFocus()
     End Sub
 
+    ''' <summary>Closes this class's forms and report viewers that a failed test left open, so the next test starts clean.</summary>
+    Private Shared Sub CloseLeftovers()
+        ProgramDomain.Ui(Sub()
+                             For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is FrmChallan OrElse TypeOf x Is FrmPI OrElse TypeOf x Is FrmStockiestOrderRecv OrElse TypeOf x Is FrmReportViewer).ToList()
+                                 f.Close()
+                             Next
+                         End Sub)
+    End Sub
+
     Private Shared Function StockOf(prodId As String) As Double
         Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
     End Function
@@ -75,6 +84,7 @@ Public Class StockJobTests
     Private Shared Sub Challan()
         ProgramDomain.Check(
             Sub()
+                CloseLeftovers()
                 SetUpProduct(10)
                 Dim f = FillChallan("3")
                 Dim before = ProgramDomain.Messages.Count
@@ -111,6 +121,7 @@ Public Class StockJobTests
     Private Shared Sub ChallanAboveStock()
         ProgramDomain.Check(
             Sub()
+                CloseLeftovers()
                 SetUpProduct(2)
                 Dim before = ProgramDomain.Messages.Count
                 Dim f = FillChallan("5")
@@ -136,6 +147,7 @@ Public Class StockJobTests
     Private Shared Sub PurchaseInvoice()
         ProgramDomain.Check(
             Sub()
+                CloseLeftovers()
                 Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
                 ' A product already in stock (the batch list offers batches with stock), bought again.
                 Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD2','B20P','20BC2',2,'I','OP','Y','P')")
@@ -183,6 +195,7 @@ Public Class StockJobTests
     Private Shared Sub StockistOrder()
         ProgramDomain.Check(
             Sub()
+                CloseLeftovers()
                 SetUpProduct(10)
                 Dim fs = CInt(Db.Scalar("SELECT TOP 1 FSessId FROM M_FiscalMaster ORDER BY FSessId DESC"))
                 Db.Exec("DELETE FROM M_CourierMaster WHERE CourierId=2020; DELETE FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'; DELETE FROM TrnPartyOrderDetail WHERE OrderNo='20ORD1'; DELETE FROM TrnBillData WHERE OrderNo='20ORD1'")
