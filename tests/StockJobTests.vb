@@ -158,6 +158,8 @@ Public Class StockJobTests
                 ReloadMasters()
                 Dim f = CType(OpenFromMenu("FrmPI"), FrmPI)
                 Dim main = Mdi()
+                ' The user clicks into the new window, should another window hold the focus.
+                ProgramDomain.Ui(Sub() f.Activate())
                 ProgramDomain.Ui(Sub() f.TxtSupplierName.Text = "Issue20 Supplier")
                 ProgramDomain.Ui(Sub() Raise(f.TxtSupplierName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
                 ProgramDomain.Ui(Sub() Enter(main.GridData))
