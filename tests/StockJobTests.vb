@@ -1,5 +1,5 @@
-' Issue 20: challan, sales return, purchase invoice, purchase-order receive and stockist-order
-' receive, each from its menu item to its saved rows. Setup rows carry the prefix 20.
+' Issue 20: challan, purchase invoice and stockist-order receive, each from its menu item to its
+' saved rows, stock and print; a challan quantity above stock is refused. Setup rows carry the prefix 20.
 Imports POS_VelraTec
 
 Public Class StockJobTests
