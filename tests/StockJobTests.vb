@@ -1,0 +1,242 @@
+' Issue 20: challan, purchase invoice and stockist-order receive, each from its menu item to its
+' saved rows, stock and print; a challan quantity above stock is refused. Setup rows carry the prefix 20.
+Imports POS_VelraTec
+
+Public Class StockJobTests
+
+    ''' <summary>A product with a barcode and stock at the head office (SoldBy WR), and a stockist party.</summary>
+    Private Shared Sub SetUpProduct(stock As Integer)
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD1'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='20P1'; DELETE FROM TrnChallanDetail WHERE ChallanTo='20P1'; DELETE FROM TrnChallanMain WHERE ChallanTo='20P1'")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('20PRD1','Issue20 Soap',60,50,0,'N','N','P','Y')")
+        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('20PRD1','B20','20BC1',60,50,'Y')")
+        Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD1','B20','20BC1',@p0,'I','OP','Y','P')", stock)
+        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Issue20 Stockist',3,1,'Market Road','9000000020','Y')")
+    End Sub
+
+    ''' <summary>Raises a control's own key or focus handler, as the user's key or leaving the box would.</summary>
+    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
+    End Sub
+
+    Private Shared Sub Enter(ctrl As Control)
+        Raise(ctrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>Types text into a grid cell and presses Enter there.</summary>
+    Private Shared Sub TypeCell(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
+        ' As a user's click: from the row's header into the cell, so the grid reports the move.
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        grid.Cell(row, col).Text = text
+        Enter(grid)
+    End Sub
+
+    ''' <summary>Ticks a CheckBox cell with the space bar, as a user does.</summary>
+    Private Shared Sub Tick(grid As FlexCell.Grid, row As Integer, col As Integer)
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        Raise(grid, "OnKeyPress", New KeyPressEventArgs(" "c))
+    End Sub
+
+    ''' <summary>Types text into a grid cell through the grid's editor; moving on commits it (CellChange).</summary>
+    Private Shared Sub TypeEdit(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        Raise(grid, "OnKeyPress", New KeyPressEventArgs(text(0)))
+        grid.Controls.Cast(Of Control)().First(Function(x) x.Visible).Text = text
+        grid.Cell(row, 0).SetFocus()
+    End Sub
+
+    ''' <summary>Closes this class's forms and report viewers that a failed test left open, so the next test starts clean.</summary>
+    Private Shared Sub CloseLeftovers()
+        ProgramDomain.Ui(Sub()
+                             For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is FrmChallan OrElse TypeOf x Is FrmPI OrElse TypeOf x Is FrmStockiestOrderRecv OrElse TypeOf x Is FrmReportViewer).ToList()
+                                 f.Close()
+                             Next
+                         End Sub)
+    End Sub
+
+    Private Shared Function StockOf(prodId As String) As Double
+        Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
+    End Function
+
+    ''' <summary>Opens the challan, picks the stockist party and enters qty of the product.</summary>
+    Private Shared Function FillChallan(qty As String) As FrmChallan
+        Dim f = CType(OpenFromMenu("FrmChallan"), FrmChallan)
+        ProgramDomain.Ui(Sub()
+                             f.CmbChallanFor.SelectedValue = "P"
+                             Raise(f.CmbChallanFor, "OnLostFocus", EventArgs.Empty)
+                             f.CmbGroup.SelectedValue = 3
+                             Raise(f.CmbGroup, "OnLostFocus", EventArgs.Empty)
+                             f.cmbParty.SelectedValue = "20P1"
+                             Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
+                         End Sub)
+        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 1, "20BC1"))
+        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 7, qty))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Challan_saves_its_rows_takes_the_stock_out_and_prints()
+        ProgramDomain.Pos.Run(AddressOf Challan)
+    End Sub
+
+    Private Shared Sub Challan()
+        ProgramDomain.Check(
+            Sub()
+                CloseLeftovers()
+                SetUpProduct(10)
+                Dim f = FillChallan("3")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                ProgramDomain.Settle(2000)
+                Dim said = ProgramDomain.Messages.Skip(before).ToList()
+                Dim main = Db.Table("SELECT ChallanNo,ChallanTo,TotalQty,NetPayable FROM TrnChallanMain WHERE ChallanTo='20P1'")
+                Assert.Equal(1, main.Rows.Count)
+                Dim no = CStr(main.Rows(0)("ChallanNo"))
+                Assert.StartsWith("CH/WR/", no)
+                Assert.Contains("Challan has been generated Successfully & Challan No.: " & no, said)
+                Assert.Equal(150D, CDec(main.Rows(0)("NetPayable")))
+                Dim lines = Db.Table("SELECT ProdId,BatchNo,Qty,Rate FROM TrnChallanDetail WHERE ChallanNo=@p0", no)
+                Assert.Equal(1, lines.Rows.Count)
+                Assert.Equal("20PRD1", CStr(lines.Rows(0)("ProdId")).Trim())
+                Assert.Equal(3D, CDec(lines.Rows(0)("Qty")))
+                Assert.Equal(7.0, StockOf("20PRD1"))
+                Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
+                Assert.NotNull(viewer)
+                ProgramDomain.Ui(Sub()
+                                     viewer.Close()
+                                     f.Close()
+                                 End Sub)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_challan_quantity_above_stock_is_refused()
+        ProgramDomain.Pos.Run(AddressOf ChallanAboveStock)
+    End Sub
+
+    Private Shared Sub ChallanAboveStock()
+        ProgramDomain.Check(
+            Sub()
+                CloseLeftovers()
+                SetUpProduct(2)
+                Dim before = ProgramDomain.Messages.Count
+                Dim f = FillChallan("5")
+                Assert.Contains("Stock Not Available Plz Adjust Quantity", ProgramDomain.Messages.Skip(before))
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Contains("Please Check Challan Amount.", ProgramDomain.Messages.Skip(before))
+                Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnChallanMain WHERE ChallanTo='20P1'")))
+                Assert.Equal(2.0, StockOf("20PRD1"))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    ''' <summary>The program's own load of its master lists (as at login), so the rows set up here are in them.</summary>
+    Private Shared Sub ReloadMasters()
+        ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+    End Sub
+
+    <Fact>
+    Public Sub Purchase_invoice_saves_the_inward_rows()
+        ProgramDomain.Pos.Run(AddressOf PurchaseInvoice)
+    End Sub
+
+    Private Shared Sub PurchaseInvoice()
+        ProgramDomain.Check(
+            Sub()
+                CloseLeftovers()
+                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
+                ' A product already in stock (the batch list offers batches with stock), bought again.
+                Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD2','B20P','20BC2',2,'I','OP','Y','P')")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD2','Issue20 Oil',60,50,40,0,'N','N','P','P','Y')")
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('20PRD2','B20P','20BC2',40,60,50,'Y')")
+                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ProdName,VatTax,CSTTax,ActiveStatus) VALUES('20PRD2',1,'Issue20 Oil',5,2,'Y')")
+                Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('20S1','Issue20 Supplier',5,1,'Y')")
+                ReloadMasters()
+                Dim f = CType(OpenFromMenu("FrmPI"), FrmPI)
+                Dim main = Mdi()
+                ' The user clicks into the new window, should another window hold the focus.
+                ProgramDomain.Ui(Sub() f.Activate())
+                ProgramDomain.Ui(Sub() f.TxtSupplierName.Text = "Issue20 Supplier")
+                ProgramDomain.Ui(Sub() Raise(f.TxtSupplierName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+                ProgramDomain.Ui(Sub() Enter(main.GridData))
+                Assert.Equal("20S1", ProgramDomain.Ui(Function() f.TxtSuppCode.Text))
+                ProgramDomain.Ui(Sub() f.TxtPartyName.Text = "VelraTec Head Office")
+                ProgramDomain.Ui(Sub() Raise(f.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+                ProgramDomain.Ui(Sub() Enter(main.GridData))
+                Assert.Equal("WR", ProgramDomain.Ui(Function() f.TxtPartyCode.Text))
+                ProgramDomain.Ui(Sub() f.TxtProdName.Text = "Issue20 Oil")
+                ProgramDomain.Ui(Sub() Enter(f.TxtProdName))
+                ProgramDomain.Ui(Sub() f.TxtQty.Text = "4")
+                ProgramDomain.Ui(Sub() f.BtnAdd.PerformClick())
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Contains("Purchase Invoice Generated Successfully.", ProgramDomain.Messages.Skip(before))
+                Dim rows = Db.Table("SELECT GrNo,InwardNo,ProdCode,BatchNo,Qty,PRate,Tax,TotalAmt,NetPayable FROM M_InwardData WHERE SupplierCode='20S1'")
+                Assert.Equal(1, rows.Rows.Count)
+                Assert.Equal("20PRD2", CStr(rows.Rows(0)("ProdCode")).Trim())
+                Assert.Equal("B20P", CStr(rows.Rows(0)("BatchNo")).Trim())
+                Assert.Equal(4D, CDec(rows.Rows(0)("Qty")))
+                Assert.Equal(40D, CDec(rows.Rows(0)("PRate")))
+                Assert.Equal(5D, CDec(rows.Rows(0)("Tax")))
+                Assert.Equal(168D, CDec(rows.Rows(0)("TotalAmt")))
+                Assert.StartsWith("PI/WR/", CStr(rows.Rows(0)("InwardNo")))
+                Assert.Equal(6.0, StockOf("20PRD2"))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Stockist_order_is_billed_marked_and_printed()
+        ProgramDomain.Pos.Run(AddressOf StockistOrder)
+    End Sub
+
+    Private Shared Sub StockistOrder()
+        ProgramDomain.Check(
+            Sub()
+                CloseLeftovers()
+                SetUpProduct(10)
+                Dim fs = CInt(Db.Scalar("SELECT TOP 1 FSessId FROM M_FiscalMaster ORDER BY FSessId DESC"))
+                Db.Exec("DELETE FROM M_CourierMaster WHERE CourierId=2020; DELETE FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'; DELETE FROM TrnPartyOrderDetail WHERE OrderNo='20ORD1'; DELETE FROM TrnBillData WHERE OrderNo='20ORD1'")
+                Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) VALUES(2020,'Issue20 Courier','Y')")
+                Db.Exec("INSERT INTO TrnPartyOrderMain(OrderNo,SOrderNo,OrderBy,OrderTo,OrderDate,FSessId,GroupId,IsConfirm,Status,TotalAmount,ChNo,ChDate,ChAmt,BankName,PartyName,StateCode) VALUES('20ORD1','1','20P1','WR',GETDATE(),@p0,3,'Y','P',150,'',GETDATE(),0,'','Issue20 Stockist',1)", fs)
+                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Issue20 Soap',3,0,50,0,'V','N',60,50,0,'N','P',0,'P')")
+                ReloadMasters()
+                Dim f = CType(OpenFromMenu("FrmStockiestOrderRecv"), FrmStockiestOrderRecv)
+                Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "20ORD1"))
+                ProgramDomain.Ui(Sub() Tick(f.GridData, row, 1))
+                ProgramDomain.Ui(Sub() Tick(f.GridDetail, 1, 1))
+                ProgramDomain.Ui(Sub()
+                                     f.GridDetail.Cell(1, 5).SetFocus()
+                                     Enter(f.GridDetail)
+                                 End Sub)
+                ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 8, "3"))
+                ProgramDomain.Ui(Sub() f.CmbCourier.SelectedValue = 2020)
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                ProgramDomain.Settle(2000)
+                Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
+                Dim bill = Db.Table("SELECT BillNo,FCode,ProductId,BatchNo,Qty,NetPayable FROM TrnBillData WHERE OrderNo='20ORD1'")
+                Assert.Equal(1, bill.Rows.Count)
+                Assert.Equal("20P1", CStr(bill.Rows(0)("FCode")).Trim())
+                Assert.Equal("B20", CStr(bill.Rows(0)("BatchNo")).Trim())
+                Assert.Equal(3D, CDec(bill.Rows(0)("Qty")))
+                Assert.Equal(150D, CDec(bill.Rows(0)("NetPayable")))
+                Dim order = Db.Table("SELECT BillNo,Status FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'")
+                Assert.Equal(CStr(bill.Rows(0)("BillNo")), CStr(order.Rows(0)("BillNo")))
+                Assert.Equal("C", CStr(order.Rows(0)("Status")).Trim())
+                Assert.Equal(7.0, StockOf("20PRD1"))
+                Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
+                Assert.NotNull(viewer)
+                ProgramDomain.Ui(Sub()
+                                     viewer.Close()
+                                     f.Close()
+                                 End Sub)
+            End Sub)
+    End Sub
+End Class
