@@ -18,6 +18,7 @@ Public Class StartTests
                 Assert.Equal(seeded.OrderBy(Function(x) x), tags.OrderBy(Function(x) x))
                 Dim bill = OpenFromMenu("FrmCustomerBill")
                 Assert.Same(main, ProgramDomain.Ui(Function() bill.MdiParent))
+                ProgramDomain.Ui(Sub() bill.Dispose())
             End Sub)
     End Sub
 
@@ -42,6 +43,7 @@ Public Class StartTests
                 TypeLogin(login, "admin", "not-the-password")
                 Assert.Equal("Invalid Password.", ProgramDomain.Messages.Skip(before).Last())
                 Assert.True(ProgramDomain.Ui(Function() login.Visible))
+                If ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmMDINew)().Any(Function(f) f.Visible)) Then ProgramDomain.Ui(Sub() login.Dispose())
             End Sub)
     End Sub
 End Class
