@@ -25,8 +25,101 @@ Public Class RepurchaseBillTests
         c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
-    Private Shared Sub Key(c As Control, k As Keys)
-        Raise(c, "OnKeyDown", New KeyEventArgs(k))
+    ' A control of the form by its name (both bill forms name theirs alike).
+    Private Shared Function C(f As Form, name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Function Messages(from As Integer) As String
+        SyncLock ProgramDomain.Messages
+            Return String.Join(" | ", ProgramDomain.Messages.Skip(from))
+        End SyncLock
+    End Function
+
+    ' Opens the form from its menu and enters the member as a user does: the ID, then the password
+    ' a new bill asks for.
+    Private Shared Function OpenWithMember(formName As String) As Form
+        Mdi()
+        ' The products set up here are read into the program's lists as at its start.
+        ProgramDomain.Ui(Sub() Load_MasterTables())
+        Dim f = OpenFromMenu(formName)
+        ProgramDomain.Ui(Sub()
+                             C(f, "TxtPartyCode").Text = "R17M1"
+                             Raise(C(f, "TxtPartyCode"), "OnLostFocus", EventArgs.Empty)
+                         End Sub)
+        ProgramDomain.Ui(Sub()
+                             C(f, "TxtPassword").Text = "pw17"
+                             Raise(C(f, "TxtPassword"), "OnLostFocus", EventArgs.Empty)
+                         End Sub)
+        Assert.Equal("R17 Member", ProgramDomain.Ui(Function() CStr(C(f, "TxtPartyName").Text)))
+        Return f
+    End Function
+
+    ' Scans the barcodes (the search-type box switches to barcode entry on a double click), each
+    ' with its quantity, and adds each line.
+    Private Shared Sub AddLines(f As Form, ParamArray lines() As String)
+        ProgramDomain.Ui(Sub() Raise(C(f, "TxtSType"), "OnDoubleClick", EventArgs.Empty))
+        For k = 0 To lines.Length - 1 Step 2
+            Dim code = lines(k), qty = lines(k + 1)
+            ProgramDomain.Ui(Sub()
+                                 C(f, "TxtBarcode").Text = code
+                                 Raise(C(f, "TxtBarcode"), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                             End Sub)
+            ProgramDomain.Ui(Sub()
+                                 C(f, "TxtQty").Text = qty
+                                 C(f, "BtnAdd").PerformClick()
+                             End Sub)
+        Next
+    End Sub
+
+    ' Fills the form with the member and two lines paid in cash, saves it, answers "Print Bill?"
+    ' with Yes and prints the A4 bill from the print panel; checks the rows of billTable and
+    ' payTable against the totals the form showed, and the printed bill against them.
+    Private Shared Sub BillTwoLinesInCash(formName As String, billTable As String, payTable As String)
+        Dim f = OpenWithMember(formName)
+        Dim before = ProgramDomain.Messages.Count
+        AddLines(f, "R17P1B1", "2", "R17P2B1", "3")
+        Assert.True(2 = ProgramDomain.Ui(Function() CInt(C(f, "GridData").Rows) - 1), Messages(before))
+        ' As the form shows them: 2 x 118 + 3 x 236 tax-inclusive, 9% SGST and 9% CGST of 800.
+        Dim shown = ProgramDomain.Ui(Function() {Val(C(f, "TxtNetPayable").Text), Val(C(f, "TxtTotalTaxAmt").Text), Val(C(f, "TxtTotalCGSTAmt").Text), Val(C(f, "TxtAmount").Text)})
+        Assert.Equal({944.0, 72.0, 72.0, 800.0}, shown)
+        ProgramDomain.Answers.Enqueue("OK")
+        ProgramDomain.Answers.Enqueue("Yes")
+        ProgramDomain.Ui(Sub() C(f, "BtnSave").PerformClick())
+        ProgramDomain.Settle(1000)
+        Assert.True(Messages(before).Contains("Bill Generated Successfully."), Messages(before))
+
+        Dim rows = Db.Table("SELECT BillNo,ProductId,Qty,Rate,Tax,TaxAmount,CGST,CGSTAmount,IGSTAmount,NetAmount,NetPayable,TotalTaxAmount,TotalCGSTAmount,FormNo FROM " & billTable & " WHERE FCode='R17M1' AND BillNo=(SELECT MAX(BillNo) FROM " & billTable & " WHERE FCode='R17M1') ORDER BY BillId")
+        Assert.Equal(2, rows.Rows.Count)
+        Dim billNo = CStr(rows.Rows(0)("BillNo"))
+        Assert.Matches("^VT/WR/TI/26-27/\d+$", billNo)
+        Dim lines = rows.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1:0} x {2:0.00}: SGST {3:0}% {4:0.00} CGST {5:0}% {6:0.00} IGST {7:0.00} net {8:0.00}", r("ProductId"), r("Qty"), r("Rate"), r("Tax"), r("TaxAmount"), r("CGST"), r("CGSTAmount"), r("IGSTAmount"), r("NetAmount"))).ToArray()
+        Assert.Equal({"R17P1 2 x 100.00: SGST 9% 18.00 CGST 9% 18.00 IGST 0.00 net 200.00",
+                      "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, lines)
+        For Each r As DataRow In rows.Rows
+            Assert.Equal({944D, 72D, 72D, 1701D}, {CDec(r("NetPayable")), CDec(r("TotalTaxAmount")), CDec(r("TotalCGSTAmount")), CDec(r("FormNo"))})
+        Next
+        Dim pay = Db.Table("SELECT PayPrefix,Amount FROM " & payTable & " WHERE BillNo=@p0", billNo)
+        Assert.Equal(1, pay.Rows.Count)
+        Assert.Equal({"C", "944.00"}, {CStr(pay.Rows(0)(0)), CDec(pay.Rows(0)(1)).ToString("0.00")})
+
+        ' The print panel, then the A4 bill in the report viewer.
+        Assert.True(ProgramDomain.Ui(Function() CBool(C(f, "PnlPrint").Visible)))
+        ProgramDomain.Ui(Sub()
+                             C(f, "RbA4Bill").Checked = True
+                             C(f, "BtnPrint").PerformClick()
+                         End Sub)
+        ProgramDomain.Settle(1000)
+        Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().LastOrDefault())
+        Assert.True(viewer IsNot Nothing, Messages(before))
+        Dim page = ProgramDomain.Ui(Function() viewer.ReportViewer.Controls(0).Text)
+        For Each want In {billNo, "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944"}
+            Assert.True(page.Contains(want), want & " not in:" & vbLf & page)
+        Next
+        ProgramDomain.Ui(Sub()
+                             viewer.Close()
+                             f.Close()
+                         End Sub)
     End Sub
 
     <Fact>
@@ -36,44 +129,16 @@ Public Class RepurchaseBillTests
     End Sub
 
     Private Shared Sub RepurchaseBill()
-        ProgramDomain.Check(
-            Sub()
-                Mdi()
-                ' The products are read into the program's lists at its start, as after a restart.
-                ProgramDomain.Ui(Sub() Load_MasterTables())
-                Dim f = CType(OpenFromMenu("FrmRepurchaseBill"), FrmRepurchaseBill)
-                Dim before = ProgramDomain.Messages.Count
-                ProgramDomain.Ui(Sub()
-                                     f.TxtPartyCode.Text = "R17M1"
-                                     Raise(f.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
-                                 End Sub)
-                ' A new bill asks for the member's password.
-                ProgramDomain.Ui(Sub()
-                                     f.TxtPassword.Text = "pw17"
-                                     Raise(f.TxtPassword, "OnLostFocus", EventArgs.Empty)
-                                 End Sub)
-                Dim msgs = Function() String.Join(" | ", ProgramDomain.Messages.Skip(before))
-                Assert.True("R17 Member" = ProgramDomain.Ui(Function() f.TxtPartyName.Text), "name: " & msgs())
-                ' Barcode entry: the search-type box switches on a double click.
-                ProgramDomain.Ui(Sub() Raise(f.TxtSType, "OnDoubleClick", EventArgs.Empty))
-                For Each line In {New With {.Code = "R17P1B1", .Qty = "2"}, New With {.Code = "R17P2B1", .Qty = "3"}}
-                    ProgramDomain.Ui(Sub()
-                                         f.TxtBarcode.Text = line.Code
-                                         Key(f.TxtBarcode, Keys.Enter)
-                                     End Sub)
-                    ProgramDomain.Ui(Sub()
-                                         f.TxtQty.Text = line.Qty
-                                         f.BtnAdd.PerformClick()
-                                     End Sub)
-                Next
-                Assert.True(2 = ProgramDomain.Ui(Function() f.GridData.Rows - 1), "rows " & ProgramDomain.Ui(Function() f.GridData.Rows) & ": " & msgs())
-                Dim net = ProgramDomain.Ui(Function() Val(f.TxtNetPayable.Text))
-                Dim tax = ProgramDomain.Ui(Function() Val(f.TxtTotalTaxAmt.Text))
-                ProgramDomain.Answers.Enqueue("OK")
-                ProgramDomain.Answers.Enqueue("Yes")
-                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
-                ProgramDomain.Settle(1000)
-                Assert.True(False, "net " & net & " tax " & tax & ": " & msgs())
-            End Sub)
+        ProgramDomain.Check(Sub() BillTwoLinesInCash("FrmRepurchaseBill", "TrnBillData", "TrnPayModeDetail"))
+    End Sub
+
+    <Fact>
+    Public Sub Editable_distributor_bill_saves_two_lines_paid_in_cash_and_prints()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf EditableBill)
+    End Sub
+
+    Private Shared Sub EditableBill()
+        ProgramDomain.Check(Sub() BillTwoLinesInCash("FrmEditableRepurchaseBill", "TrnEditBillData", "TrnEditPayModeDetail"))
     End Sub
 End Class
