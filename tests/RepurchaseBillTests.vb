@@ -72,38 +72,36 @@ Public Class RepurchaseBillTests
         Next
     End Sub
 
-    ' Fills the form with the member and two lines paid in cash, saves it, answers "Print Bill?"
-    ' with Yes and prints the A4 bill from the print panel; checks the rows of billTable and
-    ' payTable against the totals the form showed, and the printed bill against them.
-    Private Shared Sub BillTwoLinesInCash(formName As String, billTable As String, payTable As String)
-        Dim f = OpenWithMember(formName)
+    ' Saves through the form's Save button, answering "Print Bill?" with print (Yes or No).
+    Private Shared Sub Save(f As Form, print As String)
         Dim before = ProgramDomain.Messages.Count
-        AddLines(f, "R17P1B1", "2", "R17P2B1", "3")
-        Assert.True(2 = ProgramDomain.Ui(Function() CInt(C(f, "GridData").Rows) - 1), Messages(before))
-        ' As the form shows them: 2 x 118 + 3 x 236 tax-inclusive, 9% SGST and 9% CGST of 800.
-        Dim shown = ProgramDomain.Ui(Function() {Val(C(f, "TxtNetPayable").Text), Val(C(f, "TxtTotalTaxAmt").Text), Val(C(f, "TxtTotalCGSTAmt").Text), Val(C(f, "TxtAmount").Text)})
-        Assert.Equal({944.0, 72.0, 72.0, 800.0}, shown)
         ProgramDomain.Answers.Enqueue("OK")
-        ProgramDomain.Answers.Enqueue("Yes")
+        ProgramDomain.Answers.Enqueue(print)
         ProgramDomain.Ui(Sub() C(f, "BtnSave").PerformClick())
         ProgramDomain.Settle(1000)
-        Assert.True(Messages(before).Contains("Bill Generated Successfully."), Messages(before))
+        Assert.True(Messages(before).StartsWith("Bill Generated Successfully."), Messages(before))
+    End Sub
 
-        Dim rows = Db.Table("SELECT BillNo,ProductId,Qty,Rate,Tax,TaxAmount,CGST,CGSTAmount,IGSTAmount,NetAmount,NetPayable,TotalTaxAmount,TotalCGSTAmount,FormNo FROM " & billTable & " WHERE FCode='R17M1' AND BillNo=(SELECT MAX(BillNo) FROM " & billTable & " WHERE FCode='R17M1') ORDER BY BillId")
-        Assert.Equal(2, rows.Rows.Count)
-        Dim billNo = CStr(rows.Rows(0)("BillNo"))
-        Assert.Matches("^VT/WR/TI/26-27/\d+$", billNo)
-        Dim lines = rows.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1:0} x {2:0.00}: SGST {3:0}% {4:0.00} CGST {5:0}% {6:0.00} IGST {7:0.00} net {8:0.00}", r("ProductId"), r("Qty"), r("Rate"), r("Tax"), r("TaxAmount"), r("CGST"), r("CGSTAmount"), r("IGSTAmount"), r("NetAmount"))).ToArray()
-        Assert.Equal({"R17P1 2 x 100.00: SGST 9% 18.00 CGST 9% 18.00 IGST 0.00 net 200.00",
-                      "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, lines)
+    ' The net payable, SGST, CGST and taxable amount the form shows.
+    Private Shared Function Shown(f As Form) As Double()
+        Return ProgramDomain.Ui(Function() {Val(C(f, "TxtNetPayable").Text), Val(C(f, "TxtTotalTaxAmt").Text), Val(C(f, "TxtTotalCGSTAmt").Text), Val(C(f, "TxtAmount").Text)})
+    End Function
+
+    ' The saved bill's lines and totals (net, SGST, CGST, member's form no.) and its cash payment.
+    Private Shared Sub CheckRows(billTable As String, payTable As String, where As String, key As String, lines() As String, totals() As Decimal)
+        Dim rows = Db.Table("SELECT BillNo,ProductId,Qty,Rate,Tax,TaxAmount,CGST,CGSTAmount,IGSTAmount,NetAmount,NetPayable,TotalTaxAmount,TotalCGSTAmount,FormNo FROM " & billTable & " WHERE " & where & "=@p0 ORDER BY BillId", key)
+        Assert.Equal(lines, rows.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1:0} x {2:0.00}: SGST {3:0}% {4:0.00} CGST {5:0}% {6:0.00} IGST {7:0.00} net {8:0.00}", r("ProductId"), r("Qty"), r("Rate"), r("Tax"), r("TaxAmount"), r("CGST"), r("CGSTAmount"), r("IGSTAmount"), r("NetAmount"))).ToArray())
         For Each r As DataRow In rows.Rows
-            Assert.Equal({944D, 72D, 72D, 1701D}, {CDec(r("NetPayable")), CDec(r("TotalTaxAmount")), CDec(r("TotalCGSTAmount")), CDec(r("FormNo"))})
+            Assert.Equal(totals, {CDec(r("NetPayable")), CDec(r("TotalTaxAmount")), CDec(r("TotalCGSTAmount")), CDec(r("FormNo"))})
         Next
-        Dim pay = Db.Table("SELECT PayPrefix,Amount FROM " & payTable & " WHERE BillNo=@p0", billNo)
+        Dim pay = Db.Table("SELECT PayPrefix,Amount FROM " & payTable & " WHERE BillNo=@p0", CStr(rows.Rows(0)("BillNo")))
         Assert.Equal(1, pay.Rows.Count)
-        Assert.Equal({"C", "944.00"}, {CStr(pay.Rows(0)(0)), CDec(pay.Rows(0)(1)).ToString("0.00")})
+        Assert.Equal({"C", totals(0).ToString("0.00")}, {CStr(pay.Rows(0)(0)), CDec(pay.Rows(0)(1)).ToString("0.00")})
+    End Sub
 
-        ' The print panel, then the A4 bill in the report viewer.
+    ' Prints the A4 bill from the print panel the save showed; the report viewer shows texts.
+    Private Shared Sub CheckPrinted(f As Form, ParamArray texts() As String)
+        Dim before = ProgramDomain.Messages.Count
         Assert.True(ProgramDomain.Ui(Function() CBool(C(f, "PnlPrint").Visible)))
         ProgramDomain.Ui(Sub()
                              C(f, "RbA4Bill").Checked = True
@@ -113,13 +111,10 @@ Public Class RepurchaseBillTests
         Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().LastOrDefault())
         Assert.True(viewer IsNot Nothing, Messages(before))
         Dim page = ProgramDomain.Ui(Function() viewer.ReportViewer.Controls(0).Text)
-        For Each want In {billNo, "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944"}
+        For Each want In texts
             Assert.True(page.Contains(want), want & " not in:" & vbLf & page)
         Next
-        ProgramDomain.Ui(Sub()
-                             viewer.Close()
-                             f.Close()
-                         End Sub)
+        ProgramDomain.Ui(Sub() viewer.Close())
     End Sub
 
     <Fact>
@@ -129,16 +124,57 @@ Public Class RepurchaseBillTests
     End Sub
 
     Private Shared Sub RepurchaseBill()
-        ProgramDomain.Check(Sub() BillTwoLinesInCash("FrmRepurchaseBill", "TrnBillData", "TrnPayModeDetail"))
+        ProgramDomain.Check(
+            Sub()
+                Dim f = OpenWithMember("FrmRepurchaseBill")
+                AddLines(f, "R17P1B1", "2", "R17P2B1", "3")
+                ' 2 x 118 + 3 x 236 tax-inclusive: 9% SGST and 9% CGST of 800.
+                Assert.Equal({944.0, 72.0, 72.0, 800.0}, Shown(f))
+                Save(f, "Yes")
+                Dim billNo = CStr(Db.Scalar("SELECT MAX(BillNo) FROM TrnBillData WHERE FCode='R17M1'"))
+                Assert.Matches("^VT/WR/TI/26-27/\d+$", billNo)
+                CheckRows("TrnBillData", "TrnPayModeDetail", "BillNo", billNo,
+                          {"R17P1 2 x 100.00: SGST 9% 18.00 CGST 9% 18.00 IGST 0.00 net 200.00",
+                           "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {944D, 72D, 72D, 1701D})
+                CheckPrinted(f, billNo, "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944")
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
     End Sub
 
     <Fact>
-    Public Sub Editable_distributor_bill_saves_two_lines_paid_in_cash_and_prints()
+    Public Sub Editable_distributor_bill_loads_a_saved_bill_changes_a_line_saves_and_prints()
         SetUp()
         ProgramDomain.Pos.Run(AddressOf EditableBill)
     End Sub
 
     Private Shared Sub EditableBill()
-        ProgramDomain.Check(Sub() BillTwoLinesInCash("FrmEditableRepurchaseBill", "TrnEditBillData", "TrnEditPayModeDetail"))
+        ProgramDomain.Check(
+            Sub()
+                ' A distributor bill to edit, saved as a user saves it.
+                Dim bill = OpenWithMember("FrmRepurchaseBill")
+                AddLines(bill, "R17P1B1", "2", "R17P2B1", "3")
+                Save(bill, "No")
+                ProgramDomain.Ui(Sub() bill.Close())
+                Dim saved = Db.Table("SELECT BillNo,UserSBillNo FROM TrnBillData WHERE FCode='R17M1' ORDER BY BillId DESC").Rows(0)
+
+                Dim f = OpenFromMenu("FrmEditableRepurchaseBill")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F2)))
+                ProgramDomain.Ui(Sub()
+                                     C(f, "TxtSearchBillNo").Text = CStr(saved("UserSBillNo"))
+                                     Raise(C(f, "TxtSearchBillNo"), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 End Sub)
+                Assert.True("R17 Member" = ProgramDomain.Ui(Function() CStr(C(f, "TxtPartyName").Text)), Messages(before))
+                Assert.Equal(2, ProgramDomain.Ui(Function() CInt(C(f, "GridData").Rows) - 1))
+                ' The first product's line changed to 3: here the quantity entered replaces the line's.
+                AddLines(f, "R17P1B1", "3")
+                Assert.Equal({1062.0, 81.0, 81.0, 900.0}, Shown(f))
+                Save(f, "Yes")
+                CheckRows("TrnEditBillData", "TrnEditPayModeDetail", "UserBillNo", CStr(saved("BillNo")),
+                          {"R17P1 3 x 100.00: SGST 9% 27.00 CGST 9% 27.00 IGST 0.00 net 300.00",
+                           "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {1062D, 81D, 81D, 1701D})
+                CheckPrinted(f, CStr(saved("BillNo")), "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
     End Sub
 End Class

@@ -362,12 +362,12 @@ Partial Public Class FrmEditableRepurchaseBill
         Dim DsBillDetail As New DataSet, DTName1 As String = "GtBllDt"
         TxtBillToAdrs.Text = ""
         TxtShipToAdrs.Text = ""
-        Dim LsWhrClm As String = "a.IsReceive='N' AND a.SoldBy='" & Trim(SoldBy) & "' AND a.FSessId=" & Val(P_FSessId) & " AND a.UserSBillNo=" & Val(P_SBillNo) & " AND a.IsGSTR='" & Trim(ChkBxGenGSTR.AccessibleName) & "'"
-        Dim LsWhrClm1 As String = "b.IsReceive='N' AND a.SoldBy='" & Trim(SoldBy) & "' AND a.FSessId=" & Val(P_FSessId) & " AND b.UserSBillNo=" & Val(P_SBillNo) & " AND b.IsGSTR='" & Trim(ChkBxGenGSTR.AccessibleName) & "'"
+        Dim LsWhrClm As String = "a.IsReceive='R' AND a.SoldBy='" & Trim(SoldBy) & "' AND a.FSessId=" & Val(P_FSessId) & " AND a.UserSBillNo=" & Val(P_SBillNo) & " AND a.IsGSTR='" & Trim(ChkBxGenGSTR.AccessibleName) & "'"
+        Dim LsWhrClm1 As String = "b.IsReceive='R' AND a.SoldBy='" & Trim(SoldBy) & "' AND a.FSessId=" & Val(P_FSessId) & " AND b.UserSBillNo=" & Val(P_SBillNo) & " AND b.IsGSTR='" & Trim(ChkBxGenGSTR.AccessibleName) & "'"
         ' Three statements in one batch, read back as Tables(0), Tables(1) and Tables(2).
         Sql = "SELECT a.FSessId,a.SBillNo,a.BillNo,a.UserSBillNo,a.UserBillNo,a.BillDate,a.FCode,a.FormNo,a.PartyName,a.TaxAmount,a.Discount,a.BvValue,a.PvValue,a.RPValue,a.CashDiscPer,"
         Sql += "a.CashDiscAmount,a.NetPayable,a.Amount,a.RndOff,a.BvTransfer,a.Remarks,a.TotalQty,a.RecvAmount,a.ReturnToCustAmt,a.DelvPlace,"
-        Sql += "a.CGSTAmount,a.IGSTAmount,a.InvoiceType,a.WalletType,a.IsGSTR,ISNULL(b.MobileNo,0) BuyerMobNo,ISNULL(b.StateCode,0) BuyerStateCode,ISNULL(b.GroupId,-1) BuyerGroupId,b.FullAddress"
+        Sql += "a.CGSTAmount,a.IGSTAmount,a.InvoiceType,a.BillType,a.WalletType,a.IsGSTR,ISNULL(b.MobileNo,0) BuyerMobNo,ISNULL(b.StateCode,0) BuyerStateCode,ISNULL(b.GroupId,-1) BuyerGroupId,b.FullAddress"
         Sql += " FROM TrnBillMain a LEFT JOIN V#PartyDetail b ON a.FCode=b.PartyCode WHERE " & LsWhrClm
         Sql += "; "
         Sql += "SELECT a.ProductId,a.ProductName,BatchNo,a.Barcode,a.Qty,a.MRP,a.DP,a.Rate,a.BV,a.BvValue,a.CV,a.CVValue,a.PV,a.PvValue,a.RP,a.RPValue,a.DiscountPer,a.Discount,a.TaxType,a.Tax,"
@@ -387,7 +387,7 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
 
         With DsBillDetail.Tables(DTName1).Rows(0)
-            CmbInvoiceType.SelectedValue = .Item("InvoiceType")
+            CmbInvoiceType.SelectedValue = .Item("BillType")
             CmbBillType.SelectedValue = .Item("BvTransfer")
             CmbProductType.SelectedValue = .Item("WalletType")
             ChkBxGenGSTR.Checked = (Trim(.Item("IsGSTR")) = "Y")
