@@ -177,4 +177,51 @@ Public Class RepurchaseBillTests
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Distributor_bill_with_no_line_saves_nothing()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf NoLine)
+    End Sub
+
+    Private Shared Sub NoLine()
+        ProgramDomain.Check(
+            Sub()
+                Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")), pays = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnPayModeDetail"))
+                Dim f = OpenWithMember("FrmRepurchaseBill")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() C(f, "BtnSave").PerformClick())
+                Assert.Equal("Please Check Invoice Amount.", Messages(before))
+                Assert.Equal({bills, pays}, {CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")), CInt(Db.Scalar("SELECT COUNT(*) FROM TrnPayModeDetail"))})
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    ' Issue 13: Get_WalletBalance, at the save, refuses a wallet payment above the member's
+    ' balance (here spent elsewhere after the form showed it), and the bill is not saved.
+    <Fact>
+    Public Sub Distributor_bill_refuses_a_wallet_payment_above_the_balance()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf WalletAboveBalance)
+    End Sub
+
+    Private Shared Sub WalletAboveBalance()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,EType) VALUES(1,0,1701,100,'R17W',GETDATE(),'R17M1','M','R17 wallet','W',1,'I')")
+                Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData"))
+                Dim f = OpenWithMember("FrmRepurchaseBill")
+                AddLines(f, "R17P1B1", "1")
+                ProgramDomain.Ui(Sub() C(f, "ChkBxWallet").Checked = True)
+                Assert.Equal("100", ProgramDomain.Ui(Function() CStr(C(f, "TxtWAvailBal").Text)))
+                ProgramDomain.Ui(Sub() C(f, "TxtWalletAmt").Text = "100")
+                Assert.Equal("18", ProgramDomain.Ui(Function() CStr(C(f, "TxtCashAmt").Text)))
+                Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,EType) VALUES(1,0,1701,-60,'R17W',GETDATE(),'R17M1','M','R17 spent','W',1,'I')")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() C(f, "BtnSave").PerformClick())
+                Assert.Equal("Insufficient Wallet Balance.", Messages(before))
+                Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
 End Class
