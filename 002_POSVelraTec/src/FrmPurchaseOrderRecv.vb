@@ -272,7 +272,8 @@ Partial Public Class FrmPurchaseOrderRecv
             ' Only the detail grid is reformatted after binding; the summary grid is left as it
             ' is.
             Load_GridProperties(False)
-            ' The last detail row is locked against ticking.
+            ' The last detail row, the trailing blank row of a bound grid, is locked against ticking.
+            GridDetail.Rows = GridDetail.Rows + 1
             GridDetail.Cell(GridDetail.Rows - 1, 1).Locked = True
             If FrmMDINew.PnlSearching.Visible = True Then FrmMDINew.PnlSearching.Visible = False
             GridDetail.Focus()
