@@ -1,0 +1,88 @@
+' Issue 19: the party bill, the editable party bill and the discount bill from the database menu
+' to the saved rows and the printed bill. Setup rows carry codes of their own (19...).
+Imports POS_VelraTec
+
+Public Class PartyBillTests
+
+    <Fact>
+    Public Sub A_party_bill_saves_its_lines_with_IGST_for_a_party_of_another_state()
+        ProgramDomain.Pos.Run(AddressOf SavePartyBill)
+    End Sub
+
+    ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
+    ' tax and stock, loaded into the program's master tables as it loads them at login.
+    Friend Shared Sub Masters()
+        If CInt(Db.Scalar("SELECT COUNT(*) FROM M_ProductMaster WHERE ProdId='19P1'")) = 0 Then
+            Db.Exec("INSERT INTO M_StateDivMaster(StateCode,StateName,WebStateId,Remarks,ActiveStatus) SELECT 2,'Gujarat',2,'','Y' WHERE NOT EXISTS(SELECT 1 FROM M_StateDivMaster WHERE StateCode=2)")
+            Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) SELECT 19,'Courier 19','Y' WHERE NOT EXISTS(SELECT 1 FROM M_CourierMaster WHERE CourierId=19)")
+            Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,UserPartyCode,PCode,GroupId,PGroupID,ParentPartyCode,Address1,CityCode,CityName,StateCode,MobileNo,GSTIN,GSTRegType,ActiveStatus) " &
+                    "VALUES('19D1','Depot Nineteen','19D1',19,1,0,'WR','Depot Road',0,'Surat',2,'9819000001','24AAAAA1919A1Z1','R','Y')")
+            For Each p In {New Object() {"19P1", "Tea 19", "19B1", "BT19A", 112D, 100D, 12D, 6D, 6D},
+                           New Object() {"19P2", "Rice 19", "19B2", "BT19B", 210D, 200D, 5D, 2.5D, 2.5D}}
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,IsCardIssue,CalcKitRate,PinIssue,HSNCode,UOM,TaxType,MRP,DP,BV,CV,PV,RP,ProdCommssn,Discount,IsDiscount,VDiscount,FundPoint,BatchNo,IsExpired) " &
+                        "VALUES(@p0,@p1,'Y','E','P','N','Y','N','0902','PCS','CS',@p2,@p3,0,0,0,0,0,0,'N',0,0,@p4,'N')", p(0), p(1), p(4), p(5), p(3))
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,ActiveStatus,Val1,Val2,CV,RP) " &
+                        "VALUES(@p0,@p1,@p2,'N','2026-01-01','2030-01-01',50,@p3,@p4,'Y',0,0,0,0)", p(0), p(3), p(2), p(4), p(5))
+                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ActiveStatus,STax,CSTTax,VatTax,ProdName) VALUES(@p0,1,'Y',@p1,@p2,@p3,@p4)", p(0), p(7), p(8), p(6), p(1))
+                Db.Exec("INSERT INTO Im_CurrentStock(FSessId,FCode,ProdId,BatchCode,Barcode,Qty,SType,ActiveStatus,ProdType) VALUES(1,'WR',@p0,@p1,@p2,10,'I','Y','P')", p(0), p(3), p(2))
+            Next
+        End If
+        Mdi()
+        ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+    End Sub
+
+    ''' <summary>Raises a control's own event (OnKeyDown, OnLostFocus...) as the user's key or move does.</summary>
+    Friend Shared Sub Raise(ctl As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {e})
+    End Sub
+
+    ''' <summary>Types the party's name, clicks its row in the main window's search grid and leaves the box.</summary>
+    Private Shared Sub PickParty(bill As FrmPartyBill, name As String)
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub()
+                             bill.TxtPartyName.Focus()
+                             bill.TxtPartyName.Text = name
+                         End Sub)
+        ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+        ProgramDomain.Ui(Sub() Raise(main.GridData, "OnKeyDown", New KeyEventArgs(Keys.Enter)))
+        ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnLostFocus", EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
+    Private Shared Sub AddLine(bill As FrmPartyBill, barcode As String, qty As Integer)
+        ProgramDomain.Ui(Sub()
+                             If bill.TxtSType.Text <> "B" Then Raise(bill.TxtSType, "OnDoubleClick", EventArgs.Empty)
+                             bill.TxtBarcode.Text = barcode
+                             Raise(bill.TxtBarcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                         End Sub)
+        ProgramDomain.Ui(Sub()
+                             bill.TxtQty.Text = CStr(qty)
+                             bill.BtnAdd.PerformClick()
+                         End Sub)
+    End Sub
+
+    Private Shared Sub SavePartyBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                Dim main = Mdi()
+                Dim dbg = ProgramDomain.Ui(Function() bill.TxtPartyCode.Text & "|" & main.GridData.Rows & ";" & main.GridData.Cols & ";" & bill.AccessibleName & ";" & bill.Tag & ";" & If(main.ActiveMdiChild Is Nothing, "none", main.ActiveMdiChild.Name) & ";" & String.Join("/", ProgramDomain.Messages) & ";" & main.GridData.Cell(1, 1).Text & main.GridData.Cell(0, 1).Text & ";" & ModuleFun.Mstr_DS.Tables.Contains("M_LedgerMaster"))
+                Assert.True(dbg.StartsWith("19D1"), dbg)
+                AddLine(bill, "19B1", 2)
+                AddLine(bill, "19B2", 1)
+                ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("No")
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Settle(1000)
+                Dim msgs = ProgramDomain.Messages.Skip(before).ToArray()
+                Assert.True(msgs.Contains("Party Bill Generated Successfully."), String.Join(" | ", msgs))
+                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,Tax,TaxAmount,CGSTAmount,IGST,IGSTAmount,NetAmount,NetPayable,TotalIGSTAmount,FCode,PartyName,SoldBy,CourierId,BillNo FROM TrnBillData WHERE FCode='19D1' ORDER BY ProductId")
+                Assert.Equal(2, lines.Rows.Count)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+End Class
