@@ -61,27 +61,61 @@ Public Class PartyBillTests
                          End Sub)
     End Sub
 
+    ''' <summary>The report the last opened viewer shows, as text.</summary>
+    Friend Shared Function PrintedText(viewers As List(Of FrmReportViewer)) As String
+        Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().Except(viewers).Last())
+        Dim report = CType(ProgramDomain.Ui(Function() viewer.ReportViewer.ReportSource), CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim text = ProgramDomain.Ui(Function() CStr(GetType(CrystalDecisions.CrystalReports.Engine.ReportDocument).GetMethod("ToText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report, Nothing)))
+        ProgramDomain.Ui(Sub() viewer.Close())
+        Return text
+    End Function
+
+    Friend Shared Function Viewers() As List(Of FrmReportViewer)
+        Return ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().ToList())
+    End Function
+
     Private Shared Sub SavePartyBill()
         ProgramDomain.Check(
             Sub()
                 Masters()
                 Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
                 PickParty(bill, "Depot Nineteen")
-                Dim main = Mdi()
-                Dim dbg = ProgramDomain.Ui(Function() bill.TxtPartyCode.Text & "|" & main.GridData.Rows & ";" & main.GridData.Cols & ";" & bill.AccessibleName & ";" & bill.Tag & ";" & If(main.ActiveMdiChild Is Nothing, "none", main.ActiveMdiChild.Name) & ";" & String.Join("/", ProgramDomain.Messages) & ";" & main.GridData.Cell(1, 1).Text & main.GridData.Cell(0, 1).Text & ";" & ModuleFun.Mstr_DS.Tables.Contains("M_LedgerMaster"))
-                Assert.True(dbg.StartsWith("19D1"), dbg)
+                Assert.Equal("19D1", ProgramDomain.Ui(Function() bill.TxtPartyCode.Text))
                 AddLine(bill, "19B1", 2)
                 AddLine(bill, "19B2", 1)
                 ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+                Assert.Equal("400", ProgramDomain.Ui(Function() bill.TxtNetPayable.Text))
+                Dim shown = Viewers()
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Answers.Enqueue("OK")
-                ProgramDomain.Answers.Enqueue("No")
+                ProgramDomain.Answers.Enqueue("Yes")
                 ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
                 ProgramDomain.Settle(1000)
-                Dim msgs = ProgramDomain.Messages.Skip(before).ToArray()
-                Assert.True(msgs.Contains("Party Bill Generated Successfully."), String.Join(" | ", msgs))
-                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,Tax,TaxAmount,CGSTAmount,IGST,IGSTAmount,NetAmount,NetPayable,TotalIGSTAmount,FCode,PartyName,SoldBy,CourierId,BillNo FROM TrnBillData WHERE FCode='19D1' ORDER BY ProductId")
+                Assert.Equal({"Party Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                ' A depot of state 2 billed from state 1: IGST only, inside the rate (2 x 100 at 12%, 1 x 200 at 5%).
+                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,TaxAmount,CGSTAmount,IGST,IGSTAmount,NetAmount,NetPayable,TotalIGSTAmount,PartyName,SoldBy,CourierId,BillNo,SBillNo FROM TrnBillData WHERE FCode='19D1' ORDER BY ProductId")
                 Assert.Equal(2, lines.Rows.Count)
+                Dim l1 = lines.Rows(0), l2 = lines.Rows(1)
+                Assert.Equal({"19P1", "2.00", "89.29", "I", "0.00", "0.00", "12.00", "21.43", "178.57"}, l1.ItemArray.Take(9).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal({"19P2", "1.00", "190.48", "I", "0.00", "0.00", "5.00", "9.52", "190.48"}, l2.ItemArray.Take(9).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal(400D, CDec(l1("NetPayable")))
+                Assert.Equal(30.95D, CDec(l1("TotalIGSTAmount")))
+                Assert.Equal("Depot Nineteen", CStr(l1("PartyName")))
+                Assert.Equal(19, CInt(l1("CourierId")))
+                Dim billNo = CStr(l1("BillNo"))
+
+                Dim pay = Db.Table("SELECT SBillNo,PayMode,Amount FROM TrnPayModeDetail WHERE BillNo=@p0", billNo)
+                Assert.Equal(1, pay.Rows.Count)
+                Assert.Equal(CStr(l1("SBillNo")), CStr(pay.Rows(0)("SBillNo")))
+                Assert.Equal("Cash", CStr(pay.Rows(0)("PayMode")))
+                Assert.Equal(400D, CDec(pay.Rows(0)("Amount")))
+
+                Dim printed = PrintedText(shown)
+                Assert.Contains(billNo, printed)
+                Assert.Contains("Depot Nineteen", printed)
+                Assert.Contains("Tea 19", printed)
+                Assert.Contains("Rice 19", printed)
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub
