@@ -9,6 +9,11 @@ Public Class PartyBillTests
         ProgramDomain.Pos.Run(AddressOf SavePartyBill)
     End Sub
 
+    <Fact>
+    Public Sub A_party_bill_over_the_stock_is_refused()
+        ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
+    End Sub
+
     ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
     ' tax and stock, loaded into the program's master tables as it loads them at login.
     Friend Shared Sub Masters()
@@ -116,6 +121,26 @@ Public Class PartyBillTests
                 Assert.Contains("Depot Nineteen", printed)
                 Assert.Contains("Tea 19", printed)
                 Assert.Contains("Rice 19", printed)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    Private Shared Sub RefuseOverStock()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+                Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData"))
+                Dim before = ProgramDomain.Messages.Count
+                AddLine(bill, "19B2", 50)
+                Assert.StartsWith("Please Adjust Quantity For Product: ", ProgramDomain.Messages.Skip(before).Single())
+                Assert.Equal("", ProgramDomain.Ui(Function() bill.GridData.Cell(1, 1).Text))
+                before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
+                Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub
