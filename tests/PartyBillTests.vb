@@ -10,6 +10,11 @@ Public Class PartyBillTests
     End Sub
 
     <Fact>
+    Public Sub The_editable_party_bill_loads_a_bill_by_its_number_and_saves_it_changed()
+        ProgramDomain.Pos.Run(AddressOf EditPartyBill)
+    End Sub
+
+    <Fact>
     Public Sub A_party_bill_over_the_stock_is_refused()
         ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
     End Sub
@@ -53,18 +58,41 @@ Public Class PartyBillTests
         ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnLostFocus", EventArgs.Empty))
     End Sub
 
+    ''' <summary>A control of a bill form by its name.</summary>
+    Friend Shared Function Ctl(bill As Form, name As String) As Control
+        Return ProgramDomain.Ui(Function() bill.Controls.Find(name, True).First())
+    End Function
+
     ''' <summary>Scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
-    Private Shared Sub AddLine(bill As FrmPartyBill, barcode As String, qty As Integer)
+    Friend Shared Sub AddLine(bill As Form, barcode As String, qty As Integer)
+        Dim sType = Ctl(bill, "TxtSType"), box = Ctl(bill, "TxtBarcode")
+        Dim qtyBox = Ctl(bill, "TxtQty"), add = CType(Ctl(bill, "BtnAdd"), Button)
         ProgramDomain.Ui(Sub()
-                             If bill.TxtSType.Text <> "B" Then Raise(bill.TxtSType, "OnDoubleClick", EventArgs.Empty)
-                             bill.TxtBarcode.Text = barcode
-                             Raise(bill.TxtBarcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                             If sType.Text <> "B" Then Raise(sType, "OnDoubleClick", EventArgs.Empty)
+                             box.Text = barcode
+                             Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                          End Sub)
         ProgramDomain.Ui(Sub()
-                             bill.TxtQty.Text = CStr(qty)
-                             bill.BtnAdd.PerformClick()
+                             qtyBox.Text = CStr(qty)
+                             add.PerformClick()
                          End Sub)
     End Sub
+
+    ''' <summary>A party bill of one line (19B1 x qty) for the depot, saved without printing; its row.</summary>
+    Friend Shared Function NewPartyBill(qty As Integer) As DataRow
+        Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+        PickParty(bill, "Depot Nineteen")
+        AddLine(bill, "19B1", qty)
+        ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+        Dim before = ProgramDomain.Messages.Count
+        ProgramDomain.Answers.Enqueue("OK")
+        ProgramDomain.Answers.Enqueue("No")
+        ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+        ProgramDomain.Settle(1000)
+        Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
+        ProgramDomain.Ui(Sub() bill.Close())
+        Return Db.Table("SELECT BillNo,SBillNo,UserSBillNo,UserBillNo,FSessId FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
+    End Function
 
     ''' <summary>The report the last opened viewer shows, as text.</summary>
     Friend Shared Function PrintedText(viewers As List(Of FrmReportViewer)) As String
@@ -141,6 +169,47 @@ Public Class PartyBillTests
                 ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
                 Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
                 Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    Private Shared Sub EditPartyBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim saved = NewPartyBill(1)
+                Dim billNo = CStr(saved("BillNo"))
+                Dim bill = CType(OpenFromMenu("FrmEditablePartyBill"), FrmEditablePartyBill)
+                ProgramDomain.Ui(Sub()
+                                     bill.TxtSearchBillNo.Text = CStr(saved("UserSBillNo"))
+                                     Raise(bill.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 End Sub)
+                Assert.Equal({"19D1", billNo, "100.00"}, ProgramDomain.Ui(Function() {bill.TxtPartyCode.Text, bill.TxtBillNo.Text, bill.TxtNetPayable.Text}))
+                AddLine(bill, "19B2", 1)
+                Dim shown = Viewers()
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Settle(1000)
+                Assert.Equal({"Party Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                ' The edit keeps the bill's number (UserBillNo) under an edit number of its own (BillNo).
+                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,IGSTAmount,NetAmount,NetPayable,FCode,BillNo FROM TrnEditBillData WHERE UserBillNo=@p0 ORDER BY ProductId", billNo)
+                Assert.Equal(2, lines.Rows.Count)
+                Assert.Equal({"19P1", "1.00", "89.29", "10.71", "89.29", "300.00", "19D1"}, lines.Rows(0).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal({"19P2", "1.00", "190.48", "9.52", "190.48", "300.00", "19D1"}, lines.Rows(1).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                Dim editNo = CStr(lines.Rows(0)("BillNo"))
+                Dim pay = Db.Table("SELECT PayMode,Amount FROM TrnEditPayModeDetail WHERE BillNo=@p0", editNo)
+                Assert.Equal(1, pay.Rows.Count)
+                Assert.Equal(300D, CDec(pay.Rows(0)("Amount")))
+                ' The bill itself is left as it was saved.
+                Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData WHERE BillNo=@p0", billNo)))
+
+                Dim printed = PrintedText(shown)
+                Assert.Contains(billNo, printed)
+                Assert.Contains("Tea 19", printed)
+                Assert.Contains("Rice 19", printed)
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub

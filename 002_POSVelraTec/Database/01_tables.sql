@@ -505,7 +505,8 @@ CREATE TABLE TrnEditPayModeDetail (
     FSessId int, SBillNo int, BillNo varchar(50), SoldBy varchar(20), PayPrefix varchar(20),
     PayMode varchar(250), ChqDDNo varchar(50), ChqDDDate datetime, BankCode int, BankName varchar(100),
     Amount numeric(18,2), BillAmt numeric(18,2), Narration varchar(500), UserId int, UserName varchar(100),
-    Version varchar(20), BillType varchar(20), AcNo varchar(50), IFSCode varchar(50), CardNo varchar(50)
+    Version varchar(20), BillType varchar(20), AcNo varchar(50), IFSCode varchar(50), CardNo varchar(50),
+    ActiveStatus char(1) DEFAULT 'Y'
 )
 GO
 
