@@ -15,6 +15,11 @@ Public Class PartyBillTests
     End Sub
 
     <Fact>
+    Public Sub A_discount_bill_redeems_the_member_s_voucher()
+        ProgramDomain.Pos.Run(AddressOf SaveDiscountBill)
+    End Sub
+
+    <Fact>
     Public Sub A_party_bill_over_the_stock_is_refused()
         ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
     End Sub
@@ -211,6 +216,52 @@ Public Class PartyBillTests
                 Assert.Contains("Tea 19", printed)
                 Assert.Contains("Rice 19", printed)
                 ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' A member (19M1, form 1901, state 1) with vouchers of 500, and a voucher worth 50 a bill as
+    ' the configuration gives it at login.
+    Private Shared Sub Member()
+        If CInt(Db.Scalar("SELECT COUNT(*) FROM MstDist WHERE IDNo='19M1'")) = 0 Then
+            Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('19M1',1901,'Y','Member Nineteen','x','1','Lane 19','Mumbai','9819000002',0)")
+            Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,DSessId,EntryType,EType) VALUES(1,1,1901,500,'19V','2026-01-01','WR','M','Vouchers 19','V',1,1,'C','C')")
+        End If
+    End Sub
+
+    Private Shared Sub SaveDiscountBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Member()
+                Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
+                ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                Try
+                    Dim bill = CType(OpenFromMenu("FrmDiscountBill"), FrmDiscountBill)
+                    ProgramDomain.Ui(Sub()
+                                         bill.TxtPartyCode.Text = "19M1"
+                                         Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
+                                     End Sub)
+                    AddLine(bill, "19B1", 2)
+                    ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
+                    ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = bill.TxtNetPayable.Text)
+                    Dim shown = Viewers()
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Answers.Enqueue("OK")
+                    ProgramDomain.Answers.Enqueue("Yes")
+                    Dim dbg0 = ProgramDomain.Ui(Function() bill.TxtPartyName.Text & "|" & bill.TxtFormNo.Text & "|" & bill.TxtNetPayable.Text & "|" & bill.TxtVoucherAmt.Text & "|" & bill.ChkBxVoucher.Checked & "|" & bill.TxtCashAmt.Text & "|" & bill.TxtTotalAmount.Text)
+                    ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                    ProgramDomain.Settle(1000)
+                    Dim msgs = ProgramDomain.Messages.Skip(before).ToArray()
+                    Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,TaxAmount,CGSTAmount,NetAmount,NetPayable,FCode,PartyName,BillNo,FormNo,VoucherAmt FROM TrnBillData WHERE FCode='19M1' ORDER BY ProductId")
+                    Dim dump = dbg0 & vbLf & String.Join(" || ", ProgramDomain.Messages) & vbLf & String.Join(vbLf, lines.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
+                    dump &= vbLf & String.Join(vbLf, Db.Table("SELECT * FROM TrnPayModeDetail").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
+                    dump &= vbLf & String.Join(vbLf, Db.Table("SELECT * FROM M_CouponSalesDetail").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
+                    Assert.True(False, dump)
+                    ProgramDomain.Ui(Sub() bill.Close())
+                Finally
+                    Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
+                    ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                End Try
             End Sub)
     End Sub
 End Class

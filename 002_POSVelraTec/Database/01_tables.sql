@@ -355,7 +355,7 @@ GO
 
 CREATE TABLE MstDist (
     IDNo varchar(50), FormNo int, ActiveStatus char(1), MemName varchar(100), Passwd varchar(100),
-    StateId varchar(20), Address1 varchar(250), City varchar(100), Mobl varchar(50), KitId int DEFAULT 0
+    StateId varchar(20), Address1 varchar(250), City varchar(100), MobileNo varchar(50), KitId int DEFAULT 0
 )
 GO
 

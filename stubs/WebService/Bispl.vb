@@ -58,9 +58,10 @@ Namespace WebService
             Return "Invalid Card."
         End Function
 
-        ' The SQL Server stand-in answers to every database name the lookup hands out.
+        ' The SQL Server stand-in answers to every database name the lookup hands out. No pooling: a
+        ' pooled session would outlive a reload of the database (.ci/test) and fail its next query.
         Private Function Connect(ByVal DsnName As String, ByVal UserName As String, ByVal Passw As String) As SqlConnection
-            Dim Cs As New SqlConnectionStringBuilder With {.DataSource = Setting("SqlServer"), .InitialCatalog = DsnName, .UserID = UserName, .Password = Passw}
+            Dim Cs As New SqlConnectionStringBuilder With {.DataSource = Setting("SqlServer"), .InitialCatalog = DsnName, .UserID = UserName, .Password = Passw, .Pooling = False}
             Dim Cn As New SqlConnection(Cs.ConnectionString)
             Cn.Open()
             Return Cn
