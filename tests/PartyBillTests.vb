@@ -32,12 +32,12 @@ Public Class PartyBillTests
             Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) SELECT 19,'Courier 19','Y' WHERE NOT EXISTS(SELECT 1 FROM M_CourierMaster WHERE CourierId=19)")
             Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,UserPartyCode,PCode,GroupId,PGroupID,ParentPartyCode,Address1,CityCode,CityName,StateCode,MobileNo,GSTIN,GSTRegType,ActiveStatus) " &
                     "VALUES('19D1','Depot Nineteen','19D1',19,1,0,'WR','Depot Road',0,'Surat',2,'9819000001','24AAAAA1919A1Z1','R','Y')")
-            For Each p In {New Object() {"19P1", "Tea 19", "19B1", "BT19A", 112D, 100D, 12D, 6D, 6D},
-                           New Object() {"19P2", "Rice 19", "19B2", "BT19B", 210D, 200D, 5D, 2.5D, 2.5D}}
-                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,IsCardIssue,CalcKitRate,PinIssue,HSNCode,UOM,TaxType,MRP,DP,BV,CV,PV,RP,ProdCommssn,Discount,IsDiscount,VDiscount,FundPoint,BatchNo,IsExpired) " &
-                        "VALUES(@p0,@p1,'Y','E','P','N','Y','N','0902','PCS','CS',@p2,@p3,0,0,0,0,0,0,'N',0,0,@p4,'N')", p(0), p(1), p(4), p(5), p(3))
-                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,ActiveStatus,Val1,Val2,CV,RP) " &
-                        "VALUES(@p0,@p1,@p2,'N','2026-01-01','2030-01-01',50,@p3,@p4,'Y',0,0,0,0)", p(0), p(3), p(2), p(4), p(5))
+            For Each p In {New Object() {"19P1", "Tea 19", "19B1", "19B1", 112D, 100D, 12D, 6D, 6D},
+                           New Object() {"19P2", "Rice 19", "19B2", "19B2", 210D, 200D, 5D, 2.5D, 2.5D}}
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,IsCardIssue,CalcKitRate,PinIssue,HSNCode,UOM,TaxType,MRP,DP,BV,CV,PV,RP,ProdCommssn,Discount,IsDiscount,VDiscount,FundPoint,BatchNo,IsExpired,IsVProd) " &
+                        "VALUES(@p0,@p1,'Y','E','P','N','Y','N','0902','PCS','CS',@p2,@p3,0,0,0,0,0,0,'N',0,0,@p4,'N','Y')", p(0), p(1), p(4), p(5), p(3))
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,DP1,ActiveStatus,Val1,Val2,CV,RP) " &
+                        "VALUES(@p0,@p1,@p2,'N','2026-01-01','2030-01-01',50,@p3,@p4,@p4,'Y',0,0,0,0)", p(0), p(3), p(2), p(4), p(5))
                 Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ActiveStatus,STax,CSTTax,VatTax,ProdName) VALUES(@p0,1,'Y',@p1,@p2,@p3,@p4)", p(0), p(7), p(8), p(6), p(1))
                 Db.Exec("INSERT INTO Im_CurrentStock(FSessId,FCode,ProdId,BatchCode,Barcode,Qty,SType,ActiveStatus,ProdType) VALUES(1,'WR',@p0,@p1,@p2,10,'I','Y','P')", p(0), p(3), p(2))
             Next
