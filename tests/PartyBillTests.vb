@@ -235,30 +235,38 @@ Public Class PartyBillTests
                 Member()
                 Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
                 ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                Dim bill = CType(OpenFromMenu("FrmDiscountBill"), FrmDiscountBill)
                 Try
-                    Dim bill = CType(OpenFromMenu("FrmDiscountBill"), FrmDiscountBill)
                     ProgramDomain.Ui(Sub()
                                          bill.TxtPartyCode.Text = "19M1"
                                          Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
                                      End Sub)
                     AddLine(bill, "19B1", 2)
                     ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
-                    ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = bill.TxtNetPayable.Text)
+                    Assert.Equal({"Member Nineteen", "200", "50", "150"}, ProgramDomain.Ui(Function() {bill.TxtPartyName.Text, bill.TxtNetPayable.Text, bill.TxtVoucherAmt.Text, bill.TxtCashAmt.Text}))
+                    ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = "200")
                     Dim shown = Viewers()
                     Dim before = ProgramDomain.Messages.Count
                     ProgramDomain.Answers.Enqueue("OK")
                     ProgramDomain.Answers.Enqueue("Yes")
-                    Dim dbg0 = ProgramDomain.Ui(Function() bill.TxtPartyName.Text & "|" & bill.TxtFormNo.Text & "|" & bill.TxtNetPayable.Text & "|" & bill.TxtVoucherAmt.Text & "|" & bill.ChkBxVoucher.Checked & "|" & bill.TxtCashAmt.Text & "|" & bill.TxtTotalAmount.Text)
                     ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
                     ProgramDomain.Settle(1000)
-                    Dim msgs = ProgramDomain.Messages.Skip(before).ToArray()
-                    Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,TaxAmount,CGSTAmount,NetAmount,NetPayable,FCode,PartyName,BillNo,FormNo,VoucherAmt FROM TrnBillData WHERE FCode='19M1' ORDER BY ProductId")
-                    Dim dump = dbg0 & vbLf & String.Join(" || ", ProgramDomain.Messages) & vbLf & String.Join(vbLf, lines.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
-                    dump &= vbLf & String.Join(vbLf, Db.Table("SELECT * FROM TrnPayModeDetail").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
-                    dump &= vbLf & String.Join(vbLf, Db.Table("SELECT * FROM M_CouponSalesDetail").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
-                    Assert.True(False, dump)
-                    ProgramDomain.Ui(Sub() bill.Close())
+                    Assert.Equal({"Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                    Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxAmount,NetPayable,FormNo,PartyName,BillNo FROM TrnBillData WHERE FCode='19M1'")
+                    Assert.Equal(1, lines.Rows.Count)
+                    Assert.Equal({"19P1", "2.00", "89.29", "21.43", "200.00", "1901", "Member Nineteen"}, lines.Rows(0).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                    Dim billNo = CStr(lines.Rows(0)("BillNo"))
+                    Dim pay = Db.Table("SELECT PayMode,Amount FROM TrnPayModeDetail WHERE BillNo=@p0 ORDER BY PayMode DESC", billNo)
+                    Assert.Equal({"Voucher:50.00", "Cash:150.00"}, pay.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & ":" & r(1).ToString()).ToArray())
+                    ' The voucher redeemed leaves the member's balance.
+                    Assert.Equal(-50D, CDec(Db.Scalar("SELECT Amount FROM M_CouponSalesDetail WHERE FormNo=1901 AND AType='V' AND RefNo=@p0", billNo)))
+
+                    Dim printed = PrintedText(shown)
+                    Assert.Contains("Tea 19", printed)
+                    Assert.Contains("Member Nineteen", printed)
                 Finally
+                    ProgramDomain.Ui(Sub() bill.Close())
                     Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
                     ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
                 End Try
