@@ -447,7 +447,7 @@ CREATE TABLE TrnBillData (
     IDType varchar(20), DiscountAmt numeric(18,2), DP1 numeric(18,2), STNFormNo varchar(50), InTransit char(1),
     IsCommssnAsTDisc char(1), CommssnOn char(1), CourierId int, CourierName varchar(100),
     WalletType varchar(20), OrderNo varchar(50), OrderDate datetime, OrdQty numeric(18,2),
-    RemQty numeric(18,2), OrderType varchar(20), CashBackEarned numeric(18,2), CashBackUsed numeric(18,2),
+    RemQty numeric(18,2), OrderType varchar(20) DEFAULT '', CashBackEarned numeric(18,2), CashBackUsed numeric(18,2),
     CouponDiscAmt numeric(18,2), EPPAmt numeric(18,2), FPVoucherAmt numeric(18,2), VoucherAmt numeric(18,2),
     ActiveStatus char(1) DEFAULT 'Y', RecTimeStamp datetime DEFAULT GETDATE()
 )
