@@ -63,6 +63,18 @@ Public Class PartyBillTests
         ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnLostFocus", EventArgs.Empty))
     End Sub
 
+    ''' <summary>Opens formName from the menu as the only window: under Mono a child opened while another
+    ''' is open does not become the main window's ActiveMdiChild, which the party search fills.</summary>
+    Friend Shared Function OpenFresh(formName As String) As Form
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub()
+                             For Each f In main.MdiChildren.ToList()
+                                 f.Close()
+                             Next
+                         End Sub)
+        Return OpenFromMenu(formName)
+    End Function
+
     ''' <summary>A control of a bill form by its name.</summary>
     Friend Shared Function Ctl(bill As Form, name As String) As Control
         Return ProgramDomain.Ui(Function() bill.Controls.Find(name, True).First())
@@ -85,7 +97,7 @@ Public Class PartyBillTests
 
     ''' <summary>A party bill of one line (19B1 x qty) for the depot, saved without printing; its row.</summary>
     Friend Shared Function NewPartyBill(qty As Integer) As DataRow
-        Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+        Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
         PickParty(bill, "Depot Nineteen")
         AddLine(bill, "19B1", qty)
         ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
@@ -116,7 +128,7 @@ Public Class PartyBillTests
         ProgramDomain.Check(
             Sub()
                 Masters()
-                Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
                 PickParty(bill, "Depot Nineteen")
                 Assert.Equal("19D1", ProgramDomain.Ui(Function() bill.TxtPartyCode.Text))
                 AddLine(bill, "19B1", 2)
@@ -162,7 +174,7 @@ Public Class PartyBillTests
         ProgramDomain.Check(
             Sub()
                 Masters()
-                Dim bill = CType(OpenFromMenu("FrmPartyBill"), FrmPartyBill)
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
                 PickParty(bill, "Depot Nineteen")
                 ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
                 Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData"))
@@ -184,7 +196,7 @@ Public Class PartyBillTests
                 Masters()
                 Dim saved = NewPartyBill(1)
                 Dim billNo = CStr(saved("BillNo"))
-                Dim bill = CType(OpenFromMenu("FrmEditablePartyBill"), FrmEditablePartyBill)
+                Dim bill = CType(OpenFresh("FrmEditablePartyBill"), FrmEditablePartyBill)
                 ProgramDomain.Ui(Sub()
                                      bill.TxtSearchBillNo.Text = CStr(saved("UserSBillNo"))
                                      Raise(bill.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
@@ -235,7 +247,7 @@ Public Class PartyBillTests
                 Member()
                 Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
                 ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
-                Dim bill = CType(OpenFromMenu("FrmDiscountBill"), FrmDiscountBill)
+                Dim bill = CType(OpenFresh("FrmDiscountBill"), FrmDiscountBill)
                 Try
                     ProgramDomain.Ui(Sub()
                                          bill.TxtPartyCode.Text = "19M1"
