@@ -1,0 +1,287 @@
+' Issue 19: the party bill, the editable party bill and the discount bill from the database menu
+' to the saved rows and the printed bill. Setup rows carry codes of their own (19...).
+Imports POS_VelraTec
+
+Public Class PartyBillTests
+
+    <Fact>
+    Public Sub A_party_bill_saves_its_lines_with_IGST_for_a_party_of_another_state()
+        ProgramDomain.Pos.Run(AddressOf SavePartyBill)
+    End Sub
+
+    <Fact>
+    Public Sub The_editable_party_bill_loads_a_bill_by_its_number_and_saves_it_changed()
+        ProgramDomain.Pos.Run(AddressOf EditPartyBill)
+    End Sub
+
+    <Fact>
+    Public Sub A_discount_bill_redeems_the_member_s_voucher()
+        ProgramDomain.Pos.Run(AddressOf SaveDiscountBill)
+    End Sub
+
+    <Fact>
+    Public Sub A_party_bill_over_the_stock_is_refused()
+        ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
+    End Sub
+
+    ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
+    ' tax and stock, loaded into the program's master tables as it loads them at login.
+    Friend Shared Sub Masters()
+        If CInt(Db.Scalar("SELECT COUNT(*) FROM M_ProductMaster WHERE ProdId='19P1'")) = 0 Then
+            Db.Exec("INSERT INTO M_StateDivMaster(StateCode,StateName,WebStateId,Remarks,ActiveStatus) SELECT 2,'Gujarat',2,'','Y' WHERE NOT EXISTS(SELECT 1 FROM M_StateDivMaster WHERE StateCode=2)")
+            Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) SELECT 19,'Courier 19','Y' WHERE NOT EXISTS(SELECT 1 FROM M_CourierMaster WHERE CourierId=19)")
+            Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,UserPartyCode,PCode,GroupId,PGroupID,ParentPartyCode,Address1,CityCode,CityName,StateCode,MobileNo,GSTIN,GSTRegType,ActiveStatus) " &
+                    "VALUES('19D1','Depot Nineteen','19D1',19,1,0,'WR','Depot Road',0,'Surat',2,'9819000001','24AAAAA1919A1Z1','R','Y')")
+            For Each p In {New Object() {"19P1", "Tea 19", "19B1", "19B1", 112D, 100D, 12D, 6D, 6D},
+                           New Object() {"19P2", "Rice 19", "19B2", "19B2", 210D, 200D, 5D, 2.5D, 2.5D}}
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,IsCardIssue,CalcKitRate,PinIssue,HSNCode,UOM,TaxType,MRP,DP,BV,CV,PV,RP,ProdCommssn,Discount,IsDiscount,VDiscount,FundPoint,BatchNo,IsExpired,IsVProd) " &
+                        "VALUES(@p0,@p1,'Y','E','P','N','Y','N','0902','PCS','CS',@p2,@p3,0,0,0,0,0,0,'N',0,0,@p4,'N','Y')", p(0), p(1), p(4), p(5), p(3))
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,DP1,ActiveStatus,Val1,Val2,CV,RP) " &
+                        "VALUES(@p0,@p1,@p2,'N','2026-01-01','2030-01-01',50,@p3,@p4,@p4,'Y',0,0,0,0)", p(0), p(3), p(2), p(4), p(5))
+                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ActiveStatus,STax,CSTTax,VatTax,ProdName) VALUES(@p0,1,'Y',@p1,@p2,@p3,@p4)", p(0), p(7), p(8), p(6), p(1))
+                Db.Exec("INSERT INTO Im_CurrentStock(FSessId,FCode,ProdId,BatchCode,Barcode,Qty,SType,ActiveStatus,ProdType) VALUES(1,'WR',@p0,@p1,@p2,10,'I','Y','P')", p(0), p(3), p(2))
+            Next
+        End If
+        Mdi()
+        ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+    End Sub
+
+    ''' <summary>Raises a control's own event (OnKeyDown, OnLostFocus...) as the user's key or move does.</summary>
+    Friend Shared Sub Raise(ctl As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {e})
+    End Sub
+
+    ''' <summary>Types the party's name, clicks its row in the main window's search grid and leaves the box.</summary>
+    Private Shared Sub PickParty(bill As FrmPartyBill, name As String)
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub()
+                             bill.TxtPartyName.Focus()
+                             bill.TxtPartyName.Text = name
+                         End Sub)
+        ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
+        ProgramDomain.Ui(Sub() Raise(main.GridData, "OnKeyDown", New KeyEventArgs(Keys.Enter)))
+        ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnLostFocus", EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Opens formName from the menu as the only window: under Mono a child opened while another
+    ''' is open does not become the main window's ActiveMdiChild, which the party search fills.</summary>
+    Friend Shared Function OpenFresh(formName As String) As Form
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub()
+                             For Each f In main.MdiChildren.ToList()
+                                 f.Close()
+                             Next
+                         End Sub)
+        Return OpenFromMenu(formName)
+    End Function
+
+    ''' <summary>A control of a bill form by its name.</summary>
+    Friend Shared Function Ctl(bill As Form, name As String) As Control
+        Return ProgramDomain.Ui(Function() bill.Controls.Find(name, True).First())
+    End Function
+
+    ''' <summary>Scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
+    Friend Shared Sub AddLine(bill As Form, barcode As String, qty As Integer)
+        Dim sType = Ctl(bill, "TxtSType"), box = Ctl(bill, "TxtBarcode")
+        Dim qtyBox = Ctl(bill, "TxtQty"), add = CType(Ctl(bill, "BtnAdd"), Button)
+        ProgramDomain.Ui(Sub()
+                             If sType.Text <> "B" Then Raise(sType, "OnDoubleClick", EventArgs.Empty)
+                             box.Text = barcode
+                             Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                         End Sub)
+        ProgramDomain.Ui(Sub()
+                             qtyBox.Text = CStr(qty)
+                             add.PerformClick()
+                         End Sub)
+    End Sub
+
+    ''' <summary>A party bill of one line (19B1 x qty) for the depot, saved without printing; its row.</summary>
+    Friend Shared Function NewPartyBill(qty As Integer) As DataRow
+        Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+        PickParty(bill, "Depot Nineteen")
+        AddLine(bill, "19B1", qty)
+        ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+        Dim before = ProgramDomain.Messages.Count
+        ProgramDomain.Answers.Enqueue("OK")
+        ProgramDomain.Answers.Enqueue("No")
+        ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+        ProgramDomain.Settle(1000)
+        Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
+        ProgramDomain.Ui(Sub() bill.Close())
+        Return Db.Table("SELECT BillNo,SBillNo,UserSBillNo,UserBillNo,FSessId FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
+    End Function
+
+    ''' <summary>The report the last opened viewer shows, as text.</summary>
+    Friend Shared Function PrintedText(viewers As List(Of FrmReportViewer)) As String
+        Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().Except(viewers).Last())
+        Dim report = CType(ProgramDomain.Ui(Function() viewer.ReportViewer.ReportSource), CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim text = ProgramDomain.Ui(Function() CStr(GetType(CrystalDecisions.CrystalReports.Engine.ReportDocument).GetMethod("ToText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(report, Nothing)))
+        ProgramDomain.Ui(Sub() viewer.Close())
+        Return text
+    End Function
+
+    Friend Shared Function Viewers() As List(Of FrmReportViewer)
+        Return ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().ToList())
+    End Function
+
+    Private Shared Sub SavePartyBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                Assert.Equal("19D1", ProgramDomain.Ui(Function() bill.TxtPartyCode.Text))
+                AddLine(bill, "19B1", 2)
+                AddLine(bill, "19B2", 1)
+                ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+                Assert.Equal("400", ProgramDomain.Ui(Function() bill.TxtNetPayable.Text))
+                Dim shown = Viewers()
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Settle(1000)
+                Assert.Equal({"Party Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                ' A depot of state 2 billed from state 1: IGST only, inside the rate (2 x 100 at 12%, 1 x 200 at 5%).
+                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxType,TaxAmount,CGSTAmount,IGST,IGSTAmount,NetAmount,NetPayable,TotalIGSTAmount,PartyName,SoldBy,CourierId,BillNo,SBillNo FROM TrnBillData WHERE FCode='19D1' ORDER BY ProductId")
+                Assert.Equal(2, lines.Rows.Count)
+                Dim l1 = lines.Rows(0), l2 = lines.Rows(1)
+                Assert.Equal({"19P1", "2.00", "89.29", "I", "0.00", "0.00", "12.00", "21.43", "178.57"}, l1.ItemArray.Take(9).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal({"19P2", "1.00", "190.48", "I", "0.00", "0.00", "5.00", "9.52", "190.48"}, l2.ItemArray.Take(9).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal(400D, CDec(l1("NetPayable")))
+                Assert.Equal(30.95D, CDec(l1("TotalIGSTAmount")))
+                Assert.Equal("Depot Nineteen", CStr(l1("PartyName")))
+                Assert.Equal(19, CInt(l1("CourierId")))
+                Dim billNo = CStr(l1("BillNo"))
+
+                Dim pay = Db.Table("SELECT SBillNo,PayMode,Amount FROM TrnPayModeDetail WHERE BillNo=@p0", billNo)
+                Assert.Equal(1, pay.Rows.Count)
+                Assert.Equal(CStr(l1("SBillNo")), CStr(pay.Rows(0)("SBillNo")))
+                Assert.Equal("Cash", CStr(pay.Rows(0)("PayMode")))
+                Assert.Equal(400D, CDec(pay.Rows(0)("Amount")))
+
+                Dim printed = PrintedText(shown)
+                Assert.Contains(billNo, printed)
+                Assert.Contains("Depot Nineteen", printed)
+                Assert.Contains("Tea 19", printed)
+                Assert.Contains("Rice 19", printed)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    Private Shared Sub RefuseOverStock()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+                Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData"))
+                Dim before = ProgramDomain.Messages.Count
+                AddLine(bill, "19B2", 50)
+                Assert.StartsWith("Please Adjust Quantity For Product: ", ProgramDomain.Messages.Skip(before).Single())
+                Assert.Equal("", ProgramDomain.Ui(Function() bill.GridData.Cell(1, 1).Text))
+                before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
+                Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    Private Shared Sub EditPartyBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim saved = NewPartyBill(1)
+                Dim billNo = CStr(saved("BillNo"))
+                Dim bill = CType(OpenFresh("FrmEditablePartyBill"), FrmEditablePartyBill)
+                ProgramDomain.Ui(Sub()
+                                     bill.TxtSearchBillNo.Text = CStr(saved("UserSBillNo"))
+                                     Raise(bill.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 End Sub)
+                Assert.Equal({"19D1", billNo, "100.00"}, ProgramDomain.Ui(Function() {bill.TxtPartyCode.Text, bill.TxtBillNo.Text, bill.TxtNetPayable.Text}))
+                AddLine(bill, "19B2", 1)
+                Dim shown = Viewers()
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("Yes")
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Settle(1000)
+                Assert.Equal({"Party Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                ' The edit keeps the bill's number (UserBillNo) under an edit number of its own (BillNo).
+                Dim lines = Db.Table("SELECT ProductId,Qty,Rate,IGSTAmount,NetAmount,NetPayable,FCode,BillNo FROM TrnEditBillData WHERE UserBillNo=@p0 ORDER BY ProductId", billNo)
+                Assert.Equal(2, lines.Rows.Count)
+                Assert.Equal({"19P1", "1.00", "89.29", "10.71", "89.29", "300.00", "19D1"}, lines.Rows(0).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                Assert.Equal({"19P2", "1.00", "190.48", "9.52", "190.48", "300.00", "19D1"}, lines.Rows(1).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                Dim editNo = CStr(lines.Rows(0)("BillNo"))
+                Dim pay = Db.Table("SELECT PayMode,Amount FROM TrnEditPayModeDetail WHERE BillNo=@p0", editNo)
+                Assert.Equal(1, pay.Rows.Count)
+                Assert.Equal(300D, CDec(pay.Rows(0)("Amount")))
+                ' The bill itself is left as it was saved.
+                Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData WHERE BillNo=@p0", billNo)))
+
+                Dim printed = PrintedText(shown)
+                Assert.Contains(billNo, printed)
+                Assert.Contains("Tea 19", printed)
+                Assert.Contains("Rice 19", printed)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' A member (19M1, form 1901, state 1) with vouchers of 500, and a voucher worth 50 a bill as
+    ' the configuration gives it at login.
+    Private Shared Sub Member()
+        If CInt(Db.Scalar("SELECT COUNT(*) FROM MstDist WHERE IDNo='19M1'")) = 0 Then
+            Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('19M1',1901,'Y','Member Nineteen','x','1','Lane 19','Mumbai','9819000002',0)")
+            Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,DSessId,EntryType,EType) VALUES(1,1,1901,500,'19V','2026-01-01','WR','M','Vouchers 19','V',1,1,'C','C')")
+        End If
+    End Sub
+
+    Private Shared Sub SaveDiscountBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Member()
+                Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
+                ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                Dim bill = CType(OpenFresh("FrmDiscountBill"), FrmDiscountBill)
+                Try
+                    ProgramDomain.Ui(Sub()
+                                         bill.TxtPartyCode.Text = "19M1"
+                                         Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
+                                     End Sub)
+                    AddLine(bill, "19B1", 2)
+                    ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
+                    Assert.Equal({"Member Nineteen", "200", "50", "150"}, ProgramDomain.Ui(Function() {bill.TxtPartyName.Text, bill.TxtNetPayable.Text, bill.TxtVoucherAmt.Text, bill.TxtCashAmt.Text}))
+                    ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = "200")
+                    Dim shown = Viewers()
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Answers.Enqueue("OK")
+                    ProgramDomain.Answers.Enqueue("Yes")
+                    ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                    ProgramDomain.Settle(1000)
+                    Assert.Equal({"Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+
+                    Dim lines = Db.Table("SELECT ProductId,Qty,Rate,TaxAmount,NetPayable,FormNo,PartyName,BillNo FROM TrnBillData WHERE FCode='19M1'")
+                    Assert.Equal(1, lines.Rows.Count)
+                    Assert.Equal({"19P1", "2.00", "89.29", "21.43", "200.00", "1901", "Member Nineteen"}, lines.Rows(0).ItemArray.Take(7).Select(Function(v) v.ToString()).ToArray())
+                    Dim billNo = CStr(lines.Rows(0)("BillNo"))
+                    Dim pay = Db.Table("SELECT PayMode,Amount FROM TrnPayModeDetail WHERE BillNo=@p0 ORDER BY PayMode DESC", billNo)
+                    Assert.Equal({"Voucher:50.00", "Cash:150.00"}, pay.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & ":" & r(1).ToString()).ToArray())
+                    ' The voucher redeemed leaves the member's balance.
+                    Assert.Equal(-50D, CDec(Db.Scalar("SELECT Amount FROM M_CouponSalesDetail WHERE FormNo=1901 AND AType='V' AND RefNo=@p0", billNo)))
+
+                    Dim printed = PrintedText(shown)
+                    Assert.Contains("Tea 19", printed)
+                    Assert.Contains("Member Nineteen", printed)
+                Finally
+                    ProgramDomain.Ui(Sub() bill.Close())
+                    Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
+                    ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                End Try
+            End Sub)
+    End Sub
+End Class
