@@ -277,7 +277,12 @@ Done_Loops:
                                         ' Text is set first, then SelectedValue is set from the
                                         ' same cell so a bound combo selects by value. The
                                         ' description records the text that is then displayed.
-                                        CurentObj_UpdCmb.SelectedValue = GridData.Cell(Grid_ActvRw, k).Text
+                                        ' Mono compares the key without converting it to the value
+                                        ' column's type: the cell's text is converted first.
+                                        Dim Key_ As Object = GridData.Cell(Grid_ActvRw, k).Text
+                                        Dim KeyProp_ = If(CurentObj_UpdCmb.Items.Count > 0 And CurentObj_UpdCmb.ValueMember <> "", ComponentModel.TypeDescriptor.GetProperties(CurentObj_UpdCmb.Items(0)).Find(CurentObj_UpdCmb.ValueMember, True), Nothing)
+                                        If KeyProp_ IsNot Nothing AndAlso KeyProp_.PropertyType IsNot GetType(String) AndAlso IsNumeric(Key_) Then Key_ = Convert.ChangeType(Key_, KeyProp_.PropertyType)
+                                        CurentObj_UpdCmb.SelectedValue = Key_
                                         Obj_OverAllCtrl.AccessibleDescription = CurentObj_UpdCmb.Text
                                     End If
                                 End If

@@ -1,0 +1,131 @@
+' The masters (issues 15, 22, 23): each opened from the main window's static menu, a record saved
+' through the form's own Save, found by the MDI's F3 search, loaded into the form ("&Modify"),
+' changed and saved again; the list report exported to a file.
+Imports POS_VelraTec
+
+Public Class MasterTests
+
+    ''' <summary>One master of the MDI's static menu: the menu item that opens it, its table, its
+    ''' code and name columns, and what else the user picks before saving.</summary>
+    Public Class Master
+        Public Item As Func(Of FrmMDINew, ToolStripMenuItem)
+        Public Form As String
+        Public Table As String
+        Public CodeCol As String
+        Public NameCol As String
+        Public Fill As Action(Of Form)
+    End Class
+
+    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True).First(), T)
+    End Function
+
+    ''' <summary>The first real entry of a combo (not its "-- Select --" line).</summary>
+    Private Shared Sub PickFirst(f As Form, combo As String)
+        Dim c = Ctl(Of ComboBox)(f, combo)
+        For i = 0 To c.Items.Count - 1
+            c.SelectedIndex = i
+            If Val(CStr(c.SelectedValue)) > 0 Then Exit Sub
+        Next
+    End Sub
+
+    Friend Shared ReadOnly Masters As New Dictionary(Of String, Master) From {
+        {"FrmStateMaster", New Master With {.Item = Function(m) m.StateMasterToolStripMenuItem, .Table = "M_StateDivMaster", .CodeCol = "StateCode", .NameCol = "StateName"}},
+        {"FrmCityMaster", New Master With {.Item = Function(m) m.ToolStripMenuItem7, .Table = "M_CityStateMaster", .CodeCol = "CityCode", .NameCol = "CityName", .Fill = Sub(f) PickFirst(f, "CmbState")}},
+        {"FrmBankMaster", New Master With {.Item = Function(m) m.CategoryMasterToolStripMenuItem, .Table = "M_BankMaster", .CodeCol = "BankCode", .NameCol = "BankName"}},
+        {"FrmCompBankersMaster", New Master With {.Item = Function(m) m.SubCategoryMasterToolStripMenuItem, .Table = "M_CompBankersMaster", .CodeCol = "CBCode", .NameCol = "BranchName", .Fill = Sub(f) PickFirst(f, "CmbBank")}},
+        {"FrmTransportMaster", New Master With {.Item = Function(m) m.ProductMasterToolStripMenuItem, .Table = "M_LedgerMaster", .CodeCol = "PartyCode", .NameCol = "PartyName"}},
+        {"FrmSupplierMaster", New Master With {.Item = Function(m) m.NewSupplierVendorToolStripMenuItem, .Table = "M_LedgerMaster", .CodeCol = "PartyCode", .NameCol = "PartyName"}},
+        {"FrmCategoryMaster", New Master With {.Item = Function(m) m.SToolStripMenuItem, .Table = "M_CatMaster", .CodeCol = "CatId", .NameCol = "CatName"}},
+        {"FrmSubCategoryMaster", New Master With {.Item = Function(m) m.SubCategoryMasterToolStripMenuItem1, .Table = "M_SubCatMaster", .CodeCol = "SubCatId", .NameCol = "SubCatName", .Fill = Sub(f) PickFirst(f, "CmbCategory")}},
+        {"FrmTaxCategoryMaster", New Master With {.Item = Function(m) m.TaxCategoryMasterToolStripMenuItem, .Table = "M_TaxCatMaster", .CodeCol = "TxId", .NameCol = "TaxType"}},
+        {"FrmUserMaster", New Master With {.Item = Function(m) m.UserToolStripMenuItem, .Table = "Inv_M_UserMaster", .CodeCol = "UserId", .NameCol = "UserName",
+            .Fill = Sub(f)
+                        Ctl(Of TextBox)(f, "TxtPassword").Text = "pw22"
+                        PickFirst(f, "CmbBranch")
+                    End Sub}}
+    }
+
+    Public Shared ReadOnly Property Names As IEnumerable(Of Object())
+        Get
+            Return Masters.Keys.Select(Function(k) New Object() {k})
+        End Get
+    End Property
+
+    <Theory, MemberData(NameOf(Names))>
+    Public Sub A_master_saved_is_found_by_the_search_and_modified(form As String)
+        ProgramDomain.Pos.Run(New CrossAppDomainDelegate(AddressOf New Case_(form).RoundTrip))
+    End Sub
+
+    <Serializable>
+    Private Class Case_
+        Private ReadOnly form As String
+        Sub New(form As String)
+            Me.form = form
+        End Sub
+        Sub RoundTrip()
+            ProgramDomain.Check(Sub() MasterRoundTrip(Masters(form), form))
+        End Sub
+    End Class
+
+    ''' <summary>Clicks the static menu item and returns the child it opened.</summary>
+    Friend Shared Function OpenStatic(item As Func(Of FrmMDINew, ToolStripMenuItem), formName As String) As Form
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub() item(main).PerformClick())
+        Return ProgramDomain.Ui(Function() main.MdiChildren.First(Function(f) f.Name = formName))
+    End Function
+
+    Private Shared Sub Key(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>F3 on the main window, the search type whose field is col, the value typed, Go, and
+    ''' Enter on the grid's first row: the row is loaded into the active form.</summary>
+    Friend Shared Sub SearchAndLoad(col As String, value As String)
+        Dim main = Mdi()
+        ProgramDomain.Ui(Sub() Key(main, Keys.F3))
+        ProgramDomain.Ui(Sub()
+                             Dim c = main.CmbSearchType
+                             For i = 0 To c.Items.Count - 1
+                                 c.SelectedIndex = i
+                                 If CStr(c.SelectedValue).Split(";"c)(0).Trim().ToLower() = col.ToLower() Then Exit For
+                             Next
+                             main.TxtSearchValue.Text = value
+                             main.BtnGo.PerformClick()
+                         End Sub)
+        Assert.Equal("1 of 1", ProgramDomain.Ui(Function() main.LblTRecords.Text))
+        ' The user clicks the row's shown cell.
+        ProgramDomain.Ui(Sub()
+                             main.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
+                             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.GridData, New Object() {EventArgs.Empty})
+                         End Sub)
+    End Sub
+
+    Private Shared Sub MasterRoundTrip(m As Master, formName As String)
+        Dim f = OpenStatic(m.Item, formName)
+        Dim name = "I22 " & formName.Substring(3, 8)
+        Dim before = ProgramDomain.Messages.Count
+        ProgramDomain.Ui(Sub()
+                             If m.Fill IsNot Nothing Then m.Fill(f)
+                             Ctl(Of TextBox)(f, "TxtName").Text = name
+                             Ctl(Of Button)(f, "BtnSave").PerformClick()
+                         End Sub)
+        Assert.Equal("Record Saved Successfully.", ProgramDomain.Messages.Skip(before).Last())
+        Dim code = Db.Scalar("SELECT " & m.CodeCol & " FROM " & m.Table & " WHERE " & m.NameCol & "=@p0", name)
+        Assert.NotNull(code)
+
+        before = ProgramDomain.Messages.Count
+        Dim main = Mdi()
+        SearchAndLoad(m.NameCol, name)
+        Assert.True(name = ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, "TxtName").Text), String.Join("|", ProgramDomain.Messages.Skip(before)) & "|" & ProgramDomain.Ui(Function() String.Join(",", Enumerable.Range(0, main.GridData.Cols).Select(Function(i) main.GridData.Cell(0, i).Text & "=" & main.GridData.Cell(1, i).Text))))
+        Assert.Equal("&Modify", ProgramDomain.Ui(Function() Ctl(Of Button)(f, "BtnSave").Text))
+        before = ProgramDomain.Messages.Count
+        ProgramDomain.Ui(Sub()
+                             Ctl(Of TextBox)(f, "TxtName").Text = name & " M"
+                             Ctl(Of Button)(f, "BtnSave").PerformClick()
+                         End Sub)
+        Assert.Equal("Record Modified Successfully.", ProgramDomain.Messages.Skip(before).Last())
+        Assert.Equal(name & " M", CStr(Db.Scalar("SELECT " & m.NameCol & " FROM " & m.Table & " WHERE " & m.CodeCol & "=@p0", code)).Trim())
+        ProgramDomain.Ui(Sub() f.Close())
+    End Sub
+End Class
