@@ -14,6 +14,7 @@ Public Class MasterTests
         Public CodeCol As String
         Public NameCol As String
         Public Fill As Action(Of Form)
+        Public NameBox As String = "TxtName"
     End Class
 
     Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
@@ -26,6 +27,16 @@ Public Class MasterTests
         For i = 0 To c.Items.Count - 1
             c.SelectedIndex = i
             If Val(CStr(c.SelectedValue)) > 0 Then Exit Sub
+        Next
+    End Sub
+
+    ''' <summary>A state that has cities, and its first city.</summary>
+    Private Shared Sub PickStateWithCity(f As Form)
+        Dim st = Ctl(Of ComboBox)(f, "CmbState")
+        For i = 0 To st.Items.Count - 1
+            st.SelectedIndex = i
+            PickFirst(f, "CmbCity")
+            If Val(CStr(Ctl(Of ComboBox)(f, "CmbCity").SelectedValue)) > 0 Then Exit Sub
         Next
     End Sub
 
@@ -43,6 +54,20 @@ Public Class MasterTests
             .Fill = Sub(f)
                         Ctl(Of TextBox)(f, "TxtPassword").Text = "pw22"
                         PickFirst(f, "CmbBranch")
+                    End Sub}},
+        {"FrmPartyMaster", New Master With {.Item = Function(m) m.NewPartyToolStripMenuItem, .Table = "M_LedgerMaster", .CodeCol = "PartyCode", .NameCol = "PartyName",
+            .Fill = Sub(f)
+                        PickFirst(f, "CmbGroup")
+                        PickStateWithCity(f)
+                    End Sub}},
+        {"FrmProductMaster", New Master With {.Item = Function(m) m.ProductMasterToolStripMenuItem1, .Table = "M_ProductMaster", .CodeCol = "ProdId", .NameCol = "ProductName", .NameBox = "TxtProdName",
+            .Fill = Sub(f)
+                        PickFirst(f, "CmbCategory")
+                        PickFirst(f, "CmbSubCat")
+                        Ctl(Of TextBox)(f, "TxtMRP").Text = "120"
+                        Ctl(Of TextBox)(f, "TxtDP").Text = "100"
+                        Ctl(Of TextBox)(f, "TxtPV").Text = "5"
+                        Ctl(Of TextBox)(f, "TxtOpStkQty").Text = "7"
                     End Sub}}
     }
 
@@ -107,7 +132,7 @@ Public Class MasterTests
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Ui(Sub()
                              If m.Fill IsNot Nothing Then m.Fill(f)
-                             Ctl(Of TextBox)(f, "TxtName").Text = name
+                             Ctl(Of TextBox)(f, m.NameBox).Text = name
                              Ctl(Of Button)(f, "BtnSave").PerformClick()
                          End Sub)
         Assert.Equal("Record Saved Successfully.", ProgramDomain.Messages.Skip(before).Last())
@@ -117,11 +142,11 @@ Public Class MasterTests
         before = ProgramDomain.Messages.Count
         Dim main = Mdi()
         SearchAndLoad(m.NameCol, name)
-        Assert.True(name = ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, "TxtName").Text), String.Join("|", ProgramDomain.Messages.Skip(before)) & "|" & ProgramDomain.Ui(Function() String.Join(",", Enumerable.Range(0, main.GridData.Cols).Select(Function(i) main.GridData.Cell(0, i).Text & "=" & main.GridData.Cell(1, i).Text))))
+        Assert.True(name = ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, m.NameBox).Text), String.Join("|", ProgramDomain.Messages.Skip(before)) & "|" & ProgramDomain.Ui(Function() String.Join(",", Enumerable.Range(0, main.GridData.Cols).Select(Function(i) main.GridData.Cell(0, i).Text & "=" & main.GridData.Cell(1, i).Text))))
         Assert.Equal("&Modify", ProgramDomain.Ui(Function() Ctl(Of Button)(f, "BtnSave").Text))
         before = ProgramDomain.Messages.Count
         ProgramDomain.Ui(Sub()
-                             Ctl(Of TextBox)(f, "TxtName").Text = name & " M"
+                             Ctl(Of TextBox)(f, m.NameBox).Text = name & " M"
                              Ctl(Of Button)(f, "BtnSave").PerformClick()
                          End Sub)
         Assert.Equal("Record Modified Successfully.", ProgramDomain.Messages.Skip(before).Last())

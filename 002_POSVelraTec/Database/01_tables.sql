@@ -120,7 +120,8 @@ CREATE TABLE M_LedgerMaster (
     PinCode varchar(50) DEFAULT '', POSBillHeader varchar(250) DEFAULT '', StateCode int DEFAULT 0,
     TinNo varchar(50) DEFAULT '', UserPartyCode varchar(30) DEFAULT '', ContactPerson varchar(100) DEFAULT '',
     Tehsil varchar(100) DEFAULT '', GSTRegDate datetime, OnWebSite char(1) DEFAULT 'N',
-    Remarks varchar(500) DEFAULT '', MinStockValue numeric(18,2) DEFAULT 0
+    Remarks varchar(500) DEFAULT '', MinStockValue numeric(18,2) DEFAULT 0,
+    FaxNo varchar(50) DEFAULT '', STaxNo varchar(50) DEFAULT '', BankCode varchar(30) DEFAULT '', BankAcNo varchar(50) DEFAULT ''
 )
 GO
 
