@@ -68,6 +68,11 @@ Public Class MasterTests
                         Ctl(Of TextBox)(f, "TxtDP").Text = "100"
                         Ctl(Of TextBox)(f, "TxtPV").Text = "5"
                         Ctl(Of TextBox)(f, "TxtOpStkQty").Text = "7"
+                        ' The barcode type: leaving it gives the new product its barcode.
+                        Dim bt = Ctl(Of ComboBox)(f, "CmbBarType")
+                        bt.Focus()
+                        bt.SelectedIndex = 0
+                        Ctl(Of TextBox)(f, "TxtMRP").Focus()
                     End Sub}}
     }
 
@@ -130,12 +135,12 @@ Public Class MasterTests
         Dim f = OpenStatic(m.Item, formName)
         Dim name = "I22 " & formName.Substring(3, 8)
         Dim before = ProgramDomain.Messages.Count
+        If m.Fill IsNot Nothing Then ProgramDomain.Ui(Sub() m.Fill(f))
         ProgramDomain.Ui(Sub()
-                             If m.Fill IsNot Nothing Then m.Fill(f)
                              Ctl(Of TextBox)(f, m.NameBox).Text = name
                              Ctl(Of Button)(f, "BtnSave").PerformClick()
                          End Sub)
-        Assert.Equal("Record Saved Successfully.", ProgramDomain.Messages.Skip(before).Last())
+        Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
         Dim code = Db.Scalar("SELECT " & m.CodeCol & " FROM " & m.Table & " WHERE " & m.NameCol & "=@p0", name)
         Assert.NotNull(code)
 
@@ -149,7 +154,7 @@ Public Class MasterTests
                              Ctl(Of TextBox)(f, m.NameBox).Text = name & " M"
                              Ctl(Of Button)(f, "BtnSave").PerformClick()
                          End Sub)
-        Assert.Equal("Record Modified Successfully.", ProgramDomain.Messages.Skip(before).Last())
+        Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
         Assert.Equal(name & " M", CStr(Db.Scalar("SELECT " & m.NameCol & " FROM " & m.Table & " WHERE " & m.CodeCol & "=@p0", code)).Trim())
         ProgramDomain.Ui(Sub() f.Close())
     End Sub
