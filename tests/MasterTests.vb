@@ -15,6 +15,8 @@ Public Class MasterTests
         Public NameCol As String
         Public Fill As Action(Of Form)
         Public NameBox As String = "TxtName"
+        ''' <summary>Checks of the other rows a new record writes (its code given).</summary>
+        Public Saved As Action(Of Object)
     End Class
 
     Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
@@ -73,7 +75,16 @@ Public Class MasterTests
                         bt.Focus()
                         bt.SelectedIndex = 0
                         Ctl(Of TextBox)(f, "TxtMRP").Focus()
-                    End Sub}}
+                    End Sub,
+            .Saved = Sub(code)
+                         ' Its barcode, its tax row of the company's state and its opening stock.
+                         Dim bar = Db.Table("SELECT Barcode, MRP, DP FROM M_BarcodeMaster WHERE ProdId=@p0", code)
+                         Assert.Equal(1, bar.Rows.Count)
+                         Assert.StartsWith("BRC", CStr(bar.Rows(0)("Barcode")))
+                         Assert.Equal(120D, CDec(bar.Rows(0)("MRP")))
+                         Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM M_TaxMaster WHERE ProdCode=@p0", code)))
+                         Assert.Equal(7D, CDec(Db.Scalar("SELECT SUM(Qty) FROM TrnStockJV WHERE ProdId=@p0 AND JType='O'", code)))
+                     End Sub}}
     }
 
     Public Shared ReadOnly Property Names As IEnumerable(Of Object())
@@ -143,6 +154,7 @@ Public Class MasterTests
         Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
         Dim code = Db.Scalar("SELECT " & m.CodeCol & " FROM " & m.Table & " WHERE " & m.NameCol & "=@p0", name)
         Assert.NotNull(code)
+        If m.Saved IsNot Nothing Then m.Saved(code)
 
         before = ProgramDomain.Messages.Count
         Dim main = Mdi()
@@ -158,4 +170,40 @@ Public Class MasterTests
         Assert.Equal(name & " M", CStr(Db.Scalar("SELECT " & m.NameCol & " FROM " & m.Table & " WHERE " & m.CodeCol & "=@p0", code)).Trim())
         ProgramDomain.Ui(Sub() f.Close())
     End Sub
+
+    Public Shared ReadOnly Property Checked As IEnumerable(Of Object())
+        Get
+            Return {New Object() {"FrmPartyMaster", "Please Enter Party Name."}, New Object() {"FrmProductMaster", "Please Enter Product Name."}}
+        End Get
+    End Property
+
+    <Theory, MemberData(NameOf(Checked))>
+    Public Sub A_blank_name_is_refused_and_nothing_saved(form As String, message As String)
+        ProgramDomain.Pos.Run(New CrossAppDomainDelegate(AddressOf New Blank_(form, message).Run))
+    End Sub
+
+    <Serializable>
+    Private Class Blank_
+        Private ReadOnly form, message As String
+        Sub New(form As String, message As String)
+            Me.form = form : Me.message = message
+        End Sub
+        Sub Run()
+            ProgramDomain.Check(
+                Sub()
+                    Dim m = Masters(form)
+                    Dim f = OpenStatic(m.Item, form)
+                    Dim count = CInt(Db.Scalar("SELECT COUNT(*) FROM " & m.Table))
+                    If m.Fill IsNot Nothing Then ProgramDomain.Ui(Sub() m.Fill(f))
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Ui(Sub()
+                                         Ctl(Of TextBox)(f, m.NameBox).Text = ""
+                                         Ctl(Of Button)(f, "BtnSave").PerformClick()
+                                     End Sub)
+                    Assert.Equal(message, String.Join("|", ProgramDomain.Messages.Skip(before)))
+                    Assert.Equal(count, CInt(Db.Scalar("SELECT COUNT(*) FROM " & m.Table)))
+                    ProgramDomain.Ui(Sub() f.Close())
+                End Sub)
+        End Sub
+    End Class
 End Class
