@@ -156,10 +156,8 @@ Public Class MasterTests
         Assert.NotNull(code)
         If m.Saved IsNot Nothing Then m.Saved(code)
 
-        before = ProgramDomain.Messages.Count
-        Dim main = Mdi()
         SearchAndLoad(m.NameCol, name)
-        Assert.True(name = ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, m.NameBox).Text), String.Join("|", ProgramDomain.Messages.Skip(before)) & "|" & ProgramDomain.Ui(Function() String.Join(",", Enumerable.Range(0, main.GridData.Cols).Select(Function(i) main.GridData.Cell(0, i).Text & "=" & main.GridData.Cell(1, i).Text))))
+        Assert.Equal(name, ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, m.NameBox).Text))
         Assert.Equal("&Modify", ProgramDomain.Ui(Function() Ctl(Of Button)(f, "BtnSave").Text))
         before = ProgramDomain.Messages.Count
         ProgramDomain.Ui(Sub()
@@ -206,4 +204,47 @@ Public Class MasterTests
                 End Sub)
         End Sub
     End Class
+
+    <Fact>
+    Public Sub The_list_report_exported_to_a_file_holds_the_masters_rows()
+        ProgramDomain.Pos.Run(AddressOf ExportList)
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>The Excel label of the main window with the state master active: the save dialog
+    ''' gets a file name and Save; the file written holds the states of the table.</summary>
+    Private Shared Sub ExportList()
+        ProgramDomain.Check(
+            Sub()
+                Dim main = Mdi()
+                Dim f = OpenStatic(Masters("FrmStateMaster").Item, "FrmStateMaster")
+                Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "i22_states_" & Guid.NewGuid().ToString("N"))
+                main.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LblExcel, New Object() {EventArgs.Empty})))
+                Dim dialog As Form = Nothing
+                For i = 1 To 100
+                    Threading.Thread.Sleep(100)
+                    ' Mono's file dialog keeps its window in the dialog's field "form".
+                    dialog = CType(GetType(FileDialog).GetField("form", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main.SaveFileDilog), Form)
+                    If dialog IsNot Nothing AndAlso CBool(main.Invoke(New Func(Of Boolean)(Function() dialog.Visible))) Then Exit For
+                Next
+                Assert.NotNull(dialog)
+                main.Invoke(New Action(Sub()
+                                           Dim name = AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                           name.Text = path & ".xls"
+                                           Dim save = AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save")
+                                           GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(save, New Object() {EventArgs.Empty})
+                                       End Sub))
+                ProgramDomain.Settle(2000)
+                Dim written = IO.Directory.GetFiles(IO.Path.GetDirectoryName(path), IO.Path.GetFileName(path) & "*")
+                Assert.True(written.Length = 1, String.Join("|", ProgramDomain.Messages))
+                Dim text = IO.File.ReadAllText(written(0))
+                For Each r As DataRow In Db.Table("SELECT StateName FROM M_StateDivMaster WHERE StateCode>0").Rows
+                    Assert.Contains(CStr(r(0)).Trim(), text)
+                Next
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
 End Class
