@@ -16,6 +16,7 @@ Partial Public Class FrmMDINew
     Private Sub FrmMDINew_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TmrAutoLogOut.Start()
         TmrCheckForm.Start()
+        AddHandler Me.Controls.OfType(Of MdiClient)().First().ControlRemoved, AddressOf MdiClient_ControlRemoved
         PBarLoading.Width = Me.Width
         ' This keeps the bare title before the user and store details are appended below.
         Me.Tag = Me.Text
