@@ -1,0 +1,33 @@
+' Issue 23, Esc on the main window: it closes the open child form, and once none is left asks
+' whether to exit (answered No here, as Yes ends the program).
+Imports POS_VelraTec
+
+Public Class MainWindowEscTests
+
+    <Fact>
+    Public Sub EscClosesTheChildThenAsksToExit()
+        ProgramDomain.Pos.Run(AddressOf EscClosesTheChildThenAsksToExitBody)
+    End Sub
+
+    ''' <summary>Presses Esc on the main window, whose own KeyDown handler (KeyPreview) takes it.</summary>
+    Private Shared Sub PressEsc(main As FrmMDINew)
+        ProgramDomain.Ui(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, New Object() {New KeyEventArgs(Keys.Escape)}))
+    End Sub
+
+    Private Shared Sub EscClosesTheChildThenAsksToExitBody()
+        ProgramDomain.Check(Sub()
+                                Dim main = PosSession.Mdi()
+                                ' Masters > "Category Master" opens the bank master.
+                                ProgramDomain.Ui(Sub() main.CategoryMasterToolStripMenuItem.PerformClick())
+                                Assert.Equal(1, ProgramDomain.Ui(Function() main.MdiChildren.Count(Function(f) TypeOf f Is FrmBankMaster)))
+
+                                PressEsc(main)
+                                Assert.Empty(ProgramDomain.Ui(Function() main.MdiChildren))
+
+                                ProgramDomain.Messages.Clear()
+                                ProgramDomain.Answers.Enqueue("No")
+                                PressEsc(main)
+                                Assert.Contains("Are You Sure!!! you want to exit application.", ProgramDomain.Messages)
+                            End Sub)
+    End Sub
+End Class
