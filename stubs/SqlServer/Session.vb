@@ -90,7 +90,8 @@ Namespace SqlServerStandIn
                 Try : Tran.Rollback() : Catch : End Try
             End If
             Tran = Nothing : TranCount = 0 : FmtOnly = False : Browse = False : NoCount = False : LastErr = Nothing
-            If Db <> loginDb OrElse Pg.State <> Data.ConnectionState.Open Then Open(loginDb)
+            ' Opened afresh: a pooled session's PostgreSQL connection may have been ended by --load.
+            Open(loginDb)
         End Sub
 
         ' ================================================================ entry points
