@@ -135,12 +135,20 @@ SELECT BillId AS AId, FSessId, BillNo AS PLNo, DispatchDate AS PLDate, OrderNo, 
 FROM TrnProductDispatchDetail
 GO
 
--- Bill lines to be dispatched, with who they are for and whether they went out.
+-- Bill lines to be dispatched, with who they are for and whether they went out; the other columns
+-- are those FrmViewProductRequestDetail's grid shows (the dispatched quantity and courier from the
+-- dispatch lines).
 CREATE VIEW V#ViewProductRequestDetail AS
-SELECT BillNo, BillDate, SoldBy, FCode AS IDNo, PartyName, UserBillNo, ProductId, ProductName, Qty, Rate, NetAmount,
-    ChDDNo, BillType AS EntryType, IsNull(IDType,'P') AS IDType,
-    Case IsNull(IDType,'P') When 'D' Then 'Distributor' When 'C' Then 'Customer' Else 'Party' End AS DispFor,
-    IsNull(DispatchStatus,'N') AS DispatchStatus,
-    Case When DispatchStatus='Y' Then 'Dispatched' Else 'Not Dispatched' End AS IsDispatch
-FROM TrnBillData
+SELECT a.BillNo, a.BillDate, a.SoldBy, a.FCode AS IDNo, a.PartyName, a.UserBillNo, a.ProductId, a.ProductName, a.Qty, a.Rate, a.NetAmount,
+    a.ChDDNo, a.BillType AS EntryType, IsNull(a.IDType,'P') AS IDType,
+    Case IsNull(a.IDType,'P') When 'D' Then 'Distributor' When 'C' Then 'Customer' Else 'Party' End AS DispFor,
+    IsNull(a.DispatchStatus,'N') AS DispatchStatus,
+    Case When a.DispatchStatus='Y' Then 'Dispatched' Else 'Not Dispatched' End AS IsDispatch,
+    a.OrderNo, a.OrderDate, a.FormNo, a.FCode, a.PartyName AS MemberName, a.Qty AS ReqQty,
+    IsNull(d.DispatchQty,0) AS DispatchQty, a.Qty-IsNull(d.DispatchQty,0) AS RemainingQty, a.PV, a.PVValue AS TotalPV,
+    a.ChDate, a.ChAmt, a.BankName, '' AS BranchName, a.Tax, a.TaxAmount AS TaxAmt, a.Qty*a.Rate AS Amount,
+    IsNull(d.CourierName,a.CourierName) AS CourierName, d.DocketNo, d.DocketDate
+FROM TrnBillData AS a
+LEFT JOIN (SELECT BillNo, ProductId, SUM(DispatchQty) AS DispatchQty, MAX(CourierName) AS CourierName, MAX(DocketNo) AS DocketNo,
+    MAX(DocketDate) AS DocketDate FROM TrnProductDispatchDetail GROUP BY BillNo, ProductId) AS d ON d.BillNo=a.BillNo AND d.ProductId=a.ProductId
 GO

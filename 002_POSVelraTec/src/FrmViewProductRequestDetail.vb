@@ -95,7 +95,7 @@ Public Class FrmViewProductRequestDetail
         ' because the query in Load_MemberDetail aliases them.
         ClmTag = "UserBillNo;BillDate;OrderNo;OrderDate;FormNo;FCode;IdNo;MemberName;ProductId;ProductName;ReqQty;DispatchQty;RemainingQty;Rate;" & _
                  "PV;TotalPV;NetAmount;ChDDNo;ChDate;ChAmt;BankName;BranchName;IsDispatch;LastDispatchDate;Blank;TaxType;Tax;TaxAmt;Amount;CourierName;" & _
-                 "DocketNo;DocketDate;EntryType;DispFor;BillNo"
+                 "DocketNo;DocketDate;EntryType;DispFor;BillNo;FSessId"
         Set_GridFormatting(GridData, Hdr_Name, Clm_Type, Wdth_Name, Clm_Reqd, ClmTag, True, 2, False, "", "", "")
     End Sub
 #End Region
