@@ -676,6 +676,7 @@ CREATE TABLE TrnPartyPaymentRequest (
     FSessId int, PSessId int, ReqNo int, ReqDate datetime, PartyCode varchar(30), PayPrefix varchar(20),
     PayMode varchar(250), BankCode int, BankName varchar(100), RefNo varchar(50), RefDate datetime,
     Amount numeric(18,2), Narration varchar(500), Status varchar(20), WalletType varchar(20), UserId int,
-    UserName varchar(100), MACAdrs varchar(100), Version varchar(20)
+    UserName varchar(100), MACAdrs varchar(100), Version varchar(20), ApproveByUserId int, ApproveBy varchar(100),
+    ApproveDate datetime, ApproveNarration varchar(500), ApproveMACAdrs varchar(100), ApproveRTS datetime, AccType varchar(10)
 )
 GO
