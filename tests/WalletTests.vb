@@ -143,11 +143,13 @@ Public Class WalletTests
                                  End Sub)
                 Dim g = f.GridData
                 Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, g.Rows - 1).FirstOrDefault(Function(r) g.Cell(r, 35).Text = "21B1"))
-                Assert.True(row > 0, "the dispatch set up is listed " & ProgramDomain.Ui(Function() CStr(f.CmbSearchType.SelectedValue) & "|" & g.Rows & "|" & g.Cols & "|" & If(g.Rows > 1, g.Cell(1, 1).Text & "," & g.Cell(1, 35).Text, "") & "|" & String.Join("//", ProgramDomain.Messages)))
+                Assert.True(row > 0, "the dispatch set up is listed")
                 Assert.Equal("21UB1", ProgramDomain.Ui(Function() g.Cell(row, 1).Text))
                 Assert.Equal("Party 21", ProgramDomain.Ui(Function() g.Cell(row, 8).Text))
                 Assert.Equal("Product 21", ProgramDomain.Ui(Function() g.Cell(row, 10).Text))
                 Assert.Equal(3.0, Val(ProgramDomain.Ui(Function() g.Cell(row, 12).Text)))
+                ' The session a click on the bill passes to Print_Bill.
+                Assert.Equal("1", ProgramDomain.Ui(Function() g.Cell(row, 36).Text))
 
                 Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "dispatch21-" & Guid.NewGuid().ToString("N") & ".xls")
                 SaveFileAs(file)
