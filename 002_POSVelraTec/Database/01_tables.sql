@@ -649,7 +649,7 @@ GO
 CREATE TABLE TrnSalesReturnMain (
     EntryBy varchar(20), FSessId int, OrderDate datetime, OrderNo varchar(50), Remarks varchar(500),
     ReturnBy varchar(20), ReturnByName varchar(100), ReturnDate datetime, RType varchar(20),
-    SReturnNo varchar(50)
+    SReturnNo varchar(50), SRNo int, Reason varchar(100)
 )
 GO
 

@@ -10,6 +10,24 @@ Partial Public Class frmSalesReturn
         DtInward.Width = MDI_Width - 10
         dtpBillDate.Value = Format(ServerDate, "dd-MMM-yyyy")
         RbNew.Checked = True
+        LoadGridProperty()
+        Fill_ConditionalCombo("Select 'PARTY' as DisFld,'P' as ValFld UNION ALL Select 'DISTRIBUTOR' as DisFld,'D' as ValFld", "DisFld", "ValFld", "LoadPartyType", CmbPartyType, False, "", "", "-- No Type Found --", "", "", "")
+        Fill_ConditionalCombo("Select 'DAMAGED' as DisFld,'DAMAGED' as ValFld UNION ALL Select 'EXPIRED' as DisFld,'EXPIRED' as ValFld UNION ALL Select 'WRONG PRODUCT' as DisFld,'WRONG PRODUCT' as ValFld", "DisFld", "ValFld", "LoadReason", CmbReason, False, "", "", "-- No Reason Found --", "", "", "")
+        Set_PartyType()
+    End Sub
+
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+        BtnSave.Enabled = False
+        If Check_IsValidateForSave() = True Then Save_Record()
+        BtnSave.Enabled = True
+    End Sub
+
+    Private Sub TxtInvNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtInvNo.LostFocus
+        Get_BillDetail(TxtInvNo.Text)
+    End Sub
+
+    Private Sub CmbPartyType_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbPartyType.LostFocus, CmbPartyType.SelectedIndexChanged
+        Set_PartyType()
     End Sub
 
     Private Sub frmSalesReturn_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -89,6 +107,7 @@ Partial Public Class frmSalesReturn
 
     Private Sub DtInward_CellChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.CellChangeEventArgs) Handles DtInward.CellChange
         rw = e.Row : cl = e.Col
+        If cl = ClmNoQty_ Then CalculateAmount()
     End Sub
 
     Private Sub DtInward_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DtInward.GotFocus
