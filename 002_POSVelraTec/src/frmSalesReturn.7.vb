@@ -82,7 +82,6 @@ Partial Public Class frmSalesReturn
         End Try
         If Ds.Tables("BillDtl").Rows.Count = 0 Then
             MsgBox("Invoice Not Found For This Party!!!", MsgBoxStyle.Critical, "Invalid Invoice No.")
-            TxtInvNo.Focus()
             Exit Sub
         End If
         InvDate_ = Ds.Tables("BillDtl").Rows(0)("BillDate")
