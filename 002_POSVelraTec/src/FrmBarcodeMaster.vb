@@ -127,7 +127,7 @@ Partial Public Class FrmBarcodeMaster
         Return Replace(Trim(CStr(Value)), "'", "''''")
     End Function
 
-    Private Sub ChkUploadProduct_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ChkUploadProduct_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkUploadProduct.CheckedChanged
         Dim EnDis As Boolean = True
         Dim TempD As New DataTable
         FrmMDINew.LblSearch.Visible = False
