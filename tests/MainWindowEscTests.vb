@@ -17,6 +17,14 @@ Public Class MainWindowEscTests
     Private Shared Sub EscClosesTheChildThenAsksToExitBody()
         ProgramDomain.Check(Sub()
                                 Dim main = PosSession.Mdi()
+                                ' Other tests may leave forms, the search panel or the keep-open flag behind.
+                                ProgramDomain.Ui(Sub()
+                                                     For Each f In main.MdiChildren
+                                                         f.Dispose()
+                                                     Next
+                                                     main.PnlSearching.Visible = False
+                                                     NotClose_ActiveFrm = False
+                                                 End Sub)
                                 ' Masters > "Category Master" opens the bank master.
                                 ProgramDomain.Ui(Sub() main.CategoryMasterToolStripMenuItem.PerformClick())
                                 Assert.Equal(1, ProgramDomain.Ui(Function() main.MdiChildren.Count(Function(f) TypeOf f Is FrmBankMaster)))
