@@ -31,13 +31,14 @@ Public NotInheritable Class ProgramDomain
 
     Private ReadOnly exe As String
 
-    Public Sub New(exe As String)
+    ''' <param name="answering">False: the test answers the message boxes itself (AnswerMessageBoxes).</param>
+    Public Sub New(exe As String, Optional answering As Boolean = True)
         Me.exe = exe
         mono_runtime_set_main_args(1, {exe})
         Dim dir = IO.Path.GetDirectoryName(exe)
         Dim setup As New AppDomainSetup With {.ApplicationBase = dir, .ConfigurationFile = exe & ".config", .PrivateBinPath = OutDir}
         domain = AppDomain.CreateDomain(IO.Path.GetFileNameWithoutExtension(exe), Nothing, setup)
-        domain.DoCallBack(AddressOf StartAnswering)
+        If answering Then domain.DoCallBack(AddressOf StartAnswering)
         main = New Thread(Sub() domain.ExecuteAssembly(exe))
         main.SetApartmentState(ApartmentState.STA)
         main.IsBackground = True

@@ -13,7 +13,6 @@ Public Class UpdaterTests
     Private ReadOnly app As String = Path.Combine(work, "app")
     Private ReadOnly served As String = Path.Combine(work, "updates")
     Private server As Process
-    Private updater As ProgramDomain
 
     Public Sub New()
         Directory.CreateDirectory(app)
@@ -28,7 +27,7 @@ Public Class UpdaterTests
     <Fact>
     Public Sub Downloads_the_served_files_beside_itself_and_starts_the_POS()
         StartServer()
-        updater = New ProgramDomain(Path.Combine(app, "POS_VelraTec_AutoDownload.exe"))
+        Dim updater As New ProgramDomain(Path.Combine(app, "POS_VelraTec_AutoDownload.exe"), False)
         updater.Run(AddressOf UpdatedSuccessfully)
         Assert.True(updater.WaitForExit(30), "the updater did not end")
         For Each f In Directory.GetFiles(served)
@@ -41,19 +40,18 @@ Public Class UpdaterTests
     Public Sub A_wrong_key_is_refused_and_nothing_is_written()
         StartServer("AuthKey=other")
         Dim before = Directory.GetFiles(app)
-        updater = New ProgramDomain(Path.Combine(app, "POS_VelraTec_AutoDownload.exe"))
+        Dim updater As New ProgramDomain(Path.Combine(app, "POS_VelraTec_AutoDownload.exe"), False)
         updater.Run(AddressOf RefusedAndClosed)
         Assert.True(updater.WaitForExit(30), "the updater did not end")
         Assert.Equal(before, Directory.GetFiles(app))
     End Sub
 
-    ' In the updater's domain: waits (at most 60 s) until it has shown text, which must be its only
-    ' message (ProgramDomain answers them).
+    ' In the updater's domain: answers its message boxes until it has shown text (at most 60 s), which
+    ' must be its only message; answering no more, a failing updater cannot loop on.
     Private Shared Sub WaitForMessage(text As String)
         For i = 1 To 600
-            SyncLock ProgramDomain.Messages
-                If ProgramDomain.Messages.Contains(text) Then Exit For
-            End SyncLock
+            ProgramDomain.AnswerMessageBoxes()
+            If ProgramDomain.Messages.Contains(text) Then Exit For
             Threading.Thread.Sleep(100)
         Next
         ProgramDomain.Check(Sub() Assert.Equal({text}, ProgramDomain.Messages.ToArray()))
@@ -69,16 +67,12 @@ Public Class UpdaterTests
         Dim frm = Application.OpenForms(0)
         Dim shown = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For i = 1 To 100
-            If CBool(shown.GetValue(frm)) Then Exit For
+            If CBool(shown.GetValue(frm)) Then
+                frm.BeginInvoke(New Action(AddressOf frm.Close))
+                Exit For
+            End If
             Threading.Thread.Sleep(100)
         Next
-        frm.BeginInvoke(New Action(AddressOf frm.Close))
-    End Sub
-
-    ' In the updater's domain: ends its UI thread.
-    Private Shared Sub StopUpdater()
-        Dim frm = Application.OpenForms(0)
-        frm.BeginInvoke(New Action(Sub() Threading.Thread.CurrentThread.Abort()))
     End Sub
 
     ' Starts an instance of the web stand-in on a free port serving the update folder, and writes the
@@ -143,8 +137,6 @@ Public Class UpdaterTests
             p.Kill()
         Next
         If server IsNot Nothing Then server.Kill()
-        ' An updater that has not ended (a failed test) is stopped, not left looping in the background.
-        If updater IsNot Nothing AndAlso Not updater.WaitForExit(0) Then updater.Run(AddressOf StopUpdater)
         Directory.Delete(work, True)
     End Sub
 End Class
