@@ -1,5 +1,6 @@
 ' Issue 15: a challan line on a product with a flexible offer opens FrmOffer from the challan's own
-' offer branch; the free product picked there comes back into the challan's grid. Setup rows carry
+' offer branch; the free product picked there comes back into the challan's grid. Issue 22: an offer
+' loaded into FrmModifyOffer, its parent and free products changed and saved. Setup rows carry
 ' the prefix 26.
 Imports POS_VelraTec
 
@@ -16,6 +17,23 @@ Public Class OfferTests
         Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2601,2,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'26PRD1','B26',2,'S',1)")
         Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2601,2,'Y','Y','Y','26PRD1','B26',2,'S',1,'26FRE1','F26',1,2,'Free Comb')")
     End Sub
+
+    ''' <summary>Offer 2602 to modify: 26PRD1 bought 2 gives one 26FRE1 of a flexible total of 2; a flexible
+    ''' 26PRD2 with a batch; the offer types the form's combos list.</summary>
+    Private Shared Sub SetUpModify()
+        SetUp()
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='26PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='26PRD2'; DELETE FROM M_OfferType WHERE OfferType LIKE '26%'; DELETE FROM M_NewOfferMaster WHERE UId=2602; DELETE FROM ChildProductRegistration WHERE UId=2602")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,IsFlexible,ProductType,ActiveStatus) VALUES('26PRD2','Issue26 Soap',40,35,1,'N','N','Y','P','Y')")
+        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('26PRD2','S26','26BC2',40,35,'Y')")
+        Db.Exec("INSERT INTO M_OfferType(ActiveStatus,IsFor,OfferId,OfferType,Prefix) VALUES('Y','D',2,'26 Flexible','F'),('Y','M',3,'26 No Stock','N'),('Y','O',4,'26 All','A')")
+        Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ProductOfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2602,2,1,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'26PRD1','B26',2,'S',1)")
+        Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ProductOfferId,ActiveStatus,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubBarcode,SubProdQty,TotalQty,TotalSubQty,Company,DP,BvApplied,TaxApplied,IsCardIssue,IsFlexible,IsSallable,IsDiscount,DiscPer,ProdType,Scheme) " &
+                "VALUES(2602,2,1,'Y','26PRD1','B26',2,'S',1,'26FRE1','F26','26BCF',1,1,2,'F',10,'N','Y','N','Y','Y','N',0,'P','Free Comb')")
+    End Sub
+
+    Private Shared Function Rows(sql As String) As String()
+        Return Db.Table(sql).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
+    End Function
 
     Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
@@ -78,6 +96,71 @@ Public Class OfferTests
                                              x.Close()
                                          Next
                                      End Sub)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub An_offer_loaded_into_Modify_Offer_takes_a_new_parent_and_a_new_free_quantity()
+        ProgramDomain.Pos.Run(AddressOf ModifyOffer)
+    End Sub
+
+    Private Shared Sub ModifyOffer()
+        ProgramDomain.Check(
+            Sub()
+                SetUpModify()
+                ' The offer list that opens the form names the offer in ModifyOfferUID.
+                ModifyOfferUID = 2602
+                Dim f = CType(OpenFromMenu("FrmModifyOffer"), FrmModifyOffer)
+                Try
+                    Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.GrdParentProd.Cell(1, 1).Text))
+                    Assert.Equal("26FRE1", ProgramDomain.Ui(Function() f.dtInward.Cell(1, 1).Text))
+                    ProgramDomain.Ui(Sub()
+                                         f.txtProdId.Focus()
+                                         f.txtProdId.Text = "26PRD2"
+                                         Raise(f.txtProdId, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     End Sub)
+                    ProgramDomain.Ui(Sub()
+                                         f.txtQty.Text = "3"
+                                         f.TxtTotalFreeQty.Text = "2"
+                                         f.BtnAdd.PerformClick()
+                                     End Sub)
+                    ProgramDomain.Ui(Sub() TypeEdit(f.dtInward, 1, 10, "2"))
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                    Assert.Equal("Offer Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                    Assert.Equal({"26PRD1|B26|2|1|2|S|1|N|A|Y", "26PRD2|S26|3|1|2|S|1|N|A|Y"},
+                                 Rows("SELECT ParentProdId,ParentBatchNo,ParentProdQty,ProductOfferId,OfferId,ParentType,MaxParent,MngStock,OfferFor,ActiveStatus FROM M_NewOfferMaster WHERE UId=2602 ORDER BY ParentProdId"))
+                    Dim scheme = "*Your Offer is 26PRD1-2,26PRD2-3 Pe 26FRE1-2 Free*"
+                    Assert.Equal({"26PRD1|B26|2|26FRE1|F26|26BCF|2|2|F|Y|Y|P|" & scheme, "26PRD2|S26|3|26FRE1|F26|26BCF|2|2|F|Y|Y|P|" & scheme},
+                                 Rows("SELECT ParentProdId,ParentBatchNo,ParentProdQty,SubProdId,SubBatchNo,SubBarcode,SubProdQty,TotalSubQty,Company,IsFlexible,ActiveStatus,ProdType,Scheme FROM ChildProductRegistration WHERE UId=2602 ORDER BY ParentProdId"))
+                Finally
+                    ProgramDomain.Ui(Sub() f.Close())
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Modify_Offer_refuses_to_add_a_parent_product_without_a_code()
+        ProgramDomain.Pos.Run(AddressOf AddBlankParent)
+    End Sub
+
+    Private Shared Sub AddBlankParent()
+        ProgramDomain.Check(
+            Sub()
+                SetUpModify()
+                ModifyOfferUID = 2602
+                Dim f = CType(OpenFromMenu("FrmModifyOffer"), FrmModifyOffer)
+                Try
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Ui(Sub()
+                                         f.txtQty.Text = "3"
+                                         f.BtnAdd.PerformClick()
+                                     End Sub)
+                    Assert.Equal("Please Enter Product Code!!!", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                    Assert.Equal({"26PRD1", "3"}, ProgramDomain.Ui(Function() {String.Join(",", Enumerable.Range(1, f.GrdParentProd.Rows - 1).Select(Function(r) f.GrdParentProd.Cell(r, 1).Text)), f.txtQty.Text}))
+                Finally
+                    ProgramDomain.Ui(Sub() f.Close())
                 End Try
             End Sub)
     End Sub
