@@ -1,4 +1,5 @@
-' The barcode master (issue 22): products of a CSV upload saved through USP_SaveMultiProduct.
+' The barcode master (issue 22): products of a CSV upload saved through USP_SaveMultiProduct; a
+' product's barcodes found by the MDI's search, changed, a batch added and saved.
 Imports POS_VelraTec
 
 Public Class BarcodeMasterTests
@@ -33,6 +34,45 @@ Public Class BarcodeMasterTests
                 Assert.Equal(1, b.Rows.Count)
                 Assert.Equal("H27B1", CStr(b.Rows(0)("BatchNo")).Trim())
                 Assert.Equal(80D, CDec(b.Rows(0)("PRate")))
+                ProgramDomain.Ui(Sub() f.Dispose())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_products_barcodes_are_found_changed_and_a_batch_added()
+        ProgramDomain.Pos.Run(AddressOf ChangeBarcodes)
+    End Sub
+
+    Private Shared Sub ChangeBarcodes()
+        ProgramDomain.Check(
+            Sub()
+                ' A product with one barcode, as the product master saves it.
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,MRP,DP,BatchNo) VALUES(@p0,@p1,'Y','G','P',120,100,@p2)", "H33P1", "H33 Barcode Oil", "H33B1")
+                Db.Exec("INSERT INTO M_BarcodeMaster(BId,GenerateBy,GenerateDate,SupplierCode,ProdId,BatchNo,BType,BarcodeType,BCode,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,Remarks,ActiveStatus,UserId,LastModified,DP1,Val1,Val2,CV,RP) " &
+                        "VALUES(3301,'WR','2026-01-01','0',@p0,@p1,'B','Barcode',3301001,@p2,'N','2026-01-01','2030-01-01',80,120,100,'','Y',1,'',0,5,7,6,0)", "H33P1", "H33B1", "H33BC1")
+                Dim main = Mdi()
+                ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+                ProgramDomain.Ui(Sub() main.BarcodeRegistrationToolStripMenuItem.PerformClick())
+                Dim f = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmBarcodeMaster)().First())
+                MasterTests.SearchAndLoad("ProductName", "H33 Barcode Oil")
+                Assert.Equal(2, ProgramDomain.Ui(Function() f.GridData.Rows))
+                Assert.Equal("H33BC1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 10).Text))
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.GridData.Cell(1, 5).Text = "130"
+                                     f.BtnAdd.PerformClick()
+                                     f.GridData.Cell(2, 19).Text = "H33B2"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Dim b = Db.Table("SELECT BatchNo, Barcode, MRP, Val1 FROM M_BarcodeMaster WHERE ProdId=@p0 ORDER BY BatchNo", "H33P1")
+                Assert.Equal(2, b.Rows.Count)
+                Assert.Equal("H33BC1", CStr(b.Rows(0)("Barcode")).Trim())
+                Assert.Equal(130D, CDec(b.Rows(0)("MRP")))
+                Assert.Equal("H33B2", CStr(b.Rows(1)("BatchNo")).Trim())
+                Assert.StartsWith("BRC", CStr(b.Rows(1)("Barcode")))
+                Assert.Equal(5D, CDec(b.Rows(1)("Val1")))
+                Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM M_BatchMaster WHERE ProdId=@p0 AND BatchNo=@p1", "H33P1", "H33B2")))
                 ProgramDomain.Ui(Sub() f.Dispose())
             End Sub)
     End Sub

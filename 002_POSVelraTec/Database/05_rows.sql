@@ -134,3 +134,10 @@ INSERT INTO M_GSTRegTypeMaster(Prefix,RegType,ActiveStatus) VALUES('R','Regular'
 INSERT INTO M_GSTRegTypeMaster(Prefix,RegType,ActiveStatus) VALUES('C','Composition','Y')
 INSERT INTO M_GSTRegTypeMaster(Prefix,RegType,ActiveStatus) VALUES('U','Unregistered','Y')
 GO
+
+-- barcode master: its search types (the MDI lists M_BarcodeMaster's rows; the list report reads
+-- Barcode and BCode as d.Barcode and d.BCode).
+INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Product Name','ProductName','S',0,'FrmBarcodeMaster','Y')
+INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode','Barcode','S',0,'FrmBarcodeMaster','Y')
+INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode No.','BCode','N',0,'FrmBarcodeMaster','Y')
+GO

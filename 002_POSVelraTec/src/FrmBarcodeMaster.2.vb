@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+
 Partial Public Class FrmBarcodeMaster
     Inherits DevComponents.DotNetBar.Office2007Form
 
@@ -48,5 +50,64 @@ Partial Public Class FrmBarcodeMaster
         Next
         Return True
     End Function
+
+    ''' <summary>
+    ''' The loaded product's barcode rows written back. A row whose cells differ from their copies
+    ''' 16 columns to the right is updated in M_BarcodeMaster (found by its product and its loaded
+    ''' barcode and batch) and its batch in M_BatchMaster; a row added with Add (nothing loaded) is
+    ''' inserted as a new batch/barcode of the product under the next BID and, when none is typed,
+    ''' the next barcode number and its "BRC" barcode, as the product master gives them. Mstr_DS,
+    ''' which the MDI's search reads, follows.
+    ''' </summary>
+    Private Sub Save_BarcodeData()
+        Dim IsNewRw As Boolean, IsChngd As Boolean, Sno As Integer = 0, Flds As String = "", Vals As String = "", Cond As String, C As Integer
+        Try
+            For SI As Integer = 1 To GridData.Rows - 1
+                IsNewRw = Trim(GridData.Cell(SI, GrdClm_Barcode + GrdClm_Org).Text & GridData.Cell(SI, GrdClm_BatchNo + GrdClm_Org).Text) = ""
+                IsChngd = False
+                For C = 2 To GrdClm_RP
+                    If Trim(GridData.Cell(SI, C).Text) <> Trim(GridData.Cell(SI, C + GrdClm_Org).Text) Then IsChngd = True
+                Next
+                If Trim(GridData.Cell(SI, 2).Text) = "" Or IsChngd = False Then Continue For
+                If IsNewRw Then
+                    GridData.Cell(SI, GrdClm_BID).Text = GenerateMaxCode(Tbl_BarcodeMstr, "BID", 1)
+                    If Trim(GridData.Cell(SI, GrdClm_BCode).Text) = "" Then GridData.Cell(SI, GrdClm_BCode).Text = GenerateMaxCode(Tbl_BarcodeMstr, "BCode", 1000001)
+                    If Trim(GridData.Cell(SI, GrdClm_Barcode).Text) = "" Then GridData.Cell(SI, GrdClm_Barcode).Text = "BRC" & Trim(GridData.Cell(SI, GrdClm_BCode).Text)
+                    Sql = "INSERT INTO M_BarcodeMaster(BId,GenerateBy,GenerateDate,SupplierCode,ProdId,BatchNo,BType,BarcodeType,BCode,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,DP1,Remarks,ActiveStatus,UserId,Val1,Val2,CV,RP) " & _
+                          "VALUES(@BID,@GenerateBy,GETDATE(),'0',@ProdId,@BatchNo,@BType,@BarcodeType,@BCode,@Barcode,@IsExpired,@MfgDate,@ExpDate,@PRate,@MRP,@DP,@DP1,@Remarks,@ActiveStatus,@UserId,@BV,@PV,@CV,@RP);" & _
+                          "INSERT INTO M_BatchMaster(BatchNo,ProdId) VALUES(@BatchNo,@ProdId)"
+                Else
+                    Sql = "UPDATE M_BarcodeMaster SET BatchNo=@BatchNo,BType=@BType,BarcodeType=@BarcodeType,BCode=@BCode,Barcode=@Barcode,IsExpired=@IsExpired,MfgDate=@MfgDate,ExpDate=@ExpDate,PRate=@PRate,MRP=@MRP,DP=@DP,DP1=@DP1," & _
+                          "Remarks=@Remarks,ActiveStatus=@ActiveStatus,UserId=@UserId,Val1=@BV,Val2=@PV,CV=@CV,RP=@RP WHERE ProdId=@ProdId AND Barcode=@OrgBarcode AND BatchNo=@OrgBatchNo;" & _
+                          "UPDATE M_BatchMaster SET BatchNo=@BatchNo WHERE ProdId=@ProdId AND BatchNo=@OrgBatchNo"
+                End If
+                ' Each column goes in under its header's name, to the command and to Mstr_DS alike.
+                Dim Cmd As New SqlCommand(Sql, Cnn)
+                For C = 2 To GrdClm_RP
+                    Cmd.Parameters.AddWithValue("@" & GridData.Cell(0, C).Text, If(Trim(GridData.Cell(SI, C).Text) = "", DBNull.Value, Trim(GridData.Cell(SI, C).Text)))
+                    Flds = IIf(C = 2, "", Flds & ";") & GridData.Cell(0, C).Text
+                    Vals = IIf(C = 2, "", Vals & ";") & Trim(GridData.Cell(SI, C).Text)
+                Next
+                Cmd.Parameters.AddWithValue("@GenerateBy", Trim(SoldBy))
+                Cmd.Parameters.AddWithValue("@UserId", Val(UserId))
+                Cmd.Parameters.AddWithValue("@OrgBarcode", Trim(GridData.Cell(SI, GrdClm_Barcode + GrdClm_Org).Text))
+                Cmd.Parameters.AddWithValue("@OrgBatchNo", Trim(GridData.Cell(SI, GrdClm_BatchNo + GrdClm_Org).Text))
+                If Cnn.State <> ConnectionState.Open Then Cnn.Open()
+                Cmd.ExecuteNonQuery()
+                Cond = "ProdId='" & Replace(Trim(GridData.Cell(SI, 2).Text), "'", "''") & "' And Barcode='" & Replace(Trim(GridData.Cell(SI, GrdClm_Barcode + GrdClm_Org).Text), "'", "''") & _
+                       "' And BatchNo='" & Replace(Trim(GridData.Cell(SI, GrdClm_BatchNo + GrdClm_Org).Text), "'", "''") & "'"
+                Upd_Ins_RcrdInMstr_DS(Flds, Vals, IsNewRw, Cond, Mstr_DS, Tbl_BarcodeMstr)
+                Sno += 1
+            Next
+            If Sno = 0 Then
+                MsgBox("No Detail Found.", MsgBoxStyle.Exclamation, "Blank!!!")
+                Exit Sub
+            End If
+            MsgBox(Msg_Mdf_Str, MsgBoxStyle.Information, Msg_Mdf_Captn)
+            Call Reset_Form(True)
+        Catch ex As Exception
+            MsgBox("SvRcrd: " & ex.Message & vbNewLine & Msg_Nt_Mdf_Str, MsgBoxStyle.Critical, Msg_Err_Captn)
+        End Try
+    End Sub
 
 End Class

@@ -11,6 +11,8 @@ Partial Class FrmBarcodeMaster
         MyBase.Dispose(disposing)
     End Sub
 
+    Friend WithEvents PnlBorder As System.Windows.Forms.Panel
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
@@ -31,17 +33,21 @@ Partial Class FrmBarcodeMaster
         Me.LLBExpCSV = New System.Windows.Forms.LinkLabel()
         Me.ChkUploadBatch = New System.Windows.Forms.CheckBox()
         Me.ChkUploadProduct = New System.Windows.Forms.CheckBox()
+        Me.PnlBorder = New System.Windows.Forms.Panel()
+        Me.PnlBorder.SuspendLayout()
         Me.SuspendLayout()
-        Me.Controls.Add(Me.BtnSave)
-        Me.Controls.Add(Me.GridData)
-        Me.Controls.Add(Me.BtnAdd)
-        Me.Controls.Add(Me.TxtProdName)
-        Me.Controls.Add(Me.BtnClear)
-        Me.Controls.Add(Me.BtnEditBatch)
-        Me.Controls.Add(Me.LLBImpCSV)
-        Me.Controls.Add(Me.LLBExpCSV)
-        Me.Controls.Add(Me.ChkUploadBatch)
-        Me.Controls.Add(Me.ChkUploadProduct)
+        ' The MDI's search looks for the text boxes and the grid inside a panel: the product name
+        ' comes before the grid, so that it is locked while a product's barcodes are loaded.
+        Me.PnlBorder.Controls.Add(Me.BtnSave)
+        Me.PnlBorder.Controls.Add(Me.TxtProdName)
+        Me.PnlBorder.Controls.Add(Me.GridData)
+        Me.PnlBorder.Controls.Add(Me.BtnAdd)
+        Me.PnlBorder.Controls.Add(Me.BtnClear)
+        Me.PnlBorder.Controls.Add(Me.BtnEditBatch)
+        Me.PnlBorder.Controls.Add(Me.LLBImpCSV)
+        Me.PnlBorder.Controls.Add(Me.LLBExpCSV)
+        Me.PnlBorder.Controls.Add(Me.ChkUploadBatch)
+        Me.PnlBorder.Controls.Add(Me.ChkUploadProduct)
         '
         'BtnSave
         '
@@ -94,6 +100,7 @@ Partial Class FrmBarcodeMaster
         Me.TxtProdName.Name = "TxtProdName"
         Me.TxtProdName.SecurityCode = Nothing
         Me.TxtProdName.Size = New System.Drawing.Size(400, 22)
+        Me.TxtProdName.Tag = "ProductName"
         Me.TxtProdName.TabIndex = 20003
         '
         'BtnClear
@@ -160,6 +167,12 @@ Partial Class FrmBarcodeMaster
         Me.ChkUploadProduct.Text = "Upload Product"
         Me.ChkUploadProduct.UseVisualStyleBackColor = True
         '
+        'PnlBorder
+        '
+        Me.PnlBorder.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PnlBorder.Name = "PnlBorder"
+        Me.PnlBorder.TabIndex = 0
+        '
         'FrmBarcodeMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
@@ -172,6 +185,9 @@ Partial Class FrmBarcodeMaster
         Me.Name = "FrmBarcodeMaster"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Barcode Registration"
+        Me.Controls.Add(Me.PnlBorder)
+        Me.PnlBorder.ResumeLayout(False)
+        Me.PnlBorder.PerformLayout()
         Me.ResumeLayout(False)
     End Sub
 

@@ -21,6 +21,12 @@ Partial Public Class FrmBarcodeMaster
     Const GrdClm_CV As Integer = 21
     Const GrdClm_PV As Integer = 22
     Const GrdClm_RP As Integer = 23
+    Const GrdClm_BCode As Integer = 9
+    Const GrdClm_Barcode As Integer = 10
+    Const GrdClm_BID As Integer = 17
+    Const GrdClm_BatchNo As Integer = 19
+    ' A loaded cell's value is kept this many columns to its right.
+    Const GrdClm_Org As Integer = 16
 
     Private Sub Upload_ProductData()
         Dim VdName As String
