@@ -14,5 +14,7 @@ cd out
 if [ -n "$DISPLAY" ]; then
   exec mono POS_VelraTec_AutoDownload.exe
 else
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash -c "openbox >/dev/null 2>&1 & mono POS_VelraTec_AutoDownload.exe"
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash -c "openbox >/dev/null 2>&1 & mono POS_VelraTec_AutoDownload.exe
+    # the display stays while the POS the updater started runs
+    while pgrep -f 'mono.*[P]OS_VelraTec[.]exe' >/dev/null; do sleep 1; done"
 fi
