@@ -169,6 +169,101 @@ Public Class MasterTests
         ProgramDomain.Ui(Sub() f.Close())
     End Sub
 
+    <Fact>
+    Public Sub A_products_tax_saved_is_found_by_the_search_and_its_rate_modified()
+        ProgramDomain.Pos.Run(AddressOf TaxRoundTrip)
+    End Sub
+
+    ''' <summary>A product without tax rows (inserted here, loaded as at login): its tax of the
+    ''' company's state saved through the tax master, found by F3 and its VAT changed.</summary>
+    Private Shared Sub TaxRoundTrip()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,ItemType,ProductType,ActiveStatus) VALUES(@p0,@p1,50,40,'P','P','Y')", "31TX1", "I31 Tax Soap")
+                Mdi()
+                ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+                Dim f = OpenStatic(Function(m) m.TaxMasterToolStripMenuItem, "FrmTaxMaster")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     Ctl(Of ComboBox)(f, "CmbProduct").SelectedValue = "31TX1"
+                                     Ctl(Of TextBox)(f, "TxtVatTax").Text = "5"
+                                     Ctl(Of Button)(f, "BtnSave").PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal(5D, CDec(Db.Scalar("SELECT VatTax FROM M_TaxMaster WHERE ProdCode=@p0 AND StateCode=@p1", "31TX1", CompStateCode)))
+
+                SearchAndLoad("ProductName", "I31 Tax Soap")
+                ' Saving emptied the boxes: the rate shown again is the row the search loaded.
+                Assert.Equal(5.0, ProgramDomain.Ui(Function() Val(Ctl(Of TextBox)(f, "TxtVatTax").Text)))
+                Assert.Equal("31TX1", ProgramDomain.Ui(Function() CStr(Ctl(Of ComboBox)(f, "CmbProduct").SelectedValue)))
+                Assert.Equal("&Modify", ProgramDomain.Ui(Function() Ctl(Of Button)(f, "BtnSave").Text))
+                before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     Ctl(Of TextBox)(f, "TxtVatTax").Text = "12"
+                                     Ctl(Of Button)(f, "BtnSave").PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Dim rows = Db.Table("SELECT VatTax FROM M_TaxMaster WHERE ProdCode=@p0", "31TX1")
+                Assert.Equal(1, rows.Rows.Count)
+                Assert.Equal(12D, CDec(rows.Rows(0)(0)))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_users_permissions_saved_are_found_by_the_search_and_replaced()
+        ProgramDomain.Pos.Run(AddressOf PermissionRoundTrip)
+    End Sub
+
+    ''' <summary>The menu ids of the user's active permission rows, e.g. "1,3".</summary>
+    Private Shared Function Allowed(user As Integer) As String
+        Return String.Join(",", Db.Table("SELECT MenuId FROM Inv_M_UserPermissionMaster WHERE UserId=@p0 AND ActiveStatus='Y' ORDER BY MenuId", user).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Function
+
+    ''' <summary>The permission grid's lines (column 2 the MenuId) ticked in column 1: the ids given, or
+    ''' with none given the ids ticked now.</summary>
+    Private Shared Function Tick(f As Form, ParamArray ids() As Integer) As String
+        Dim g = Ctl(Of FlexCell.Grid)(f, "GridMenu")
+        Dim now As New List(Of Integer)
+        For r = 1 To g.Rows - 1
+            If ids.Length > 0 Then g.Cell(r, 1).Text = If(ids.Contains(CInt(g.Cell(r, 2).Text)), "1", "0")
+            If g.Cell(r, 1).Text = "1" Then now.Add(CInt(g.Cell(r, 2).Text))
+        Next
+        Return String.Join(",", now.OrderBy(Function(i) i))
+    End Function
+
+    ''' <summary>A new cashier's items ticked and saved, the cashier found again by F3 and his ticks
+    ''' changed: his permission rows are replaced.</summary>
+    Private Shared Sub PermissionRoundTrip()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("INSERT INTO Inv_M_UserMaster(UserId,UserName,Passw,GroupID,BranchCode,IsAdmin,LoginStatus,ActiveStatus) VALUES(3101,@p0,'pw31',0,'WR','N','N','Y')", "I31 Cashier")
+                Mdi()
+                ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+                Dim f = OpenStatic(Function(m) m.PermissionToolStripMenuItem, "FrmUserPermissionMaster")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     Ctl(Of ComboBox)(f, "CmbUser").SelectedValue = 3101
+                                     Tick(f, 1, 3)
+                                     Ctl(Of Button)(f, "BtnSave").PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal("1,3", Allowed(3101))
+
+                ProgramDomain.Ui(Sub() Ctl(Of ComboBox)(f, "CmbUser").SelectedValue = 1)
+                SearchAndLoad("UserName", "I31 Cashier")
+                Assert.Equal("1,3", ProgramDomain.Ui(Function() Tick(f)))
+                before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     Tick(f, 3, 7)
+                                     Ctl(Of Button)(f, "BtnSave").PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal("3,7", Allowed(3101))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
     Public Shared ReadOnly Property Checked As IEnumerable(Of Object())
         Get
             Return {New Object() {"FrmPartyMaster", "Please Enter Party Name."}, New Object() {"FrmProductMaster", "Please Enter Product Name."}}
