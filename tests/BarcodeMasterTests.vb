@@ -34,6 +34,11 @@ Public Class BarcodeMasterTests
                 Assert.Equal(1, b.Rows.Count)
                 Assert.Equal("H27B1", CStr(b.Rows(0)("BatchNo")).Trim())
                 Assert.Equal(80D, CDec(b.Rows(0)("PRate")))
+                ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
+                before = ProgramDomain.Messages.Count
+                MasterTests.SearchAndLoad("ProductName", "H27 Upload Soap")
+                Assert.Equal("", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal(2, ProgramDomain.Ui(Function() f.GridData.Rows))
                 ProgramDomain.Ui(Sub() f.Dispose())
             End Sub)
     End Sub

@@ -264,12 +264,12 @@ CREATE TABLE TempTaxMaster (
 GO
 
 CREATE TABLE M_BarcodeMaster (
-    AId int IDENTITY(1,1), BId int, GenerateBy varchar(20), GenerateDate datetime, SupplierCode varchar(30),
-    ProdId varchar(20), BatchNo varchar(50), BType varchar(20), BarcodeType varchar(20), BCode int,
+    AId int IDENTITY(1,1), BId int DEFAULT 0, GenerateBy varchar(20), GenerateDate datetime, SupplierCode varchar(30),
+    ProdId varchar(20), BatchNo varchar(50), BType varchar(20) DEFAULT '', BarcodeType varchar(20) DEFAULT '', BCode int DEFAULT 0,
     Barcode varchar(30), IsExpired char(1), MfgDate datetime, ExpDate datetime, PRate numeric(18,2),
     MRP numeric(18,2), DP numeric(18,2), Remarks varchar(500) DEFAULT '', ActiveStatus char(1) DEFAULT 'Y',
-    UserId int, LastModified varchar(max) DEFAULT '', DP1 numeric(18,2), Val1 numeric(18,2),
-    Val2 numeric(18,2), CV numeric(18,2), RP numeric(18,2)
+    UserId int, LastModified varchar(max) DEFAULT '', DP1 numeric(18,2) DEFAULT 0, Val1 numeric(18,2) DEFAULT 0,
+    Val2 numeric(18,2) DEFAULT 0, CV numeric(18,2) DEFAULT 0, RP numeric(18,2) DEFAULT 0
 )
 GO
 
