@@ -17,8 +17,9 @@ Partial Public Class FrmProductMaster
         PicProduct.BackgroundImageLayout = ImageLayout.None
     End Sub
     Private Sub TxtProdCode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtProdCode.TextChanged
-        ' The image is loaded only for a saved product, never in new-product mode.
-        If Trim(TxtProdCode.Text) <> "" And BtnSave.Text <> "&Save " Then
+        ' The image is loaded only for a saved product, never in new-product mode; the MDI's search
+        ' fills the code before it turns the caption into "&Modify".
+        If Trim(TxtProdCode.Text) <> "" And (BtnSave.Text <> "&Save " Or IsModify_ActiveForm) Then
             Try
                 Get_Img()
             Catch ex As Exception

@@ -188,7 +188,7 @@ Partial Public Class FrmProductMaster
                     FlInf_L1_Img = New System.IO.FileInfo(FlNm)
 
                     FlSm_L1_Img = FlInf_L1_Img.OpenRead
-                    ReDim ByteDataImg_L1(CInt(FlSm_L1_Img.Length))
+                    ReDim ByteDataImg_L1(CInt(FlSm_L1_Img.Length) - 1)
 
                     FlSm_L1_Img.Read(ByteDataImg_L1, 0, CInt(FlInf_L1_Img.Length))
                     Img_Up_CC.Parameters.Add("@ProdImg", SqlDbType.Image).Value = ByteDataImg_L1

@@ -1,0 +1,127 @@
+' The product and party masters (issue 22) beyond their round trips in MasterTests: a product's
+' picture, its PV written into all its batches, and a party's member ID. Its rows carry H34 or 34.
+Imports POS_VelraTec
+
+Public Class ProductPartyTests
+
+    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    <Fact>
+    Public Sub A_products_picture_is_saved_and_shown_when_the_product_is_loaded()
+        ProgramDomain.Pos.Run(AddressOf ProductPicture)
+    End Sub
+
+    ''' <summary>"Upload Image", the JPG picked in the file dialog, Save: ProdImg holds the file; the
+    ''' F3 search loads the product with its picture.</summary>
+    Private Shared Sub ProductPicture()
+        ProgramDomain.Check(
+            Sub()
+                Dim jpg = IO.Path.Combine(IO.Path.GetTempPath(), "h34_" & Guid.NewGuid().ToString("N") & ".jpg")
+                Using bmp As New Bitmap(4, 4)
+                    bmp.Save(jpg, Imaging.ImageFormat.Jpeg)
+                End Using
+                Dim m = MasterTests.Masters("FrmProductMaster")
+                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+                ProgramDomain.Ui(Sub() m.Fill(f))
+                f.BeginInvoke(New Action(Sub() Raise(f.LblImageUpload, "OnClick", EventArgs.Empty)))
+                Dim dialog As Form = Nothing
+                For i = 1 To 100
+                    Threading.Thread.Sleep(100)
+                    dialog = CType(f.Invoke(New Func(Of Form)(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(
+                        Function(x) x.Visible AndAlso AllControls(x).OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Open")))), Form)
+                    If dialog IsNot Nothing Then Exit For
+                Next
+                Assert.NotNull(dialog)
+                f.Invoke(New Action(Sub()
+                                        AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = jpg
+                                        Raise(AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open"), "OnClick", EventArgs.Empty)
+                                    End Sub))
+                ProgramDomain.Settle(1000)
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.TxtProdName.Text = "H34 Picture Soap"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal(IO.File.ReadAllBytes(jpg), CType(Db.Scalar("SELECT ProdImg FROM M_ProductMaster WHERE ProductName=@p0", "H34 Picture Soap"), Byte()))
+                Assert.Null(ProgramDomain.Ui(Function() f.PicProduct.Image))
+                MasterTests.SearchAndLoad("ProductName", "H34 Picture Soap")
+                Assert.Equal(4, ProgramDomain.Ui(Function() f.PicProduct.Image.Width))
+                IO.File.Delete(jpg)
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Update_PV_writes_the_PV_into_all_batches_of_the_product()
+        ProgramDomain.Pos.Run(AddressOf UpdatePV)
+    End Sub
+
+    ''' <summary>A product saved by the form and given a second batch, loaded by the search; a new PV
+    ''' and "Update PV".</summary>
+    Private Shared Sub UpdatePV()
+        ProgramDomain.Check(
+            Sub()
+                Dim m = MasterTests.Masters("FrmProductMaster")
+                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+                ProgramDomain.Ui(Sub() m.Fill(f))
+                ProgramDomain.Ui(Sub()
+                                     f.TxtProdName.Text = "H34 PV Oil"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Dim code = CStr(Db.Scalar("SELECT ProdId FROM M_ProductMaster WHERE ProductName=@p0", "H34 PV Oil"))
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,Val2,ActiveStatus) VALUES(@p0,'H34B2','H34BC2',120,100,5,'Y')", code)
+                MasterTests.SearchAndLoad("ProductName", "H34 PV Oil")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.TxtPV.Text = "9"
+                                     f.BtnUpdatePV.PerformClick()
+                                 End Sub)
+                Assert.Equal("PV Updated Against All Batches of " & code & ".", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal({9D, 9D}, Db.Table("SELECT Val2 FROM M_BarcodeMaster WHERE ProdId=@p0", code).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_members_ID_fills_the_partys_form_number_and_an_unknown_ID_is_cleared()
+        ProgramDomain.Pos.Run(AddressOf MemberId)
+    End Sub
+
+    ''' <summary>An unknown ID is refused and emptied; a member's ID brings its form number, saved
+    ''' with the party.</summary>
+    Private Shared Sub MemberId()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("DELETE FROM MstDist WHERE IDNo='34M1'")
+                Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('34M1',3401,'Y','H34 Member','x','1','Lane 34','Mumbai','9000000034',0)")
+                Dim m = MasterTests.Masters("FrmPartyMaster")
+                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmPartyMaster"), FrmPartyMaster)
+                ProgramDomain.Ui(Sub() m.Fill(f))
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.TxtIdNo.Focus()
+                                     f.TxtIdNo.Text = "34NONE"
+                                     f.TxtName.Focus()
+                                 End Sub)
+                Assert.Equal("Id Not Found!!!", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal("", ProgramDomain.Ui(Function() f.TxtIdNo.Text))
+                ProgramDomain.Ui(Sub()
+                                     f.TxtIdNo.Focus()
+                                     f.TxtIdNo.Text = "34M1"
+                                     f.TxtName.Focus()
+                                     f.TxtName.Text = "H34 Member Party"
+                                 End Sub)
+                Assert.Equal("3401", ProgramDomain.Ui(Function() f.TxtIDsFormNo.Text))
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Equal("3401", CStr(Db.Scalar("SELECT PartyFormNo FROM M_LedgerMaster WHERE PartyName=@p0", "H34 Member Party")).Trim())
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+End Class
