@@ -37,11 +37,6 @@ Public Class CustomerBillTests
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
-    ''' <summary>Raises a control's own event (OnKeyDown, OnLostFocus...) as the user's key or move does.</summary>
-    Private Shared Sub Raise(ctl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {e})
-    End Sub
-
     ''' <summary>Scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
     Private Shared Sub AddLine(bill As FrmCustomerBill, barcode As String, qty As Integer)
         ProgramDomain.Ui(Sub()

@@ -11,7 +11,7 @@ Public Class MainWindowEscTests
 
     ''' <summary>Presses Esc on the main window, whose own KeyDown handler (KeyPreview) takes it.</summary>
     Private Shared Sub PressEsc(main As FrmMDINew)
-        ProgramDomain.Ui(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, New Object() {New KeyEventArgs(Keys.Escape)}))
+        ProgramDomain.Ui(Sub() Raise(main, "OnKeyDown", New KeyEventArgs(Keys.Escape)))
     End Sub
 
     Private Shared Sub EscClosesTheChildThenAsksToExitBody()

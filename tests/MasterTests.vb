@@ -116,15 +116,11 @@ Public Class MasterTests
         Return ProgramDomain.Ui(Function() main.MdiChildren.First(Function(f) f.Name = formName))
     End Function
 
-    Private Shared Sub Key(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {New KeyEventArgs(k)})
-    End Sub
-
     ''' <summary>F3 on the main window, the search type whose field is col, the value typed, Go, and
     ''' Enter on the grid's first row: the row is loaded into the active form.</summary>
     Friend Shared Sub SearchAndLoad(col As String, value As String)
         Dim main = Mdi()
-        ProgramDomain.Ui(Sub() Key(main, Keys.F3))
+        ProgramDomain.Ui(Sub() Raise(main, "OnKeyDown", New KeyEventArgs(Keys.F3)))
         ProgramDomain.Ui(Sub()
                              Dim c = main.CmbSearchType
                              For i = 0 To c.Items.Count - 1
@@ -138,7 +134,7 @@ Public Class MasterTests
         ' The user clicks the row's shown cell.
         ProgramDomain.Ui(Sub()
                              main.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
-                             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.GridData, New Object() {EventArgs.Empty})
+                             Raise(main.GridData, "OnClick", EventArgs.Empty)
                          End Sub)
     End Sub
 
@@ -305,10 +301,6 @@ Public Class MasterTests
         ProgramDomain.Pos.Run(AddressOf ExportList)
     End Sub
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     ''' <summary>The Excel label of the main window with the state master active: the save dialog
     ''' gets a file name and Save; the file written holds the states of the table.</summary>
     Private Shared Sub ExportList()
@@ -317,21 +309,8 @@ Public Class MasterTests
                 Dim main = Mdi()
                 Dim f = OpenStatic(Masters("FrmStateMaster").Item, "FrmStateMaster")
                 Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "i22_states_" & Guid.NewGuid().ToString("N"))
-                main.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.LblExcel, New Object() {EventArgs.Empty})))
-                Dim dialog As Form = Nothing
-                For i = 1 To 100
-                    Threading.Thread.Sleep(100)
-                    ' Mono's file dialog keeps its window in the dialog's field "form".
-                    dialog = CType(GetType(FileDialog).GetField("form", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main.SaveFileDilog), Form)
-                    If dialog IsNot Nothing AndAlso CBool(main.Invoke(New Func(Of Boolean)(Function() dialog.Visible))) Then Exit For
-                Next
-                Assert.NotNull(dialog)
-                main.Invoke(New Action(Sub()
-                                           Dim name = AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                                           name.Text = path & ".xls"
-                                           Dim save = AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save")
-                                           GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(save, New Object() {EventArgs.Empty})
-                                       End Sub))
+                AnswerFileDialog(path & ".xls")
+                ProgramDomain.Ui(Sub() Raise(main.LblExcel, "OnClick", EventArgs.Empty))
                 ProgramDomain.Settle(2000)
                 Dim written = IO.Directory.GetFiles(IO.Path.GetDirectoryName(path), IO.Path.GetFileName(path) & "*")
                 Assert.True(written.Length = 1, String.Join("|", ProgramDomain.Messages))

@@ -35,10 +35,6 @@ Public Class OfferTests
         Return Db.Table(sql).Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
-    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
-    End Sub
-
     ''' <summary>Types text into a grid cell and presses Enter there.</summary>
     Private Shared Sub TypeCell(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
         grid.Cell(row, 0).SetFocus()

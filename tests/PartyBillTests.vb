@@ -46,11 +46,6 @@ Public Class PartyBillTests
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
-    ''' <summary>Raises a control's own event (OnKeyDown, OnLostFocus...) as the user's key or move does.</summary>
-    Friend Shared Sub Raise(ctl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {e})
-    End Sub
-
     ''' <summary>Types the party's name, clicks its row in the main window's search grid and leaves the box.</summary>
     Private Shared Sub PickParty(bill As FrmPartyBill, name As String)
         Dim main = Mdi()

@@ -29,6 +29,35 @@ Public Module PosSession
         Return main
     End Function
 
+    ''' <summary>Raises a control's own event (OnClick, OnKeyDown, OnLostFocus...) as the user's click, key or move does.</summary>
+    Public Sub Raise(c As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
+    ''' <summary>Answers the next file dialog the program opens (open or save) with this file name, as a user types it and clicks the dialog's button.</summary>
+    Public Sub AnswerFileDialog(path As String)
+        Dim main = Application.OpenForms(0)
+        Dim t As New Threading.Thread(
+            Sub()
+                For i = 1 To 300
+                    Threading.Thread.Sleep(100)
+                    Dim dlg As Form = Nothing
+                    main.Invoke(New Action(Sub() dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)))
+                    If dlg Is Nothing Then Continue For
+                    dlg.BeginInvoke(New Action(
+                        Sub()
+                            Dim owner = GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm").GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg)
+                            Dim fld = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(owner)
+                            CType(fld("fileNameComboBox"), ComboBox).Text = path
+                            Raise(CType(fld("openSaveButton"), Button), "OnClick", EventArgs.Empty)
+                        End Sub))
+                    Return
+                Next
+            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
     ''' <summary>The database menu's items: their Tag is the form they open.</summary>
     Public Function MenuItems(main As FrmMDINew) As List(Of ToolStripMenuItem)
         Return ProgramDomain.Ui(Function() main.MenuStrip_Menu.Items.OfType(Of ToolStripMenuItem)().

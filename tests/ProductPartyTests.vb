@@ -4,14 +4,6 @@ Imports POS_VelraTec
 
 Public Class ProductPartyTests
 
-    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
-    End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     <Fact>
     Public Sub A_products_picture_is_saved_and_shown_when_the_product_is_loaded()
         ProgramDomain.Pos.Run(AddressOf ProductPicture)
@@ -29,19 +21,8 @@ Public Class ProductPartyTests
                 Dim m = MasterTests.Masters("FrmProductMaster")
                 Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
                 ProgramDomain.Ui(Sub() m.Fill(f))
-                f.BeginInvoke(New Action(Sub() Raise(f.LblImageUpload, "OnClick", EventArgs.Empty)))
-                Dim dialog As Form = Nothing
-                For i = 1 To 100
-                    Threading.Thread.Sleep(100)
-                    dialog = CType(f.Invoke(New Func(Of Form)(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(
-                        Function(x) x.Visible AndAlso AllControls(x).OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Open")))), Form)
-                    If dialog IsNot Nothing Then Exit For
-                Next
-                Assert.NotNull(dialog)
-                f.Invoke(New Action(Sub()
-                                        AllControls(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = jpg
-                                        Raise(AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open"), "OnClick", EventArgs.Empty)
-                                    End Sub))
+                AnswerFileDialog(jpg)
+                ProgramDomain.Ui(Sub() Raise(f.LblImageUpload, "OnClick", EventArgs.Empty))
                 ProgramDomain.Settle(1000)
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub()

@@ -16,10 +16,6 @@ Public Class PurchaseOrderTests
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
-    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
-    End Sub
-
     ''' <summary>Ticks a CheckBox cell with the space bar, as a user does.</summary>
     Private Shared Sub Tick(grid As FlexCell.Grid, row As Integer, col As Integer)
         grid.Cell(row, 0).SetFocus()

@@ -20,11 +20,6 @@ Public Class RepurchaseBillTests
         Next
     End Sub
 
-    ' In the program's domain: an event the form joined, raised as the control raises it.
-    Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ' A control of the form by its name (both bill forms name theirs alike).
     Private Shared Function C(f As Form, name As String) As Object
         Return f.Controls.Find(name, True)(0)

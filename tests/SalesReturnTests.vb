@@ -14,10 +14,6 @@ Public Class SalesReturnTests
         Db.Exec("INSERT INTO TrnBillData(FSessId,UserBillNo,BillNo,BillDate,SoldBy,FCode,PartyName,ProductId,ProductName,BatchNo,Barcode,Qty,MRP,DP,Rate,BV,RP,Tax,TaxType,IsKit,ProdType,OfferUID) VALUES(1,'23INV1','23INV1',GETDATE(),'WR','23P1','Issue23 Stockist','23PRD1','Issue23 Soap','B23','23BC1',5,60,50,50,0,0,0,'V','N','P',0)")
     End Sub
 
-    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
-    End Sub
-
     ''' <summary>Types text into a grid cell through the grid's editor; moving on commits it (CellChange).</summary>
     Private Shared Sub TypeEdit(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
         grid.Cell(row, 0).SetFocus()

@@ -13,11 +13,6 @@ Public Class StockJobTests
         Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Issue20 Stockist',3,1,'Market Road','9000000020','Y')")
     End Sub
 
-    ''' <summary>Raises a control's own key or focus handler, as the user's key or leaving the box would.</summary>
-    Private Shared Sub Raise(ctrl As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, New Object() {e})
-    End Sub
-
     Private Shared Sub Enter(ctrl As Control)
         Raise(ctrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub

@@ -10,7 +10,7 @@ Public Class TextBoxTests
 
     Private Shared Function Typed(box As NewTexBoxControl.DORDETIXTextBox, key As Char) As Boolean
         Dim e As New KeyPressEventArgs(key)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {e})
+        Raise(box, "OnKeyPress", e)
         If Not e.Handled Then box.AppendText(key)
         Return Not e.Handled
     End Function
@@ -68,7 +68,7 @@ Public Class TextBoxTests
     End Sub
 
     Private Shared Sub PressEnter(box As Control)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyEventArgs(Keys.Enter)})
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     <Fact>

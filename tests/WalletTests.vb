@@ -4,11 +4,6 @@ Imports POS_VelraTec
 
 Public Class WalletTests
 
-    ' Raises a control's Click as a user's click does (labels can't PerformClick).
-    Friend Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
-    End Sub
-
     Private Shared Function LastMessage() As String
         SyncLock ProgramDomain.Messages
             Return ProgramDomain.Messages.LastOrDefault()
@@ -24,11 +19,11 @@ Public Class WalletTests
         ProgramDomain.Check(
             Sub()
                 Dim main = Mdi()
-                ProgramDomain.Ui(Sub() Click(main.LblWalletBalance))
+                ProgramDomain.Ui(Sub() Raise(main.LblWalletBalance, "OnClick", EventArgs.Empty))
                 Dim before = ProgramDomain.Ui(Function() Val(main.LblWalletBalance.Text))
                 Dim f = CType(OpenFromMenu("FrmPaymentRequest"), FrmPaymentRequest)
                 ' F6 opens the bank master: the user adds the bank there and comes back.
-                ProgramDomain.Ui(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(Keys.F6)}))
+                ProgramDomain.Ui(Sub() Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F6)))
                 Dim bank = ProgramDomain.Ui(Function() CType(main.MdiChildren.First(Function(x) TypeOf x Is FrmBankMaster), FrmBankMaster))
                 ProgramDomain.Ui(Sub()
                                      bank.TxtName.Text = "Bank 21"
@@ -152,7 +147,7 @@ Public Class WalletTests
                 Assert.Equal("1", ProgramDomain.Ui(Function() g.Cell(row, 36).Text))
 
                 Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "dispatch21-" & Guid.NewGuid().ToString("N") & ".xls")
-                SaveFileAs(file)
+                AnswerFileDialog(file)
                 ProgramDomain.Ui(Sub() f.BtnExport.PerformClick())
                 Assert.Equal("File Export Successfully.", LastMessage())
                 Dim lines = IO.File.ReadAllLines(file)
@@ -162,29 +157,5 @@ Public Class WalletTests
                 IO.File.Delete(file)
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
-    End Sub
-
-    ''' <summary>Answers the next file dialog the program opens with this file name, as a user types it and clicks Save.</summary>
-    Friend Shared Sub SaveFileAs(path As String)
-        Dim main = Application.OpenForms(0)
-        Dim t As New Threading.Thread(
-            Sub()
-                For i = 1 To 300
-                    Threading.Thread.Sleep(100)
-                    Dim dlg As Form = Nothing
-                    main.Invoke(New Action(Sub() dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)))
-                    If dlg Is Nothing Then Continue For
-                    dlg.BeginInvoke(New Action(
-                        Sub()
-                            Dim owner = GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm").GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg)
-                            Dim fld = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(owner)
-                            CType(fld("fileNameComboBox"), ComboBox).Text = path
-                            Click(CType(fld("openSaveButton"), Button))
-                        End Sub))
-                    Return
-                Next
-            End Sub)
-        t.IsBackground = True
-        t.Start()
     End Sub
 End Class
