@@ -1,5 +1,6 @@
 ' The product and party masters (issue 22) beyond their round trips in MasterTests: a product's
-' picture, its PV written into all its batches, and a party's member ID. Its rows carry H34 or 34.
+' picture, its PV written into all its batches, a modify that keeps one opening-stock entry (H32),
+' and a party's member ID. Its rows carry H34 or 34.
 Imports POS_VelraTec
 
 Public Class ProductPartyTests
@@ -66,6 +67,37 @@ Public Class ProductPartyTests
                                  End Sub)
                 Assert.Equal("PV Updated Against All Batches of " & code & ".", String.Join("|", ProgramDomain.Messages.Skip(before)))
                 Assert.Equal({9D, 9D}, Db.Table("SELECT Val2 FROM M_BarcodeMaster WHERE ProdId=@p0", code).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_modify_of_a_product_with_opening_stock_leaves_one_opening_stock_entry()
+        ProgramDomain.Pos.Run(AddressOf ModifyOpeningStock)
+    End Sub
+
+    ''' <summary>A product saved with opening stock 7, loaded by the search, its name and MRP
+    ''' changed and modified: still one opening-stock entry of 7.</summary>
+    Private Shared Sub ModifyOpeningStock()
+        ProgramDomain.Check(
+            Sub()
+                Dim m = MasterTests.Masters("FrmProductMaster")
+                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+                ProgramDomain.Ui(Sub() m.Fill(f))
+                ProgramDomain.Ui(Sub()
+                                     f.TxtProdName.Text = "H32 Stock Soap"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Dim code = CStr(Db.Scalar("SELECT ProdId FROM M_ProductMaster WHERE ProductName=@p0", "H32 Stock Soap"))
+                MasterTests.SearchAndLoad("ProductName", "H32 Stock Soap")
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.TxtProdName.Text = "H32 Stock Soap M"
+                                     f.TxtMRP.Text = "125"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal({7D}, Db.Table("SELECT Qty FROM TrnStockJV WHERE ProdId=@p0 AND JType='O'", code).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

@@ -19,10 +19,12 @@ Partial Public Class FrmProductMaster
 
     ''' <summary>
     ''' The MDI's search turns the caption into "&amp;Modify" when it loads a product; the kit list
-    ''' (Fill_KitCombo) depends on the mode.
+    ''' (Fill_KitCombo) depends on the mode, and a loaded product's opening stock, written when it
+    ''' was saved, is not asked again (Reset_Form's "&amp;Save " asks it for the next product).
     ''' </summary>
     Private Sub BtnSave_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSave.TextChanged
         If Flag = 1 Then Fill_KitCombo()
+        TxtOpStkQty.Enabled = BtnSave.Text <> "&Modify"
     End Sub
 
     Private Sub FrmProductMaster_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
