@@ -1,5 +1,6 @@
 ' The barcode master (issue 22): products of a CSV upload saved through USP_SaveMultiProduct; a
-' product's barcodes found by the MDI's search, changed, a batch added and saved.
+' product saved by the product master found by its search in the same session (H32); a product's
+' barcodes found by the MDI's search, changed, a batch added and saved.
 Imports POS_VelraTec
 
 Public Class BarcodeMasterTests
@@ -39,6 +40,38 @@ Public Class BarcodeMasterTests
                 MasterTests.SearchAndLoad("ProductName", "H27 Upload Soap")
                 Assert.Equal("", String.Join("|", ProgramDomain.Messages.Skip(before)))
                 Assert.Equal(2, ProgramDomain.Ui(Function() f.GridData.Rows))
+                ProgramDomain.Ui(Sub() f.Dispose())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_product_saved_is_loaded_by_the_barcode_search_in_the_same_session()
+        ProgramDomain.Pos.Run(AddressOf SavedProduct)
+    End Sub
+
+    ''' <summary>The product master's save, then Barcode Registration's F3 search without a new
+    ''' login: the product's barcode row, with its P.V., in the grid and no message.</summary>
+    Private Shared Sub SavedProduct()
+        ProgramDomain.Check(
+            Sub()
+                Dim m = MasterTests.Masters("FrmProductMaster")
+                Dim p = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+                ProgramDomain.Ui(Sub() m.Fill(p))
+                ProgramDomain.Ui(Sub()
+                                     p.TxtProdName.Text = "H32 Barcode Soap"
+                                     p.BtnSave.PerformClick()
+                                 End Sub)
+                Dim bar = CStr(Db.Scalar("SELECT b.Barcode FROM M_BarcodeMaster b JOIN M_ProductMaster p ON b.ProdId=p.ProdId WHERE p.ProductName=@p0", "H32 Barcode Soap"))
+                ProgramDomain.Ui(Sub() p.Close())
+                Dim main = Mdi()
+                ProgramDomain.Ui(Sub() main.BarcodeRegistrationToolStripMenuItem.PerformClick())
+                Dim f = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmBarcodeMaster)().First())
+                Dim before = ProgramDomain.Messages.Count
+                MasterTests.SearchAndLoad("ProductName", "H32 Barcode Soap")
+                Assert.Equal("", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Assert.Equal(2, ProgramDomain.Ui(Function() f.GridData.Rows))
+                Assert.Equal(bar.Trim(), ProgramDomain.Ui(Function() f.GridData.Cell(1, 10).Text))
+                Assert.Equal("5", ProgramDomain.Ui(Function() f.GridData.Cell(1, 22).Text))
                 ProgramDomain.Ui(Sub() f.Dispose())
             End Sub)
     End Sub

@@ -96,13 +96,13 @@ Partial Public Class FrmProductMaster
                 ChangeFldWthVal_2 = ";" & Val(ModuleFun.CompStateCode) & ";" & Def_Rate & ";" & Tax_Per & ";" & T_Def_Rate & ";" & Val(0) & ";" & Val(0)
             End If
 
-            FldName_3 = "BId;GenerateBy;GenerateDate;SupplierCode;ProdId;ProductName;BatchNo;BType;BarcodeType;BCode;Barcode;IsExpired;MfgDate;ExpDate;PRate;MRP;DP;Remarks;ActiveStatus;DP1"
+            FldName_3 = "BId;GenerateBy;GenerateDate;SupplierCode;ProdId;ProductName;BatchNo;BType;BarcodeType;BCode;Barcode;IsExpired;MfgDate;ExpDate;PRate;MRP;DP;Remarks;ActiveStatus;DP1;BV;PV;CV;RP"
             FldValue_3 = Val(TxtBID.Text) & ";" & Trim(ModuleFun.SoldBy) & ";" & Format(Get_ServerDate(), "dd-MMM-yyyy") & ";" & Val(0) & ";" & Trim(TxtProdCode.Text) & ";"
             FldValue_3 = FldValue_3 & Trim(TxtProdName.Text) & ";" & Trim(Bch)
             FldValue_3 = FldValue_3 & ";" & Trim(CmbBarType.SelectedValue) & ";" & Trim(CmbBarType.Text) & ";" & Trim(TxtBCode.Text) & ";" & Trim(TxtBarcode.Text)
             FldValue_3 = FldValue_3 & ";" & Trim(CmbIsExpirable.SelectedValue) & ";" & Format(DTPMfgDate.Value, "dd-MMM-yyyy") & ";" & Format(DTPExpDate.Value, "dd-MMM-yyyy")
             FldValue_3 = FldValue_3 & ";" & Val(TxtPurRate.Text) & ";" & Val(TxtMRP.Text) & ";" & Val(TxtDP.Text)
-            FldValue_3 = FldValue_3 & ";" & Trim(Msg_Txt) & ";" & Trim(CmbStatus.SelectedValue) & ";" & Val(TxtDP1.Text)
+            FldValue_3 = FldValue_3 & ";" & Trim(Msg_Txt) & ";" & Trim(CmbStatus.SelectedValue) & ";" & Val(TxtDP1.Text) & ";" & Val(TxtBV.Text) & ";" & Val(TxtPV.Text) & ";" & Val(TxtCV.Text) & ";" & Val(TxtRP.Text)
 
             If ModuleFun.Upd_Ins_RcrdInMstr_DS(FldName_3 & ";AStatus", FldValue_3 & ";" & Trim(CmbStatus.Text), IsMJV_Bool, "BId=" & Val(TxtBID.Text) & "", Mstr_DS, Sv_TblNm_3) = False Then
                 GoTo Err_Lab
