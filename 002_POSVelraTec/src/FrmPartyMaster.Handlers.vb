@@ -116,13 +116,15 @@ Partial Public Class FrmPartyMaster
     End Sub
 
     ''' <summary>
-    ''' A new party may not take the name of one already in the ledger.
+    ''' A new party may not take the name of one already in the ledger: the user is told, the name
+    ''' is emptied and the box keeps the focus for another name (leaving it empty is not asked again).
     ''' </summary>
     Private Sub TxtName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtName.LostFocus
         TxtName.Text = Trim(TxtName.Text)
         If BtnSave.Text <> "&Modify" And TxtName.Text <> "" Then
             If Get_FastSingleData(Sv_TblNm, Sv_DisFld & "='" & Replace(TxtName.Text, "'", "''") & "'", "", Sv_ValFld, "") <> "" Then
                 MsgBox("Party Name Already Exists.", MsgBoxStyle.Exclamation, Msg_Wrn_Captn)
+                TxtName.Text = ""
                 TxtName.Focus()
             End If
         End If
