@@ -1,5 +1,6 @@
 ' Issue 18: the customer bill (FrmCustomerBill) from the database menu to the saved rows and the
-' printed bill. Setup rows carry codes of their own (18...).
+' printed bill. Setup rows carry codes of their own (18...). Issue 27: boxes are typed into and
+' buttons clicked only where a user can reach them (Usable).
 Imports POS_VelraTec
 
 Public Class CustomerBillTests
@@ -37,28 +38,28 @@ Public Class CustomerBillTests
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
-    ''' <summary>Scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
+    ''' <summary>Double-clicks the P/B box to B if it shows P, scans a barcode, takes the batch it finds, types the quantity and clicks Add.</summary>
     Private Shared Sub AddLine(bill As FrmCustomerBill, barcode As String, qty As Integer)
         ProgramDomain.Ui(Sub()
-                             If bill.TxtSType.Text <> "B" Then Raise(bill.TxtSType, "OnDoubleClick", EventArgs.Empty)
-                             bill.TxtBarcode.Text = barcode
+                             If Usable(bill.TxtSType).Text <> "B" Then Raise(bill.TxtSType, "OnDoubleClick", EventArgs.Empty)
+                             Usable(bill.TxtBarcode).Text = barcode
                              Raise(bill.TxtBarcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                          End Sub)
         ProgramDomain.Ui(Sub()
-                             bill.TxtQty.Text = CStr(qty)
-                             bill.BtnAdd.PerformClick()
+                             Usable(bill.TxtQty).Text = CStr(qty)
+                             Usable(bill.BtnAdd).PerformClick()
                          End Sub)
     End Sub
 
     ''' <summary>A new customer with two lines, saved; the bill number of the saved bill.</summary>
     Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String) As String
         ProgramDomain.Ui(Sub()
-                             bill.TxtPartyCode.Text = name
+                             Usable(bill.TxtPartyCode).Text = name
                              Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
-                             bill.TxtContactNo.Text = mobile
+                             Usable(bill.TxtContactNo).Text = mobile
                              Raise(bill.TxtContactNo, "OnLostFocus", EventArgs.Empty)
-                             bill.TxtAddress.Text = "Street 18"
-                             bill.CmbState.SelectedValue = 1
+                             Usable(bill.TxtAddress).Text = "Street 18"
+                             Usable(bill.CmbState).SelectedValue = 1
                              Raise(bill.CmbState, "OnLostFocus", EventArgs.Empty)
                          End Sub)
         AddLine(bill, "18B1", 2)
@@ -66,7 +67,7 @@ Public Class CustomerBillTests
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Answers.Enqueue("OK")
         ProgramDomain.Answers.Enqueue(printAnswer)
-        ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+        ProgramDomain.Ui(Sub() Usable(bill.BtnSave).PerformClick())
         ProgramDomain.Settle(1000)
         Assert.Contains("Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
         Return CStr(Db.Scalar("SELECT MAX(BillNo) FROM TrnBillData WHERE PartyName=@p0", name))
@@ -122,12 +123,12 @@ Public Class CustomerBillTests
                 Dim bills = CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData"))
                 Dim custs = CInt(Db.Scalar("SELECT COUNT(*) FROM M_CustomerMaster"))
                 ProgramDomain.Ui(Sub()
-                                     bill.TxtPartyCode.Text = "Cust 18 B"
+                                     Usable(bill.TxtPartyCode).Text = "Cust 18 B"
                                      Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
-                                     bill.TxtContactNo.Text = "9818000002"
+                                     Usable(bill.TxtContactNo).Text = "9818000002"
                                  End Sub)
                 Dim before = ProgramDomain.Messages.Count
-                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Ui(Sub() Usable(bill.BtnSave).PerformClick())
                 ProgramDomain.Settle(500)
                 Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
                 Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
@@ -142,14 +143,14 @@ Public Class CustomerBillTests
                 Products()
                 Dim main = Mdi()
                 Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
-                Dim billNo = SaveBill(bill, "Cust 18 C", "9818000003", "Yes")
-                Assert.True(ProgramDomain.Ui(Function() bill.PnlPrint.Visible))
+                ' Only the save's "Print Bill?" opens the print panel, and printing closes it: a bill for each layout.
                 For Each pos In {False, True}
+                    Dim name = If(pos, "Cust 18 D", "Cust 18 C")
+                    Dim billNo = SaveBill(bill, name, If(pos, "9818000004", "9818000003"), "Yes")
                     Dim viewers = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmReportViewer)().ToList())
                     ProgramDomain.Ui(Sub()
-                                         If pos Then bill.RbPOSBill.Checked = True Else bill.RbA4Bill.Checked = True
-                                         bill.PnlPrint.Visible = True
-                                         bill.BtnPrint.PerformClick()
+                                         Usable(If(pos, bill.RbPOSBill, bill.RbA4Bill)).Checked = True
+                                         Usable(bill.BtnPrint).PerformClick()
                                      End Sub)
                     ProgramDomain.Settle(1000)
                     Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().Except(viewers).Last())
@@ -160,7 +161,7 @@ Public Class CustomerBillTests
                     Dim text = IO.File.ReadAllText(file)
                     IO.File.Delete(file)
                     Assert.IsType(If(pos, GetType(RptPOSBill_GST_TI), GetType(Rpt_GSTTaxInvoice)), report)
-                    Assert.Contains(If(pos, "MemName = Cust 18 C", "PayMode_Str = Cash              : 460.00"), text)
+                    Assert.Contains(If(pos, "MemName = " & name, "PayMode_Str = Cash              : 460.00"), text)
                     Assert.Contains("CGSTAmt_Str = CGST Amt.  12  18  30", text)
                     Assert.Contains("TotalAmt_Str = Total Amt  224  236  460", text)
                     Assert.Contains(billNo, text)

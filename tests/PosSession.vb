@@ -34,6 +34,12 @@ Public Module PosSession
         GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
+    ''' <summary>Fails unless the user can reach c (visible and enabled); returns c to be typed into or clicked.</summary>
+    Public Function Usable(Of T As Control)(c As T) As T
+        Assert.True(c.Visible AndAlso c.Enabled, c.Name & " is not visible and enabled")
+        Return c
+    End Function
+
     ''' <summary>Answers the next file dialog the program opens (open or save) with this file name, as a user types it and clicks the dialog's button.</summary>
     Public Sub AnswerFileDialog(path As String)
         Dim main = Application.OpenForms(0)
