@@ -301,7 +301,6 @@ Partial Class FrmCustomerBill
         Me.TxtSType.TabIndex = 20
         Me.TxtSType.Tag = "ProductName"
         Me.TxtSType.Text = "B"
-        Me.TxtSType.Visible = False
         '
         'LblTotalFPoint
         '
@@ -516,7 +515,6 @@ Partial Class FrmCustomerBill
         Me.TxtPartyCode.BackColor = System.Drawing.Color.FromArgb(CType(CType(217, Byte), Integer), CType(CType(229, Byte), Integer), CType(CType(248, Byte), Integer))
         Me.TxtPartyCode.DataStyle = NewTexBoxControl.BISPLTextBox.DataStayles.AlphaNumeric
         Me.TxtPartyCode.DRequired = NewTexBoxControl.BISPLTextBox.DataRequired.Yes
-        Me.TxtPartyCode.Enabled = False
         Me.TxtPartyCode.EnterColor = System.Drawing.Color.Empty
         Me.TxtPartyCode.ERequired = NewTexBoxControl.BISPLTextBox.EnterRequired.yes
         Me.TxtPartyCode.Font = New System.Drawing.Font("Verdana", 9.0!)
