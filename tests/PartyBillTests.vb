@@ -20,6 +20,11 @@ Public Class PartyBillTests
     End Sub
 
     <Fact>
+    Public Sub A_party_bill_paid_from_the_wallet_lowers_the_party_s_wallet()
+        ProgramDomain.Pos.Run(AddressOf PayFromWallet)
+    End Sub
+
+    <Fact>
     Public Sub A_party_bill_over_the_stock_is_refused()
         ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
     End Sub
@@ -161,6 +166,40 @@ Public Class PartyBillTests
                 Assert.Contains("Depot Nineteen", printed)
                 Assert.Contains("Tea 19", printed)
                 Assert.Contains("Rice 19", printed)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' Issue 31: the wallet a party bill pays from (the depot's, type E, 500 set up) loses what it paid.
+    Private Shared Sub PayFromWallet()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Db.Exec("INSERT INTO TrnVoucher(FSessId,VoucherNo,VoucherDate,DepoCode,DrTo,CrTo,Amount,Narration,ActiveStatus,AccParentKey,AccTransKey) VALUES(1,3101,GETDATE(),'WR','RT','19D1',500,'setup 31','Y','W','E')")
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                Dim before = ProgramDomain.Ui(Function() Val(bill.LblWalletBal.Text))
+                AddLine(bill, "19B1", 1)
+                ProgramDomain.Ui(Sub()
+                                     bill.CmbCourier.SelectedValue = 19
+                                     Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                     Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                 End Sub)
+                ProgramDomain.Ui(Sub()
+                                     bill.ChkBxWallet.Checked = True
+                                     bill.TxtWalletAmt.Text = "60"
+                                 End Sub)
+                Assert.Equal({"True", "40"}, ProgramDomain.Ui(Function() {CStr(bill.TxtWalletAmt.Visible), bill.TxtCashAmt.Text}))
+                Dim msgs = ProgramDomain.Messages.Count
+                ProgramDomain.Answers.Enqueue("OK")
+                ProgramDomain.Answers.Enqueue("No")
+                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                ProgramDomain.Settle(1000)
+                Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(msgs))
+                ProgramDomain.Ui(Sub() bill.Close())
+                bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                Assert.Equal(before - 60, ProgramDomain.Ui(Function() Val(bill.LblWalletBal.Text)))
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub

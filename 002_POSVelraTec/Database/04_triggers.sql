@@ -1,6 +1,7 @@
 -- Stock postings. The stock checks read Im_CurrentStock (one row per movement: + in, - out, by party
 -- FCode, product and batch), which the challan writes itself; bills, goods inward and the opening
--- stock of a new product reach it here, in the same statement as their own insert.
+-- stock of a new product reach it here, in the same statement as their own insert. Bills paid from a
+-- party's wallet post its voucher here too (TrnVoucher, which V#PartyWiseWalletBalance reads).
 
 -- A bill's lines leave the seller's stock.
 CREATE TRIGGER TrnBillData_Stock ON TrnBillData AFTER INSERT AS
@@ -20,6 +21,45 @@ BEGIN
     SELECT FSessId,FCode,BillNo,BillDate,SoldBy,ProductId,BatchNo,Barcode,-Qty,'O','EB',
         SoldBy,FCode,UserId,Version,'','Y',BillType,ProdType
     FROM inserted
+END
+GO
+
+-- A party bill paid from the party's wallet (its pay-mode row W, which the bill forms insert before
+-- the bill's lines) takes that amount from the wallet: a voucher from the buyer (FCode) to the seller,
+-- numbered as the wallet forms number theirs, in the wallet the bill names (WalletType; the stockist
+-- order's bill names it only in its lines' ItemType). Members' wallets are the bill forms' own rows.
+CREATE TRIGGER TrnBillData_Wallet ON TrnBillData AFTER INSERT AS
+BEGIN
+    INSERT INTO TrnVoucher(FSessId,VoucherNo,VoucherDate,DepoCode,DrTo,CrTo,Amount,Narration,RefNo,BType,AccDocNo,
+        AccDocType,AccDocDate,AccRemark,AccParentKey,ActiveStatus,UserId,UserName,MACAdrs,Version,WalletAmount,
+        DrToNarration,AccTransKey)
+    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,b.SoldBy,p.Amount,
+        'Bill '+b.UserBillNo,b.UserBillNo,p.PayPrefix,b.BillNo,'Party Bill',b.BillDate,'',p.PayPrefix,'Y',b.UserId,
+        b.UserName,b.UId,b.Version,p.Amount,'Bill '+b.UserBillNo,IsNull(b.WalletType,b.ItemType)
+    FROM inserted AS b JOIN TrnPayModeDetail AS p ON p.FSessId=b.FSessId AND p.SoldBy=b.SoldBy AND p.BillNo=b.BillNo
+        AND p.PayPrefix='W'
+    WHERE b.BillId IN (SELECT MIN(BillId) FROM inserted GROUP BY SoldBy, FSessId, BillNo)
+        AND b.FCode IN (SELECT PartyCode FROM M_LedgerMaster)
+END
+GO
+
+-- An edited party bill replaces the bill's wallet payments: those of the bill and its earlier edits
+-- are set inactive, and the edit's own (TrnEditPayModeDetail) are taken as above.
+CREATE TRIGGER TrnEditBillData_Wallet ON TrnEditBillData AFTER INSERT AS
+BEGIN
+    UPDATE TrnVoucher SET ActiveStatus='N'
+    WHERE AccDocType IN ('Party Bill','Editable Party Bill') AND EXISTS(SELECT 1 FROM inserted AS i
+        WHERE i.SoldBy=TrnVoucher.DepoCode AND i.FSessId=TrnVoucher.FSessId AND i.UserBillNo=TrnVoucher.RefNo)
+
+    INSERT INTO TrnVoucher(FSessId,VoucherNo,VoucherDate,DepoCode,DrTo,CrTo,Amount,Narration,RefNo,BType,AccDocNo,
+        AccDocType,AccDocDate,AccRemark,AccParentKey,ActiveStatus,UserId,UserName,MACAdrs,Version,WalletAmount,
+        DrToNarration,AccTransKey)
+    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,b.SoldBy,p.Amount,
+        'Bill '+b.UserBillNo,b.UserBillNo,p.PayPrefix,b.BillNo,'Editable Party Bill',b.BillDate,'',p.PayPrefix,'Y',
+        b.UserId,b.UserName,b.UId,b.Version,p.Amount,'Bill '+b.UserBillNo,IsNull(b.WalletType,b.ItemType)
+    FROM inserted AS b JOIN TrnEditPayModeDetail AS p ON p.SoldBy=b.SoldBy AND p.BillNo=b.BillNo AND p.PayPrefix='W'
+    WHERE b.BillId IN (SELECT MIN(BillId) FROM inserted GROUP BY SoldBy, FSessId, BillNo)
+        AND b.FCode IN (SELECT PartyCode FROM M_LedgerMaster)
 END
 GO
 
