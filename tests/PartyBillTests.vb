@@ -228,6 +228,8 @@ Public Class PartyBillTests
         ProgramDomain.Check(
             Sub()
                 Masters()
+                Dim stock = Function() Db.Table("SELECT ProdId,SUM(Qty) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId IN ('19P1','19P2') GROUP BY ProdId ORDER BY ProdId").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(1))).ToArray()
+                Dim stockBefore = stock()
                 Dim saved = NewPartyBill(1)
                 Dim billNo = CStr(saved("BillNo"))
                 Dim bill = CType(OpenFresh("FrmEditablePartyBill"), FrmEditablePartyBill)
@@ -256,6 +258,8 @@ Public Class PartyBillTests
                 Assert.Equal(300D, CDec(pay.Rows(0)("Amount")))
                 ' The bill itself is left as it was saved.
                 Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData WHERE BillNo=@p0", billNo)))
+                ' Issue 31: the edit replaces the bill, so the stock has given out its lines once (1 + 1).
+                Assert.Equal({stockBefore(0) - 1, stockBefore(1) - 1}, stock())
 
                 Dim printed = PrintedText(shown)
                 Assert.Contains(billNo, printed)

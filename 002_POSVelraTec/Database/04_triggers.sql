@@ -14,8 +14,22 @@ BEGIN
 END
 GO
 
+-- An edited bill (editable party and repurchase bills: UserBillNo is the bill's number, BillNo the
+-- edit's own) replaces the bill: what the bill and its earlier edits still hold out of stock comes
+-- back, then the edited lines leave.
 CREATE TRIGGER TrnEditBillData_Stock ON TrnEditBillData AFTER INSERT AS
 BEGIN
+    INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,
+        EntryBy,StockFor,UserId,Version,Remarks,ActiveStatus,BillType,ProdType)
+    SELECT i.FSessId,i.FCode,i.BillNo,i.BillDate,i.SoldBy,s.ProdId,s.BatchCode,s.Barcode,-SUM(s.Qty),'I','EB',
+        i.SoldBy,i.FCode,i.UserId,i.Version,'','Y',i.BillType,s.ProdType
+    FROM inserted AS i JOIN Im_CurrentStock AS s ON s.FCode=i.SoldBy AND s.FSessId=i.FSessId
+        AND ((s.BType='B' AND s.RefNo IN (SELECT BillNo FROM TrnBillData WHERE SoldBy=i.SoldBy AND FSessId=i.FSessId AND UserBillNo=i.UserBillNo))
+          OR (s.BType='EB' AND s.RefNo IN (SELECT BillNo FROM TrnEditBillData WHERE SoldBy=i.SoldBy AND FSessId=i.FSessId AND UserBillNo=i.UserBillNo)))
+    WHERE i.BillId IN (SELECT MIN(BillId) FROM inserted GROUP BY SoldBy, FSessId, BillNo)
+    GROUP BY i.FSessId,i.FCode,i.BillNo,i.BillDate,i.SoldBy,i.UserId,i.Version,i.BillType,s.ProdId,s.BatchCode,s.Barcode,s.ProdType
+    HAVING SUM(s.Qty)<>0
+
     INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,
         EntryBy,StockFor,UserId,Version,Remarks,ActiveStatus,BillType,ProdType)
     SELECT FSessId,FCode,BillNo,BillDate,SoldBy,ProductId,BatchNo,Barcode,-Qty,'O','EB',
