@@ -131,7 +131,7 @@ Public Class RepurchaseBillTests
                 CheckRows("TrnBillData", "TrnPayModeDetail", "BillNo", billNo,
                           {"R17P1 2 x 100.00: SGST 9% 18.00 CGST 9% 18.00 IGST 0.00 net 200.00",
                            "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {944D, 72D, 72D, 1701D})
-                CheckPrinted(f, billNo, "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944")
+                CheckPrinted(f, billNo, "R17 Member", "Street 17", "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944")
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

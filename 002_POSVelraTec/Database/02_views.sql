@@ -117,10 +117,11 @@ CREATE VIEW V#TransportDetail AS
 SELECT * FROM V#PartyDetail WHERE GroupId=21
 GO
 
+-- The members the bill forms bill: they take them from MstDist (ModuleFun's member lookups).
 CREATE VIEW V#MemberDetail AS
-SELECT FormNo, IDNo, MemFirstName, MemLastName, StateCode, Mobl, KitId, ActiveStatus,
-    IsNull(Address1,'') + ', ' + IsNull(City,'') + ' - ' + IsNull(PinCode,'') AS FullAddress
-FROM M_MemberMaster
+SELECT FormNo, IDNo, MemName AS MemFirstName, '' AS MemLastName, CAST(StateId AS int) AS StateCode, MobileNo AS Mobl,
+    KitId, ActiveStatus, IsNull(Address1,'') + ', ' + IsNull(City,'') AS FullAddress
+FROM MstDist
 GO
 
 CREATE VIEW V#CustomerDetail AS
