@@ -141,3 +141,8 @@ INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn
 INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode','Barcode','S',0,'FrmBarcodeMaster','Y')
 INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode No.','BCode','N',0,'FrmBarcodeMaster','Y')
 GO
+
+-- GST tax type: the product master lists the types whose Prefix starts with G, each with
+-- the rate of every tax category (FrmTaxCategoryMaster) given the same prefix.
+INSERT INTO M_TaxTypeMaster(Prefix,TaxType,ActiveStatus) VALUES('G','GST','Y')
+GO
