@@ -39,15 +39,16 @@ END
 GO
 
 -- A party bill paid from the party's wallet (its pay-mode row W, which the bill forms insert before
--- the bill's lines) takes that amount from the wallet: a voucher from the buyer (FCode) to the seller,
--- numbered as the wallet forms number theirs, in the wallet the bill names (WalletType; the stockist
--- order's bill names it only in its lines' ItemType). Members' wallets are the bill forms' own rows.
+-- the bill's lines) takes that amount from the wallet: a voucher from the buyer (FCode) to WD, as the
+-- manual wallet deduction posts it, numbered as the wallet forms number theirs, in the wallet the bill
+-- names (WalletType; the stockist order's bill names it only in its lines' ItemType). Members'
+-- wallets are the bill forms' own rows.
 CREATE TRIGGER TrnBillData_Wallet ON TrnBillData AFTER INSERT AS
 BEGIN
     INSERT INTO TrnVoucher(FSessId,VoucherNo,VoucherDate,DepoCode,DrTo,CrTo,Amount,Narration,RefNo,BType,AccDocNo,
         AccDocType,AccDocDate,AccRemark,AccParentKey,ActiveStatus,UserId,UserName,MACAdrs,Version,WalletAmount,
         DrToNarration,AccTransKey)
-    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,b.SoldBy,p.Amount,
+    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,'WD',p.Amount,
         'Bill '+b.UserBillNo,b.UserBillNo,p.PayPrefix,b.BillNo,'Party Bill',b.BillDate,'',p.PayPrefix,'Y',b.UserId,
         b.UserName,b.UId,b.Version,p.Amount,'Bill '+b.UserBillNo,IsNull(b.WalletType,b.ItemType)
     FROM inserted AS b JOIN TrnPayModeDetail AS p ON p.FSessId=b.FSessId AND p.SoldBy=b.SoldBy AND p.BillNo=b.BillNo
@@ -68,7 +69,7 @@ BEGIN
     INSERT INTO TrnVoucher(FSessId,VoucherNo,VoucherDate,DepoCode,DrTo,CrTo,Amount,Narration,RefNo,BType,AccDocNo,
         AccDocType,AccDocDate,AccRemark,AccParentKey,ActiveStatus,UserId,UserName,MACAdrs,Version,WalletAmount,
         DrToNarration,AccTransKey)
-    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,b.SoldBy,p.Amount,
+    SELECT b.FSessId,(SELECT IsNull(Max(VoucherNo),0)+1 FROM TrnVoucher),b.BillDate,b.SoldBy,b.FCode,'WD',p.Amount,
         'Bill '+b.UserBillNo,b.UserBillNo,p.PayPrefix,b.BillNo,'Editable Party Bill',b.BillDate,'',p.PayPrefix,'Y',
         b.UserId,b.UserName,b.UId,b.Version,p.Amount,'Bill '+b.UserBillNo,IsNull(b.WalletType,b.ItemType)
     FROM inserted AS b JOIN TrnEditPayModeDetail AS p ON p.SoldBy=b.SoldBy AND p.BillNo=b.BillNo AND p.PayPrefix='W'
