@@ -1,7 +1,7 @@
 ' Issue 15: a challan line on a product with a flexible offer opens FrmOffer from the challan's own
 ' offer branch; the free product picked there comes back into the challan's grid. Issue 22: an offer
-' loaded into FrmModifyOffer, its parent and free products changed and saved. Setup rows carry
-' the prefix 26.
+' loaded into FrmModifyOffer, its parent and free products changed and saved. Issue 28: the offer is
+' picked through the main window's F3 search. Setup rows carry the prefix 26.
 Imports POS_VelraTec
 
 Public Class OfferTests
@@ -97,7 +97,7 @@ Public Class OfferTests
     End Sub
 
     <Fact>
-    Public Sub An_offer_loaded_into_Modify_Offer_takes_a_new_parent_and_a_new_free_quantity()
+    Public Sub An_offer_picked_by_F3_in_Modify_Offer_takes_a_new_parent_and_a_new_free_quantity()
         ProgramDomain.Pos.Run(AddressOf ModifyOffer)
     End Sub
 
@@ -105,10 +105,9 @@ Public Class OfferTests
         ProgramDomain.Check(
             Sub()
                 SetUpModify()
-                ' The offer list that opens the form names the offer in ModifyOfferUID.
-                ModifyOfferUID = 2602
-                Dim f = CType(OpenFromMenu("FrmModifyOffer"), FrmModifyOffer)
+                Dim f = CType(PartyBillTests.OpenFresh("FrmModifyOffer"), FrmModifyOffer)
                 Try
+                    MasterTests.SearchAndLoad("UId", "2602")
                     Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.GrdParentProd.Cell(1, 1).Text))
                     Assert.Equal("26FRE1", ProgramDomain.Ui(Function() f.dtInward.Cell(1, 1).Text))
                     ProgramDomain.Ui(Sub()
@@ -145,9 +144,9 @@ Public Class OfferTests
         ProgramDomain.Check(
             Sub()
                 SetUpModify()
-                ModifyOfferUID = 2602
-                Dim f = CType(OpenFromMenu("FrmModifyOffer"), FrmModifyOffer)
+                Dim f = CType(PartyBillTests.OpenFresh("FrmModifyOffer"), FrmModifyOffer)
                 Try
+                    MasterTests.SearchAndLoad("UId", "2602")
                     Dim before = ProgramDomain.Messages.Count
                     ProgramDomain.Ui(Sub()
                                          f.txtQty.Text = "3"

@@ -141,3 +141,8 @@ INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn
 INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode','Barcode','S',0,'FrmBarcodeMaster','Y')
 INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Barcode No.','BCode','N',0,'FrmBarcodeMaster','Y')
 GO
+
+-- modify offer: its search types (the MDI lists the offers' parent rows, M_NewOfferMaster, by UId).
+INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Product Name','ProductName','S',0,'FrmModifyOffer','Y')
+INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Unique ID No','UId','N',0,'FrmModifyOffer','Y')
+GO

@@ -69,6 +69,7 @@ Partial Class FrmModifyOffer
         Me.pnlBorder.BackColor = System.Drawing.Color.Transparent
         Me.pnlBorder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlBorder.Controls.Add(Me.pnlControls)
+        Me.pnlBorder.Controls.Add(Me.TxtUID)
         Me.pnlBorder.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlBorder.Location = New System.Drawing.Point(0, 0)
         Me.pnlBorder.Name = "pnlBorder"
@@ -93,7 +94,6 @@ Partial Class FrmModifyOffer
         Me.pnlControls.Controls.Add(Me.BtnCancel)
         Me.pnlControls.Controls.Add(Me.BtnSave)
         Me.pnlControls.Controls.Add(Me.BtnReset)
-        Me.pnlControls.Controls.Add(Me.TxtUID)
         Me.pnlControls.Controls.Add(Me.Label1)
         Me.pnlControls.Controls.Add(Me.GrpParentProds)
         Me.pnlControls.Controls.Add(Me.grpOffer)
@@ -349,7 +349,7 @@ Partial Class FrmModifyOffer
         Me.TxtUID.SecurityCode = Nothing
         Me.TxtUID.Size = New System.Drawing.Size(80, 22)
         Me.TxtUID.TabIndex = 259
-        Me.TxtUID.Tag = "Unique ID No"
+        Me.TxtUID.Tag = "UId"
         Me.TxtUID.Visible = False
         '
         'Label1

@@ -3,7 +3,9 @@ Partial Public Class FrmModifyOffer
 
     Private Sub frmNewOfferMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.AccessibleDescription = Me.Name & ":" & Me.Text
-        Me.Tag = "LCMB;A;B,C"
+        ' The MDI's search (F3) lists the offers' rows of Mstr_DS; the row picked fills TxtUID (Tag UId).
+        Create_MasterTables("Select a.UId,IsNull(b.ProductName,'') as ProductName,a.ParentProdId FROM M_NewOfferMaster as a LEFT JOIN M_ProductMaster as b ON a.ParentProdId=b.ProdId", "M_NewOfferMaster")
+        Me.Tag = "LOADCMB;M_NewOfferMaster;UId,ProductName"
         ' Form-level key handling sees keystrokes before the focused control.
         Me.KeyPreview = True
         LoadGridProperty()

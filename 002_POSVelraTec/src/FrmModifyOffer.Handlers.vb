@@ -32,6 +32,17 @@ Partial Public Class FrmModifyOffer
 
 #End Region
 
+    ''' <summary>
+    ''' The offer picked in the MDI's search (F3) comes in through TxtUID: it becomes the offer to
+    ''' modify and is loaded.
+    ''' </summary>
+    Private Sub TxtUID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtUID.TextChanged
+        If Not IsModify_ActiveForm Then Exit Sub
+        ModifyOfferUID = Val(TxtUID.Text)
+        Modify_UID = ModifyOfferUID
+        Get_OfferDetail()
+    End Sub
+
     Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
         Clear_ProdDtl()
     End Sub
