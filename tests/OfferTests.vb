@@ -1,7 +1,8 @@
 ' Issue 15: a challan line on a product with a flexible offer opens FrmOffer from the challan's own
 ' offer branch; the free product picked there comes back into the challan's grid. Issue 22: an offer
 ' loaded into FrmModifyOffer, its parent and free products changed and saved. Issue 28: the offer is
-' picked through the main window's F3 search. Setup rows carry the prefix 26.
+' picked through the main window's F3 search; the discount bill's pick comes back as a free line.
+' Setup rows carry the prefix 26.
 Imports POS_VelraTec
 
 Public Class OfferTests
@@ -92,6 +93,53 @@ Public Class OfferTests
                                              x.Close()
                                          Next
                                      End Sub)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_discount_bill_s_flexible_offer_pick_comes_back_as_a_free_line_and_is_saved()
+        ProgramDomain.Pos.Run(AddressOf DiscountBillPick)
+    End Sub
+
+    ''' <summary>Tea 19 (19P1, batch 19B1) bought 2 gives a flexible 2 of Rice 19 (19P2, batch 19B2): offer 2603.</summary>
+    Private Shared Sub DiscountBillPick()
+        ProgramDomain.Check(
+            Sub()
+                PartyBillTests.Masters()
+                PartyBillTests.Member()
+                Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
+                ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                Db.Exec("DELETE FROM M_NewOfferMaster WHERE UId=2603; DELETE FROM ChildProductRegistration WHERE UId=2603")
+                Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2603,2,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'19P1','19B1',2,'S',1)")
+                Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2603,2,'Y','Y','Y','19P1','19B1',2,'S',1,'19P2','19B2',1,2,'Free Rice')")
+                Dim bill = CType(PartyBillTests.OpenFresh("FrmDiscountBill"), FrmDiscountBill)
+                Try
+                    ProgramDomain.Ui(Sub()
+                                         bill.TxtPartyCode.Text = "19M1"
+                                         Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
+                                     End Sub)
+                    PartyBillTests.AddLine(bill, "19B1", 2)
+                    Dim offer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmOffer)().FirstOrDefault())
+                    Assert.NotNull(offer)
+                    ProgramDomain.Ui(Sub() TypeEdit(offer.GridDataDT, 2, 1, "2"))
+                    ProgramDomain.Ui(Sub() offer.BtnSave.PerformClick())
+                    Assert.Equal({"19P2|Rice 19|19B2|2|2603"}, ProgramDomain.Ui(Function() Enumerable.Range(1, bill.GridData.Rows - 1).
+                                     Where(Function(r) bill.GridData.Cell(r, 1).Text = "19P2").
+                                     Select(Function(r) String.Join("|", {1, 2, 6, 13, 32}.Select(Function(c) bill.GridData.Cell(r, c).Text))).ToArray()))
+                    ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
+                    ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = bill.TxtNetPayable.Text)
+                    Dim before = ProgramDomain.Messages.Count
+                    ProgramDomain.Answers.Enqueue("OK")
+                    ProgramDomain.Answers.Enqueue("No")
+                    ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
+                    ProgramDomain.Settle(1000)
+                    Assert.Equal({"Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
+                    Assert.Equal({"19P1|2.00|2603", "19P2|2.00|2603"}, Rows("SELECT ProductId,Qty,OfferUID FROM TrnBillData WHERE BillNo=(SELECT TOP 1 BillNo FROM TrnBillData WHERE FCode='19M1' ORDER BY SBillNo DESC) ORDER BY ProductId"))
+                Finally
+                    ProgramDomain.Ui(Sub() bill.Close())
+                    Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
+                    ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
                 End Try
             End Sub)
     End Sub

@@ -190,6 +190,7 @@ Partial Public Class FrmDiscountBill
         If RowIndex = 0 Then
 
             ObjOffer = New FrmOffer
+            ObjDiscountBill = Me
             BakedProdcode = GridData.Cell(i, 6).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
             OfferPartyCode = TxtPartyCode.Text

@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 ''' Offer globals, and shows it. The offer's free products are listed under that row; the user
 ''' spreads the offer's free quantity over them in column 1, and Ok adds the picked ones to the grid
 ''' of the form that opened the picker, named by ObjChallan, ObjSalesReturn, ObjBilling,
-''' ObjGeneralBill or ObjFrmNewRepurchBilling, which that form sets before it shows the picker.
+''' ObjGeneralBill, ObjFrmNewRepurchBilling or ObjDiscountBill, which that form sets before it shows the picker.
 ''' </summary>
 Partial Public Class FrmOffer
     Inherits DevComponents.DotNetBar.Office2007Form
@@ -146,6 +146,8 @@ Partial Public Class FrmOffer
             Grd = ObjGeneralBill.GridData : ClmId = 1 : ClmNm = 2 : ClmBatch = 6 : ClmBatch2 = 7 : ClmMRP = 3 : ClmQty = FrmCustomerBill.ClmNo_Qty : ClmOffer = FrmCustomerBill.ClmNo_OfferUID
         ElseIf ObjFrmNewRepurchBilling IsNot Nothing Then
             Grd = ObjFrmNewRepurchBilling.GridData : ClmId = 1 : ClmNm = 2 : ClmBatch = 6 : ClmBatch2 = 7 : ClmMRP = 3 : ClmQty = FrmRepurchaseBill.ClmNo_Qty : ClmOffer = FrmRepurchaseBill.ClmNo_OfferUID
+        ElseIf ObjDiscountBill IsNot Nothing Then
+            Grd = ObjDiscountBill.GridData : ClmId = 1 : ClmNm = 2 : ClmBatch = 6 : ClmBatch2 = 7 : ClmMRP = 3 : ClmQty = 13 : ClmOffer = 32
         Else
             Exit Sub
         End If
@@ -177,7 +179,7 @@ Partial Public Class FrmOffer
     ''' the picker closes, picked or not.
     ''' </summary>
     Private Sub FrmOffer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ObjChallan = Nothing : ObjSalesReturn = Nothing : ObjBilling = Nothing : ObjGeneralBill = Nothing : ObjFrmNewRepurchBilling = Nothing
+        ObjChallan = Nothing : ObjSalesReturn = Nothing : ObjBilling = Nothing : ObjGeneralBill = Nothing : ObjFrmNewRepurchBilling = Nothing : ObjDiscountBill = Nothing
     End Sub
 
 End Class

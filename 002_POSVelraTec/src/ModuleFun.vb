@@ -520,6 +520,7 @@ Partial Module ModuleFun
     Public ObjOrder As frmOrder
     Public ObjChallan As FrmChallan
     Public ObjSalesReturn As frmSalesReturn
+    Public ObjDiscountBill As FrmDiscountBill
 #End Region
 
 
