@@ -102,12 +102,15 @@ Public Class OfferTests
         ProgramDomain.Pos.Run(AddressOf DiscountBillPick)
     End Sub
 
-    ''' <summary>Tea 19 (19P1, batch 19B1) bought 2 gives a flexible 2 of Rice 19 (19P2, batch 19B2): offer 2603.</summary>
+    ''' <summary>Tea 19 (19P1, batch 19B1) of the party bill's setup bought 2 gives a flexible 2 of Rice 19
+    ''' (19P2, batch 19B2): offer 2603; member 26M1 with vouchers, worth 50 a bill, for the discount bill.</summary>
     Private Shared Sub DiscountBillPick()
         ProgramDomain.Check(
             Sub()
                 PartyBillTests.Masters()
-                PartyBillTests.Member()
+                Db.Exec("DELETE FROM MstDist WHERE IDNo='26M1'; DELETE FROM M_CouponSalesDetail WHERE FormNo=2601")
+                Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('26M1',2601,'Y','Member 26','x','1','Lane 26','Mumbai','9826000002',0)")
+                Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,DSessId,EntryType,EType) VALUES(1,1,2601,500,'26V','2026-01-01','WR','M','Vouchers 26','V',1,1,'C','C')")
                 Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
                 ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
                 Db.Exec("DELETE FROM M_NewOfferMaster WHERE UId=2603; DELETE FROM ChildProductRegistration WHERE UId=2603")
@@ -116,7 +119,7 @@ Public Class OfferTests
                 Dim bill = CType(PartyBillTests.OpenFresh("FrmDiscountBill"), FrmDiscountBill)
                 Try
                     ProgramDomain.Ui(Sub()
-                                         bill.TxtPartyCode.Text = "19M1"
+                                         bill.TxtPartyCode.Text = "26M1"
                                          Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
                                      End Sub)
                     PartyBillTests.AddLine(bill, "19B1", 2)
@@ -135,7 +138,7 @@ Public Class OfferTests
                     ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
                     ProgramDomain.Settle(1000)
                     Assert.Equal({"Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
-                    Assert.Equal({"19P1|2.00|2603", "19P2|2.00|2603"}, Rows("SELECT ProductId,Qty,OfferUID FROM TrnBillData WHERE BillNo=(SELECT TOP 1 BillNo FROM TrnBillData WHERE FCode='19M1' ORDER BY SBillNo DESC) ORDER BY ProductId"))
+                    Assert.Equal({"19P1|2.00|2603", "19P2|2.00|2603"}, Rows("SELECT ProductId,Qty,OfferUID FROM TrnBillData WHERE BillNo=(SELECT TOP 1 BillNo FROM TrnBillData WHERE FCode='26M1' ORDER BY SBillNo DESC) ORDER BY ProductId"))
                 Finally
                     ProgramDomain.Ui(Sub() bill.Close())
                     Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")

@@ -228,7 +228,7 @@ Public Class PartyBillTests
 
     ' A member (19M1, form 1901, state 1) with vouchers of 500, and a voucher worth 50 a bill as
     ' the configuration gives it at login.
-    Friend Shared Sub Member()
+    Private Shared Sub Member()
         If CInt(Db.Scalar("SELECT COUNT(*) FROM MstDist WHERE IDNo='19M1'")) = 0 Then
             Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('19M1',1901,'Y','Member Nineteen','x','1','Lane 19','Mumbai','9819000002',0)")
             Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,DSessId,EntryType,EType) VALUES(1,1,1901,500,'19V','2026-01-01','WR','M','Vouchers 19','V',1,1,'C','C')")

@@ -16,8 +16,11 @@ Partial Public Class FrmOffer
 
     ''' <summary>
     ''' The grid is laid out here, not at Load, because the bill writes row 1 between New and Show.
+    ''' A bill makes a new picker for each new line and names itself after it, whether or not the
+    ''' picker is shown, so a form named for an earlier picker is let go here.
     ''' </summary>
     Public Sub New()
+        ObjChallan = Nothing : ObjSalesReturn = Nothing : ObjBilling = Nothing : ObjGeneralBill = Nothing : ObjFrmNewRepurchBilling = Nothing : ObjDiscountBill = Nothing
         InitializeComponent()
         Dim Hdr() As String = {"S.No.", "Free Qty", "Prod. Id", "Batch No.", "Product Name", "Qty", "Rate"}
         Dim Wdth() As Integer = {40, 70, 80, 90, 230, 55, 60}
