@@ -145,6 +145,7 @@ GO
 -- GST tax type: the product master lists the types whose Prefix starts with G, each with
 -- the rate of every tax category (FrmTaxCategoryMaster) given the same prefix.
 INSERT INTO M_TaxTypeMaster(Prefix,TaxType,ActiveStatus) VALUES('G','GST','Y')
+GO
 
 -- modify offer: its search types (the MDI lists the offers' parent rows, M_NewOfferMaster, by UId).
 INSERT INTO Inv_M_SearchTypeMaster(SearchType,ColumnName,ClmType,MethodId,ShowOn,ActiveStatus) VALUES('Product Name','ProductName','S',0,'FrmModifyOffer','Y')
