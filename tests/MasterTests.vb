@@ -207,6 +207,25 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub The_search_after_a_second_master_closed_loads_the_master_in_front()
+        ProgramDomain.Pos.Run(AddressOf SearchAfterClose)
+    End Sub
+
+    ''' <summary>Issue 29: the state master open, the category master opened and closed by its
+    ''' Cancel: F3 searches the states and loads the row into the state master.</summary>
+    Private Shared Sub SearchAfterClose()
+        ProgramDomain.Check(
+            Sub()
+                Dim f = OpenStatic(Masters("FrmStateMaster").Item, "FrmStateMaster")
+                Dim cat = OpenStatic(Masters("FrmCategoryMaster").Item, "FrmCategoryMaster")
+                ProgramDomain.Ui(Sub() Ctl(Of Button)(cat, "BtnCancel").PerformClick())
+                SearchAndLoad("StateName", "Maharashtra")
+                Assert.Equal("Maharashtra", ProgramDomain.Ui(Function() Ctl(Of TextBox)(f, "TxtName").Text.Trim()))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub A_users_permissions_saved_are_found_by_the_search_and_replaced()
         ProgramDomain.Pos.Run(AddressOf PermissionRoundTrip)
     End Sub
