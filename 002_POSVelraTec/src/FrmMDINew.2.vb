@@ -79,11 +79,12 @@ Partial Public Class FrmMDINew
     Private Sub FrmMDINew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' VB compares e.KeyCode with Keys.Escape first and then the result with True. Escape steps
         ' down one level per press: clear the suppress flag, hide the search panel, close the
-        ' active child, and only then ask whether to exit.
+        ' active child, and only then ask whether to exit. Under Mono a hidden panel keeps the focus
+        ' and Focus still returns True for it, so only a visible search panel is tried.
         If e.KeyCode = Keys.Escape = True Then
             If NotClose_ActiveFrm = True Then
                 NotClose_ActiveFrm = False
-            ElseIf PnlSearching.Focus = True Then
+            ElseIf PnlSearching.Visible AndAlso PnlSearching.Focus = True Then
                 PnlSearching.Visible = False
             ElseIf ActiveFrmName <> Me.Name And ActiveFrmName <> "" Then
                 ' While LoadCmb is "TRN", Escape never closes the active child form.
