@@ -46,15 +46,16 @@ Public Class PartyBillTests
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
-    ''' <summary>Types the party's name, clicks its row in the main window's search grid and leaves the box.</summary>
+    ''' <summary>Types the party's name, presses Down (into the main window's search grid) and Enter
+    ''' on its row, and leaves the box. The Enter goes, as the user's key, to the control that has the
+    ''' focus then (issue 29: the Tab the box sends for Down had moved it into the bill).</summary>
     Private Shared Sub PickParty(bill As FrmPartyBill, name As String)
-        Dim main = Mdi()
         ProgramDomain.Ui(Sub()
                              bill.TxtPartyName.Focus()
                              bill.TxtPartyName.Text = name
                          End Sub)
         ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
-        ProgramDomain.Ui(Sub() Raise(main.GridData, "OnKeyDown", New KeyEventArgs(Keys.Enter)))
+        ProgramDomain.Ui(Sub() SendKeys.Send("{ENTER}"))
         ProgramDomain.Ui(Sub() Raise(bill.TxtPartyName, "OnLostFocus", EventArgs.Empty))
     End Sub
 

@@ -687,9 +687,11 @@ Namespace FlexCell
             RaiseEvent CellChange(Me, New CellChangeEventArgs(r, c))
         End Sub
 
+        ' The grid keeps Tab (it does not move the focus on), so the Tab a text box sends for Down
+        ' after its handler moved the focus into the grid leaves the focus there.
         Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
             Select Case keyData And Keys.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter
+                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter, Keys.Tab
                     Return True
             End Select
             Return MyBase.IsInputKey(keyData)
