@@ -4,15 +4,18 @@ Imports POS_VelraTec
 
 Public Class PurchaseOrderTests
 
-    ''' <summary>A product with a batch and barcode, a supplier, and its pending order of 5 at 40 to the head office.</summary>
+    ''' <summary>Two products with a batch and barcode, a supplier, and its pending order of 5 at 40 and 3 at 20 to the head office.</summary>
     Private Shared Sub SetUpOrder()
         Dim fs = CInt(Db.Scalar("SELECT TOP 1 FSessId FROM M_FiscalMaster ORDER BY FSessId DESC"))
-        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='24PRD1'; DELETE FROM M_BarcodeMaster WHERE ProdId='24PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='24PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='24S1'; DELETE FROM M_InwardData WHERE OrderNo='24PO1'; DELETE FROM TrnPurchaseOrderMain WHERE OrderNo='24PO1'; DELETE FROM TrnPurchaseOrderDetail WHERE OrderNo='24PO1'")
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('24PRD1','24PRD2'); DELETE FROM M_BarcodeMaster WHERE ProdId IN ('24PRD1','24PRD2'); DELETE FROM Im_CurrentStock WHERE ProdId IN ('24PRD1','24PRD2'); DELETE FROM M_LedgerMaster WHERE PartyCode='24S1'; DELETE FROM M_InwardData WHERE OrderNo='24PO1'; DELETE FROM TrnPurchaseOrderMain WHERE OrderNo='24PO1'; DELETE FROM TrnPurchaseOrderDetail WHERE OrderNo='24PO1'")
         Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('24PRD1','Issue24 Rice',60,50,40,0,'N','N','P','P','Y')")
         Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('24PRD1','B24','24BC1',40,60,50,'Y')")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('24PRD2','Issue24 Dal',30,25,20,0,'N','N','P','P','Y')")
+        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('24PRD2','B24','24BC2',20,30,25,'Y')")
         Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('24S1','Issue24 Supplier',5,1,'Y')")
-        Db.Exec("INSERT INTO TrnPurchaseOrderMain(OrderNo,OrderBy,OrderDate,FSessId,PartyCode,PartyName,SuppCode,SuppName,Status,ActiveStatus,TotalOrdQty,TotalDispQty,TotalRemQty,TotalAmount) VALUES('24PO1','WR',GETDATE(),@p0,'WR','VelraTec Head Office','24S1','Issue24 Supplier','P','Y',5,0,5,200)", fs)
+        Db.Exec("INSERT INTO TrnPurchaseOrderMain(OrderNo,OrderBy,OrderDate,FSessId,PartyCode,PartyName,SuppCode,SuppName,Status,ActiveStatus,TotalOrdQty,TotalDispQty,TotalRemQty,TotalAmount) VALUES('24PO1','WR',GETDATE(),@p0,'WR','VelraTec Head Office','24S1','Issue24 Supplier','P','Y',8,0,8,260)", fs)
         Db.Exec("INSERT INTO TrnPurchaseOrderDetail(OrderNo,OrderBy,FSessId,PartyCode,ProdId,ProductName,Qty,RemQty,PRate,MRP,DP,Amount,MfgDate,ExpDate,Status) VALUES('24PO1','WR',@p0,'WR','24PRD1','Issue24 Rice',5,5,40,60,50,200,GETDATE(),DATEADD(year,1,GETDATE()),'P')", fs)
+        Db.Exec("INSERT INTO TrnPurchaseOrderDetail(OrderNo,OrderBy,FSessId,PartyCode,ProdId,ProductName,Qty,RemQty,PRate,MRP,DP,Amount,MfgDate,ExpDate,Status) VALUES('24PO1','WR',@p0,'WR','24PRD2','Issue24 Dal',3,3,20,30,25,60,GETDATE(),DATEADD(year,1,GETDATE()),'P')", fs)
         ProgramDomain.Ui(Sub() ModuleFun.Load_MasterTables())
     End Sub
 
@@ -32,11 +35,11 @@ Public Class PurchaseOrderTests
         grid.Cell(row, 0).SetFocus()
     End Sub
 
-    Private Shared Function StockOf() As Double
-        Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId='24PRD1'"))
+    Private Shared Function StockOf(prodId As String) As Double
+        Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
     End Function
 
-    ''' <summary>Opens the form, ticks the order and its line and enters the received quantity (and the batch).</summary>
+    ''' <summary>Opens the form, ticks the order and its two lines and enters the received quantities (and the batch).</summary>
     Private Shared Function FillReceive(batch As String) As FrmPurchaseOrderRecv
         ProgramDomain.Ui(Sub()
                              For Each f0 In Application.OpenForms.OfType(Of FrmPurchaseOrderRecv)().ToList()
@@ -48,9 +51,12 @@ Public Class PurchaseOrderTests
         Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "24PO1"))
         ProgramDomain.Ui(Sub() Tick(f.GridData, row, 1))
         Assert.Equal("24PRD1", ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 2).Text))
-        ProgramDomain.Ui(Sub() Tick(f.GridDetail, 1, 1))
-        ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 17, "4"))
-        If batch <> "" Then ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 5, batch))
+        Assert.Equal("24PRD2", ProgramDomain.Ui(Function() f.GridDetail.Cell(2, 2).Text))
+        For Each line In {1, 2}
+            ProgramDomain.Ui(Sub() Tick(f.GridDetail, line, 1))
+            ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, line, 17, If(line = 1, "4", "2")))
+            If batch <> "" Then ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, line, 5, batch))
+        Next
         Return f
     End Function
 
@@ -63,12 +69,12 @@ Public Class PurchaseOrderTests
         ProgramDomain.Check(
             Sub()
                 Dim f = FillReceive("B24")
-                Assert.Equal("160", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
+                Assert.Equal("200", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 Assert.Contains("Purchase Invoice Generated Successfully.", ProgramDomain.Messages.Skip(before))
-                Dim rows = Db.Table("SELECT InwardNo,SupplierCode,ProdCode,BatchNo,Barcode,Qty,PRate,Amount,TotalAmt,NetPayable,OrdQty,RemQty FROM M_InwardData WHERE OrderNo='24PO1'")
-                Assert.Equal(1, rows.Rows.Count)
+                Dim rows = Db.Table("SELECT InwardNo,SupplierCode,ProdCode,BatchNo,Barcode,Qty,PRate,Amount,TotalAmt,NetPayable,OrdQty,RemQty FROM M_InwardData WHERE OrderNo='24PO1' ORDER BY ProdCode")
+                Assert.Equal(2, rows.Rows.Count)
                 Assert.Equal("24S1", CStr(rows.Rows(0)("SupplierCode")).Trim())
                 Assert.Equal("24PRD1", CStr(rows.Rows(0)("ProdCode")).Trim())
                 Assert.Equal("B24", CStr(rows.Rows(0)("BatchNo")).Trim())
@@ -76,9 +82,13 @@ Public Class PurchaseOrderTests
                 Assert.Equal(4D, CDec(rows.Rows(0)("Qty")))
                 Assert.Equal(40D, CDec(rows.Rows(0)("PRate")))
                 Assert.Equal(160D, CDec(rows.Rows(0)("TotalAmt")))
-                Assert.Equal(160D, CDec(rows.Rows(0)("NetPayable")))
+                Assert.Equal(200D, CDec(rows.Rows(0)("NetPayable")))
                 Assert.Equal(1D, CDec(rows.Rows(0)("RemQty")))
-                Assert.Equal(4.0, StockOf())
+                Assert.Equal("24PRD2", CStr(rows.Rows(1)("ProdCode")).Trim())
+                Assert.Equal("24BC2", CStr(rows.Rows(1)("Barcode")).Trim())
+                Assert.Equal(2D, CDec(rows.Rows(1)("Qty")))
+                Assert.Equal(4.0, StockOf("24PRD1"))
+                Assert.Equal(2.0, StockOf("24PRD2"))
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
@@ -96,7 +106,7 @@ Public Class PurchaseOrderTests
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 Assert.Contains("Please Enter Batch No First.", ProgramDomain.Messages.Skip(before))
                 Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM M_InwardData WHERE OrderNo='24PO1'")))
-                Assert.Equal(0.0, StockOf())
+                Assert.Equal(0.0, StockOf("24PRD1"))
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

@@ -177,7 +177,10 @@ Namespace FlexCell
                 Return mRowList.Count
             End Get
             Set(ByVal value As Integer)
-                SetRows(value)
+                ' A grid bound to a DataSource keeps the source's rows (FrmPurchaseOrderRecv formats
+                ' its detail grid after binding, which sets Rows = 2); rows can be added after them.
+                Dim View As DataView = ViewOf(mDataSource)
+                SetRows(If(View Is Nothing, value, Math.Max(value, View.Count + 1)))
             End Set
         End Property
 
