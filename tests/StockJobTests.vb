@@ -26,6 +26,18 @@ Public Class StockJobTests
         Enter(grid)
     End Sub
 
+    ''' <summary>Types text into a grid cell key by key as Mono hands a quick typist's keys to the grid (each
+    ''' to its KeyPress: the first starts the edit, the rest come before the editor has the focus), then
+    ''' presses Enter in the editor.</summary>
+    Private Shared Sub TypeKeys(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
+        grid.Cell(row, 0).SetFocus()
+        grid.Cell(row, col).SetFocus()
+        For Each key In text
+            Raise(grid, "OnKeyPress", New KeyPressEventArgs(key))
+        Next
+        Raise(grid.Controls.OfType(Of TextBox)().First(), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
     ''' <summary>Ticks a CheckBox cell with the space bar, as a user does.</summary>
     Private Shared Sub Tick(grid As FlexCell.Grid, row As Integer, col As Integer)
         grid.Cell(row, 0).SetFocus()
@@ -67,7 +79,7 @@ Public Class StockJobTests
                              Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
                          End Sub)
         ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 1, "20BC1"))
-        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 7, qty))
+        ProgramDomain.Ui(Sub() TypeKeys(f.GridData, 1, 7, qty))
         Return f
     End Function
 
@@ -80,8 +92,8 @@ Public Class StockJobTests
         ProgramDomain.Check(
             Sub()
                 CloseLeftovers()
-                SetUpProduct(10)
-                Dim f = FillChallan("3")
+                SetUpProduct(20)
+                Dim f = FillChallan("12")
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Answers.Enqueue("OK")
                 ProgramDomain.Answers.Enqueue("Yes")
@@ -93,12 +105,12 @@ Public Class StockJobTests
                 Dim no = CStr(main.Rows(0)("ChallanNo"))
                 Assert.StartsWith("CH/WR/", no)
                 Assert.Contains("Challan has been generated Successfully & Challan No.: " & no, said)
-                Assert.Equal(150D, CDec(main.Rows(0)("NetPayable")))
+                Assert.Equal(600D, CDec(main.Rows(0)("NetPayable")))
                 Dim lines = Db.Table("SELECT ProdId,BatchNo,Qty,Rate FROM TrnChallanDetail WHERE ChallanNo=@p0", no)
                 Assert.Equal(1, lines.Rows.Count)
                 Assert.Equal("20PRD1", CStr(lines.Rows(0)("ProdId")).Trim())
-                Assert.Equal(3D, CDec(lines.Rows(0)("Qty")))
-                Assert.Equal(7.0, StockOf("20PRD1"))
+                Assert.Equal(12D, CDec(lines.Rows(0)("Qty")))
+                Assert.Equal(8.0, StockOf("20PRD1"))
                 Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
                 Assert.NotNull(viewer)
                 ProgramDomain.Ui(Sub()

@@ -731,7 +731,12 @@ Namespace FlexCell
                 Case CellTypeEnum.Button
                     If e.KeyChar = " "c Then RaiseEvent ButtonClick(Me, New ButtonClickEventArgs(r, c))
                 Case Else
-                    If e.KeyChar = vbBack Then
+                    If mEditing Then
+                        ' Mono queues a key's character behind the keys typed after it, so keys typed
+                        ' before the editor took the focus come here too: they go on into the editor.
+                        Dim Editor As Object = If(EditCombo.Visible, CType(EditCombo, Control), EditText)
+                        If Not Char.IsControl(e.KeyChar) AndAlso MaskAllows(mColList(c).Mask, e.KeyChar, Editor.Text) Then Editor.SelectedText = CStr(e.KeyChar)
+                    ElseIf e.KeyChar = vbBack Then
                         BeginEdit("", False)
                     ElseIf Not Char.IsControl(e.KeyChar) AndAlso MaskAllows(mColList(c).Mask, e.KeyChar, "") Then
                         BeginEdit(CStr(e.KeyChar), False)
