@@ -177,7 +177,10 @@ Namespace FlexCell
                 Return mRowList.Count
             End Get
             Set(ByVal value As Integer)
-                SetRows(value)
+                ' A grid bound to a DataSource keeps the source's rows (FrmPurchaseOrderRecv formats
+                ' its detail grid after binding, which sets Rows = 2); rows can be added after them.
+                Dim View As DataView = ViewOf(mDataSource)
+                SetRows(If(View Is Nothing, value, Math.Max(value, View.Count + 1)))
             End Set
         End Property
 
@@ -730,7 +733,12 @@ Namespace FlexCell
                 Case CellTypeEnum.Button
                     If e.KeyChar = " "c Then RaiseEvent ButtonClick(Me, New ButtonClickEventArgs(r, c))
                 Case Else
-                    If e.KeyChar = vbBack Then
+                    If mEditing Then
+                        ' Mono queues a key's character behind the keys typed after it, so keys typed
+                        ' before the editor took the focus come here too: they go on into the editor.
+                        Dim Editor As Object = If(EditCombo.Visible, CType(EditCombo, Control), EditText)
+                        If Not Char.IsControl(e.KeyChar) AndAlso MaskAllows(mColList(c).Mask, e.KeyChar, Editor.Text) Then Editor.SelectedText = CStr(e.KeyChar)
+                    ElseIf e.KeyChar = vbBack Then
                         BeginEdit("", False)
                     ElseIf Not Char.IsControl(e.KeyChar) AndAlso MaskAllows(mColList(c).Mask, e.KeyChar, "") Then
                         BeginEdit(CStr(e.KeyChar), False)
