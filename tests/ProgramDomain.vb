@@ -65,10 +65,24 @@ Public NotInheritable Class ProgramDomain
         If err IsNot Nothing Then Throw New Xunit.Sdk.XunitException(err)
     End Sub
 
-    ''' <summary>Waits for the program to end by itself.</summary>
+    ''' <summary>Waits for the program to end by itself; its windows then go, as its process's end takes
+    ''' them (left on screen, they would keep the focus from the POS's windows).</summary>
     Public Function WaitForExit(seconds As Integer) As Boolean
-        Return main.Join(seconds * 1000)
+        If Not main.Join(seconds * 1000) Then Return False
+        domain.DoCallBack(AddressOf CloseDisplay)
+        Return True
     End Function
+
+    <Runtime.InteropServices.DllImport("libX11")>
+    Private Shared Function XCloseDisplay(display As IntPtr) As Integer
+    End Function
+
+    ' In the ended program's domain: its connection to the X server (Mono's, one a domain) is closed.
+    Private Shared Sub CloseDisplay()
+        Dim x11 = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim display = CType(x11.GetField("DisplayHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IntPtr)
+        If display <> IntPtr.Zero Then XCloseDisplay(display)
+    End Sub
 
     ''' <summary>In the program's domain: records a failure for Run to raise in the test.</summary>
     Public Shared Sub Check(body As Action)
