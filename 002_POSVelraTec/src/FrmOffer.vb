@@ -20,7 +20,7 @@ Partial Public Class FrmOffer
     ''' picker is shown, so a form named for an earlier picker is let go here.
     ''' </summary>
     Public Sub New()
-        ObjChallan = Nothing : ObjSalesReturn = Nothing : ObjBilling = Nothing : ObjGeneralBill = Nothing : ObjFrmNewRepurchBilling = Nothing : ObjDiscountBill = Nothing
+        Forget_Bills()
         InitializeComponent()
         Dim Hdr() As String = {"S.No.", "Free Qty", "Prod. Id", "Batch No.", "Product Name", "Qty", "Rate"}
         Dim Wdth() As Integer = {40, 70, 80, 90, 230, 55, 60}
@@ -182,6 +182,10 @@ Partial Public Class FrmOffer
     ''' the picker closes, picked or not.
     ''' </summary>
     Private Sub FrmOffer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Forget_Bills()
+    End Sub
+
+    Private Shared Sub Forget_Bills()
         ObjChallan = Nothing : ObjSalesReturn = Nothing : ObjBilling = Nothing : ObjGeneralBill = Nothing : ObjFrmNewRepurchBilling = Nothing : ObjDiscountBill = Nothing
     End Sub
 
