@@ -54,13 +54,7 @@ Public Class BarcodeMasterTests
     Private Shared Sub SavedProduct()
         ProgramDomain.Check(
             Sub()
-                Dim m = MasterTests.Masters("FrmProductMaster")
-                Dim p = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
-                ProgramDomain.Ui(Sub() m.Fill(p))
-                ProgramDomain.Ui(Sub()
-                                     p.TxtProdName.Text = "H32 Barcode Soap"
-                                     p.BtnSave.PerformClick()
-                                 End Sub)
+                Dim p = ProductPartyTests.SaveProduct("H32 Barcode Soap")
                 Dim bar = CStr(Db.Scalar("SELECT b.Barcode FROM M_BarcodeMaster b JOIN M_ProductMaster p ON b.ProdId=p.ProdId WHERE p.ProductName=@p0", "H32 Barcode Soap"))
                 ProgramDomain.Ui(Sub() p.Close())
                 Dim main = Mdi()

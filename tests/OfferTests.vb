@@ -111,17 +111,11 @@ Public Class OfferTests
                 Db.Exec("DELETE FROM MstDist WHERE IDNo='26M1'; DELETE FROM M_CouponSalesDetail WHERE FormNo=2601")
                 Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('26M1',2601,'Y','Member 26','x','1','Lane 26','Mumbai','9826000002',0)")
                 Db.Exec("INSERT INTO M_CouponSalesDetail(FSessId,SessId,FormNo,Amount,RefNo,BillDate,FCode,FType,Remarks,AType,UserId,DSessId,EntryType,EType) VALUES(1,1,2601,500,'26V','2026-01-01','WR','M','Vouchers 26','V',1,1,'C','C')")
-                Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
-                ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
                 Db.Exec("DELETE FROM M_NewOfferMaster WHERE UId=2603; DELETE FROM ChildProductRegistration WHERE UId=2603")
                 Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2603,2,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'19P1','19B1',2,'S',1)")
                 Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2603,2,'Y','Y','Y','19P1','19B1',2,'S',1,'19P2','19B2',1,2,'Free Rice')")
-                Dim bill = CType(PartyBillTests.OpenFresh("FrmDiscountBill"), FrmDiscountBill)
+                Dim bill = PartyBillTests.OpenDiscountBill("26M1")
                 Try
-                    ProgramDomain.Ui(Sub()
-                                         bill.TxtPartyCode.Text = "26M1"
-                                         Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
-                                     End Sub)
                     PartyBillTests.AddLine(bill, "19B1", 2)
                     Dim offer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmOffer)().FirstOrDefault())
                     Assert.NotNull(offer)
@@ -140,9 +134,7 @@ Public Class OfferTests
                     Assert.Equal({"Bill Generated Successfully.", "Do you want to Print Bill?"}, ProgramDomain.Messages.Skip(before).ToArray())
                     Assert.Equal({"19P1|2.00|2603", "19P2|2.00|2603"}, Rows("SELECT ProductId,Qty,OfferUID FROM TrnBillData WHERE BillNo=(SELECT TOP 1 BillNo FROM TrnBillData WHERE FCode='26M1' ORDER BY SBillNo DESC) ORDER BY ProductId"))
                 Finally
-                    ProgramDomain.Ui(Sub() bill.Close())
-                    Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
-                    ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                    PartyBillTests.CloseDiscountBill(bill)
                 End Try
             End Sub)
     End Sub

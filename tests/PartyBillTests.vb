@@ -102,6 +102,12 @@ Public Class PartyBillTests
         PickParty(bill, "Depot Nineteen")
         AddLine(bill, "19B1", qty)
         ProgramDomain.Ui(Sub() bill.CmbCourier.SelectedValue = 19)
+        SaveAndClose(bill)
+        Return Db.Table("SELECT BillNo,SBillNo,UserSBillNo,UserBillNo,FSessId FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
+    End Function
+
+    ''' <summary>Saves the party bill (OK to the save, No to printing) and closes it.</summary>
+    Private Shared Sub SaveAndClose(bill As FrmPartyBill)
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Answers.Enqueue("OK")
         ProgramDomain.Answers.Enqueue("No")
@@ -109,8 +115,7 @@ Public Class PartyBillTests
         ProgramDomain.Settle(1000)
         Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
         ProgramDomain.Ui(Sub() bill.Close())
-        Return Db.Table("SELECT BillNo,SBillNo,UserSBillNo,UserBillNo,FSessId FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
-    End Function
+    End Sub
 
     ''' <summary>The report the last opened viewer shows, as text.</summary>
     Friend Shared Function PrintedText(viewers As List(Of FrmReportViewer)) As String
@@ -191,13 +196,7 @@ Public Class PartyBillTests
                                      bill.TxtWalletAmt.Text = "60"
                                  End Sub)
                 Assert.Equal({"True", "40"}, ProgramDomain.Ui(Function() {CStr(bill.TxtWalletAmt.Visible), bill.TxtCashAmt.Text}))
-                Dim msgs = ProgramDomain.Messages.Count
-                ProgramDomain.Answers.Enqueue("OK")
-                ProgramDomain.Answers.Enqueue("No")
-                ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
-                ProgramDomain.Settle(1000)
-                Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(msgs))
-                ProgramDomain.Ui(Sub() bill.Close())
+                SaveAndClose(bill)
                 bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
                 PickParty(bill, "Depot Nineteen")
                 Assert.Equal(before - 60, ProgramDomain.Ui(Function() Val(bill.LblWalletBal.Text)))
@@ -279,19 +278,33 @@ Public Class PartyBillTests
         End If
     End Sub
 
+    ''' <summary>A voucher worth 50 a bill (the configuration reloaded as at login), the discount bill
+    ''' opened and the member's ID typed.</summary>
+    Friend Shared Function OpenDiscountBill(member As String) As FrmDiscountBill
+        Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
+        ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+        Dim bill = CType(OpenFresh("FrmDiscountBill"), FrmDiscountBill)
+        ProgramDomain.Ui(Sub()
+                             bill.TxtPartyCode.Text = member
+                             Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
+                         End Sub)
+        Return bill
+    End Function
+
+    ''' <summary>Closes the discount bill and sets the voucher value back to none.</summary>
+    Friend Shared Sub CloseDiscountBill(bill As FrmDiscountBill)
+        ProgramDomain.Ui(Sub() bill.Close())
+        Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
+        ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+    End Sub
+
     Private Shared Sub SaveDiscountBill()
         ProgramDomain.Check(
             Sub()
                 Masters()
                 Member()
-                Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=50")
-                ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
-                Dim bill = CType(OpenFresh("FrmDiscountBill"), FrmDiscountBill)
+                Dim bill = OpenDiscountBill("19M1")
                 Try
-                    ProgramDomain.Ui(Sub()
-                                         bill.TxtPartyCode.Text = "19M1"
-                                         Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
-                                     End Sub)
                     AddLine(bill, "19B1", 2)
                     ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
                     Assert.Equal({"Member Nineteen", "200", "50", "150"}, ProgramDomain.Ui(Function() {bill.TxtPartyName.Text, bill.TxtNetPayable.Text, bill.TxtVoucherAmt.Text, bill.TxtCashAmt.Text}))
@@ -317,9 +330,7 @@ Public Class PartyBillTests
                     Assert.Contains("Tea 19", printed)
                     Assert.Contains("Member Nineteen", printed)
                 Finally
-                    ProgramDomain.Ui(Sub() bill.Close())
-                    Db.Exec("UPDATE Inv_M_ConfigMaster SET SingleVoucherValue=0")
-                    ProgramDomain.Ui(Sub() ModuleFun.Load_ConfigurationInfo())
+                    CloseDiscountBill(bill)
                 End Try
             End Sub)
     End Sub

@@ -50,13 +50,7 @@ Public Class ProductPartyTests
     Private Shared Sub UpdatePV()
         ProgramDomain.Check(
             Sub()
-                Dim m = MasterTests.Masters("FrmProductMaster")
-                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
-                ProgramDomain.Ui(Sub() m.Fill(f))
-                ProgramDomain.Ui(Sub()
-                                     f.TxtProdName.Text = "H34 PV Oil"
-                                     f.BtnSave.PerformClick()
-                                 End Sub)
+                Dim f = SaveProduct("H34 PV Oil")
                 Dim code = CStr(Db.Scalar("SELECT ProdId FROM M_ProductMaster WHERE ProductName=@p0", "H34 PV Oil"))
                 Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,Val2,ActiveStatus) VALUES(@p0,'H34B2','H34BC2',120,100,5,'Y')", code)
                 MasterTests.SearchAndLoad("ProductName", "H34 PV Oil")
@@ -81,13 +75,7 @@ Public Class ProductPartyTests
     Private Shared Sub ModifyOpeningStock()
         ProgramDomain.Check(
             Sub()
-                Dim m = MasterTests.Masters("FrmProductMaster")
-                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
-                ProgramDomain.Ui(Sub() m.Fill(f))
-                ProgramDomain.Ui(Sub()
-                                     f.TxtProdName.Text = "H32 Stock Soap"
-                                     f.BtnSave.PerformClick()
-                                 End Sub)
+                Dim f = SaveProduct("H32 Stock Soap")
                 Dim code = CStr(Db.Scalar("SELECT ProdId FROM M_ProductMaster WHERE ProductName=@p0", "H32 Stock Soap"))
                 MasterTests.SearchAndLoad("ProductName", "H32 Stock Soap")
                 Dim before = ProgramDomain.Messages.Count
@@ -101,6 +89,19 @@ Public Class ProductPartyTests
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
+
+    ''' <summary>The product master opened from its menu, its required boxes filled, named and saved; the
+    ''' form stays open.</summary>
+    Friend Shared Function SaveProduct(name As String) As FrmProductMaster
+        Dim m = MasterTests.Masters("FrmProductMaster")
+        Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+        ProgramDomain.Ui(Sub() m.Fill(f))
+        ProgramDomain.Ui(Sub()
+                             f.TxtProdName.Text = name
+                             f.BtnSave.PerformClick()
+                         End Sub)
+        Return f
+    End Function
 
     <Fact>
     Public Sub A_members_ID_fills_the_partys_form_number_and_an_unknown_ID_is_cleared()
