@@ -52,7 +52,7 @@ Public Class CustomerBillTests
     End Sub
 
     ''' <summary>A new customer with two lines, saved; the bill number of the saved bill.</summary>
-    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String) As String
+    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String, Optional soaps As Integer = 2) As String
         ProgramDomain.Ui(Sub()
                              Usable(bill.TxtPartyCode).Text = name
                              Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
@@ -62,7 +62,7 @@ Public Class CustomerBillTests
                              Usable(bill.CmbState).SelectedValue = 1
                              Raise(bill.CmbState, "OnLostFocus", EventArgs.Empty)
                          End Sub)
-        AddLine(bill, "18B1", 2)
+        AddLine(bill, "18B1", soaps)
         AddLine(bill, "18B2", 1)
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Answers.Enqueue("OK")
@@ -143,10 +143,11 @@ Public Class CustomerBillTests
                 Products()
                 Dim main = Mdi()
                 Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
-                ' Only the save's "Print Bill?" opens the print panel, and printing closes it: a bill for each layout.
+                ' Only the save's "Print Bill?" opens the print panel, and printing closes it: a bill for each
+                ' layout, the POS slip's with one soap (9% CGST 9 in place of 18) after the A4 bill's print.
                 For Each pos In {False, True}
                     Dim name = If(pos, "Cust 18 D", "Cust 18 C")
-                    Dim billNo = SaveBill(bill, name, If(pos, "9818000004", "9818000003"), "Yes")
+                    Dim billNo = SaveBill(bill, name, If(pos, "9818000004", "9818000003"), "Yes", If(pos, 1, 2))
                     Dim viewers = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmReportViewer)().ToList())
                     ProgramDomain.Ui(Sub()
                                          Usable(If(pos, bill.RbPOSBill, bill.RbA4Bill)).Checked = True
@@ -162,8 +163,10 @@ Public Class CustomerBillTests
                     IO.File.Delete(file)
                     Assert.IsType(If(pos, GetType(RptPOSBill_GST_TI), GetType(Rpt_GSTTaxInvoice)), report)
                     Assert.Contains(If(pos, "MemName = " & name, "PayMode_Str = Cash              : 460.00"), text)
-                    Assert.Contains("CGSTAmt_Str = CGST Amt.  12  18  30", text)
-                    Assert.Contains("TotalAmt_Str = Total Amt  224  236  460", text)
+                    Dim gst = If(pos, "  12  9  21", "  12  18  30")
+                    Assert.Contains("CGSTAmt_Str = CGST Amt." & gst, text)
+                    Assert.Contains("SGSTAmt_Str = SGST Amt." & gst, text)
+                    Assert.Contains(If(pos, "TotalAmt_Str = Total Amt  224  118  342", "TotalAmt_Str = Total Amt  224  236  460"), text)
                     Assert.Contains(billNo, text)
                     Assert.Contains("Soap 18", text)
                     Assert.Contains("Oil 18", text)

@@ -158,8 +158,8 @@ Partial Module ModuleFun
             AddFld = ",a.CGSTAmount as DP,a.IGSTAmount as TotalAmt"
             InvoiceFld = ";GSTINPartyCode;CGSTAmt_Str;SGSTAmt_Str;IGSTAmt_Str"
             ' InvKey starts with ";" so it appends to InvVal, and its items must stay in the same
-            ' order as InvoiceFld.
-            InvKey = ";" & Trim(SoldByPartyCode) & ";" & CGSTAmt_Str & ";" & SGSTAmt_Str & ";" & IGSTAmt_Str
+            ' order as InvoiceFld; the GST amounts follow once Get_TaxDetail has filled them for this bill.
+            InvKey = ";" & Trim(SoldByPartyCode)
         ElseIf Trim(UCase(InvoiceType)) = "S" Then
             P = New RptPOSBill_GST_BOS()
             DocHeadKey = "POS_GSTBOS"
@@ -197,6 +197,7 @@ Partial Module ModuleFun
 
             '======Fill Tax Percentage & Tax Amount & Bill Amount
             Get_TaxDetail(Trim(BillNo_), False, False, False)
+            If Trim(UCase(InvoiceType)) = "V" Then InvKey = InvKey & ";" & CGSTAmt_Str & ";" & SGSTAmt_Str & ";" & IGSTAmt_Str
             ' A head-office seller prints CompJurisdiction as its state.
             SoldByState = SoldBy_StateName : If SoldByIsHO = True Then SoldByState = CompJurisdiction
 
