@@ -20,6 +20,11 @@ Public Class CustomerBillTests
         ProgramDomain.Pos.Run(AddressOf PrintSavedBill)
     End Sub
 
+    <Fact>
+    Public Sub A_member_s_mobile_number_left_with_a_click_opens_the_distributor_bill()
+        ProgramDomain.Pos.Run(AddressOf ClickPastMemberMobile)
+    End Sub
+
     ' Two products of the head office (SoldBy WR, state 1), with batches, tax and stock, loaded
     ' into the program's master tables as it loads them at login.
     Private Shared Sub Products()
@@ -133,6 +138,37 @@ Public Class CustomerBillTests
                 Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
                 Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
                 Assert.Equal(custs, CInt(Db.Scalar("SELECT COUNT(*) FROM M_CustomerMaster")))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ''' <summary>Clicks c through the window system (xdotool), as the user's mouse does.</summary>
+    Private Shared Sub Click(c As Control)
+        Dim at = ProgramDomain.Ui(Function() Usable(c).PointToScreen(New Drawing.Point(5, 5)))
+        Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " click 1").WaitForExit()
+        ProgramDomain.Settle(1000)
+    End Sub
+
+    ' Issue 38: the click moves the focus before the clicked box handles it, and the Yes closes the bill.
+    Private Shared Sub ClickPastMemberMobile()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("DELETE FROM MstDist WHERE IDNo='38M1'")
+                Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('38M1',3801,'Y','Member 38','x','1','Lane 38','Mumbai','9838000001',0)")
+                Dim main = Mdi()
+                Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
+                Click(bill.ChkBxBillOnDp)
+                Click(bill.TxtContactNo)
+                Process.Start("xdotool", "type 9838000001").WaitForExit()
+                ProgramDomain.Answers.Enqueue("Yes")
+                Click(bill.TxtAddress)
+                Assert.True(bill.IsDisposed)
+                Dim dist = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmRepurchaseBill)().Single())
+                Assert.Equal("38M1", ProgramDomain.Ui(Function() dist.TxtPartyCode.Text))
+                ProgramDomain.Ui(Sub() dist.Close())
+                ' BILL ON DP outlives its bill (CustBill_BillingOnMRP): ticked and unticked again, the bills after bill on MRP.
+                bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
+                Click(bill.ChkBxBillOnDp) : Click(bill.ChkBxBillOnDp)
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub

@@ -234,11 +234,12 @@ Partial Public Class FrmCustomerBill
                     FrmRepurchaseBill.Show()
                     FrmRepurchaseBill.ChkBxUseCash.Checked = True
                     ' The party code is set before Get_MemberDetail runs, and this form closes
-                    ' once the repurchase form has taken over.
+                    ' once the repurchase form has taken over, after the message that moved the focus:
+                    ' a click moves it (under Mono) before the clicked box handles its mouse-down.
                     FrmRepurchaseBill.TxtPartyCode.Text = MMID 'Set Member Disount On Repurchase
                     FrmRepurchaseBill.Get_MemberDetail(False)
                     FrmRepurchaseBill.Cursor = Cursors.Default
-                    Me.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                     Exit Function
                 Else
                     ' The customer declined repurchase, so the number is recorded as belonging to
