@@ -20,6 +20,11 @@ Public Class CustomerBillTests
         ProgramDomain.Pos.Run(AddressOf PrintSavedBill)
     End Sub
 
+    <Fact>
+    Public Sub A_member_s_mobile_number_left_with_a_click_opens_the_distributor_bill()
+        ProgramDomain.Pos.Run(AddressOf ClickPastMemberMobile)
+    End Sub
+
     ' Two products of the head office (SoldBy WR, state 1), with batches, tax and stock, loaded
     ' into the program's master tables as it loads them at login.
     Private Shared Sub Products()
@@ -52,7 +57,7 @@ Public Class CustomerBillTests
     End Sub
 
     ''' <summary>A new customer with two lines, saved; the bill number of the saved bill.</summary>
-    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String) As String
+    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String, Optional soaps As Integer = 2) As String
         ProgramDomain.Ui(Sub()
                              Usable(bill.TxtPartyCode).Text = name
                              Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
@@ -62,7 +67,7 @@ Public Class CustomerBillTests
                              Usable(bill.CmbState).SelectedValue = 1
                              Raise(bill.CmbState, "OnLostFocus", EventArgs.Empty)
                          End Sub)
-        AddLine(bill, "18B1", 2)
+        AddLine(bill, "18B1", soaps)
         AddLine(bill, "18B2", 1)
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Answers.Enqueue("OK")
@@ -137,16 +142,48 @@ Public Class CustomerBillTests
             End Sub)
     End Sub
 
+    ''' <summary>Clicks c through the window system (xdotool), as the user's mouse does.</summary>
+    Private Shared Sub Click(c As Control)
+        Dim at = ProgramDomain.Ui(Function() Usable(c).PointToScreen(New Drawing.Point(5, 5)))
+        Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " click 1").WaitForExit()
+        ProgramDomain.Settle(1000)
+    End Sub
+
+    ' Issue 38: the click moves the focus before the clicked box handles it, and the Yes closes the bill.
+    Private Shared Sub ClickPastMemberMobile()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("DELETE FROM MstDist WHERE IDNo='38M1'")
+                Db.Exec("INSERT INTO MstDist(IDNo,FormNo,ActiveStatus,MemName,Passwd,StateId,Address1,City,MobileNo,KitId) VALUES('38M1',3801,'Y','Member 38','x','1','Lane 38','Mumbai','9838000001',0)")
+                Dim main = Mdi()
+                Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
+                Click(bill.ChkBxBillOnDp)
+                Click(bill.TxtContactNo)
+                Process.Start("xdotool", "type 9838000001").WaitForExit()
+                ProgramDomain.Answers.Enqueue("Yes")
+                Click(bill.TxtAddress)
+                Assert.True(bill.IsDisposed)
+                Dim dist = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmRepurchaseBill)().Single())
+                Assert.Equal("38M1", ProgramDomain.Ui(Function() dist.TxtPartyCode.Text))
+                ProgramDomain.Ui(Sub() dist.Close())
+                ' BILL ON DP outlives its bill (CustBill_BillingOnMRP): ticked and unticked again, the bills after bill on MRP.
+                bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
+                Click(bill.ChkBxBillOnDp) : Click(bill.ChkBxBillOnDp)
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
     Private Shared Sub PrintSavedBill()
         ProgramDomain.Check(
             Sub()
                 Products()
                 Dim main = Mdi()
                 Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
-                ' Only the save's "Print Bill?" opens the print panel, and printing closes it: a bill for each layout.
+                ' Only the save's "Print Bill?" opens the print panel, and printing closes it: a bill for each
+                ' layout, the POS slip's with one soap (9% CGST 9 in place of 18) after the A4 bill's print.
                 For Each pos In {False, True}
                     Dim name = If(pos, "Cust 18 D", "Cust 18 C")
-                    Dim billNo = SaveBill(bill, name, If(pos, "9818000004", "9818000003"), "Yes")
+                    Dim billNo = SaveBill(bill, name, If(pos, "9818000004", "9818000003"), "Yes", If(pos, 1, 2))
                     Dim viewers = ProgramDomain.Ui(Function() main.MdiChildren.OfType(Of FrmReportViewer)().ToList())
                     ProgramDomain.Ui(Sub()
                                          Usable(If(pos, bill.RbPOSBill, bill.RbA4Bill)).Checked = True
@@ -162,8 +199,10 @@ Public Class CustomerBillTests
                     IO.File.Delete(file)
                     Assert.IsType(If(pos, GetType(RptPOSBill_GST_TI), GetType(Rpt_GSTTaxInvoice)), report)
                     Assert.Contains(If(pos, "MemName = " & name, "PayMode_Str = Cash              : 460.00"), text)
-                    Assert.Contains("CGSTAmt_Str = CGST Amt.  12  18  30", text)
-                    Assert.Contains("TotalAmt_Str = Total Amt  224  236  460", text)
+                    Dim gst = If(pos, "  12  9  21", "  12  18  30")
+                    Assert.Contains("CGSTAmt_Str = CGST Amt." & gst, text)
+                    Assert.Contains("SGSTAmt_Str = SGST Amt." & gst, text)
+                    Assert.Contains(If(pos, "TotalAmt_Str = Total Amt  224  118  342", "TotalAmt_Str = Total Amt  224  236  460"), text)
                     Assert.Contains(billNo, text)
                     Assert.Contains("Soap 18", text)
                     Assert.Contains("Oil 18", text)
