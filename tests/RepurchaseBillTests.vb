@@ -168,7 +168,8 @@ Public Class RepurchaseBillTests
                 CheckRows("TrnEditBillData", "TrnEditPayModeDetail", "UserBillNo", CStr(saved("BillNo")),
                           {"R17P1 3 x 100.00: SGST 9% 27.00 CGST 9% 27.00 IGST 0.00 net 300.00",
                            "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {1062D, 81D, 81D, 1701D})
-                CheckPrinted(f, CStr(saved("BillNo")), "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
+                ' Issue 37: the edit keeps the bill's member, printed with the ID and address.
+                CheckPrinted(f, CStr(saved("BillNo")), "R17 Member(IBC  ID: R17M1)", "Street 17, Mumbai", "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

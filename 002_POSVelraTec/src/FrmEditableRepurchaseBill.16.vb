@@ -367,8 +367,10 @@ Partial Public Class FrmEditableRepurchaseBill
         ' Three statements in one batch, read back as Tables(0), Tables(1) and Tables(2).
         Sql = "SELECT a.FSessId,a.SBillNo,a.BillNo,a.UserSBillNo,a.UserBillNo,a.BillDate,a.FCode,a.FormNo,a.PartyName,a.TaxAmount,a.Discount,a.BvValue,a.PvValue,a.RPValue,a.CashDiscPer,"
         Sql += "a.CashDiscAmount,a.NetPayable,a.Amount,a.RndOff,a.BvTransfer,a.Remarks,a.TotalQty,a.RecvAmount,a.ReturnToCustAmt,a.DelvPlace,"
-        Sql += "a.CGSTAmount,a.IGSTAmount,a.InvoiceType,a.BillType,a.WalletType,a.IsGSTR,ISNULL(b.MobileNo,0) BuyerMobNo,ISNULL(b.StateCode,0) BuyerStateCode,ISNULL(b.GroupId,-1) BuyerGroupId,b.FullAddress"
-        Sql += " FROM TrnBillMain a LEFT JOIN V#PartyDetail b ON a.FCode=b.PartyCode WHERE " & LsWhrClm
+        Sql += "a.CGSTAmount,a.IGSTAmount,a.InvoiceType,a.BillType,a.WalletType,a.IsGSTR,ISNULL(b.Mobl,0) BuyerMobNo,ISNULL(b.StateCode,0) BuyerStateCode,b.FullAddress"
+        ' The buyer of a distributor bill is a member of the distributors' group: read from
+        ' V#MemberDetail (MstDist), as the distributor bill and its print read it.
+        Sql += " FROM TrnBillMain a LEFT JOIN V#MemberDetail b ON a.FormNo=b.FormNo WHERE " & LsWhrClm
         Sql += "; "
         Sql += "SELECT a.ProductId,a.ProductName,BatchNo,a.Barcode,a.Qty,a.MRP,a.DP,a.Rate,a.BV,a.BvValue,a.CV,a.CVValue,a.PV,a.PvValue,a.RP,a.RPValue,a.DiscountPer,a.Discount,a.TaxType,a.Tax,"
         Sql += "a.TaxAmount,a.NetAmount,a.DP1,a.OfferUID,a.IsKit,a.ProdType,a.CommssnOn,a.HSNCode,a.UOM,a.CGST,a.CGSTAmount,a.IGST,a.IGSTAmount,a.IsCommssnAsTDisc"
@@ -402,7 +404,7 @@ Partial Public Class FrmEditableRepurchaseBill
             TxtRemarks.Text = .Item("Remarks")
             TxtMobileNo.Text = .Item("BuyerMobNo")
             TxtPartyStateCode.Text = .Item("BuyerStateCode")
-            TxtPartyGroupId.Text = .Item("BuyerGroupId")
+            TxtPartyGroupId.Text = GrpId_Distributor
             TxtBillToAdrs.Text = .Item("FullAddress") & ""
             TxtShipToAdrs.Text = .Item("FullAddress") & ""
             TxtTotalBV.Text = .Item("BvValue")
