@@ -254,11 +254,14 @@ Partial Class FrmEditablePartyBill
         '
         Me.PnlBorder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PnlBorder.Controls.Add(Me.PnlAddress)
+        ' The party's GSTIN, an empty (zero-wide) label until a party is picked, comes before the bill
+        ' search: Mono leaves a zero-wide window unmapped and stacks the controls only from it on, so
+        ' the bill search, added before it, stayed beneath PnlHdr and was not drawn.
+        Me.PnlBorder.Controls.Add(Me.LblPartyGSTIN)
         Me.PnlBorder.Controls.Add(Me.Label20)
         Me.PnlBorder.Controls.Add(Me.TxtSearchBillNo)
         Me.PnlBorder.Controls.Add(Me.CmbYear)
         Me.PnlBorder.Controls.Add(Me.LblSearchBill)
-        Me.PnlBorder.Controls.Add(Me.LblPartyGSTIN)
         Me.PnlBorder.Controls.Add(Me.Label19)
         Me.PnlBorder.Controls.Add(Me.ChkBxGenGSTR)
         Me.PnlBorder.Controls.Add(Me.LblWalletBal)
