@@ -238,7 +238,19 @@ Public Class PartyBillTests
                                      Raise(bill.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  End Sub)
                 Assert.Equal({"19D1", billNo, "100.00"}, ProgramDomain.Ui(Function() {bill.TxtPartyCode.Text, bill.TxtBillNo.Text, bill.TxtNetPayable.Text}))
-                AddLine(bill, "19B2", 1)
+                ' Issue 37: the second product picked by its name, with Down into the list and Enter
+                ' on its row (the Tab the box sends for Down had moved the focus on to Courier).
+                ProgramDomain.Ui(Sub()
+                                     Usable(bill.TxtProdName).Focus()
+                                     bill.TxtProdName.Text = "Rice 19"
+                                 End Sub)
+                ProgramDomain.Ui(Sub() SendKeys.Send("{DOWN}"))
+                ProgramDomain.Ui(Sub() SendKeys.Send("{ENTER}"))
+                Assert.Equal("19P2", ProgramDomain.Ui(Function() bill.TxtProdCode.Text))
+                ProgramDomain.Ui(Sub()
+                                     Usable(bill.TxtQty).Text = "1"
+                                     bill.BtnAdd.PerformClick()
+                                 End Sub)
                 Dim shown = Viewers()
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Answers.Enqueue("OK")

@@ -126,6 +126,13 @@ Partial Public Class FrmEditablePartyBill
         End If
     End Sub
 
+    ''' <summary>
+    ''' The list keeps Tab, so the Tab the name box sends for Down leaves the focus in the list.
+    ''' </summary>
+    Private Sub LVItem_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles LVItem.PreviewKeyDown
+        If e.KeyCode = Keys.Tab Then e.IsInputKey = True
+    End Sub
+
     Private Sub GridData_CellChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.CellChangeEventArgs) Handles GridData.CellChange
         Display_InvoiceAmount()
     End Sub
