@@ -2,6 +2,7 @@
 ' offer branch; the free product picked there comes back into the challan's grid. Issue 22: an offer
 ' loaded into FrmModifyOffer, its parent and free products changed and saved. Issue 28: the offer is
 ' picked through the main window's F3 search; the discount bill's pick comes back as a free line.
+' Issue 36: a free product deleted from Modify Offer's grid (Ctrl + Del) leaves the offer.
 ' Setup rows carry the prefix 26.
 Imports POS_VelraTec
 
@@ -19,17 +20,18 @@ Public Class OfferTests
         Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2601,2,'Y','Y','Y','26PRD1','B26',2,'S',1,'26FRE1','F26',1,2,'Free Comb')")
     End Sub
 
-    ''' <summary>Offer 2602 to modify: 26PRD1 bought 2 gives one 26FRE1 of a flexible total of 2; a flexible
-    ''' 26PRD2 with a batch; the offer types the form's combos list.</summary>
+    ''' <summary>Offer 2602 to modify: 26PRD1 bought 2 gives one 26FRE1 or one 26FRE2 of a flexible total of 2;
+    ''' a flexible 26PRD2 with a batch; the offer types the form's combos list.</summary>
     Private Shared Sub SetUpModify()
         SetUp()
-        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='26PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='26PRD2'; DELETE FROM M_OfferType WHERE OfferType LIKE '26%'; DELETE FROM M_NewOfferMaster WHERE UId=2602; DELETE FROM ChildProductRegistration WHERE UId=2602")
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('26PRD2','26FRE2'); DELETE FROM M_BarcodeMaster WHERE ProdId='26PRD2'; DELETE FROM M_OfferType WHERE OfferType LIKE '26%'; DELETE FROM M_NewOfferMaster WHERE UId=2602; DELETE FROM ChildProductRegistration WHERE UId=2602")
         Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,IsFlexible,ProductType,ActiveStatus) VALUES('26PRD2','Issue26 Soap',40,35,1,'N','N','Y','P','Y')")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('26FRE2','Issue26 Towel',25,20,0,'N','N','P','Y')")
         Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('26PRD2','S26','26BC2',40,35,'Y')")
         Db.Exec("INSERT INTO M_OfferType(ActiveStatus,IsFor,OfferId,OfferType,Prefix) VALUES('Y','D',2,'26 Flexible','F'),('Y','M',3,'26 No Stock','N'),('Y','O',4,'26 All','A')")
         Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ProductOfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2602,2,1,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'26PRD1','B26',2,'S',1)")
         Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ProductOfferId,ActiveStatus,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubBarcode,SubProdQty,TotalQty,TotalSubQty,Company,DP,BvApplied,TaxApplied,IsCardIssue,IsFlexible,IsSallable,IsDiscount,DiscPer,ProdType,Scheme) " &
-                "VALUES(2602,2,1,'Y','26PRD1','B26',2,'S',1,'26FRE1','F26','26BCF',1,1,2,'F',10,'N','Y','N','Y','Y','N',0,'P','Free Comb')")
+                "VALUES(2602,2,1,'Y','26PRD1','B26',2,'S',1,'26FRE1','F26','26BCF',1,1,2,'F',10,'N','Y','N','Y','Y','N',0,'P','Free Comb'),(2602,2,1,'Y','26PRD1','B26',2,'S',1,'26FRE2','T26','26BCT',1,1,2,'F',20,'N','Y','N','Y','Y','N',0,'P','Free Towel')")
     End Sub
 
     Private Shared Function Rows(sql As String) As String()
@@ -140,7 +142,7 @@ Public Class OfferTests
     End Sub
 
     <Fact>
-    Public Sub An_offer_picked_by_F3_in_Modify_Offer_takes_a_new_parent_and_a_new_free_quantity()
+    Public Sub An_offer_picked_by_F3_in_Modify_Offer_takes_a_new_parent_and_a_new_free_quantity_and_loses_a_deleted_free_product()
         ProgramDomain.Pos.Run(AddressOf ModifyOffer)
     End Sub
 
@@ -152,7 +154,18 @@ Public Class OfferTests
                 Try
                     MasterTests.SearchAndLoad("UId", "2602")
                     Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.GrdParentProd.Cell(1, 1).Text))
-                    Assert.Equal("26FRE1", ProgramDomain.Ui(Function() f.dtInward.Cell(1, 1).Text))
+                    Dim free = Function() Enumerable.Range(1, f.dtInward.Rows - 1).Select(Function(r) f.dtInward.Cell(r, 1).Text).ToArray()
+                    Assert.Equal({"26FRE1", "26FRE2"}, ProgramDomain.Ui(Function() free().OrderBy(Function(x) x).ToArray()))
+                    ' Ctrl + Del on 26FRE2's row, answering Yes (issue 36); the key comes from the X server, as
+                    ' Mono's SendKeys sends Delete as OemPeriod.
+                    ProgramDomain.Answers.Enqueue("Yes")
+                    ProgramDomain.Ui(Sub()
+                                         Usable(f.dtInward).Focus()
+                                         f.dtInward.Cell(Array.IndexOf(free(), "26FRE2") + 1, 1).SetFocus()
+                                     End Sub)
+                    Diagnostics.Process.Start("xdotool", "key ctrl+Delete").WaitForExit()
+                    ProgramDomain.Settle()
+                    Assert.Equal({"26FRE1"}, ProgramDomain.Ui(free))
                     ProgramDomain.Ui(Sub()
                                          f.txtProdId.Focus()
                                          f.txtProdId.Text = "26PRD2"

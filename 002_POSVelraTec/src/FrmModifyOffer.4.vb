@@ -40,7 +40,8 @@ Partial Public Class FrmModifyOffer
     ''' handling and "offer for" codes on every M_NewOfferMaster row of the UID; each parent row of
     ''' GrdParentProd there; and each product row of dtInward, for every parent, in
     ''' ChildProductRegistration. Saved rows are updated; new ones are copied from the offer's saved
-    ''' parent row, so the columns the form does not show keep their values.
+    ''' parent row, so the columns the form does not show keep their values. Rows of the parents and
+    ''' products no longer in the grids (deleted there with Ctrl + Del) are deleted.
     ''' </summary>
     Private Sub Save_Record()
         Dim Trn As SqlTransaction = Nothing
@@ -48,6 +49,7 @@ Partial Public Class FrmModifyOffer
         Dim UID As Integer = Val(TxtUID.Text)
         Dim OfferID As Object = cmbOfferType.SelectedValue, FromDt As Date = dtpOfferFrom.Value.Date, ToDt As Date = dtpOfferTo.Value.Date
         Dim Prod As String, Batch As String, PQty As Double, SQL_Ch As String
+        Dim Kept As New ArrayList From {"@UID", UID}, PIn As String = "''", CIn As String = "''"
         Try
             Gen_OfferStr()
             If Cnn.State = ConnectionState.Closed Or Cnn.State = ConnectionState.Broken Then Cnn.Open()
@@ -57,6 +59,7 @@ Partial Public Class FrmModifyOffer
             For P = 1 To GrdParentProd.Rows - 1
                 Prod = Trim(GrdParentProd.Cell(P, 1).Text)
                 If Prod = "" Then Continue For
+                PIn &= ",@P" & P : Kept.AddRange({"@P" & P, Prod})
                 Batch = Trim(GrdParentProd.Cell(P, 3).Text)
                 PQty = GrdParentProd.Cell(P, 7).DoubleValue
                 If Run_OfferCmd("UPDATE M_NewOfferMaster SET ParentBatchNo=@Batch,ParentProdQty=@PQty WHERE UID=@UID AND ParentProdID=@Prod", Trn, "@Batch", Batch, "@PQty", PQty, "@UID", UID, "@Prod", Prod) = 0 Then
@@ -80,6 +83,11 @@ Partial Public Class FrmModifyOffer
                     End If
                 Next
             Next
+            For C = 1 To dtInward.Rows - 1
+                CIn &= ",@C" & C : Kept.AddRange({"@C" & C, Trim(dtInward.Cell(C, 1).Text)})
+            Next
+            Run_OfferCmd("DELETE FROM M_NewOfferMaster WHERE UID=@UID AND ParentProdID NOT IN (" & PIn & ")", Trn, Kept.ToArray())
+            Run_OfferCmd("DELETE FROM ChildProductRegistration WHERE UId=@UID AND (ParentProdId NOT IN (" & PIn & ") OR SubProdId NOT IN (" & CIn & "))", Trn, Kept.ToArray())
             Trn.Commit()
             MsgBox("Offer Modified Successfully.", MsgBoxStyle.Information, "Modified!!!")
             Get_OfferDetail()
