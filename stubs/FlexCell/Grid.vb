@@ -690,6 +690,12 @@ Namespace FlexCell
             RaiseEvent CellChange(Me, New CellChangeEventArgs(r, c))
         End Sub
 
+        ' The characters typed into the grid are its own (they edit its cells), not the form's mnemonics;
+        ' Alt+letter still reaches the buttons.
+        Protected Overrides Function IsInputChar(ByVal charCode As Char) As Boolean
+            Return True
+        End Function
+
         ' The grid keeps Tab (it does not move the focus on), so the Tab a text box sends for Down
         ' after its handler moved the focus into the grid leaves the focus there.
         Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
