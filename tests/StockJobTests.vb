@@ -8,8 +8,8 @@ Public Class StockJobTests
     Private Shared Sub SetUpProduct(stock As Integer)
         Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD1'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='20P1'; DELETE FROM TrnChallanDetail WHERE ChallanTo='20P1'; DELETE FROM TrnChallanMain WHERE ChallanTo='20P1'")
         Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('20PRD1','Issue20 Soap',60,50,0,'N','N','P','Y')")
-        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('20PRD1','B20','20BC1',60,50,'Y')")
-        Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD1','B20','20BC1',@p0,'I','OP','Y','P')", stock)
+        Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('20PRD1','B20','V20BC1',60,50,'Y')")
+        Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD1','B20','V20BC1',@p0,'I','OP','Y','P')", stock)
         Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Issue20 Stockist',3,1,'Market Road','9000000020','Y')")
     End Sub
 
@@ -17,25 +17,17 @@ Public Class StockJobTests
         Raise(ctrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
-    ''' <summary>Types text into a grid cell and presses Enter there.</summary>
+    ''' <summary>Clicks a grid cell, types text there as the window system hands a quick typist's keys to
+    ''' the grid (each reaching it before the editor has the focus), then presses Enter.</summary>
     Private Shared Sub TypeCell(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
-        ' As a user's click: from the row's header into the cell, so the grid reports the move.
-        grid.Cell(row, 0).SetFocus()
-        grid.Cell(row, col).SetFocus()
-        grid.Cell(row, col).Text = text
-        Enter(grid)
-    End Sub
-
-    ''' <summary>Types text into a grid cell key by key as Mono hands a quick typist's keys to the grid (each
-    ''' to its KeyPress: the first starts the edit, the rest come before the editor has the focus), then
-    ''' presses Enter in the editor.</summary>
-    Private Shared Sub TypeKeys(grid As FlexCell.Grid, row As Integer, col As Integer, text As String)
-        grid.Cell(row, 0).SetFocus()
-        grid.Cell(row, col).SetFocus()
-        For Each key In text
-            Raise(grid, "OnKeyPress", New KeyPressEventArgs(key))
-        Next
-        Raise(grid.Controls.OfType(Of TextBox)().First(), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        ProgramDomain.Ui(Sub()
+                             Dim x = Enumerable.Range(0, col).Sum(Function(c) grid.Column(c).Width) + grid.Column(col).Width \ 2
+                             Dim y = Enumerable.Range(0, row).Sum(Function(r) grid.Row(r).Height) + grid.Row(row).Height \ 2
+                             Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+                         End Sub)
+        ' Send, not SendWait: SendWait hands the keys over itself, past the form's key handling (mnemonics).
+        ProgramDomain.Ui(Sub() SendKeys.Send(text))
+        ProgramDomain.Ui(Sub() SendKeys.Send("{ENTER}"))
     End Sub
 
     ''' <summary>Ticks a CheckBox cell with the space bar, as a user does.</summary>
@@ -78,8 +70,11 @@ Public Class StockJobTests
                              f.cmbParty.SelectedValue = "20P1"
                              Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
                          End Sub)
-        ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 1, "20BC1"))
-        ProgramDomain.Ui(Sub() TypeKeys(f.GridData, 1, 7, qty))
+        ' A barcode with letters (issue 35): they land in the cell, and its first Enter fills the line.
+        TypeCell(f.GridData, 1, 1, "V20BC1")
+        Assert.Equal("V20BC1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 1).Text))
+        Assert.Equal("20PRD1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 2).Text))
+        TypeCell(f.GridData, 1, 7, qty)
         Return f
     End Function
 

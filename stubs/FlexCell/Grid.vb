@@ -107,9 +107,9 @@ Namespace FlexCell
         End Class
 #End Region
 
-        ' RowColChange: the active cell moved (by the user or by SetFocus). LeaveRow: the user is
-        ' moving off a data row. CellChanging, then CellChange: the user changed a cell's text (the new
-        ' text is already in the cell).
+        ' RowColChange: the user or SetFocus lands on a cell other than the one last reported (so also
+        ' on the cell the grid starts on). LeaveRow: the user is moving off a data row. CellChanging,
+        ' then CellChange: the user changed a cell's text (the new text is already in the cell).
         Public Event RowColChange(ByVal Sender As Object, ByVal e As RowColChangeEventArgs)
         Public Event CellChanging(ByVal Sender As Object, ByVal e As CellChangingEventArgs)
         Public Event CellChange(ByVal Sender As Object, ByVal e As CellChangeEventArgs)
@@ -122,6 +122,8 @@ Namespace FlexCell
         Private ReadOnly mPageSetup As New FlexCell.PageSetup
         ' Active cell, first scrolled row and column, the area the cells are drawn in.
         Private mRow As Integer = 1, mCol As Integer = 1, mTop As Integer = 1, mLeft As Integer = 1
+        ' The cell RowColChange last reported (none yet).
+        Private mToldRow As Integer = -1, mToldCol As Integer = -1
         Private mBody As Rectangle
         Private mEditing As Boolean, mEditRow As Integer, mEditCol As Integer
         Private WithEvents EditText As New EditTextBox
@@ -618,8 +620,11 @@ Namespace FlexCell
             End If
         End Sub
 
+        ' Reached by the keyboard, the grid reports the cell the user starts on (a click reports the
+        ' cell clicked, which may not be on screen yet).
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             MyBase.OnGotFocus(e)
+            If ActRow > 0 AndAlso MouseButtons = MouseButtons.None Then MoveTo(ActRow, ActCol, False)
             Invalidate()
         End Sub
 
@@ -630,7 +635,7 @@ Namespace FlexCell
 #End Region
 
 #Region " Active cell and user input "
-        ' Cell.SetFocus: the cell becomes the active one (RowColChange only when it moves) and the
+        ' Cell.SetFocus: the cell becomes the active one (RowColChange unless last reported) and the
         ' grid takes the focus. A cell outside the grid is ignored.
         Friend Sub FocusCell(ByVal r As Integer, ByVal c As Integer)
             If Data(r, c) Is Nothing Then Return
@@ -646,8 +651,8 @@ Namespace FlexCell
             End If
             If Data(r, c) Is Nothing Then Return
             EnsureVisible(r, c)
-            If r = ActRow AndAlso c = ActCol Then Return
-            mRow = r : mCol = c
+            If r = ActRow AndAlso c = ActCol AndAlso r = mToldRow AndAlso c = mToldCol Then Return
+            mRow = r : mCol = c : mToldRow = r : mToldCol = c
             Redraw()
             RaiseEvent RowColChange(Me, New RowColChangeEventArgs(r, c))
         End Sub
