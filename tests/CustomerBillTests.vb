@@ -145,7 +145,7 @@ Public Class CustomerBillTests
     ''' <summary>Clicks c through the window system (xdotool), as the user's mouse does.</summary>
     Private Shared Sub Click(c As Control)
         Dim at = ProgramDomain.Ui(Function() Usable(c).PointToScreen(New Drawing.Point(5, 5)))
-        Process.Start("xdotool", "mousemove " & at.X & " " & at.Y & " click 1").WaitForExit()
+        Xdotool("mousemove " & at.X & " " & at.Y & " click 1")
         ProgramDomain.Settle(1000)
     End Sub
 
@@ -159,7 +159,7 @@ Public Class CustomerBillTests
                 Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
                 Click(bill.ChkBxBillOnDp)
                 Click(bill.TxtContactNo)
-                Process.Start("xdotool", "type 9838000001").WaitForExit()
+                Xdotool("type 9838000001")
                 ProgramDomain.Answers.Enqueue("Yes")
                 Click(bill.TxtAddress)
                 Assert.True(bill.IsDisposed)

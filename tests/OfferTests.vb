@@ -156,14 +156,13 @@ Public Class OfferTests
                     Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.GrdParentProd.Cell(1, 1).Text))
                     Dim free = Function() Enumerable.Range(1, f.dtInward.Rows - 1).Select(Function(r) f.dtInward.Cell(r, 1).Text).ToArray()
                     Assert.Equal({"26FRE1", "26FRE2"}, ProgramDomain.Ui(Function() free().OrderBy(Function(x) x).ToArray()))
-                    ' Ctrl + Del on 26FRE2's row, answering Yes (issue 36); the key comes from the X server, as
-                    ' Mono's SendKeys sends Delete as OemPeriod.
+                    ' Ctrl + Del on 26FRE2's row, answering Yes (issue 36), from the X server.
                     ProgramDomain.Answers.Enqueue("Yes")
                     ProgramDomain.Ui(Sub()
                                          Usable(f.dtInward).Focus()
                                          f.dtInward.Cell(Array.IndexOf(free(), "26FRE2") + 1, 1).SetFocus()
                                      End Sub)
-                    Diagnostics.Process.Start("xdotool", "key ctrl+Delete").WaitForExit()
+                    Xdotool("key ctrl+Delete")
                     ProgramDomain.Settle()
                     Assert.Equal({"26FRE1"}, ProgramDomain.Ui(free))
                     ProgramDomain.Ui(Sub()

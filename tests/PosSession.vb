@@ -34,6 +34,12 @@ Public Module PosSession
         GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
+    ''' <summary>Keys or clicks sent through the X server (xdotool), as the user's keyboard and mouse send
+    ''' them (Mono's SendKeys sends Delete as OemPeriod).</summary>
+    Public Sub Xdotool(args As String)
+        Process.Start("xdotool", args).WaitForExit()
+    End Sub
+
     ''' <summary>Fails unless the user can reach c (visible and enabled); returns c to be typed into or clicked.</summary>
     Public Function Usable(Of T As Control)(c As T) As T
         Assert.True(c.Visible AndAlso c.Enabled, c.Name & " is not visible and enabled")
