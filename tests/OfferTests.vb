@@ -3,21 +3,24 @@
 ' loaded into FrmModifyOffer, its parent and free products changed and saved. Issue 28: the offer is
 ' picked through the main window's F3 search; the discount bill's pick comes back as a free line.
 ' Issue 36: a free product deleted from Modify Offer's grid (Ctrl + Del) leaves the offer.
+' Issue 41: Enter in the picker's Free Qty moves down the column; a parent row copied into Modify Offer's
+' entry line keeps the offer's free quantity.
 ' Setup rows carry the prefix 26.
 Imports POS_VelraTec
 
 Public Class OfferTests
 
-    ''' <summary>A product with stock, a free product, a flexible offer of 2 free for every 2 bought, and a stockist.</summary>
+    ''' <summary>A product with stock, two free products, a flexible offer of 2 free for every 2 bought, and a stockist.</summary>
     Private Shared Sub SetUp()
-        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('26PRD1','26FRE1'); DELETE FROM M_BarcodeMaster WHERE ProdId='26PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='26PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='26P1'; DELETE FROM M_NewOfferMaster WHERE UId=2601; DELETE FROM ChildProductRegistration WHERE UId=2601")
+        Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('26PRD1','26FRE1','26FRE2'); DELETE FROM M_BarcodeMaster WHERE ProdId='26PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='26PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='26P1'; DELETE FROM M_NewOfferMaster WHERE UId=2601; DELETE FROM ChildProductRegistration WHERE UId=2601")
         Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('26PRD1','Issue26 Shampoo',80,70,0,'N','N','P','Y')")
         Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('26FRE1','Issue26 Comb',15,10,0,'N','N','P','Y')")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('26FRE2','Issue26 Towel',25,20,0,'N','N','P','Y')")
         Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('26PRD1','B26','26BC1',80,70,'Y')")
         Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','26OPEN',GETDATE(),'WR','26PRD1','B26','26BC1',10,'I','OP','Y','P')")
         Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('26P1','Issue26 Stockist',3,1,'Market Road','9000000026','Y')")
         Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2601,2,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'26PRD1','B26',2,'S',1)")
-        Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2601,2,'Y','Y','Y','26PRD1','B26',2,'S',1,'26FRE1','F26',1,2,'Free Comb')")
+        Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ActiveStatus,IsFlexible,IsSallable,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubProdQty,TotalSubQty,Scheme) VALUES(2601,2,'Y','Y','Y','26PRD1','B26',2,'S',1,'26FRE1','F26',1,2,'Free Comb'),(2601,2,'Y','Y','Y','26PRD1','B26',2,'S',1,'26FRE2','T26',1,2,'Free Towel')")
     End Sub
 
     ''' <summary>Offer 2602 to modify: 26PRD1 bought 2 gives one 26FRE1 or one 26FRE2 of a flexible total of 2;
@@ -80,15 +83,19 @@ Public Class OfferTests
                     Assert.NotNull(offer)
                     Assert.Equal("26FRE1", ProgramDomain.Ui(Function() offer.GridDataDT.Cell(2, 2).Text))
                     Assert.StartsWith("Free Qty Allowed: 4", ProgramDomain.Ui(Function() offer.LblFreeQty.Text))
-                    ProgramDomain.Ui(Sub() TypeEdit(offer.GridDataDT, 2, 1, "3"))
+                    ' A click on the Comb's Free Qty, then 3, Enter (issue 41: down to the Towel's Free Qty), 1, Enter.
+                    Dim at = ProgramDomain.Ui(Function() offer.GridDataDT.PointToScreen(New Drawing.Point(offer.GridDataDT.Column(0).Width + 5, offer.GridDataDT.Row(0).Height + offer.GridDataDT.Row(1).Height + 5)))
+                    For Each k In {"mousemove " & at.X & " " & at.Y & " click 1", "type 3", "key Return", "type 1", "key Return"}
+                        Xdotool(k)
+                        ProgramDomain.Settle()
+                    Next
+                    Assert.Equal({"3", "1"}, ProgramDomain.Ui(Function() {offer.GridDataDT.Cell(2, 1).Text, offer.GridDataDT.Cell(3, 1).Text}))
                     ProgramDomain.Ui(Sub() offer.BtnSave.PerformClick())
                     Assert.False(ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmOffer)().Any()))
                     Dim free = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).
-                                                    Where(Function(r) f.GridData.Cell(r, 2).Text = "26FRE1").
-                                                    Select(Function(r) New String() {f.GridData.Cell(r, 7).Text, f.GridData.Cell(r, 13).Text}).ToList())
-                    Assert.Equal(1, free.Count)
-                    Assert.Equal(3.0, Val(free(0)(0)))
-                    Assert.Equal("2601", free(0)(1))
+                                                    Where(Function(r) f.GridData.Cell(r, 2).Text Like "26FRE*").
+                                                    Select(Function(r) f.GridData.Cell(r, 2).Text & "|" & Val(f.GridData.Cell(r, 7).Text) & "|" & f.GridData.Cell(r, 13).Text).ToArray())
+                    Assert.Equal({"26FRE1|3|2601", "26FRE2|1|2601"}, free)
                 Finally
                     ProgramDomain.Ui(Sub()
                                          For Each x In Application.OpenForms.Cast(Of Form)().Where(Function(o) TypeOf o Is FrmOffer OrElse o Is f).ToList()
@@ -176,6 +183,14 @@ Public Class OfferTests
                                          f.BtnAdd.PerformClick()
                                      End Sub)
                     ProgramDomain.Ui(Sub() TypeEdit(f.dtInward, 1, 10, "2"))
+                    ' Enter on 26PRD1's row copies it into the entry line (issue 41: it keeps the offer's free quantity).
+                    ProgramDomain.Ui(Sub()
+                                         Usable(f.GrdParentProd).Focus()
+                                         f.GrdParentProd.Cell(1, 1).SetFocus()
+                                     End Sub)
+                    Xdotool("key Return")
+                    ProgramDomain.Settle()
+                    Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.txtProdId.Text))
                     Dim before = ProgramDomain.Messages.Count
                     ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                     Assert.Equal("Offer Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))

@@ -229,8 +229,8 @@ Partial Public Class FrmModifyOffer
 
     Private Sub Fill_ParentProd(ByVal RwNo As String)
         ' FillBatch runs before the fields are set from the grid, because it rebinds cmbBatch and
-        ' lets GetProductDetail overwrite name, MRP, DP and B.V. with master values. The grid
-        ' row's values are written last, so they win.
+        ' lets GetProductDetail overwrite name, MRP, DP and B.V. with master values and reset the
+        ' free quantity. The grid row's values, its free quantity too, are written last, so they win.
         txtProdId.Text = GrdParentProd.Cell(RwNo, 1).Text
         FillBatch(txtProdId.Text, cmbBatch, False)
         txtProductName.Text = GrdParentProd.Cell(RwNo, 2).Text
@@ -239,6 +239,7 @@ Partial Public Class FrmModifyOffer
         txtDp.Text = GrdParentProd.Cell(RwNo, 5).Text
         txtBv.Text = GrdParentProd.Cell(RwNo, 6).Text
         txtQty.Text = GrdParentProd.Cell(RwNo, 7).Text
+        TxtTotalFreeQty.Text = GrdParentProd.Cell(RwNo, 10).Text
     End Sub
 
     Private Sub txtProdId_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtProdId.KeyDown
@@ -287,7 +288,6 @@ Partial Public Class FrmModifyOffer
                 GrdParentProd.Cell(Temp, 7).Text = myds.Tables("ParentProdDetail").Rows(i).Item("ParentProdQty")
                 GrdParentProd.Cell(Temp, 8).Text = myds.Tables("ParentProdDetail").Rows(i).Item("ParentType")
                 GrdParentProd.Cell(Temp, 9).Text = myds.Tables("ParentProdDetail").Rows(i).Item("MaxParent")
-                GrdParentProd.Cell(Temp, 10).Text = Val(TxtTotalFreeQty.Text)
             Next
             ' CodeDtl is a comma-separated code list. Each code ticks the first GrdOfferFor row
             ' whose column 2 matches after trimming. Codes with no matching row are ignored.
@@ -317,6 +317,9 @@ Partial Public Class FrmModifyOffer
             If myds.Tables("SubProdDetail").Rows.Count > 0 Then
                 ' The total free quantity is taken from the first sub-product row.
                 TxtTotalFreeQty.Text = myds.Tables("SubProdDetail").Rows(0).Item("TotalSubQty")
+                For i = 1 To GrdParentProd.Rows - 1
+                    GrdParentProd.Cell(i, 10).Text = Val(TxtTotalFreeQty.Text)
+                Next
                 For i = 0 To myds.Tables("SubProdDetail").Rows.Count - 1
                     dtInward.Rows += 1
                     ' Grid rows are i + 1 because row 0 holds the headers. The column order here

@@ -711,12 +711,15 @@ Namespace FlexCell
             Return MyBase.IsInputKey(keyData)
         End Function
 
-        ' The grid's KeyDown handlers run first; then Enter and Right move to the next shown column
+        ' The grid's KeyDown handlers run first (a handler that moved the active cell to a cell the
+        ' user can edit leaves it there); then Enter and Right move to the next shown column
         ' of the row, Left/Up/Down move as they say, and F4 opens a ComboBox cell's list.
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            Dim r0 As Integer = ActRow, c0 As Integer = ActCol
             MyBase.OnKeyDown(e)
             If e.Handled OrElse e.Alt OrElse e.Control Then Return
             Dim r As Integer = ActRow, c As Integer = ActCol
+            If (r <> r0 OrElse c <> c0) AndAlso Editable(r, c) Then Return
             Select Case e.KeyCode
                 Case Keys.Enter, Keys.Right
                     MoveTo(r, NextCol(c, 1), True)
