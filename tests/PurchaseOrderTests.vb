@@ -35,6 +35,13 @@ Public Class PurchaseOrderTests
         grid.Cell(row, 0).SetFocus()
     End Sub
 
+    ''' <summary>Moves to a grid cell and types keys there as the window system sends them, then Enter.</summary>
+    Private Shared Sub SendCell(grid As FlexCell.Grid, row As Integer, col As Integer, keys As String)
+        ProgramDomain.Ui(Sub() grid.Cell(row, col).SetFocus())
+        ProgramDomain.Ui(Sub() SendKeys.Send(keys))
+        ProgramDomain.Ui(Sub() SendKeys.Send("{ENTER}"))
+    End Sub
+
     Private Shared Function StockOf(prodId As String) As Double
         Return CDbl(Db.Scalar("SELECT ISNULL(SUM(Qty),0) FROM Im_CurrentStock WHERE FCode='WR' AND ProdId=@p0", prodId))
     End Function
@@ -70,6 +77,12 @@ Public Class PurchaseOrderTests
             Sub()
                 Dim f = FillReceive("B24")
                 Assert.Equal("200", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
+                ' Issue 42: letters typed into Short Qty and Mfg.Date of a line are not taken.
+                Dim mfg = ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 7).Text)
+                SendCell(f.GridDetail, 1, 18, "sr")
+                SendCell(f.GridDetail, 1, 7, "W1bad")
+                Assert.Equal("0", ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 18).Text))
+                Assert.Equal(mfg, ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 7).Text))
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 Assert.Contains("Purchase Invoice Generated Successfully.", ProgramDomain.Messages.Skip(before))
