@@ -64,7 +64,7 @@ Partial Public Class FrmPurchaseOrderRecv
     Private Sub GridDetail_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridDetail.KeyPress
         ' Columns 11 and 17 to 20 take digits and backspace, column 23 also takes a decimal point,
         ' and columns 7 and 8 accept no typed keys. All other columns are unrestricted.
-        cl = GridDetail.ActiveCell.Col
+        Dim cl As Integer = GridDetail.ActiveCell.Col ' the line grid's own column; the form's cl is the order grid's
         If cl = 11 Or cl = 17 Or cl = 18 Or cl = 19 Or cl = 20 Then
             If (e.KeyChar >= "0" And e.KeyChar <= "9") Or e.KeyChar = ChrW(8) Then
             Else

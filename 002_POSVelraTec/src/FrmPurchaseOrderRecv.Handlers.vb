@@ -13,7 +13,6 @@ Partial Public Class FrmPurchaseOrderRecv
     ''' </summary>
     Private Sub GridData_CellChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.CellChangeEventArgs) Handles GridData.CellChange
         If e.Col = 1 Then
-            cl = e.Col ' typing in GridDetail leaves its column in cl
             Load_OrderDetail()
             Display_Amount()
         End If
