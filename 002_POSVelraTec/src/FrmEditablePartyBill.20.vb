@@ -67,25 +67,10 @@ Partial Public Class FrmEditablePartyBill
     End Sub
 
     ''' <summary>
-    ''' Lists under the name box the active products whose name contains the typed text (code,
-    ''' name, purchase rate, MRP, DP); an empty box hides the list.
+    ''' The bills' shared product search (ModuleFun.Find_Product).
     ''' </summary>
     Private Sub Find_Product()
-        Dim Rw As DataRow, Itm As ListViewItem
-        LVItem.Items.Clear()
-        If Trim(TxtProdName.Text) <> "" Then
-            For Each Rw In Mstr_DS.Tables(Tbl_ProdMstr).Select("ActiveStatus='Y' And ProductName Like '%" & Replace(Trim(TxtProdName.Text), "'", "''") & "%'", "ProductName")
-                Itm = LVItem.Items.Add(Trim(Rw("ProdId")))
-                Itm.SubItems.Add(Trim(Rw("ProductName")))
-                Itm.SubItems.Add(Val(Rw("PurchaseRate") & ""))
-                Itm.SubItems.Add(Val(Rw("Mrp") & ""))
-                Itm.SubItems.Add(Val(Rw("DP") & ""))
-            Next
-        End If
-        LVItem.Height = LstVwHt
-        LVItem.Visible = LVItem.Items.Count > 0
-        LblTotalRecords.Text = "Total Records: " & LVItem.Items.Count
-        LblTotalRecords.Visible = LVItem.Visible
+        ModuleFun.Find_Product(TxtProdName, LVItem, LstVwHt, LblTotalRecords)
     End Sub
 
 End Class

@@ -76,4 +76,27 @@ Partial Module ModuleFun
         If DsT.Tables(Tbl).Rows.Count > 0 Then Return False
         Return True
     End Function
+    ''' <summary>
+    ''' The bills' product search: lists under the name box the active products whose name contains
+    ''' the typed text (code, name, purchase rate, MRP, DP), with their count where the form shows it;
+    ''' an empty box or no match hides the list.
+    ''' </summary>
+    Public Sub Find_Product(ByVal TxtProdName As Control, ByVal LVItem As ListView, ByVal LstVwHt As Integer, Optional ByVal LblTotalRecords As Label = Nothing)
+        Dim Rw As DataRow, Itm As ListViewItem
+        LVItem.Items.Clear()
+        If Trim(TxtProdName.Text) <> "" Then
+            For Each Rw In Mstr_DS.Tables(Tbl_ProdMstr).Select("ActiveStatus='Y' And ProductName Like '%" & Replace(Trim(TxtProdName.Text), "'", "''") & "%'", "ProductName")
+                Itm = LVItem.Items.Add(Trim(Rw("ProdId")))
+                Itm.SubItems.Add(Trim(Rw("ProductName")))
+                Itm.SubItems.Add(Val(Rw("PurchaseRate") & ""))
+                Itm.SubItems.Add(Val(Rw("Mrp") & ""))
+                Itm.SubItems.Add(Val(Rw("DP") & ""))
+            Next
+        End If
+        LVItem.Height = LstVwHt
+        LVItem.Visible = LVItem.Items.Count > 0
+        If LblTotalRecords Is Nothing Then Exit Sub
+        LblTotalRecords.Text = "Total Records: " & LVItem.Items.Count
+        LblTotalRecords.Visible = LVItem.Visible
+    End Sub
 End Module
