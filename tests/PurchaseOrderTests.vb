@@ -1,5 +1,6 @@
 ' Issue 20: the purchase order receive, from its menu item to its saved inward rows and stock; a
-' line without a batch is refused. Setup rows carry the prefix 24PO.
+' line without a batch is refused. Issue 45: a receipt leaves the order what remains of it. Setup rows
+' carry the prefix 24PO.
 Imports POS_VelraTec
 
 Public Class PurchaseOrderTests
@@ -55,16 +56,21 @@ Public Class PurchaseOrderTests
                          End Sub)
         SetUpOrder()
         Dim f = CType(OpenFromMenu("FrmPurchaseOrderRecv"), FrmPurchaseOrderRecv)
-        Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "24PO1"))
+        Dim row = OrderRow(f)
         ProgramDomain.Ui(Sub() Tick(f.GridData, row, 1))
         Assert.Equal("24PRD1", ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 2).Text))
         Assert.Equal("24PRD2", ProgramDomain.Ui(Function() f.GridDetail.Cell(2, 2).Text))
         For Each line In {1, 2}
             ProgramDomain.Ui(Sub() Tick(f.GridDetail, line, 1))
-            ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, line, 17, If(line = 1, "4", "2")))
+            ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, line, 17, If(line = 1, "4", "3")))
             If batch <> "" Then ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, line, 5, batch))
         Next
         Return f
+    End Function
+
+    ''' <summary>The order's row in the form's order list, 0 when it is not listed.</summary>
+    Private Shared Function OrderRow(f As FrmPurchaseOrderRecv) As Integer
+        Return ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).FirstOrDefault(Function(r) f.GridData.Cell(r, 2).Text = "24PO1"))
     End Function
 
     <Fact>
@@ -76,7 +82,7 @@ Public Class PurchaseOrderTests
         ProgramDomain.Check(
             Sub()
                 Dim f = FillReceive("B24")
-                Assert.Equal("200", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
+                Assert.Equal("220", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
                 ' Issue 42: letters typed into Short Qty and Mfg.Date of a line are not taken.
                 Dim mfg = ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 7).Text)
                 SendCell(f.GridDetail, 1, 18, "sr")
@@ -95,13 +101,34 @@ Public Class PurchaseOrderTests
                 Assert.Equal(4D, CDec(rows.Rows(0)("Qty")))
                 Assert.Equal(40D, CDec(rows.Rows(0)("PRate")))
                 Assert.Equal(160D, CDec(rows.Rows(0)("TotalAmt")))
-                Assert.Equal(200D, CDec(rows.Rows(0)("NetPayable")))
+                Assert.Equal(220D, CDec(rows.Rows(0)("NetPayable")))
                 Assert.Equal(1D, CDec(rows.Rows(0)("RemQty")))
                 Assert.Equal("24PRD2", CStr(rows.Rows(1)("ProdCode")).Trim())
                 Assert.Equal("24BC2", CStr(rows.Rows(1)("Barcode")).Trim())
-                Assert.Equal(2D, CDec(rows.Rows(1)("Qty")))
+                Assert.Equal(3D, CDec(rows.Rows(1)("Qty")))
                 Assert.Equal(4.0, StockOf("24PRD1"))
-                Assert.Equal(2.0, StockOf("24PRD2"))
+                Assert.Equal(3.0, StockOf("24PRD2"))
+                ' Issue 45: the rice's 1 is left (P), the dal is closed (C); opened again, the order
+                ' shows 7 received and 1 left and offers only the rice's 1, whose receipt closes it.
+                Assert.Equal("1.00 P|0.00 C", String.Join("|", Db.Table("SELECT RemQty,Status FROM TrnPurchaseOrderDetail WHERE OrderNo='24PO1' ORDER BY ProdId").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0)).ToString("0.00") & " " & CStr(r(1)))))
+                ProgramDomain.Ui(Sub() f.Close())
+                f = CType(OpenFromMenu("FrmPurchaseOrderRecv"), FrmPurchaseOrderRecv)
+                Dim row = OrderRow(f)
+                Assert.Equal(7.0, ProgramDomain.Ui(Function() f.GridData.Cell(row, 9).DoubleValue))
+                Assert.Equal(1.0, ProgramDomain.Ui(Function() f.GridData.Cell(row, 10).DoubleValue))
+                ProgramDomain.Ui(Sub() Tick(f.GridData, row, 1))
+                Assert.Equal("24PRD1", ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 2).Text))
+                Assert.Equal(1.0, ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 16).DoubleValue))
+                Assert.Equal("", ProgramDomain.Ui(Function() f.GridDetail.Cell(2, 2).Text))
+                ProgramDomain.Ui(Sub() Tick(f.GridDetail, 1, 1))
+                ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 17, "1"))
+                ProgramDomain.Ui(Sub() TypeEdit(f.GridDetail, 1, 5, "B24"))
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Equal(5.0, StockOf("24PRD1"))
+                Assert.Equal("C", CStr(Db.Scalar("SELECT Status FROM TrnPurchaseOrderMain WHERE OrderNo='24PO1'")))
+                ProgramDomain.Ui(Sub() f.Close())
+                f = CType(OpenFromMenu("FrmPurchaseOrderRecv"), FrmPurchaseOrderRecv)
+                Assert.Equal(0, OrderRow(f))
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

@@ -89,6 +89,38 @@ BEGIN
 END
 GO
 
+-- A purchase order's receipt (goods inward with the order's OrderNo and OrderBy) leaves the order what
+-- remains of it, as the stockist order receive closes its order (P part, C complete): each received line
+-- takes the receipt's RemQty and becomes C when nothing remains; the order adds the received Qty to
+-- TotalDispQty, takes its lines' remaining quantity and becomes C once none of its lines is still P. The
+-- purchase invoice, without an order number, matches no order.
+CREATE TRIGGER M_InwardData_Order ON M_InwardData AFTER INSERT AS
+BEGIN
+    UPDATE TrnPurchaseOrderDetail SET RemQty=(SELECT MIN(i.RemQty) FROM inserted AS i
+        WHERE i.OrderNo=TrnPurchaseOrderDetail.OrderNo AND i.OrderBy=TrnPurchaseOrderDetail.OrderBy
+            AND i.FSessId=TrnPurchaseOrderDetail.FSessId AND i.ProdCode=TrnPurchaseOrderDetail.ProdId)
+    WHERE Status='P' AND EXISTS(SELECT 1 FROM inserted AS i
+        WHERE i.OrderNo=TrnPurchaseOrderDetail.OrderNo AND i.OrderBy=TrnPurchaseOrderDetail.OrderBy
+            AND i.FSessId=TrnPurchaseOrderDetail.FSessId AND i.ProdCode=TrnPurchaseOrderDetail.ProdId)
+
+    UPDATE TrnPurchaseOrderDetail SET Status='C'
+    WHERE Status='P' AND RemQty<=0 AND EXISTS(SELECT 1 FROM inserted AS i
+        WHERE i.OrderNo=TrnPurchaseOrderDetail.OrderNo AND i.OrderBy=TrnPurchaseOrderDetail.OrderBy
+            AND i.FSessId=TrnPurchaseOrderDetail.FSessId AND i.ProdCode=TrnPurchaseOrderDetail.ProdId)
+
+    UPDATE TrnPurchaseOrderMain SET
+        TotalDispQty=IsNull(TotalDispQty,0)+(SELECT SUM(i.Qty) FROM inserted AS i WHERE i.OrderNo=TrnPurchaseOrderMain.OrderNo
+            AND i.OrderBy=TrnPurchaseOrderMain.OrderBy AND i.FSessId=TrnPurchaseOrderMain.FSessId),
+        TotalRemQty=(SELECT SUM(d.RemQty) FROM TrnPurchaseOrderDetail AS d WHERE d.OrderNo=TrnPurchaseOrderMain.OrderNo
+            AND d.OrderBy=TrnPurchaseOrderMain.OrderBy AND d.FSessId=TrnPurchaseOrderMain.FSessId),
+        Status=CASE WHEN EXISTS(SELECT 1 FROM TrnPurchaseOrderDetail AS d WHERE d.OrderNo=TrnPurchaseOrderMain.OrderNo
+            AND d.OrderBy=TrnPurchaseOrderMain.OrderBy AND d.FSessId=TrnPurchaseOrderMain.FSessId AND d.Status='P')
+            THEN 'P' ELSE 'C' END
+    WHERE Status='P' AND EXISTS(SELECT 1 FROM inserted AS i WHERE i.OrderNo=TrnPurchaseOrderMain.OrderNo
+        AND i.OrderBy=TrnPurchaseOrderMain.OrderBy AND i.FSessId=TrnPurchaseOrderMain.FSessId)
+END
+GO
+
 -- The opening stock given with a new product.
 CREATE TRIGGER TrnStockJV_Stock ON TrnStockJV AFTER INSERT AS
 BEGIN
