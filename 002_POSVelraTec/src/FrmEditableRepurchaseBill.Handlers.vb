@@ -28,6 +28,28 @@ Partial Public Class FrmEditableRepurchaseBill
         End If
     End Sub
 
+    ''' <summary>
+    ''' Every keystroke in the name box reruns the product search (ModuleFun.Find_Product). Once a
+    ''' product is taken (its code filled, from a barcode or the list) the name no longer searches.
+    ''' </summary>
+    Private Sub TxtProdName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtProdName.TextChanged
+        If Trim(TxtProdCode.Text) = "" Then Find_Product(TxtProdName, LVItem, LstVwHt, LblTotalRecords)
+    End Sub
+
+    ''' <summary>
+    ''' Down moves from the name box into the product list.
+    ''' </summary>
+    Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
+        If e.KeyCode = Keys.Down And LVItem.Visible And LVItem.Items.Count > 0 Then LVItem.Focus() : LVItem.Items(0).Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' The list keeps Tab, so the Tab the name box sends for Down leaves the focus in the list.
+    ''' </summary>
+    Private Sub LVItem_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles LVItem.PreviewKeyDown
+        If e.KeyCode = Keys.Tab Then e.IsInputKey = True
+    End Sub
+
     Private Sub TxtBarcode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBarcode.LostFocus
         If PnlPayMode.Visible = True Then PnlPayMode.Visible = False
     End Sub
