@@ -143,7 +143,7 @@ Public Class CustomerBillTests
     End Sub
 
     ''' <summary>Clicks c through the window system (xdotool), as the user's mouse does.</summary>
-    Private Shared Sub Click(c As Control)
+    Friend Shared Sub Click(c As Control)
         Dim at = ProgramDomain.Ui(Function() Usable(c).PointToScreen(New Drawing.Point(5, 5)))
         Xdotool("mousemove " & at.X & " " & at.Y & " click 1")
         ProgramDomain.Settle(1000)

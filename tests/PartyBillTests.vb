@@ -29,6 +29,11 @@ Public Class PartyBillTests
         ProgramDomain.Pos.Run(AddressOf RefuseOverStock)
     End Sub
 
+    <Fact>
+    Public Sub A_party_bill_takes_a_product_found_by_part_of_its_name()
+        ProgramDomain.Pos.Run(AddressOf FindByName)
+    End Sub
+
     ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
     ' tax and stock, loaded into the program's master tables as it loads them at login.
     Friend Shared Sub Masters()
@@ -220,6 +225,29 @@ Public Class PartyBillTests
                 ProgramDomain.Ui(Sub() bill.BtnSave.PerformClick())
                 Assert.Equal({"Please Check Invoice Amount."}, ProgramDomain.Messages.Skip(before).ToArray())
                 Assert.Equal(bills, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData")))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' Issue 46: typing in the name box lists the products holding the text (none for no match); Down
+    ' enters the list and Enter takes the product into the entry line.
+    Private Shared Sub FindByName()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                CustomerBillTests.Click(bill.TxtProdName)
+                Xdotool("type tea")
+                ProgramDomain.Settle()
+                Assert.True(ProgramDomain.Ui(Function() bill.LVItem.Visible))
+                Assert.Equal("Tea 19", ProgramDomain.Ui(Function() bill.LVItem.Items(0).SubItems(1).Text))
+                Xdotool("type zz")
+                ProgramDomain.Settle()
+                Assert.False(ProgramDomain.Ui(Function() bill.LVItem.Visible))
+                Xdotool("key BackSpace BackSpace Down Return")
+                ProgramDomain.Settle()
+                Assert.Equal({"19P1", "1"}, ProgramDomain.Ui(Function() {bill.TxtProdCode.Text, bill.TxtQty.Text}))
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub
