@@ -29,11 +29,11 @@ Partial Public Class FrmRepurchaseBill
     End Sub
 
     ''' <summary>
-    ''' Every keystroke in the name box reruns the product search (ModuleFun.Find_Product). Once a
-    ''' product is taken (its code filled, from a barcode or the list) the name no longer searches.
+    ''' Typing in the name box reruns the product search (ModuleFun.Find_Product); a name set by
+    ''' Get_ProductDetail (from the list or a barcode) does not, as the box has no focus then.
     ''' </summary>
     Private Sub TxtProdName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtProdName.TextChanged
-        If Trim(TxtProdCode.Text) = "" Then Find_Product(TxtProdName, LVItem, LstVwHt, LblTotalRecords)
+        If TxtProdName.Focused Then Find_Product(TxtProdName, LVItem, LstVwHt, LblTotalRecords)
     End Sub
 
     ''' <summary>
