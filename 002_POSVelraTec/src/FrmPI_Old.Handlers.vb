@@ -109,24 +109,12 @@ Partial Public Class FrmPI_Old
 #Region "Product Line"
 
     ''' <summary>
-    ''' Lists under the name box the active products whose name contains the typed text (code,
-    ''' name, purchase rate, MRP, DP).
+    ''' Lists under the name box the products found by the bills' shared search
+    ''' (ModuleFun.Find_Product) and selects the first.
     ''' </summary>
     Private Sub TxtProdName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtProdName.TextChanged
-        Dim Itm As ListViewItem
-        LVItem.Items.Clear()
         ' Once a product is taken (its code filled) the name no longer searches.
-        If Trim(TxtProdName.Text) <> "" And Trim(TxtProdCode.Text) = "" Then
-            For Each Rw As DataRow In Mstr_DS.Tables(Tbl_ProdMstr).Select("ActiveStatus='Y' And ProductName Like '%" & Replace(Trim(TxtProdName.Text), "'", "''") & "%'", "ProductName")
-                Itm = LVItem.Items.Add(Trim(Rw("ProdId")))
-                Itm.SubItems.Add(Trim(Rw("ProductName")))
-                Itm.SubItems.Add(Val(Rw("PurchaseRate") & ""))
-                Itm.SubItems.Add(Val(Rw("Mrp") & ""))
-                Itm.SubItems.Add(Val(Rw("DP") & ""))
-            Next
-        End If
-        LVItem.Height = LstVwHt
-        LVItem.Visible = LVItem.Items.Count > 0
+        If Trim(TxtProdCode.Text) = "" Then Find_Product(TxtProdName, LVItem, LstVwHt) Else LVItem.Items.Clear() : LVItem.Visible = False
         If LVItem.Visible Then LVItem.Items(0).Selected = True
     End Sub
 
