@@ -150,10 +150,11 @@ Public Class StockJobTests
         ProgramDomain.Check(
             Sub()
                 CloseLeftovers()
-                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD2'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
+                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('20PRD2','20PRD3'); DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
                 ' A product already in stock (the batch list offers batches with stock), bought again.
                 Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD2','B20P','20BC2',2,'I','OP','Y','P')")
                 Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD2','Issue20 Oil',60,50,40,0,'N','N','P','P','Y')")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD3','Issue20 Ghee',90,80,70,0,'N','N','P','P','Y')")
                 Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('20PRD2','B20P','20BC2',40,60,50,'Y')")
                 Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ProdName,VatTax,CSTTax,ActiveStatus) VALUES('20PRD2',1,'Issue20 Oil',5,2,'Y')")
                 Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('20S1','Issue20 Supplier',5,1,'Y')")
@@ -170,8 +171,13 @@ Public Class StockJobTests
                 ProgramDomain.Ui(Sub() Raise(f.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
                 ProgramDomain.Ui(Sub() Enter(main.GridData))
                 Assert.Equal("WR", ProgramDomain.Ui(Function() f.TxtPartyCode.Text))
-                ProgramDomain.Ui(Sub() f.TxtProdName.Text = "Issue20 Oil")
-                ProgramDomain.Ui(Sub() Enter(f.TxtProdName))
+                ' Issue 49: the product is the second of those found by part of its name (Ghee, Oil),
+                ' taken with Down, Down and Enter typed in the name box.
+                CustomerBillTests.Click(f.TxtProdName)
+                Xdotool("type issue20")
+                Xdotool("key Down Down Return")
+                ProgramDomain.Settle()
+                Assert.Equal("Issue20 Oil", ProgramDomain.Ui(Function() f.TxtProdName.Text))
                 ProgramDomain.Ui(Sub() f.TxtQty.Text = "4")
                 ProgramDomain.Ui(Sub() f.BtnAdd.PerformClick())
                 Dim before = ProgramDomain.Messages.Count

@@ -108,6 +108,20 @@ Partial Public Class FrmDiscountBill
         End If
     End Sub
 
+    Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
+        If e.KeyCode = Keys.Down And LVItem.Visible = True And LVItem.Items.Count > 0 Then
+            LVItem.Focus()
+            LVItem.Items(0).Selected = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The list keeps Tab, so the Tab the name box sends for Down leaves the focus in the list.
+    ''' </summary>
+    Private Sub LVItem_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles LVItem.PreviewKeyDown
+        If e.KeyCode = Keys.Tab Then e.IsInputKey = True
+    End Sub
+
     Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
         If Check_IsValidate() = True Then Add_Product()
     End Sub

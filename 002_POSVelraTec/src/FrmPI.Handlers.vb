@@ -129,20 +129,28 @@ Partial Public Class FrmPI
     End Sub
 
     ''' <summary>
-    ''' Up and Down move through the product list while typing; Enter takes the selected product.
+    ''' Down in the name box enters the product list and Up on its first item returns to the box;
+    ''' Enter in either takes the selected product.
     ''' </summary>
-    Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
+    Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown, LVItem.KeyDown
         If LVItem.Visible = False Or LVItem.Items.Count = 0 Then Exit Sub
-        Dim Idx As Integer = 0
-        If LVItem.SelectedItems.Count > 0 Then Idx = LVItem.SelectedItems(0).Index
-        If e.KeyCode = Keys.Down And Idx < LVItem.Items.Count - 1 Then LVItem.Items(Idx + 1).Selected = True : e.Handled = True
-        If e.KeyCode = Keys.Up And Idx > 0 Then LVItem.Items(Idx - 1).Selected = True : e.Handled = True
+        If e.KeyCode = Keys.Down And sender Is TxtProdName Then LVItem.Focus()
+        If e.KeyCode = Keys.Up And sender Is LVItem AndAlso LVItem.Items(0).Selected Then TxtProdName.Focus()
         If e.KeyCode = Keys.Enter Then
+            Dim Idx As Integer = 0
+            If LVItem.SelectedItems.Count > 0 Then Idx = LVItem.SelectedItems(0).Index
             TxtProdCode.Text = LVItem.Items(Idx).SubItems(0).Text
             LVItem.Visible = False
             Get_ProductDetail(False, True)
             LVItem.Items.Clear()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The list keeps Tab, so the Tab the name box sends for Down leaves the focus in the list.
+    ''' </summary>
+    Private Sub LVItem_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles LVItem.PreviewKeyDown
+        If e.KeyCode = Keys.Tab Then e.IsInputKey = True
     End Sub
 
     Private Sub TxtQty_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.GotFocus
