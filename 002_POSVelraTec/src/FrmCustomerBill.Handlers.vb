@@ -146,10 +146,7 @@ Partial Public Class FrmCustomerBill
     ''' Down arrow moves from the name box into the product list.
     ''' </summary>
     Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
-        If e.KeyCode = Keys.Down And LVItem.Visible = True And LVItem.Items.Count > 0 Then
-            LVItem.Focus()
-            LVItem.Items(0).Selected = True
-        End If
+        Enter_ProductList(e, LVItem)
     End Sub
 
     ''' <summary>

@@ -109,10 +109,7 @@ Partial Public Class FrmDiscountBill
     End Sub
 
     Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
-        If e.KeyCode = Keys.Down And LVItem.Visible = True And LVItem.Items.Count > 0 Then
-            LVItem.Focus()
-            LVItem.Items(0).Selected = True
-        End If
+        Enter_ProductList(e, LVItem)
     End Sub
 
     ''' <summary>

@@ -118,12 +118,7 @@ Partial Public Class FrmEditablePartyBill
     ''' fills.
     ''' </summary>
     Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
-        If e.KeyCode = Keys.Down Then
-            If LVItem.Visible = True And LVItem.Items.Count > 0 Then
-                LVItem.Focus()
-                LVItem.Items(0).Selected = True
-            End If
-        End If
+        Enter_ProductList(e, LVItem)
     End Sub
 
     ''' <summary>

@@ -40,7 +40,7 @@ Partial Public Class FrmRepurchaseBill
     ''' Down moves from the name box into the product list.
     ''' </summary>
     Private Sub TxtProdName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtProdName.KeyDown
-        If e.KeyCode = Keys.Down And LVItem.Visible And LVItem.Items.Count > 0 Then LVItem.Focus() : LVItem.Items(0).Selected = True
+        Enter_ProductList(e, LVItem)
     End Sub
 
     ''' <summary>

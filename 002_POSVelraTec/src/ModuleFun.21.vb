@@ -99,4 +99,11 @@ Partial Module ModuleFun
         LblTotalRecords.Text = "Total Records: " & LVItem.Items.Count
         LblTotalRecords.Visible = LVItem.Visible
     End Sub
+
+    ''' <summary>
+    ''' Down in a product name box moves into the list Find_Product filled, on its first item.
+    ''' </summary>
+    Public Sub Enter_ProductList(ByVal e As KeyEventArgs, ByVal LVItem As ListView)
+        If e.KeyCode = Keys.Down And LVItem.Visible And LVItem.Items.Count > 0 Then LVItem.Focus() : LVItem.Items(0).Selected = True
+    End Sub
 End Module
