@@ -260,9 +260,7 @@ Partial Public Class DORDETIXTextBox
             ' counts as filled.
             If Me.Text = Trim("") Then
                 Me.BackColor = Color.LightSteelBlue
-                ' An empty required field is painted LightSteelBlue and focus is pulled back to
-                ' it.
-                Me.Focus()
+                ' An empty required field is painted LightSteelBlue.
             Else
                 Me.BackColor = Color.White
             End If
