@@ -68,12 +68,12 @@ Partial Public Class FrmBarcodeMaster
                     VdProdID = Trim(GridData.Cell(SI, 1).Text)
                     If VdProdID <> "" Then
                         VdProdNm = Trim(GridData.Cell(SI, 2).Text)
-                        VdRp = Trim(GridData.Cell(SI, 3).Text)
-                        VdCP = Trim(GridData.Cell(SI, 4).Text)
-                        VdSP = Trim(GridData.Cell(SI, 5).Text)
-                        VdBV = Trim(GridData.Cell(SI, 6).Text)
-                        VdCV = Trim(GridData.Cell(SI, 7).Text)
-                        VdPV = Trim(GridData.Cell(SI, 8).Text)
+                        VdRp = Val(Trim(GridData.Cell(SI, 3).Text))
+                        VdCP = Val(Trim(GridData.Cell(SI, 4).Text))
+                        VdSP = Val(Trim(GridData.Cell(SI, 5).Text))
+                        VdBV = Val(Trim(GridData.Cell(SI, 6).Text))
+                        VdCV = Val(Trim(GridData.Cell(SI, 7).Text))
+                        VdPV = Val(Trim(GridData.Cell(SI, 8).Text))
                         VdCompID = Trim(GridData.Cell(SI, 9).Text)
                         VdOpBatchNo = Trim(GridData.Cell(SI, GrdClm_4CSVFile_OpStock).Text)
                         VdExpDate = Trim(GridData.Cell(SI, 11).Text)
@@ -125,7 +125,7 @@ Partial Public Class FrmBarcodeMaster
                 End If
             End If
         Catch ex As Exception
-            MsgBox("Invalid File Selected.", MsgBoxStyle.Critical, "Error!!!")
+            MsgBox("Invalid File Selected." & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Error!!!")
         End Try
     End Sub
 
