@@ -185,7 +185,7 @@ Partial Public Class FrmChallan
                 GridData.Cell(rw, 0).SetFocus()
             End If
         End If
-        GridData.Cell(rw, 8).Text = ProdTax
+        If GroupId <> 1 And LoadTax Then GridData.Cell(rw, 8).Text = ProdTax
         Exit Function
     End Function
 #End Region
@@ -210,8 +210,7 @@ Partial Public Class FrmChallan
             Fill_ConditionalCombo(sSql, "PartyName", "PartyCode", "LoadEType", cmbParty, False, "", "", "-- No Party Found --", DsnName, UserName, Passw)
             MyFlag = 1
         Catch ex As Exception
-            MsgBox(ex.Message)
-            LoadParty()
+            If MsgBox(ex.Message, MsgBoxStyle.RetryCancel) = MsgBoxResult.Retry Then LoadParty()
         End Try
     End Sub
 #End Region
@@ -400,18 +399,18 @@ ChkNullPrd:
                     GridData.Row(rw).Delete()
                     GridData.Rows = GridData.Rows + 1
                     GridData.Focus()
-                    GridData.Cell(GridData.Rows + 1, 1).SetFocus()
+                    GridData.Cell(GridData.Rows - 1, 1).SetFocus()
                     CalculateAmount()
                     Display()
                     GridData.Focus()
                     GridData.Cell(rw, 1).SetFocus()
-                    rw = GridData.Rows
+                    rw = GridData.Rows - 1
                 Else
                     GridData.Row(rw).Delete()
                     GridData.Rows = GridData.Rows + 1
                     GridData.Focus()
-                    GridData.Cell(GridData.Rows + 1, 1).SetFocus()
-                    rw = GridData.Rows
+                    GridData.Cell(GridData.Rows - 1, 1).SetFocus()
+                    rw = GridData.Rows - 1
                     CalculateAmount()
                     Display()
                 End If
