@@ -65,7 +65,7 @@ Partial Public Class FrmChallan
 
         ' The number is generated again here so the challan takes the latest serial at save time,
         ' not the one shown when the form was cleared.
-        Generate_MaxChallanNo()
+        If Generate_MaxChallanNo() Is Nothing Then Exit Sub
         If TxtPartyCode.Text = "" Then
             MsgBox("Please Select Party")
             cmbParty.Focus()
@@ -270,14 +270,16 @@ Partial Public Class FrmChallan
 
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
         Dim rws As Int16
-        For rws = 1 To GridData.Rows
+        rws = 1
+        Do While rws < GridData.Rows
             If Trim(GridData.Cell(rws, ClmNoOffer_).IntegerValue) = OfferUId_ Then
                 GridData.Row(rws).Delete()
                 ' After a delete the following rows shift up by one, so the same index is checked
                 ' again.
                 rws = rws - 1
             End If
-        Next
+            rws = rws + 1
+        Loop
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
