@@ -295,7 +295,7 @@ Partial Public Class FrmChallan
     ''' </summary>
     Private Sub DtInward_LeaveRow(ByVal Sender As Object, ByVal e As FlexCell.Grid.LeaveRowEventArgs) Handles GridData.LeaveRow
         rw = e.Row
-        If Me.GridData.Cell(rw, ClmNoProdNm_).Text = "" And Me.GridData.Rows > 1 Then
+        If Me.GridData.Cell(rw, ClmNoProdNm_).Text = "" And Me.GridData.Rows > 1 And rw = Me.GridData.Rows - 1 Then
             Me.GridData.Rows = Me.GridData.Rows - 1
         End If
 
