@@ -33,7 +33,10 @@ Partial Public Class FrmChallan
             GridData.Cell(Rw, 3).Text = dtrsa.Tables("OfferDetail").Rows(i).Item("SubBatchNo")
             GridData.Cell(Rw, 4).Text = dtrsa.Tables("OfferDetail").Rows(i).Item("ProductName")
             GridData.Cell(Rw, 5).Text = dtrsa.Tables("OfferDetail").Rows(i).Item("MRP")
-            GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, 2).Text), Trim(GridData.Cell(Rw, 1).Text))
+            If GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, 2).Text), Trim(GridData.Cell(Rw, 1).Text)) = False Then
+                IsChildStockAvailable = False
+                GridData.Cell(Rw, ClmNoOffer_).Text = Offer_UID_
+            End If
             ' One child short of stock removes the whole offer and redisplays the grid, and the
             ' remaining children are never added.
             If IsChildStockAvailable = False Then
@@ -143,10 +146,10 @@ Partial Public Class FrmChallan
             End If
             DiscPer = Dsr.Tables("ChildProductRegistration").Rows(CntChildRecord).Item("DiscPer")
 
-            ' SkuId picks the lookup. Only 1 joins the barcode master, so the batch in column 1
-            ' must exist there and its Val1 is used as Cv.
+            ' SkuId picks the lookup. Both join the barcode master, so the batch in column 1
+            ' must exist there. Only 1 uses its Val1 as Cv.
             If SkuId = 2 Then
-                Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 1).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+                Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 1).Text, "'", "''") & "' and b.ActiveStatus='Y' "
             ElseIf SkuId = 1 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where " & _
                 "a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 1).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
@@ -213,11 +216,13 @@ Partial Public Class FrmChallan
                         If IsDiscount = "Y" Then
                             DiscAmnt = Dp * Comm / 100
                             Dp = Dp - DiscAmnt
+                            SellingRateWithTax = Dp
                             ' GetExtraDiscount sets the ExtraDiscount field, which is read on the
                             ' next line.
                             GetExtraDiscount(SubProdId)
                             If ExtraDiscount > 0 Then
                                 Dp = Dp - ExtraDiscount
+                                SellingRateWithTax = Dp
                                 Dp = Dp / (100 + TaxPer) * 100
                             Else
                                 Dp = Dp
