@@ -62,7 +62,7 @@ Partial Public Class FrmChallan
                 'Added Code Condition If Group Changed And Group Other Than Sales Coordinator
                 '*****************************************************************************
                 If ModuleFun.OfferGroupId = 6 Or ModuleFun.OfferGroupId >= 2 Then
-                    LoadMemTax(Rw)
+                    If LoadMemTax(Rw) Then VTax = Val(GridData.Cell(Rw, 8).Text)
                 Else
                     '******************************************************************************
                     MstrDs.Clear()
@@ -74,7 +74,7 @@ Partial Public Class FrmChallan
                     Dim DRow As DataRow
                     ' If several ledger rows match, the last one's state wins. With no match
                     ' ProdStateCode stays 0 and the state check below stops the calculation.
-                    For Each DRow In MstrDs.Tables("M_LedgerMaster").Select("PartyCode='" & ModuleFun.OfferPartyCode & "'")
+                    For Each DRow In MstrDs.Tables("M_LedgerMaster").Select("PartyCode='" & Replace(ModuleFun.OfferPartyCode, "'", "''") & "'")
                         DtL.ImportRow(DRow)
                         ProdStateCode = DRow("StateCode")
                     Next
@@ -97,6 +97,7 @@ Partial Public Class FrmChallan
                                     ' The rate is looked up under the seller's state. When several
                                     ' rows match, the last one's CstTax is kept. When none match,
                                     ' VTax stays 0.
+                                    TaxCnt = 1
                                     For Each SelRow In MstrDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, 1).Text) & "' and StateCode='" & ModuleFun.SoldByStateCode & "'")
                                         TaxCnt = 0
                                         VTax = SelRow("CstTax")
@@ -132,6 +133,7 @@ Partial Public Class FrmChallan
                                     Dim SelRow As DataRow
                                     ' Same lookup as the CST branch, but it reads the VatTax
                                     ' column because buyer and seller share a state.
+                                    TaxCnt = 1
                                     For Each SelRow In MstrDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, 1).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
                                         TaxCnt = 0
                                         AddTax = 0
