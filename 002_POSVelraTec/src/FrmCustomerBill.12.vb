@@ -308,7 +308,7 @@ Partial Public Class FrmCustomerBill
         If CDbl(TxtTotalAmount.Text) <= CDbl(TxtWAvailBal.Text) Then
             TxtWalletAmt.Text = Val(TxtTotalAmount.Text)
         Else
-            TxtWalletAmt.Text = TxtTotalAmount.Text - TxtWAvailBal.Text
+            TxtWalletAmt.Text = Val(TxtWAvailBal.Text)
         End If
         ' A negative remainder is clamped to 0.
         If TxtWRemBal.Text < 0 Then TxtWRemBal.Text = 0
