@@ -283,14 +283,16 @@ Partial Public Class FrmCustomerBill
 
         Dim RCount As Short
 
-        For RCount = 1 To GridData.Rows
+        RCount = 1
+        Do While RCount <= GridData.Rows - 1
             If Trim(GridData.Cell(RCount, 31).IntegerValue) = OfferUId_ Then
                 GridData.Row(RCount).Delete()
                 ' Deleting a row shifts the next row up into this index. Stepping back makes the
                 ' loop check that row too.
                 RCount = RCount - 1
             End If
-        Next
+            RCount = RCount + 1
+        Loop
     End Sub
 #End Region
 
