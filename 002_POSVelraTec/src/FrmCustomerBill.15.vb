@@ -151,7 +151,7 @@ Partial Public Class FrmCustomerBill
             '*** FOR FREE PRODUCTS OF PERCENTAGE BILLING
             Disc_Per = Ds.Tables("ChildProductRegistration").Rows(CountRow).Item("DiscPer")
             If OfiD = 2 Then
-                Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & _
+                Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & _
                    SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, 6).Text & "' and b.ActiveStatus='Y' "
             ElseIf OfiD = 1 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a," & _
