@@ -342,9 +342,15 @@ Err_Occured:
 #Region " Calculate_ProdWiseTaxAmt "
 
     Private Sub Calculate_ProdWiseTaxAmt()
-        ' Worked example: a discounted amount of 100 at a TxtTaxPer of 9 gives a tax of 9.00 and a
+        ' Worked example: a discounted amount of 100 at a total tax rate of 9 gives a tax of 9.00 and a
         ' total of 109.00.
-        TxtTaxAmt.Text = Math.Round((Val(TxtDiscLessAmt.Text) * Val(TxtTaxPer.Text) / 100), 2)
+        Dim ThisTotTaxPer As Double
+        If Trim(UCase(TxtTaxType.Text)) = "CS" Then
+            ThisTotTaxPer = Val(TxtTaxPer.Text) + Val(TxtCGSTPer.Text)
+        Else
+            ThisTotTaxPer = Val(TxtIGSTPer.Text)
+        End If
+        TxtTaxAmt.Text = Math.Round((Val(TxtDiscLessAmt.Text) * ThisTotTaxPer / 100), 2)
         TxtTotalAmt.Text = Math.Round((Val(TxtTaxAmt.Text) + Val(TxtDiscLessAmt.Text)), 2)
     End Sub
 
