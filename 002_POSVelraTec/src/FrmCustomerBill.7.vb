@@ -71,7 +71,7 @@ Partial Public Class FrmCustomerBill
         ' gives 25.
         TxtCashDiscAmt.Text = Math.Round(Val(Cash) * Val(TxtCashDiscPer.Text) / 100, 0)
         TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
-        TxtNetPayable.Text = Val(TxtCashAmt.Text)
+        TxtNetPayable.Text = Val(TxtCashAmt.Text) - Val(TxtCashDiscAmt.Text)
 
     End Sub
     Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtCashDiscAmt.TextChanged
