@@ -158,7 +158,7 @@ Partial Public Class FrmCustomerBill
                     StUUsed = StUUsed & "SELECT " & Val(FSessId) & "," & Val(SessId) & "," & TInvoiceNo & "," & Trim(CheckUserBillNo_Str) & "," & _
                                Trim(CheckBillNo_Str) & ",'" & Trim(RefNo) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & _
                                Trim(CTypeStr) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(CTypeStr) & "','" & Trim(BillBy) & "','" & _
-                               Trim(CusNM) & "','" & Val(LoginGrp) & "','" & Val(FChq_DD_No_) & "','" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & _
+                               Trim(CusNM) & "','" & Val(LoginGrp) & "','" & Val(FChq_DD_No_) & "','" & Format(CDate(FChq_DD_Date_), "dd-MMM-yyyy") & "','" & _
                                Val(FChq_DD_Amt_) & "','" & Trim(FChq_DD_Bank_) & "','" & Trim(FChq_DD_Bank_name_) & "','" & Val(CustFormNo) & "',"
 
                     StUUsed = StUUsed & "'" & Val(TotTaxPer) & "','" & Val(BlankVal) & "','" & Val(DSchPer) & "','" & Val(BlankVal) & "','" & _
@@ -170,7 +170,7 @@ Partial Public Class FrmCustomerBill
                     StUUsed = StUUsed & "'" & Trim(BlankVal) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & Trim(BlankVal) & "','" & _
                     Val(FNum) & "','" & Trim(Adds) & "','" & Trim(Jtype) & "','" & Val(BlankVal) & "','" & Trim(BillBy) & "','" & _
                     Val(PSessId) & "','" & Trim(BillNrm) & "','" & Trim(DCNo) & "','" & Trim(ItmType) & "','" & Trim(CreditType) & "','" & _
-                    Trim(BillType) & "','" & Val(STotalDisc) & "','" & Val(STotVDisc) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & _
+                    Trim(BillType) & "','" & Val(STotalDisc) & "','" & Val(STotVDisc) & "','" & Replace(Trim(ReceiverId), "'", "''") & "','" & Replace(Trim(ReceiverNm), "'", "''") & "','" & _
                     Replace(Trim(TxtContactNo.Text), "'", "''") & "','" & Trim(BlankVal) & "',"
 
                     StUUsed = StUUsed & "'" & Val(STotalFPoint) & "','" & Val(STotQty) & "','" & Val(STotCommssn) & "','" & Val(BlankVal) & "','" & _
