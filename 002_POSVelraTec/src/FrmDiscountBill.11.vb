@@ -297,14 +297,16 @@ Partial Public Class FrmDiscountBill
     ''' Removes every grid row whose column 32 holds the given offer UId.
     ''' </summary>
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
-        For i As Int16 = 1 To GridData.Rows
+        Dim i As Int16 = 1
+        Do While i < GridData.Rows
             If Trim(GridData.Cell(i, 32).IntegerValue) = OfferUId_ Then
                 GridData.Row(i).Delete()
                 ' Stepping back one row means the row that moves up into this index after the
                 ' delete is also checked.
                 i = i - 1
             End If
-        Next
+            i = i + 1
+        Loop
     End Sub
 
 
