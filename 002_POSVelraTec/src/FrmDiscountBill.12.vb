@@ -51,7 +51,12 @@ Partial Public Class FrmDiscountBill
             GridData.Cell(CurrentRowCount, 24).Text = "0"
             ' Column 7 carries the batch passed in, while column 6 is the batch used by the
             ' product lookups and row matching.
-            GetSubProductDetail(CurrentRowCount, Trim(GridData.Cell(CurrentRowCount, 1).Text), Trim(GridData.Cell(CurrentRowCount, 7).Text))
+            If Not GetSubProductDetail(CurrentRowCount, Trim(GridData.Cell(CurrentRowCount, 1).Text), Trim(GridData.Cell(CurrentRowCount, 7).Text)) Then
+                ' The partly filled row is replaced by a fresh empty entry row.
+                GridData.Rows = CurrentRowCount
+                GridData.Rows += 1
+                Continue For
+            End If
 
             ' The first sub-product short of stock removes every row of this offer, recalculates
             ' the invoice and stops adding the rest.
@@ -169,7 +174,7 @@ Partial Public Class FrmDiscountBill
 
         DiscPer = CDbl(DsOffer.Tables("ChildProductRegistration").Rows(CardMxRow).Item("DiscPer"))
         If ProductOfferId = 2 Then
-            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
         End If
