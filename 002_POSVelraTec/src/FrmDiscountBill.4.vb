@@ -119,7 +119,7 @@ Partial Public Class FrmDiscountBill
             TxtCashDiscPer.Text = Math.Round((Val(sender.text) * 100 / Val(CashAmt)), 2)
             TxtCashDiscPer.Text = Val(TxtCashDiscPer.Text)
 
-            TxtNetPayable.Text = Val(CashAmt) - Val(TxtCashDiscAmt.Text)
+            TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
         End If
         CashDis_Status = ""
     End Sub
