@@ -289,7 +289,7 @@ Partial Public Class FrmDiscountBill
                     Trim(VFName) & "','" &
                     Val(VGroupUser_Group_Id) & "','" &
                     Val(VChqNo) & "','" &
-                    Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" &
+                    If(VChqDate = VDate, Format(Get_ServerDate(), "dd-MMM-yyyy"), Format(CDate(VChqDate), "dd-MMM-yyyy")) & "','" &
                     Val(VChqAmt) & "','" &
                     Trim(VChqBankCode) & "','" &
                     Trim(VChqBankName) & "','" &
