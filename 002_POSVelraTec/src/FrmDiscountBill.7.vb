@@ -69,6 +69,7 @@ Partial Public Class FrmDiscountBill
         End If
 
         If Trim(UCase(MendTag)) = "VR" Then
+            EnaDis = ChkBxVoucher.Checked
             TxtVoucherAmt.Enabled = EnaDis
             TxtVTtlDisc.Enabled = EnaDis : TxtVUsedDisc.Enabled = EnaDis : TxtVRemDisc.Enabled = EnaDis
             ' The voucher stays ticked only when the balance lookup succeeds. Unticking here
