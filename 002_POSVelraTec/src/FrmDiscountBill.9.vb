@@ -61,7 +61,7 @@ Partial Public Class FrmDiscountBill
 
         ' Setting the edited box to 0 raises TextChanged again, which recomputes the cash from the
         ' remaining amounts.
-        If Val(TxtCashAmt.Text) < 0 Then
+        If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) <= 0 Then
             sender.text = 0
         End If
         ' The warning is shown only when there is a positive bill total to exceed.
@@ -280,7 +280,7 @@ Partial Public Class FrmDiscountBill
         If CDbl(TxtTotalAmount.Text) <= CDbl(TxtWAvailBal.Text) Then
             TxtWalletAmt.Text = Val(TxtTotalAmount.Text)
         Else
-            TxtWalletAmt.Text = CDbl(TxtTotalAmount.Text) - CDbl(TxtWAvailBal.Text)
+            TxtWalletAmt.Text = CDbl(TxtWAvailBal.Text)
         End If
         ' The remaining balance never shows below zero.
         If CDbl(TxtWRemBal.Text) < 0 Then TxtWRemBal.Text = 0
