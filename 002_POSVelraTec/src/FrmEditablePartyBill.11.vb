@@ -26,11 +26,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = " INSERT INTO TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate, " & _
                         "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType,AcNo,IFSCode)  " & _
-                           "SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+                           "SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                            " '" & ChkBxBank.AccessibleName & "', '" & ChkBxBank.Tag & "', '" & 0 & "', " & _
                            " " & "NULL" & ",'" & Val(CmbBank.SelectedValue) & "','" & Replace(Trim(CmbBank.Text), "'", "''") & "', " & _
                            " '" & Val(TxtBankAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-                           Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "','" & _
+                           Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "','" & _
                            Replace(Trim(TxtAcNo.Text), "'", "''") & "','" & Replace(Trim(TxtIFSCCode.Text), "'", "''") & "' "
 
             InsertQry = InsertQry_BL
@@ -42,11 +42,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-              " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+              " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                " '" & ChkBxChq.AccessibleName & "', '" & ChkBxChq.Tag & "', '" & Replace(TxtChqNo.Text, "'", "''") & "', " & _
                " '" & Format(DTPChq.Value, "dd-MMM-yyyy") & "','" & Val(CmbChqBank.SelectedValue) & "','" & Replace(Trim(CmbChqBank.Text), "'", "''") & "', " & _
                 " '" & Val(TxtChqAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-                Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+                Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -58,11 +58,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-             " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+             " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
              " '" & ChkBxDD.AccessibleName & "', '" & ChkBxDD.Tag & "', '" & Replace(TxtDDNo.Text, "'", "''") & "', " & _
             " '" & Format(DTPDD.Value, "dd-MMM-yyyy") & "','" & Val(CmbDDBank.SelectedValue) & "','" & Replace(Trim(CmbDDBank.Text), "'", "''") & "', " & _
               " '" & Val(TxtDDAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-              Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+              Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -74,11 +74,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate,CardNo, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                 " '" & ChkBxDrCrCard.AccessibleName & "', '" & ChkBxDrCrCard.Tag & "', '" & 0 & "', " & _
               " " & "NULL" & ",'" & Replace(TxtDrCrCardNo.Text, "'", "''") & "' ,'0','', " & _
                  " '" & Val(TxtCrDrAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-              Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+              Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -90,11 +90,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate,CardNo, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                 " '" & ChkBxVoucher.AccessibleName & "', '" & ChkBxVoucher.Tag & "', '" & 0 & "', " & _
               " " & "NULL" & ",'" & 0 & "' ,'0','', " & _
                  " '" & Val(TxtVoucherAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-              Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+              Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -106,11 +106,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate,CardNo, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                 " '" & ChkBxWallet.AccessibleName & "', '" & ChkBxWallet.Tag & "', '" & 0 & "', " & _
               " " & "NULL" & ",'" & 0 & "' ,'0','', " & _
                  " '" & Val(TxtWalletAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-              Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+              Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -122,11 +122,11 @@ Partial Public Class FrmEditablePartyBill
 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate,CardNo, " & _
                 "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+               " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                 " '" & ChkBxCredit.AccessibleName & "', '" & ChkBxCredit.Tag & "', '" & 0 & "', " & _
               " " & "NULL" & ",'" & 0 & "' ,'0','', " & _
                  " '" & Val(TxtCreditAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-              Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+              Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
@@ -139,11 +139,11 @@ Partial Public Class FrmEditablePartyBill
             'If Cash 
             InsertQry_BL = InsertQry_BL & " ;Insert Into TrnEditPayModeDetail (FSessId,SBillNo,BillNo,SoldBy,PayPrefix,PayMode,ChqDDNo,ChqDDDate,CardNo, " & _
                  "BankCode,BankName,Amount,BillAmt,Narration,UserId,UserName,Version,BillType) " & _
-                " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Trim(SoldBy) & "', " & _
+                " SELECT '" & Val(FSessId) & "'," & Trim(SBillNo_) & "," & Trim(BillNo_) & ",'" & Replace(Trim(SoldBy), "'", "''") & "', " & _
                 " 'C', 'Cash', '" & 0 & "', " & _
                 " " & "NULL" & ",'" & 0 & "' ,'0','', " & _
                 " '" & Val(TxtCashAmt.Text) & "','" & Val(TotAmt_) & "','" & Trim(Narration) & "','" & _
-                Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
+                Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Trim("v25.01.001") & "','" & Trim(UCase(BillType_)) & "' "
 
 
             InsertQry = InsertQry_BL
