@@ -54,8 +54,8 @@ Partial Public Class FrmEditablePartyBill
         End If
 
         ' Zeroing the edited box raises TextChanged again, unless the box already reads 0. Cash
-        ' and the mode list are therefore recomputed before the check below.
-        If Val(TxtCashAmt.Text) < 0 Then sender.text = 0
+        ' and the mode list are therefore recomputed.
+        If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) <= 0 Then sender.text = 0
         ' The warning is shown only when a positive total exists. With no total, the box is simply
         ' reset.
         If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) > 0 Then
