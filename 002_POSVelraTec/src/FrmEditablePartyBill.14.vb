@@ -52,12 +52,11 @@ Partial Public Class FrmEditablePartyBill
 
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
         Dim I As Short
-        For I = 1 To GridData.Rows
+        For I = GridData.Rows - 1 To 1 Step -1
             ' Column 31 holds the offer UID. Every row with a matching UID is removed, wherever it
             ' sits in the grid.
             If Trim(GridData.Cell(I, 31).IntegerValue) = OfferUId_ Then
                 GridData.Row(I).Delete()
-                I = I - 1
             End If
         Next
     End Sub
