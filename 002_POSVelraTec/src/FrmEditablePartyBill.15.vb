@@ -83,9 +83,9 @@ Partial Public Class FrmEditablePartyBill
                     RowIndex -= 1
                 End If
             End If
-            ' Wraps the index back by one table length. Example: 3 registration rows and a count
+            ' Wraps the index into the table length. Example: 3 registration rows and a count
             ' of 3 gives index 0.
-            If RowIndex >= Ds.Tables("ChildProductRegistration").Rows.Count Then RowIndex -= Ds.Tables("ChildProductRegistration").Rows.Count
+            If RowIndex >= Ds.Tables("ChildProductRegistration").Rows.Count Then RowIndex = RowIndex Mod Ds.Tables("ChildProductRegistration").Rows.Count
             MngStock = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("MngStock")
             IsSallable = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("IsSallable")
             ' Stock mode "I" combined with IsSallable "N" blocks the sale.
@@ -106,7 +106,7 @@ Partial Public Class FrmEditablePartyBill
                 If Trim(UCase(MngStock)) = "B" And Trim(UCase(IsSallable)) = "N" And Trim(UCase(ProdType)) = "N" Then ProdType = "K"
                 DiscPer = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("DiscPer")
                 If ProductOfferId = 2 Then
-                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
                 ElseIf ProductOfferId = 1 Then
                     ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
                 End If
