@@ -40,7 +40,7 @@ Partial Public Class FrmEditablePartyBill
             ' offer rows and 4 matching lines give a count of 4, which becomes row index 1.
             If Val(TempInd) > 1 Then
                 TempInd = 0
-                For i = 1 To GridData.Rows
+                For i = 1 To GridData.Rows - 1
                     If ((Trim(GridData.Cell(i, 1).Text) = Trim(ProdCode)) And (Trim(GridData.Cell(i, 6).Text) = Trim(OfferProdstr)) And (Val(GridData.Cell(i, 31).Text) = Offer_UID_)) Then
                         TempInd = TempInd + 1
                     End If
@@ -51,10 +51,10 @@ Partial Public Class FrmEditablePartyBill
                 ' a quantity.
                 TempInd = TempInd - 1
             End If
-            ' This wraps the index back by the row count only once, so a count of 3 with 3 offer
+            ' This wraps the index back by the row count, so a count of 3 with 3 offer
             ' rows selects row 0.
             If TempInd >= OfferDs.Tables("Qty").Rows.Count Then
-                TempInd = TempInd - OfferDs.Tables("Qty").Rows.Count
+                TempInd = TempInd Mod OfferDs.Tables("Qty").Rows.Count
             End If
             ProdQty = OfferDs.Tables("Qty").Rows(TempInd)("ParentProdQty")
             SubProdFreeQty = OfferDs.Tables("Qty").Rows(TempInd)("SubProdQty")
