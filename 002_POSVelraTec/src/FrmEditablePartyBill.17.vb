@@ -90,9 +90,9 @@ Partial Public Class FrmEditablePartyBill
         TxtMobileNo.Text = DsBillDetail.Tables(DTName1).Rows(0)("BuyerMobNo")
         TxtPartyStateCode.Text = DsBillDetail.Tables(DTName1).Rows(0)("BuyerStateCode")
         TxtPartyGroupId.Text = DsBillDetail.Tables(DTName1).Rows(0)("BuyerGroupId")
-        TxtBillToAdrs.Text = DsBillDetail.Tables(DTName1).Rows(0)("FullAddress")
+        TxtBillToAdrs.Text = Convert.ToString(DsBillDetail.Tables(DTName1).Rows(0)("FullAddress"))
         ' The ship-to address starts as a copy of the bill-to address.
-        TxtShipToAdrs.Text = DsBillDetail.Tables(DTName1).Rows(0)("FullAddress")
+        TxtShipToAdrs.Text = Convert.ToString(DsBillDetail.Tables(DTName1).Rows(0)("FullAddress"))
         TxtTotalBV.Text = DsBillDetail.Tables(DTName1).Rows(0)("BvValue")
         TxtTotalRP.Text = DsBillDetail.Tables(DTName1).Rows(0)("RPValue")
         TxtTotalPV.Text = DsBillDetail.Tables(DTName1).Rows(0)("PvValue")
