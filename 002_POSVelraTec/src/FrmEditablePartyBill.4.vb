@@ -7,7 +7,7 @@ Partial Public Class FrmEditablePartyBill
 
         If e.KeyCode = Keys.Up Then
             ' Up on the first item returns focus to the name box.
-            If LVItem.Items(0).Selected = True Then
+            If LVItem.Items.Count > 0 AndAlso LVItem.Items(0).Selected = True Then
                 TxtProdName.Focus()
             End If
         End If
