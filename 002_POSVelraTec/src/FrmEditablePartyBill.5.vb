@@ -179,7 +179,9 @@ Partial Public Class FrmEditablePartyBill
         Else
             ' The percentage is derived back from the amount to 3 decimals, e.g. 18 off 250 gives
             ' 7.2.
+            Dim DiscAmt As String = sender.Text
             TxtDiscPer.Text = Math.Round((Val(sender.Text) * 100) / Val(TxtAmt.Text), 3)
+            TxtDiscAmt.Text = DiscAmt
             TxtDiscLessAmt.Text = Val(TxtAmt.Text) - Val(TxtDiscAmt.Text)
             Call Calculate_ProdWiseTaxAmt()
         End If
@@ -208,7 +210,7 @@ Partial Public Class FrmEditablePartyBill
 
         TxtCGSTAmt.Text = 0 : TxtIGSTAmt.Text = 0 : TxtTtlTaxAmt.Text = 0
         TxtCommssnAmt.Text = 0 : TxtDiscAmt.Text = 0 : TxtTaxAmt.Text = 0
-        TxtQty.Text = Val(Qty_)
+        If Val(TxtQty.Text) <> Val(Qty_) Then TxtQty.Text = Val(Qty_)
         DP = Val(DP_)
         If 1 And Val(CmmssnPer_) > 0 Then
             ' The commission is worked out per unit at 2 decimals, e.g. DP 118 at 10% gives 11.8
