@@ -110,8 +110,8 @@ Partial Public Class FrmEditablePartyBill
             TxtCashDiscAmt.SelectAll()
         End If
         ' A discount above the cash amount is refused, and both the amount and the percentage are
-        ' reset to 0. With a negative cash amount, even a zero discount lands here.
-        If Val(TxtCashDiscAmt.Text) > Val(TxtCashAmt.Text) Then
+        ' reset to 0. A negative cash amount is compared as 0, so a zero discount is not refused.
+        If Val(TxtCashDiscAmt.Text) > Math.Max(Val(TxtCashAmt.Text), 0) Then
             MsgBox("Cash Discount Can't be Greater than Cash Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
             sender.text = 0
             TxtCashDiscPer.Text = 0
