@@ -52,13 +52,13 @@ Partial Public Class FrmEditablePartyBill
 
         If ChkBxChq.Checked Then
             ChqNo = Trim(TxtChqNo.Text)
-            ChqDate = Me.DTPChq.Value
+            ChqDate = Format(Me.DTPChq.Value, "dd-MMM-yyyy")
             ChqAmount = Val(TxtChqAmt.Text)
             ChqBankName = Trim(CmbChqBank.Text).Replace("'", "''")
             ChqBankCode = Val(CmbChqBank.SelectedValue)
         ElseIf ChkBxDD.Checked Then
             ChqNo = Trim(TxtDDNo.Text)
-            ChqDate = Me.DTPDD.Value
+            ChqDate = Format(Me.DTPDD.Value, "dd-MMM-yyyy")
             ChqAmount = Val(TxtDDAmt.Text)
             ChqBankName = Trim(CmbDDBank.Text).Replace("'", "''")
             ChqBankCode = Val(CmbDDBank.SelectedValue)
@@ -322,7 +322,7 @@ Partial Public Class FrmEditablePartyBill
                         & Format(Me.DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(PayPrefix) & "','" _
                         & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(PayPrefix) & "','" & Trim(PartyCode) & "','" _
                         & Trim(PartyName_) & "','" & Val(ssessId_) & "','" & Val(ChqNo) & "','" _
-                        & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Val(ChqAmount) & "','" _
+                        & IIf(ChqDate = PType_Qry, Format(Get_ServerDate(), "dd-MMM-yyyy"), ChqDate) & "','" & Val(ChqAmount) & "','" _
                         & Trim(ChqBankCode) & "','" & Trim(ChqBankName) & "','" & Val(RatePerKGABCD) & "',"
                     ExeStr = ExeStr & "'" & Val(TotalTaxAmt) & "','" & Val(RatePerKGABCD) & "','" & Val(TotalSTaxAmt) & "','" & Val(RatePerKGABCD) & "','" _
                         & Val(TotalBV) & "','" & Val(TotalCV) & "','" & Val(TotalPV) & "','" & Val(TotalRP) & "','" _
