@@ -248,12 +248,14 @@ Partial Public Class FrmEditableRepurchaseBill
         LblTotalFPoint.Text = ContTxt + "FPoint"
     End Sub
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
-        For I As Short = 1 To GridData.Rows
+        Dim I As Short = 1
+        Do While I <= GridData.Rows - 1
             ' Column 32 holds the offer UId that ChkOffer_New writes for each row.
             If Trim(GridData.Cell(I, 32).IntegerValue) = OfferUId_ Then
                 GridData.Row(I).Delete()
                 I = I - 1
             End If
-        Next
+            I = I + 1
+        Loop
     End Sub
 End Class
