@@ -58,9 +58,13 @@ Partial Public Class FrmEditableRepurchaseBill
             GridData.Cell(KitProdRow, 20).Text = "0"
             GridData.Cell(KitProdRow, 23).Text = "0"
             GridData.Cell(KitProdRow, 24).Text = "0"
-            ' The Boolean result is not checked. Only IsChildStockAvailable decides whether the
-            ' row is kept.
-            GetSubProductDetail(KitProdRow, Trim(GridData.Cell(KitProdRow, 1).Text), Trim(GridData.Cell(KitProdRow, 7).Text))
+            ' A False result, like a stock shortage, removes that offer's rows and ends the load.
+            If Not GetSubProductDetail(KitProdRow, Trim(GridData.Cell(KitProdRow, 1).Text), Trim(GridData.Cell(KitProdRow, 7).Text)) Then
+                GridData.Cell(KitProdRow, 32).Text = Offer_UID_
+                Call Clear_OfferProduct(CInt(GridData.Cell(KitProdRow, 32).Text))
+                Call Display_InvoiceAmount()
+                Exit Sub
+            End If
             GridData.Cell(KitProdRow, ClmNo_HSNCode).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("HSNCode")
             GridData.Cell(KitProdRow, ClmNo_UOM).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("UOM")
             If IsChildStockAvailable = False Then
@@ -143,9 +147,9 @@ Partial Public Class FrmEditableRepurchaseBill
             End If
         End If
 
-        ' The count is reduced by the row count only once. Example: 3 registration rows and 4
+        ' The count wraps around the row count. Example: 3 registration rows and 4
         ' earlier matches give index 1.
-        If ChildLoopBreak >= SubProdMDs.Tables("ChildProductRegistration").Rows.Count Then ChildLoopBreak = ChildLoopBreak - SubProdMDs.Tables("ChildProductRegistration").Rows.Count
+        If ChildLoopBreak >= SubProdMDs.Tables("ChildProductRegistration").Rows.Count Then ChildLoopBreak = ChildLoopBreak Mod SubProdMDs.Tables("ChildProductRegistration").Rows.Count
         MngStock = SubProdMDs.Tables("ChildProductRegistration").Rows(ChildLoopBreak).Item("MngStock")
         CardIssueVal = SubProdMDs.Tables("ChildProductRegistration").Rows(ChildLoopBreak).Item("IsSallable")
         If Trim(UCase(MngStock)) = "I" And Trim(UCase(CardIssueVal)) = "N" Then
@@ -171,8 +175,8 @@ Partial Public Class FrmEditableRepurchaseBill
         ' quantity is set to 0.
         If ProductOfferId = 2 Then
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount" & _
-                 " from M_ProductMaster as a" & _
-                 " where a.ProdId='" & Replace(SubProdId, "'", "''") & "'" & _
+                 " from M_ProductMaster as a,M_BarcodeMaster as b" & _
+                 " where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "'" & _
                  " and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "'" & _
                  " and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
