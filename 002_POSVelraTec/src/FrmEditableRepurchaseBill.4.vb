@@ -275,6 +275,7 @@ Partial Public Class FrmEditableRepurchaseBill
                 Is_ProductDeleting = True
                 ' A positive column 32 marks a row as part of an offer group, so the whole group
                 ' is cleared instead of this row alone.
+                ActiveRw = GridData.ActiveCell.Row
                 Flg = Trim(GridData.Cell(ActiveRw, 32).IntegerValue) > 0
                 If Flg = True Then
                     Clear_OfferProduct(GridData.Cell(ActiveRw, 32).Text)
