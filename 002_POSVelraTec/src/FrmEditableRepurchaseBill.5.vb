@@ -21,9 +21,9 @@ Partial Public Class FrmEditableRepurchaseBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed; any other zero value is reset to 0
+        ' Text holding a "." is left alone so a decimal can be typed; any other zero value is reset to 0
         ' and selected so the next key replaces it.
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then
                 TxtDiscPer.Text = 0
                 sender.SelectAll()
