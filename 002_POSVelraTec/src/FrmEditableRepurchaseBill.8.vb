@@ -78,13 +78,13 @@ Partial Public Class FrmEditableRepurchaseBill
         StockTypeCode = Trim(UCase(CmbBillType.SelectedValue))
         If ChkBxChq.Checked Then
             ChqDDNo = Trim(TxtChqNo.Text)
-            ChqDate = DTPChq.Value
+            ChqDate = Format(DTPChq.Value, "dd-MMM-yyyy")
             ChqDDAmt = Val(TxtChqAmt.Text)
             ChqBankName = Trim(CmbChqBank.Text).Replace("'", "''")
             BankCode = Val(CmbChqBank.SelectedValue)
         ElseIf ChkBxDD.Checked Then
             ChqDDNo = Trim(TxtDDNo.Text)
-            ChqDate = DTPDD.Value
+            ChqDate = Format(DTPDD.Value, "dd-MMM-yyyy")
             ChqDDAmt = Val(TxtDDAmt.Text)
             ChqBankName = Trim(CmbDDBank.Text).Replace("'", "''")
             BankCode = Val(CmbDDBank.SelectedValue)
@@ -326,7 +326,7 @@ Partial Public Class FrmEditableRepurchaseBill
 
                     UserBillFld = "" & Trim(UserSBillNo) & "," & Trim(UserBillNo) & ""
 
-                    SQQry = SQQry & "SELECT '" & Trim(UCase(CustType)) & "'," & Val(FYearSessId) & "," & Val(SessId) & "," & UserBillFld & "," & Trim(SBillNo) & "," & Trim(BillNo) & ",'" & Trim(RefNo) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(PartyGroupPrefix) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(PartyGroupPrefix) & "','" & Trim(PartyCode) & "','" & Trim(PartyName) & "','" & Val(LoginGroupPartyCode) & "','" & Val(ChqDDNo) & "','" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Val(ChqDDAmt) & "','" & Trim(BankCode) & "','" & Trim(ChqBankName) & "','" & Val(TaxFrmNo) & "',"
+                    SQQry = SQQry & "SELECT '" & Trim(UCase(CustType)) & "'," & Val(FYearSessId) & "," & Val(SessId) & "," & UserBillFld & "," & Trim(SBillNo) & "," & Trim(BillNo) & ",'" & Trim(RefNo) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(PartyGroupPrefix) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(PartyGroupPrefix) & "','" & Trim(PartyCode) & "','" & Trim(PartyName) & "','" & Val(LoginGroupPartyCode) & "','" & Val(ChqDDNo) & "','" & IIf(ChqDate = AiryDateTime, Format(Get_ServerDate(), "dd-MMM-yyyy"), ChqDate) & "','" & Val(ChqDDAmt) & "','" & Trim(BankCode) & "','" & Trim(ChqBankName) & "','" & Val(TaxFrmNo) & "',"
                     SQQry = SQQry & "'" & Val(TotalTaxAmount) & "','" & Val(NullStr) & "','" & Val(TotalDiscount) & "','" & Val(NullStr) & "','" & Val(TotalBvValue) & "','" & Val(TotalCVValue) & "','" & Val(TotalPVValue) & "','" & Val(TotalRPValue) & "','" & Val(NetPayable) & "','" & Val(TotalAmount) & "','" & Val(RndOff) & "','" & Val(WalletAmt) & "','" & Trim(PMode) & "','" & Trim(UCase(StockTypeCode)) & "','" & Trim(Remarks) & "','" & Trim(DispatchStatus) & "','" & Val(NullStr) & "'," & Trim(AiryDateTime) & ",'" & Trim(NullStr) & "','" & Trim(NullStr) & "',"
                     SQQry = SQQry & "'" & Trim(NullStr) & "','" & Val(NullStr) & "','" & Trim(NullStr) & "','" & Trim(NullStr) & "','" & Val(RefId) & "','" & Trim(RefName) & "','" & Trim(JTypeFld) & "','" & Val(NullStr) & "','" & Trim(UCase(BillTo)) & "','" & Val(PSessId) & "','" & Trim(BillFor) & "','" & Trim(NullStr) & "','" & Trim(IsReceive) & "','" & Trim(IsCredit) & "','" & Trim(InvoiceType) & "','" & Val(TotalDiscountAmt) & "','" & Val(TotalVoucherDiscount) & "','" & Val(NullStr) & "','" & Trim(NullStr) & "','" & Val(NullStr) & "','" & Trim(NullStr) & "',"
                     SQQry = SQQry & "'" & Val(TotalFPoint) & "','" & Val(TotalQty) & "','" & Val(TotalCommssn) & "','" & Val(NullStr) & "','" & Val(RecvAmt) & "','" & Val(RetToCustAmt) & "','" & Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim(Version) & "','" & Val(CashDiscPer) & "','" & Val(CashDiscAmount) & "','" & Trim(PayPrefix) & "','" & Trim(DelvPlace) & "','" & Trim(PaymentDtl) & "','" & Trim(MAC_Address) & "',"
