@@ -95,8 +95,8 @@ Partial Public Class FrmEditableRepurchaseBill
     End Sub
 
     ''' <summary>
-    ''' Returns False only after showing a stock message. An exception shows its message and still
-    ''' returns True, because the result is set to True before the query runs.
+    ''' Returns False only after showing a stock message. An exception shows its message and also
+    ''' returns False.
     ''' </summary>
     Private Function Check_CurrentStock(ByVal Sale_Qty As Double, ByVal ProdId As String, ByVal Barcode As String, Optional ByVal PartyCode As String = "", Optional ByVal ProductName As String = "") As Boolean
         Dim CurrStock As Double
@@ -133,10 +133,9 @@ Partial Public Class FrmEditableRepurchaseBill
                 End If
             Next CntRw
             ' Shown availability is stock minus the grid total, and never drops below zero.
-            ' Example: stock 10 with 4 in the grid shows 6. With 12 in the grid it shows the full
-            ' 10.
+            ' Example: stock 10 with 4 in the grid shows 6. With 12 in the grid it shows 0.
             If Val(StockQty) > Val(CurrStock) Then
-                LblAvailQty.Text = Val(CurrStock)
+                LblAvailQty.Text = 0
             Else
                 LblAvailQty.Text = Val(CurrStock) - Val(StockQty)
             End If
@@ -167,6 +166,7 @@ Partial Public Class FrmEditableRepurchaseBill
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Check_CurrentStock = False
         End Try
     End Function
 
