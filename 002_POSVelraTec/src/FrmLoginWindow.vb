@@ -53,6 +53,9 @@ Public Class FrmLoginWindow
             Me.LblCompName.Text = _MenuTitle & " INVENTORY"
             Me.TxtUserName.Focus()
         Catch ex As Exception
+            TxtUserName.Enabled = False
+            TxtPassword.Enabled = False
+            BtnLogin.Enabled = False
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -82,6 +85,7 @@ InvalidUser:
                 TxtUserName.Focus()
                 Return False
             Else
+                It_HasAdminRights = False
                 If ds1.Tables("M_UserMaster").Rows(0).Item("IsAdmin") = "Y" Then It_HasAdminRights = True
                 SoldBy = ds1.Tables("M_UserMaster").Rows(0).Item("BranchCode")
                 LoginUserNm = ds1.Tables("M_UserMaster").Rows(0).Item("UserName")
@@ -91,6 +95,7 @@ InvalidUser:
                 UserId = ds1.Tables("M_UserMaster").Rows(0).Item("UserId")
                 LoginPasswd = LoginPassword
                 If Val(UserId) = 0 Then UserId = ds1.Tables("M_UserMaster").Rows(0).Item("UId")
+                SoldByIsHO = False
                 If SoldBy = "WR" Then
                     SoldByIsHO = True
                 End If
@@ -226,7 +231,14 @@ InvalidUser:
             End If
             Return True
         Catch ex As Exception
+            LoginUserNm = ""
+            LoginPassword = ""
+            LoginPasswd = ""
+            LoginGroupId = 0
+            UserId = 0
+            It_HasAdminRights = False
             MsgBox(ex.Message)
+            Return False
         End Try
     End Function
 
