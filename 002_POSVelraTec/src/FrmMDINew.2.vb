@@ -153,10 +153,10 @@ Partial Public Class FrmMDINew
         ElseIf e.Modifiers = Keys.Control And e.KeyCode = Keys.W Or e.Modifiers = Keys.Control And e.KeyCode = Keys.E Or e.Modifiers = Keys.Control And e.KeyCode = Keys.D Then
             If SaveFileDilog.ShowDialog = DialogResult.OK Then
                 SaveFilePath = SaveFileDilog.FileName
-                ' Only the text before the first dot is kept. For example, "C:\Reports\Sales.xlsx"
+                ' Only the file extension is removed. For example, "C:\Reports\Sales.xlsx"
                 ' gives "C:\Reports\Sales", and Generate_Report receives that base path.
                 StrArr = SaveFilePath.Split(".")
-                SaveFilePath = StrArr(0)
+                SaveFilePath = System.IO.Path.ChangeExtension(SaveFilePath, Nothing)
                 If e.Modifiers = Keys.Control And e.KeyCode = Keys.W Then
                     Generate_Report(1, SaveFilePath, "", "")
                 ElseIf e.Modifiers = Keys.Control And e.KeyCode = Keys.E Then
@@ -326,7 +326,7 @@ Partial Public Class FrmMDINew
                     ' Rows counts the header row, so 11 rows show "1 of 10".
                     LblTRecords.Text = GridData.Rows - 1
                     If Val(LblTRecords.Text) < 0 Then LblTRecords.Text = 0
-                    LblTRecords.Text = "1 of " & GridData.Rows - 1
+                    LblTRecords.Text = If(Val(LblTRecords.Text) > 0, "1 of " & LblTRecords.Text, "0 of 0")
                 End If
                 Load_GridProperty()
             End If
