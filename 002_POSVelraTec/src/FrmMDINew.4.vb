@@ -116,7 +116,7 @@ Partial Public Class FrmMDINew
                     Chk_ActvForm = Me.ActiveMdiChild.AccessibleName 'TableName;ActivemnuFld;DispFld;GrpCmbId or TableName;ActivemnuFld;DispFld
                     Arr = Chk_ActvForm.Split(";"c)
                     ActvFrms_DisFld_ = Arr(2)
-                    GrpId_TempActive = Arr(3)
+                    If Arr.Length > 3 Then GrpId_TempActive = Arr(3)
 
                     If Arr.Length > 4 Then
                         If Arr(4) = "Y" Then
@@ -235,10 +235,10 @@ Partial Public Class FrmMDINew
         If LCase(sender.Name) <> "lblprint" Then
             If SaveFileDilog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 SaveFilePath = SaveFileDilog.FileName
-                ' Keeps the text before the first dot, e.g. "C:\out\list.xlsx" becomes
+                ' Drops the extension, e.g. "C:\out\list.xlsx" becomes
                 ' "C:\out\list".
                 StrArr = SaveFilePath.Split("."c)
-                SaveFilePath = StrArr(0)
+                SaveFilePath = System.IO.Path.ChangeExtension(SaveFilePath, Nothing)
             Else
                 Exit Sub
             End If
