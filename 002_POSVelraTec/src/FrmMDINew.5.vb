@@ -19,7 +19,7 @@ Partial Public Class FrmMDINew
             GoTo LblSupplierReport
         ElseIf LCase(Trim(FormName)) = "frmproductmaster" Then
             GoTo LblProductReport
-        ElseIf Trim(Me.ActiveMdiChild.Name) = "" Then
+        ElseIf Me.ActiveMdiChild Is Nothing OrElse Trim(Me.ActiveMdiChild.Name) = "" Then
         ElseIf LCase(Trim(Me.ActiveMdiChild.Name)) = "frmcategorymaster" Then
             Sql = "Select CatId,CatName,Name,CatDescription,Remarks,ActiveStatus,Status,AStatus FROM(Select " & Top_Record & " CatId,CatName,CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,ActiveStatus,Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As AStatus,CatDescription,CatDescription As Remarks From M_CatMaster Where CatId>0) as a "
             RptHeading = "Category - Report"
@@ -97,7 +97,7 @@ LblProductReport:
                 Str1 = " AND b.BranchCode='" & SoldBy & "' "
             End If
 
-            Sql = "Select " & Top_Record & " GrpName,UserId,UserName,Name,Passw,PassDesc,Remarks,ActiveStatus,Status,Status as AStatus FROM (Select b.UserId,a.PartyName As GrpName,b.UserName,b.UserName As Name,b.Passw,b.Passw as PassDesc,b.Remarks,b.ActiveStatus,Case When b.ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status From " & Trim("Inv_M_UserMaster") & " As b Left Join M_LedgerMaster As a On b.BranchCode=a.PartyCode " & Str1 & ") as a "
+            Sql = "Select " & Top_Record & " GrpName,UserId,UserName,Name,Passw,PassDesc,Remarks,ActiveStatus,Status,Status as AStatus FROM (Select b.UserId,a.PartyName As GrpName,b.UserName,b.UserName As Name,'******' as Passw,'******' as PassDesc,b.Remarks,b.ActiveStatus,Case When b.ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status From " & Trim("Inv_M_UserMaster") & " As b Left Join M_LedgerMaster As a On b.BranchCode=a.PartyCode " & Str1 & ") as a "
             RptHeading = "User - Report"
             RptSubHeading = "User Detail - Report."
 
