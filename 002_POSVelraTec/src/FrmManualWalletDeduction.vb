@@ -94,6 +94,8 @@ Public Class FrmManualWalletDeduction
       WalletType = "E"
     End If
     Check_Value = "Wallet Balance has been deducted successfully."
+    TxtPartyName_LostFocus(Nothing, EventArgs.Empty)
+    TxtAmount_LostFocus(Nothing, EventArgs.Empty)
     Sql = ""
     ' Val gives 0 for empty or non-numeric text, so such an amount is not saved and focus goes
     ' back to the amount box.
@@ -104,11 +106,11 @@ Public Class FrmManualWalletDeduction
         Sql = Sql & "RefNo,BType,AccDocNo,AccDocType,AccDocDate,AccRemark,AccParentKey,ActiveStatus,UserId,UserName,MACAdrs,Version,WalletAmount,DrToNarration,AccTransKey)"
         ' VoucherNo is the table's highest VoucherNo plus one, taken inside the insert itself.
         ' With a current maximum of 41 the row gets 42.
-        Sql = Sql & " SELECT " & Val(FSessId) & ",(SELECT IsNull(Max(VoucherNo),0)+1 as VoucherNo FROM TrnVoucher)as VoucherNo,"
+        Sql = Sql & " SELECT " & Val(FSessId) & ",(SELECT IsNull(Max(VoucherNo),0)+1 as VoucherNo FROM TrnVoucher WITH (UPDLOCK, HOLDLOCK))as VoucherNo,"
         Sql = Sql & "'" & Format(Get_ServerDate, "dd-MMM-yyyy") & "','" & Replace(Trim(SoldBy), "'", "''") & "','" & Replace(Trim(TxtPartyCode.Text), "'", "''") & "','" & Trim("WD") & "','" & Val(TxtAmount.Text) & "',"
         ' RefNo repeats the same Max+1 subquery with "WD" in front, so a voucher numbered 42
         ' carries RefNo "WD42".
-        Sql = Sql & "'" & Replace(Trim(TxtNarration.Text), "'", "''") & "','WD'+ cast((SELECT IsNull(Max(VoucherNo),0)+1 as VoucherNo FROM TrnVoucher) as Varchar),'" & Trim(Wallet_DrCr) & "','" & Val(UserId) & "','Manual Wallet Deduction ',"
+        Sql = Sql & "'" & Replace(Trim(TxtNarration.Text), "'", "''") & "','WD'+ cast((SELECT IsNull(Max(VoucherNo),0)+1 as VoucherNo FROM TrnVoucher WITH (UPDLOCK, HOLDLOCK)) as Varchar),'" & Trim(Wallet_DrCr) & "','" & Val(UserId) & "','Manual Wallet Deduction ',"
         Sql = Sql & "GetDate(),'','" & Trim(AccountPayMode) & "','Y','" & Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" & Replace(Trim(MAC_Address), "'", "''") & "','" & Trim("v25.01.001") & "'," & Val(TxtAmount.Text) & ",'" & Replace(Trim(TxtNarration.Text), "'", "''") & "','" & Replace(Trim(WalletType), "'", "''") & "'"
 
         Sql = Add_SqlTransaction(Sql)
