@@ -218,9 +218,9 @@ Partial Public Class FrmModifyOffer
             Else
                 MsgBox("Product Not Found OR Deactive.", MsgBoxStyle.Critical, "Please Check!!!")
                 dtInward.Focus()
-                ' When nothing is found, focus returns to column 0 of the same row so the code can
+                ' When nothing is found, focus returns to column 1 of the same row so the code can
                 ' be re-entered.
-                dtInward.Cell(dtInward.ActiveCell.Row, 0).SetFocus()
+                dtInward.Cell(dtInward.ActiveCell.Row, 1).SetFocus()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
