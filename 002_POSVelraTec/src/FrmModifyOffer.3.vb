@@ -110,7 +110,7 @@ Partial Public Class FrmModifyOffer
             If dtInward.Cell(dtInward.ActiveCell.Row, 11).Text = "N" Then
                 dtInward.Cell(dtInward.ActiveCell.Row, 12).Locked = True
             Else
-                dtInward.Cell(dtInward.ActiveCell.Row, 12).Locked = True
+                dtInward.Cell(dtInward.ActiveCell.Row, 12).Locked = False
             End If
         ElseIf cl = 5 Then
             ' Column 6 can only be edited when column 5 reads "Free Product".
@@ -148,8 +148,8 @@ Partial Public Class FrmModifyOffer
 
     Private Sub Load_OfferGridProperty()
         With GrdOfferFor
-            .Cols = 3
-            .Rows = 2
+            .Cols = 4
+            If .Rows < 2 Then .Rows = 2
             .Cell(0, 0).Text = "S.No."
             .Cell(0, 1).Text = "Select"
             .Cell(0, 2).Text = "Code"
