@@ -120,7 +120,7 @@ StatusCheck:
             If Trim(Status) <> "" Then
                 MsgBox(Status, MsgBoxStyle.OkOnly, "Blank!!!")
                 Clear_ProdDtl()
-                If TxtSType.Text = "B" Then
+                If UCase(TxtSType.Text) = "B" Then
                     TxtBarcode.SelectAll() : TxtBarcode.Focus()
                 Else
                     TxtProdName.SelectAll() : TxtProdName.Focus()
@@ -180,7 +180,7 @@ StatusCheck:
 
         CashDis_Status = "Start..."   'Purpose :Check Status Otherwise Leave Event
 
-        If Val(TxtCashDiscAmt.Text) = 0 Then
+        If Val(TxtCashDiscAmt.Text) = 0 And TxtCashDiscAmt.Text.IndexOf(".") = -1 Then
             TxtCashDiscAmt.Text = 0
             TxtCashDiscAmt.SelectAll()
         End If
@@ -192,7 +192,11 @@ StatusCheck:
             TxtCashDiscAmt.Focus()
         Else
             ' Example: 50 cash discount on a total of 1000 gives 5%.
-            TxtCashDiscPer.Text = Round((Val(sender.text) * 100) / Val(TxtTotalAmount.Text), 2)
+            If Val(TxtTotalAmount.Text) <> 0 Then
+                TxtCashDiscPer.Text = Round((Val(sender.text) * 100) / Val(TxtTotalAmount.Text), 2)
+            Else
+                TxtCashDiscPer.Text = 0
+            End If
             ' Example: 1000 + 50 freight - (50 discount + 20 other charges) = 980.
             TxtNetPayable.Text = Val(TxtTotalAmount.Text) + Val(TxtFreightAmt.Text) - (Val(TxtCashDiscAmt.Text) + Val(TxtOtherCharges.Text))
         End If
