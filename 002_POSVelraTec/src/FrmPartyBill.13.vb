@@ -90,7 +90,7 @@ Partial Public Class FrmPartyBill
             LnkLblPayMode.Text = LnkLblPayMode.Tag
         End If
         ' Only the box being edited is set to 0; the other mode amounts keep their values.
-        If Val(TxtCashAmt.Text) < 0 Then sender.text = 0
+        If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) <= 0 Then sender.text = 0
         If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) > 0 Then
             MsgBox("Warning :-" & vbNewLine & "Total Amount: " & Val(TxtTotalAmount.Text) & "." & vbNewLine & "Total Payment: " & Val(Payments) & ".", MsgBoxStyle.Critical, "Payment Exceed!!!")
             sender.text = 0 : sender.SelectAll() : sender.focus()
