@@ -60,14 +60,16 @@ Partial Public Class FrmPartyBill
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
 
         'Remove All Records Which Have Same Offer Uid
-        For J As Short = 1 To GridData.Rows
+        Dim J As Short = 1
+        Do While J < GridData.Rows
             If Trim(GridData.Cell(J, FlexGridClmNo.OfferUId).IntegerValue) = OfferUId_ Then
                 GridData.Row(J).Delete()
                 ' Deleting moves the next row up into position J, so J steps back to check that
                 ' row as well.
                 J = J - 1
             End If
-        Next
+            J = J + 1
+        Loop
     End Sub
 
     Private Sub Load_OfferSubProd()
