@@ -53,14 +53,14 @@ Partial Public Class FrmPartyBill
         Dim Child_ScanBatch As String
         Child_ScanBatch = SubBatchNo
 
-        Sql = "Select a.*,d.MngStock,Case When Company='M' then 0 else DP end as OfferDp,Company as OType From " & Trim("ChildProductRegistration") & " as a," & Trim("M_NewOfferMaster") & " as d Where a.UId=d.UId And a.ActiveStatus=d.ActiveStatus And d.ActiveStatus='Y' And SubProdId='" & SubProdId & "' and a.ParentProdId='" & PProdId & "' AND d.UID='" & Offer_UID_ & "'"
+        Sql = "Select a.*,d.MngStock,Case When Company='M' then 0 else DP end as OfferDp,Company as OType From " & Trim("ChildProductRegistration") & " as a," & Trim("M_NewOfferMaster") & " as d Where a.UId=d.UId And a.ActiveStatus=d.ActiveStatus And d.ActiveStatus='Y' And SubProdId='" & Replace(SubProdId, "'", "''") & "' and a.ParentProdId='" & Replace(PProdId, "'", "''") & "' AND d.UID='" & Offer_UID_ & "'"
         If Ds.Tables.Contains("ChildProductRegistration") Then Ds.Tables("ChildProductRegistration").Clear()
         MyWs.RetrData(Ds, "ChildProductRegistration", Sql, DsnName, UserName, Passw)
         If Ds.Tables("ChildProductRegistration").Rows.Count = 0 Then
             Return False
         End If
 
-        Sql = "Select * From " & Trim("ChildProductRegistration") & " Where ActiveStatus='Y' And SubProdId='" & SubProdId & "' and ParentProdId='" & PProdId & "' And SubBatchNo='" & Trim(Child_ScanBatch) & "' AND UID='" & Offer_UID_ & "'"
+        Sql = "Select * From " & Trim("ChildProductRegistration") & " Where ActiveStatus='Y' And SubProdId='" & Replace(SubProdId, "'", "''") & "' and ParentProdId='" & Replace(PProdId, "'", "''") & "' And SubBatchNo='" & Replace(Trim(Child_ScanBatch), "'", "''") & "' AND UID='" & Offer_UID_ & "'"
         If Ds.Tables.Contains("CountChildProducts") Then Ds.Tables("CountChildProducts").Clear()
         MyWs.RetrData(Ds, "CountChildProducts", Sql, DsnName, UserName, Passw)
         If Ds.Tables("CountChildProducts").Rows.Count > 0 Then
@@ -100,10 +100,10 @@ Partial Public Class FrmPartyBill
         Comm = Ds.Tables("ChildProductRegistration").Rows(POffer).Item("DiscPer")
 
         If ProductOfferId = 2 Then
-            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, 6).Text & "' and b.ActiveStatus='Y' "
+            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId " & _
-                   " and a.ProdId='" & SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, 6).Text & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
+                   " and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
         End If
         MyWs.RetrData(Ds, "M_ProductMaster", Sql, DsnName, UserName, Passw)
         If Ds.Tables("M_ProductMaster").Rows.Count = 0 Then
