@@ -48,10 +48,10 @@ Partial Public Class FrmPartyBill
                 TmpIdx = TmpIdx - 1
             End If
 
-            ' The index wraps only once. For example, 2 offer rows and 3 matching grid lines give
+            ' The index wraps around the offer rows. For example, 2 offer rows and 3 matching grid lines give
             ' index 1.
             If TmpIdx >= TmpDs.Tables("Qty").Rows.Count Then
-                TmpIdx = TmpIdx - TmpDs.Tables("Qty").Rows.Count
+                TmpIdx = TmpIdx Mod TmpDs.Tables("Qty").Rows.Count
             End If
             Offer1Qty = CDbl(TmpDs.Tables("Qty").Rows(TmpIdx)("ParentProdQty"))
             Offer1FreeQty = CDbl(TmpDs.Tables("Qty").Rows(TmpIdx)("SubProdQty"))
