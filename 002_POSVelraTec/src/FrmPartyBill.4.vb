@@ -36,7 +36,7 @@ Partial Public Class FrmPartyBill
                 If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text) And _
                  Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And _
                  Trim(UCase(GridData.Cell(i, 32).Text)) <> "C" Then
-                    EditRow = i : Qty_ += GridData.Cell(i, ClmNo_Qty).DoubleValue
+                    EditRow = i : If BtnAdd.Text <> "  A&DD" Then Qty_ += GridData.Cell(i, ClmNo_Qty).DoubleValue
                 End If
             Next
             Dim BarCode As String = Trim(TxtBarcode.Text)
@@ -199,6 +199,7 @@ Partial Public Class FrmPartyBill
         If e.KeyCode = Keys.Delete And e.Modifiers = Keys.Control Then
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 Is_ProductDeleting = True
+                ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
                 ' A positive value in column 31 marks an offer group, which is cleared as a whole.
                 If Trim(GridData.Cell(ActiveRw, 31).IntegerValue) > 0 Then Clear_OfferProduct(GridData.Cell(ActiveRw, 31).Text) Else : GridData.Row(GridData.ActiveCell.Row).Delete()
             End If
