@@ -299,12 +299,13 @@ Partial Public Class FrmPartyBill
                             BatchRate = DP
 
 
-                            ' With a positive product commission, BatchRate becomes the commission
-                            ' amount, not the rate. For example, DP 180 at 5% gives 9.00.
+                            ' With a positive product commission, the commission amount is shown
+                            ' and BatchRate is the rate less it, as Calculate_AmountQtyWise takes
+                            ' it. For example, DP 180 at 5% gives 9.00 and a rate of 171.
                             If 1 And Val(PartyCommssn) > 0 Then
 
-                                BatchRate = System.Math.Round(Val(DP) * Val(PartyCommssn) / 100, 2)
-                                TxtCommssnAmt.Text = System.Math.Round(Val(BatchRate), 2)
+                                TxtCommssnAmt.Text = System.Math.Round(Val(DP) * Val(PartyCommssn) / 100, 2)
+                                BatchRate = Val(DP) - Val(TxtCommssnAmt.Text)
                                 TxtCommssn.Text = Val(PartyCommssn)
                             Else
                                 TxtCommssn.Text = 0
@@ -362,8 +363,9 @@ Exit_Sub:
                 Exit Sub
             End If
         Catch Exc As Exception
-            ' Unexpected errors are only shown. The fields filled so far are kept.
+            ' Unexpected errors are shown and the partial entry is cleared.
             MsgBox(Exc.Message)
+            Clear_ProdDtl()
         End Try
     End Sub
 
