@@ -52,13 +52,13 @@ Partial Public Class FrmPartyBill
 
         If ChkBxChq.Checked = True Then
             ChqNo_ = Trim(TxtChqNo.Text)
-            ChqDate_ = DTPChq.Value
+            ChqDate_ = Format(DTPChq.Value, "dd-MMM-yyyy")
             ChqAmt_ = Val(TxtChqAmt.Text)
             BankNm_ = Trim(CmbChqBank.Text).Replace("'", "''")
             BankId_ = Val(CmbChqBank.SelectedValue)
         ElseIf ChkBxDD.Checked = True Then
             ChqNo_ = Trim(TxtDDNo.Text)
-            ChqDate_ = DTPDD.Value
+            ChqDate_ = Format(DTPDD.Value, "dd-MMM-yyyy")
             ChqAmt_ = Val(TxtDDAmt.Text)
             BankNm_ = Trim(CmbDDBank.Text).Replace("'", "''")
             BankId_ = Val(CmbDDBank.SelectedValue)
@@ -301,8 +301,8 @@ Partial Public Class FrmPartyBill
                     BillQuery = BillQuery & "SELECT " & Val(FSessId) & "," & Val(SessId) & "," & SSeries_ & "," & _
                         Trim(BillNo) & "," & Trim(SBillNo) & ",'" & Trim(RefNo_) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & _
                         "','" & Trim(GroupPrefix) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(GroupPrefix) & _
-                        "','" & Trim(CCardNo) & "','" & Trim(CCardNm) & "','" & Val(CCardTypeNm_) & "','" & Val(ChqNo_) & _
-                        "','" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Val(ChqAmt_) & "','" & Trim(BankId_) & _
+                        "','" & Trim(CCardNo) & "','" & Trim(CCardNm) & "','" & Val(CCardTypeNm_) & "','" & If(ChqNo_ = "", "0", Trim(ChqNo_).Replace("'", "''")) & _
+                        "','" & If(ChqDate_ = CurDate, Format(Get_ServerDate(), "dd-MMM-yyyy"), ChqDate_) & "','" & Val(ChqAmt_) & "','" & Trim(BankId_) & _
                         "','" & Trim(BankNm_) & "','" & Val(Blank_) & "',"
 
                     BillQuery = BillQuery & "'" & Val(BillTaxAmt) & "','" & Val(Blank_) & "','" & Val(BillDiscVal) & "','" & _
