@@ -132,7 +132,7 @@ Public Class FrmPaymentRequest
 
                 Sql &= " SELECT " & Val(FSessId) & ",(SELECT IsNull(Max(VoucherNo),0)+1 as VoucherNo FROM TrnVoucher)as VoucherNo,"
                 Sql &= "'" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "' VoucherDate,'" & Trim(SoldBy) & "' DepoCode," & _
-                        "'" & Trim("RT") & "' DrTo,'" & Trim(TxtPartyCode.Text) & "' CrTo,'" & Val(TxtAmount.Text) & "' Amount,"
+                        "'" & Trim("RT") & "' DrTo,'" & Replace(Trim(TxtPartyCode.Text), "'", "''") & "' CrTo,'" & Val(TxtAmount.Text) & "' Amount,"
 
                 Sql &= "'" & Trim(InsApproveNrrton) & "' as Narration,(Select IsNull(Max(ReqNo),0)+1 From TrnPartyPaymentRequest) RefNo,'" & Trim(InsVocher) & "','" & Val(UserId) & "' as AccDocNo" & _
                     ",'Payment Approval' as AccDocType,"
@@ -149,10 +149,10 @@ Public Class FrmPaymentRequest
             Sql += ",UserID,UserName,MACAdrs,Version)"
 
             Sql += " SELECT " & Val(FSessId) & "," & Val(PSessId) & ",(Select IsNull(Max(ReqNo),0)+1 From TrnPartyPaymentRequest) as ReqNo,"
-            Sql += "'" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Trim(TxtPartyCode.Text) & "'," & _
-            "'" & UCase(Trim(CmbPayMode.SelectedValue)) & "','" & Trim(CmbPayMode.Text) & "','" & Val(CmbBank.SelectedValue) & "',"
+            Sql += "'" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Replace(Trim(TxtPartyCode.Text), "'", "''") & "'," & _
+            "'" & UCase(Replace(Trim(CmbPayMode.SelectedValue), "'", "''")) & "','" & Replace(Trim(CmbPayMode.Text), "'", "''") & "','" & Val(CmbBank.SelectedValue) & "',"
 
-            Sql &= "'" & Trim(CmbBank.Text) & "','" & Replace(Trim(TxtRefNo.Text), "'", "''") & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Val(TxtAmount.Text) & "','" & Replace(Trim(TxtNarration.Text), "'", "''") & "','" & Trim(ReqStatus) & "','" & Trim(CmbWalletType.SelectedValue) & "'" & InsApproveVal
+            Sql &= "'" & Replace(Trim(CmbBank.Text), "'", "''") & "','" & Replace(Trim(TxtRefNo.Text), "'", "''") & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Val(TxtAmount.Text) & "','" & Replace(Trim(TxtNarration.Text), "'", "''") & "','" & Trim(ReqStatus) & "','" & Trim(CmbWalletType.SelectedValue) & "'" & InsApproveVal
 
             Sql += ",'" & Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim(MAC_Address) & "','" & Trim("v25.01.001") & "'"
             '=====================================================
