@@ -103,7 +103,7 @@ Partial Public Class FrmPurchaseOrderRecv
                         Exit Sub
                     ElseIf Trim(mBarcode) = "" Then
                         MsgBox("Please Enter Barcode First.", MsgBoxStyle.Exclamation, "Barcode Not Found!!!")
-                        GridDetail.Cell(I, 7).SetFocus()
+                        GridDetail.Cell(I, 6).SetFocus()
                         Exit Sub
                     End If
 
@@ -168,16 +168,16 @@ Partial Public Class FrmPurchaseOrderRecv
                     ' GrNo 42 and an InwardNo of prefix/GST/SoldBy/FY prefix followed directly by
                     ' 42.
                     mMainInvQry += "SELECT " & Val(FSessId) & _
-                           ",'" & Trim(SoldBy) & _
-                           "','" & Trim(SoldBy_Name) & _
+                           ",'" & Replace(Trim(SoldBy), "'", "''") & _
+                           "','" & Replace(Trim(SoldBy_Name), "'", "''") & _
                            "',(Select Case When Max(GrNo) Is Null Then 1 Else Max(GrNo)+1 End From " & mMGTbl & " " & _
-                           "Where FSessId='" & Val(FSessId) & "' And InwardBy='" & Trim(SoldBy) & "')," & _
+                           "Where FSessId='" & Val(FSessId) & "' And InwardBy='" & Replace(Trim(SoldBy), "'", "''") & "')," & _
                            "(Select " & _
                            "'" & Trim(Prfx_PI) & "/' + " & _
                            "'" & Trim("GST") & "/' + " & _
-                           "'" & Trim(SoldBy) & "/" & Trim(Disp_FYPrefix) & "'+ " & _
+                           "'" & Replace(Trim(SoldBy), "'", "''") & "/" & Trim(Disp_FYPrefix) & "'+ " & _
                            "Cast((Select Case When Max(GrNo) Is Null Then 1 Else Max(GrNo)+1 End " & _
-                           "From " & mMGTbl & " Where FSessId='" & Val(FSessId) & "' And InwardBy='" & Trim(SoldBy) & "') as Varchar))," & _
+                           "From " & mMGTbl & " Where FSessId='" & Val(FSessId) & "' And InwardBy='" & Replace(Trim(SoldBy), "'", "''") & "') as Varchar))," & _
                            "'" & Replace(Trim(mSupplierCode), "'", "''") & _
                            "','" & Replace(Trim(mSupplierName), "'", "''") & _
                            "','" & Format(mDeliveryDate, "dd-MMM-yyyy") & _
@@ -218,7 +218,7 @@ Partial Public Class FrmPurchaseOrderRecv
                            "','Y','" & Replace(Trim(mInwardFor), "'", "''") & _
                            "','" & Replace(Trim(mInwardForNm), "'", "''") & _
                            "','P','" & Val(UserId) & _
-                           "','" & Trim(LoginUserNm) & _
+                           "','" & Replace(Trim(LoginUserNm), "'", "''") & _
                            "','" & Trim("v25.01.001") & _
                            "','" & Val(TxtCashDiscPer.Text) & "',"
                     ' The nine per-line values are order, short, damage, expired and remaining
