@@ -47,7 +47,7 @@ Partial Public Class FrmPurchaseOrderRecv
         Else
             ' The percent is derived back from the amount, to 2 decimals. For example, 100 on a
             ' total of 1250 gives 8.
-            TxtCashDiscPer.Text = Math.Round(Val(sender.text) * 100 / Val(Me.TxtTotalAmount.Text), 2)
+            TxtCashDiscPer.Text = If(Val(Me.TxtTotalAmount.Text) = 0, 0, Math.Round(Val(sender.text) * 100 / Val(Me.TxtTotalAmount.Text), 2))
             Me.TxtNetPayable.Text = Val(Me.TxtTotalAmount.Text) + Val(Me.TxtFreightAmt.Text) - (Val(Me.TxtCashDiscAmt.Text) + Val(Me.TxtOtherCharges.Text))
         End If
         ' Cleared so that later typing in the percent box recalculates the amount again.
@@ -59,7 +59,7 @@ Partial Public Class FrmPurchaseOrderRecv
         End If
         ' Any fraction is rounded away here, so "12.6" becomes 13. The tooltip only informs and
         ' blocks nothing.
-        sender.text = Math.Round(Val(sender.text), 0)
+        If sender.text.Contains(".") Then sender.text = Math.Round(Val(sender.text), 0)
     End Sub
     Private Sub GridDetail_KeyPress(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridDetail.KeyPress
         ' Columns 11 and 17 to 20 take digits and backspace, column 23 also takes a decimal point,
