@@ -7,7 +7,7 @@ Partial Public Class FrmPurchaseOrderRecv
         ' The format is "TRN;table;value field,display field".
         Me.Tag = "TRN;" & Sv_TblNm & ";" & Sv_ValFld & "," & Sv_DisFld
         ' Single quotes are doubled so the typed text stays inside the SQL string literal.
-        Me.AccessibleName = "M_LedgerMaster;GroupId='" & (Val(ModuleFun.GrpId_Supplr).ToString) & "' And PartyName Like '%" & Replace(Trim(sender.Text), "'", "''") & "%';PartyName;" & (0)
+        Me.AccessibleName = "M_LedgerMaster;GroupId='" & (Val(ModuleFun.GrpId_Supplr).ToString) & "' And PartyName Like '%" & Replace(Trim(TxtSupplierName.Text), "'", "''") & "%';PartyName;" & (0)
         StyleManager.Style = StyleType
 
         GridData.Width = ModuleFun.MDI_Width - 25
@@ -188,7 +188,7 @@ Partial Public Class FrmPurchaseOrderRecv
         If Not (Me.TxtPartyName.Text = "ALL" And SoldByIsHO = True) Then
             PartyCond = PartyCond & " AND a.PartyCode='" & Replace(Me.TxtPartyCode.Text, "'", "''") & "'"
         End If
-        If Not (Me.TxtSupplierName.Text = "ALL") Then
+        If Not (Me.TxtSupplierName.Text = "ALL" Or Me.TxtSupplierName.Text = "") Then
             PartyCond = PartyCond & " AND SuppCode='" & Replace(Me.TxtSuppCode.Text, "'", "''") & "'"
         End If
         If ChkDateWs.Checked = True Then
@@ -287,7 +287,7 @@ Partial Public Class FrmPurchaseOrderRecv
     Private Sub TxtSupplierName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSupplierName.KeyDown
         If (e.KeyCode = Keys.Down) Then
             ' The Down key moves into the lookup grid on the MDI form only when it has rows.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else
