@@ -326,9 +326,10 @@ Partial Public Class FrmRepurchaseBill
                         TxtFPVoucherAmt.Enabled = False
                         TxtFPVoucherAmt.Text = Val(TxtFPVoucherAvailBal.Text)
 
-                        If Val(TxtFPVoucherAmt.Text) < Val(TxtFPVoucherAvailBal.Text) Then
+                        If Val(TxtTotalAmount.Text) < Val(TxtFPVoucherAvailBal.Text) Then
                             MsgBox("Please Add More Product to Use Total F.P.Voucher Balance.", MsgBoxStyle.Exclamation, "Please Add!!!")
                             ChkBxFPVoucher.Checked = False
+                            TxtFPVoucherAmt.Text = 0
                         End If
                     End If
                 End If
