@@ -124,7 +124,7 @@ Partial Public Class FrmRepurchaseBill
             If PayMode_Prefix <> "" Then PayMode_Prefix &= ","
             PayMode_Str &= "Cash"
             PayMode_Prefix &= "C"
-            PaymentDetail_Str &= " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str &= "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 
