@@ -57,15 +57,18 @@ Partial Public Class FrmRepurchaseBill
 
             ' This must follow the cells above, since GetSubProductDetail reads columns 1, 4 and 6
             ' of this row and the previous row.
-            GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, 1).Text), Trim(GridData.Cell(Rw, 7).Text))
+            If Not GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, 1).Text), Trim(GridData.Cell(Rw, 7).Text)) Then
+                GridData.Cell(Rw, 32).Text = Offer_UID_
+                IsChildStockAvailable = False
+            End If
 
             GridData.Cell(Rw, ClmNo_HSNCode).Text = Ds.Tables("OfferDetail").Rows(R).Item("HSNCode")
             GridData.Cell(Rw, ClmNo_UOM).Text = Ds.Tables("OfferDetail").Rows(R).Item("UOM")
 
             '------------------Clearing Offer Product Row-----------------------
             If IsChildStockAvailable = False Then
-                ' The first child without stock removes every row tagged with this offer's UID and
-                ' stops, so later children are not loaded.
+                ' The first child without stock, or whose detail lookup fails, removes every row
+                ' tagged with this offer's UID and stops, so later children are not loaded.
                 Clear_OfferProduct(GridData.Cell(Rw, 32).Text)
 
                 Call Display_InvoiceAmount()
@@ -117,9 +120,9 @@ Partial Public Class FrmRepurchaseBill
             End If
         End If
 
-        ' Wraps the index back once, so with 3 offer rows a count of 3 selects row 0 again.
+        ' Wraps the index back, so with 3 offer rows a count of 3 selects row 0 again.
         If TotArg_ >= tmp.Tables("ChildProductRegistration").Rows.Count Then
-            TotArg_ = TotArg_ - tmp.Tables("ChildProductRegistration").Rows.Count
+            TotArg_ = TotArg_ Mod tmp.Tables("ChildProductRegistration").Rows.Count
         End If
 
         Mngstock = tmp.Tables("ChildProductRegistration").Rows(TotArg_).Item("MngStock")
@@ -144,7 +147,7 @@ Partial Public Class FrmRepurchaseBill
             TDis = tmp.Tables("ChildProductRegistration").Rows(TotArg_).Item("DiscPer")
             If PromoID = 2 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from " _
-                & "M_ProductMaster as a where a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" _
+                & "M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" _
                 & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
 
             ElseIf PromoID = 1 Then
