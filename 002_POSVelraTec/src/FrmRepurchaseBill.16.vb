@@ -49,10 +49,10 @@ Partial Public Class FrmRepurchaseBill
             Else
                 i = i - 1
             End If
-            ' Subtracts the slab count only once. For example, with 2 slabs and 2 matching rows, i
+            ' Wraps the index back into the slab table. For example, with 2 slabs and 2 matching rows, i
             ' becomes 0 and the first slab is reused.
             If i >= OfferDs.Tables("Qty").Rows.Count Then
-                i = i - OfferDs.Tables("Qty").Rows.Count
+                i = i Mod OfferDs.Tables("Qty").Rows.Count
             End If
             TotParentProdQTY = OfferDs.Tables("Qty").Rows(i).Item("ParentProdQty")
             TotSubProdQty = OfferDs.Tables("Qty").Rows(i).Item("SubProdQty")
