@@ -118,7 +118,7 @@ Partial Public Class FrmRepurchaseBill
             Me.TxtCashDiscPer.Text = Math.Round(Val(sender.text) * 100 / Val(CashAmt), 2)
 
             Me.TxtCashDiscPer.Text = Val(Me.TxtCashDiscPer.Text)
-            Me.TxtNetPayable.Text = Val(CashAmt) - Val(Me.TxtCashDiscAmt.Text)
+            Me.TxtNetPayable.Text = Val(Me.TxtTotalAmount.Text) - Val(Me.TxtCashDiscAmt.Text)
         End If
 
         CashDis_Status = ""
