@@ -20,13 +20,13 @@ Partial Public Class FrmRepurchaseBill
         '-------------------------------------------------------------------------
         If ChkBxChq.Checked = True Then
             ChqNo = Trim(TxtChqNo.Text)
-            ChqDt = DTPChq.Value
+            ChqDt = Format(DTPChq.Value, "dd-MMM-yyyy")
             ChqAmt = Val(TxtChqAmt.Text)
             BankNm = Trim(CmbChqBank.Text).Replace("'", "''")
             BankCd = Val(CmbChqBank.SelectedValue)
         ElseIf ChkBxDD.Checked = True Then
             ChqNo = Trim(TxtDDNo.Text)
-            ChqDt = DTPDD.Value
+            ChqDt = Format(DTPDD.Value, "dd-MMM-yyyy")
             ChqAmt = Val(TxtDDAmt.Text)
             BankNm = Trim(CmbDDBank.Text).Replace("'", "''")
             BankCd = Val(CmbDDBank.SelectedValue)
@@ -74,7 +74,7 @@ Partial Public Class FrmRepurchaseBill
         End If
         Dim GetDateStr As String = "GetDate()"
         If ChqDt = "" Then
-            ChqDt = GetDateStr
+            ChqDt = Format(Get_ServerDate, "dd-MMM-yyyy")
         End If
         Dim CommPayMode As String = "R"
 
@@ -242,7 +242,7 @@ Partial Public Class FrmRepurchaseBill
 
                     Dim ProdGSTStr As String = "" & Trim(UserBillNo_) & "," & Trim(SBillNo) & ""
 
-                    SelectStr = SelectStr & "SELECT '" & Trim(UCase(CTyp)) & "'," & Val(FSessId) & "," & Val(SessId) & "," & ProdGSTStr & "," & Trim(BillNo_) & "," & Trim(DisplayBillNo_) & ",'" & Trim(BillBy_) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(TypeCId) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(TypeCId) & "','" & Trim(CNm) & "','" & Trim(RecvPanNo_) & "','" & Val(RevId) & "','" & Val(ChqNo) & "','" & Format(Get_ServerDate, "dd-MMM-yyyy") & "','" & Val(ChqAmt) & "','" & Trim(BankCd) & "','" & Trim(BankNm) & "','" & Val(MBillNo) & "',"
+                    SelectStr = SelectStr & "SELECT '" & Trim(UCase(CTyp)) & "'," & Val(FSessId) & "," & Val(SessId) & "," & ProdGSTStr & "," & Trim(BillNo_) & "," & Trim(DisplayBillNo_) & ",'" & Trim(BillBy_) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(TypeCId) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(TypeCId) & "','" & Trim(CNm) & "','" & Trim(RecvPanNo_) & "','" & Val(RevId) & "','" & Val(ChqNo) & "','" & Trim(ChqDt) & "','" & Val(ChqAmt) & "','" & Trim(BankCd) & "','" & Trim(BankNm) & "','" & Val(MBillNo) & "',"
                     SelectStr = SelectStr & "'" & Val(FTaxAmt) & "','" & Val(BlankStr) & "','" & Val(FTotalTDiscAmt) & "','" & Val(BlankStr) & "','" & Val(FTotalBV) & "','" & Val(FTotalCV) & "','" & Val(FTotalPV) & "','" & Val(FTotalRP) & "','" & Val(FNetPayable) & "','" & Val(FTotalAmount) & "','" & Val(FRndOff) & "','" & Val(FLBalToRepurchaseAmt) & "','" & Trim(PayMode_Str) & "','" & Trim(UCase(PvTransfer)) & "','" & Trim(BillFor) & "','" & Trim(IsReturnApplicable) & "','" & Val(BlankStr) & "'," & Trim(GetDateStr) & ",'" & Trim(BlankStr) & "','" & Trim(BlankStr) & "',"
                     SelectStr = SelectStr & "'" & Trim(BlankStr) & "','" & Val(BlankStr) & "','" & Trim(BlankStr) & "','" & Trim(BlankStr) & "','" & Val(RefId_) & "','" & Trim(RefName_) & "','" & Trim(RefNo_) & "','" & Val(BlankStr) & "','" & Trim(UCase(BTo)) & "','" & Val(PSessId) & "','" & Trim(FCode) & "','" & Trim(BlankStr) & "','" & Trim(CommPayMode) & "','" & Trim(CommIsPaid) & "','" & Trim(VType_) & "','" & Val(TotalTDisc) & "','" & Val(TotalVDiscount) & "','" & Val(BlankStr) & "','" & Trim(BlankStr) & "','" & Val(BlankStr) & "','" & Trim(BlankStr) & "',"
                     SelectStr = SelectStr & "'" & Val(TotalFPoint) & "','" & Val(FTotalQty) & "','" & Val(FTotalCommssn) & "','" & Val(BlankStr) & "','" & Val(FRecvAmt) & "','" & Val(FRetToCust) & "','" & Val(UserId) & "','" & Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Val(FCashDiscPer) & "','" & Val(FCashDiscAmt) & "','" & Trim(RefAdd_) & "','" & Trim(DelvPlace) & "','" & Trim(PayDtl) & "','" & Trim(MAC_Address) & "',"
