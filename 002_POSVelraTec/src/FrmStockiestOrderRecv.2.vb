@@ -21,7 +21,8 @@ Partial Public Class FrmStockiestOrderRecv
                 GridData.Cell(RwCnt, 2).Text = ds.Tables("TrnOrderMain").Rows(RowIdx)("OrderNo")
                 GridData.Cell(RwCnt, 3).Text = ds.Tables("TrnOrderMain").Rows(RowIdx)("OrderBy")
                 ' PartyStateCode is overwritten on every pass, so after the loop it holds the last
-                ' listed order's state code. Load_Tax compares this value with SoldByStateCode.
+                ' listed order's state code. LoadOrderDetail replaces it with the selected order's
+                ' party state before Load_Tax compares it with SoldByStateCode.
                 PartyStateCode = ds.Tables("TrnOrderMain").Rows(RowIdx)("StateCode")
                 GridData.Cell(RwCnt, 4).Text = ds.Tables("TrnOrderMain").Rows(RowIdx)("PartyName")
                 GridData.Cell(RwCnt, 5).Text = Format(ds.Tables("TrnOrderMain").Rows(RowIdx)("OrderDate"), "dd-MMM-yyyy")
@@ -79,11 +80,14 @@ Partial Public Class FrmStockiestOrderRecv
         ' Details load only when the selected order row is ticked. Otherwise the detail grid is
         ' reset to one empty row.
         If GridData.Cell(GrRw, 1).Text = "1" Then
+            GridDetail.Rows = 1
+            GridDetail.Rows = 2
             Qry = "Select * From TrnPartyOrderMain Where OrderNo='" & Replace(GridData.Cell(GrRw, 2).Text, "'", "''") & "' And Status='P' and OrderTo='" & Replace(SoldBy, "'", "''") & "'"
             MyWs.RetrData(dsOrderDetil, "TrnOrderMain", Qry, DsnName, UserName, Passw)
             If dsOrderDetil.Tables("TrnOrderMain").Rows.Count > 0 Then
                 ' OGid takes the order's GroupId from the first matching header row.
                 OGid = dsOrderDetil.Tables("TrnOrderMain").Rows(0)("GroupId")
+                PartyStateCode = MyWs.GetData("Select StateCode From M_LedgerMaster Where PartyCode='" & Replace(GridData.Cell(GrRw, 3).Text, "'", "''") & "'", DsnName, UserName, Passw)
                 dsOrderDetil.Reset()
                 dsOrderDetil = New DataSet
                 ' OrdQty is the quantity still to dispatch. When RemQty is 0 the full Qty is
@@ -142,7 +146,7 @@ Partial Public Class FrmStockiestOrderRecv
             .Column(4).Locked = True
             .Column(6).Locked = True
             .Column(7).Locked = True
-            For clm As Integer = 9 To .Cols
+            For clm As Integer = 9 To .Cols - 1
                 .Column(clm).Locked = True
             Next
         End With
@@ -486,8 +490,10 @@ Partial Public Class FrmStockiestOrderRecv
                         GridDetail.Cell(rw, 16).Text = "C"
                     End If
 
-                    ' Focus moves to the next row's header column after a valid dispatch line.
-                    GridDetail.Cell(rw + 1, 0).SetFocus()
+                    ' Focus moves to the next row's header column, if any, after a valid dispatch line.
+                    If rw + 1 < GridDetail.Rows Then
+                        GridDetail.Cell(rw + 1, 0).SetFocus()
+                    End If
 
                 Else
                     MsgBox("Stock Not Available", MsgBoxStyle.Information)
