@@ -29,6 +29,7 @@ Partial Public Class FrmStockiestOrderRecv
         Dim OrdQty As String = "0", RemQty As String = "0", UserBillNo As String = 0, BillSeries_Str As String = "", IsPartyOrder As String = "", PSessId As String = "0"
         Dim IsReceive As String, FPayMode As String, Scratch As String, RefNo As String, BillTblNm As String, FilterSr As String, CashCounterId As String, OfferUID As String
         Dim OrderDate As Date
+        Dim BillSaved As Boolean = False
         Dim ActvRw As Short
         ' Stops before anything is built or saved, because the courier id and name go into every
         ' bill line.
@@ -50,8 +51,12 @@ Partial Public Class FrmStockiestOrderRecv
         ' Row 1 of GridDetail holds the GridData row the order lines came from. A blank cell makes
         ' SelRow 0.
         SelRow = Val(GridDetail.Cell(1, GridActvRw_ClmNo).Text)
-        ' This runs before the Try below, so a bad date in column 5 is not handled by its Catch.
-        PartyCode = Trim(GridData.Cell(SelRow, 3).Text) : PartyName = Trim(GridData.Cell(SelRow, 4).Text) : OrderNo = Trim(GridData.Cell(SelRow, 2).Text) : OrderDate = CDate(Trim(GridData.Cell(SelRow, 5).Text))
+        ' This runs before the Try below, so a blank row or a bad date in column 5 stops here.
+        If Val(SelRow) <= 0 OrElse Not Date.TryParse(Trim(GridData.Cell(SelRow, 5).Text), OrderDate) Then
+            MsgBox("Please Select a Valid Order First.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Invalid!!!")
+            Exit Sub
+        End If
+        PartyCode = Trim(GridData.Cell(SelRow, 3).Text) : PartyName = Trim(GridData.Cell(SelRow, 4).Text) : OrderNo = Trim(GridData.Cell(SelRow, 2).Text)
         IsPartyOrder = "O"
         ' If the order row has no session id, or it is zero, the current FSessId is used.
         PSessId = Val(GridData.Cell(SelRow, GrdClm_FSessId).Text) : If Val(PSessId) <= 0 Then PSessId = Val(FSessId)
@@ -152,7 +157,7 @@ Partial Public Class FrmStockiestOrderRecv
                     ' evaluates them. Every other value is quoted text.
                     FirstQuery = FirstQuery & "SELECT " & Val(FSessId) & "," & Val(SessId) & ",'" & Val(UserBillNo) & "','" & EscSql(BillSeries_Str) & "'," & Trim(BillNoPrefix) & "," & Trim(CompPrefix) & ",'" & Trim(RefNo) & "','" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & EscSql(GroupName) & "','" & EscSql(SoldBy) & "','" & EscSql(SoldBy) & "','" & EscSql(GroupName) & "','" & EscSql(PartyCode) & "','" & EscSql(PartyName) & "','" & Val(CashCounterId) & "','" & Val(ChDDNo) & "','" & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Val(ChAmt) & "','" & Trim(BankCode) & "','" & Trim(BankName) & "','" & Val(BlankVal) & "',"
                     FirstQuery = FirstQuery & "'" & Val(TotalTaxAmt) & "','" & Val(BlankVal) & "','" & Val(TotalDiscAmt) & "','" & Val(BlankVal) & "','" & Val(TotalBvValue_Amt) & "','" & Val(TotalCVValue_Amt) & "','" & Val(TotalPVValue_Amt) & "','" & Val(TotalRPValue_Amt) & "','" & Val(NetPayable_Amt) & "','" & Val(TotalAmount_Amt) & "','" & Val(RoundOff_tds) & "','" & Val(WalletAmt) & "','" & EscSql(PayModeStr) & "','" & Trim(DImportedType) & "','" & Trim(Remarks) & "','" & Trim(DImportedType) & "','" & Val(BlankVal) & "'," & Trim(currentDateTime) & ",'" & Trim(BlankVal) & "','" & Trim(BlankVal) & "',"
-                    FirstQuery = FirstQuery & "'" & Trim(BlankVal) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & Trim(BlankVal) & "','" & Val(PartyId) & "','" & Trim(RefName) & "','" & EscSql(PayMode) & "','" & Val(BlankVal) & "','" & EscSql(PartyCode) & "','" & Val(BlankVal) & "','" & EscSql(PartyCode) & "','" & Trim(BlankVal) & "','" & Trim(IsReceive) & "','" & Trim(IsCredit) & "','" & Trim(FPayMode) & "','" & Val(TotalDiscountAmt_tds) & "','" & Val(VDiscAmt) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "',"
+                    FirstQuery = FirstQuery & "'" & Trim(BlankVal) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & Trim(BlankVal) & "','" & Val(PartyId) & "','" & Trim(RefName) & "','" & EscSql(PayMode) & "','" & Val(BlankVal) & "','" & EscSql(PartyCode) & "','" & Val(PSessId) & "','" & EscSql(PartyCode) & "','" & Trim(BlankVal) & "','" & Trim(IsReceive) & "','" & Trim(IsCredit) & "','" & Trim(FPayMode) & "','" & Val(TotalDiscountAmt_tds) & "','" & Val(VDiscAmt) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "','" & Val(BlankVal) & "','" & Trim(BlankVal) & "',"
                     FirstQuery = FirstQuery & "'" & Val(TotalFPoint_Amt) & "','" & Val(TotalDispQty_tds) & "','" & Val(TotalCommssn_Amt) & "','" & Val(BlankVal) & "','" & Val(BlankVal) & "','" & Val(BlankVal) & "','" & Val(UserId) & "','" & EscSql(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Val(CashDiscPer_Amt) & "','" & Val(CashDiscAmt) & "','" & EscSql(PayModePrefix) & "','" & Trim(STNFormNo) & "','" & Trim(Scratch) & "','" & EscSql(MAC_Address) & "','" & EscSql(OrderNo) & "','" & Format(OrderDate, "dd-MMM-yyyy") & "',"
                     FirstQuery = FirstQuery & "'" & EscSql(ProductId) & "','" & EscSql(ProductName) & "','" & EscSql(BatchNo) & "','" & EscSql(Barcode) & "','" & Val(Qty) & "','" & Val(MRP) & "','" & Val(DP) & "','" & Val(Rate) & "','" & Val(BV) & "','" & Val(BVValue) & "','" & Val(CV) & "','" & Val(CVValue) & "','" & Val(PV) & "','" & Val(PVValue) & "','" & Val(RP) & "','" & Val(RPValue) & "','" & Trim(IsKitBVType) & "','" & EscSql(TaxType) & "',"
                     FirstQuery = FirstQuery & "'" & Val(Tax) & "','" & Val(TaxAmount) & "','" & Val(DiscountPer) & "','" & Val(Discount) & "','" & Val(NetAmount) & "','" & Trim(BlankVal) & "','" & Trim(DImportedType) & "','" & Trim(UCase([CType])) & "','" & Trim(BlankVal) & "','" & Trim(ItemType) & "','" & Val(VDiscount) & "','" & Val(VDiscountValue) & "','" & Val(FPoint) & "','" & Val(FPointValue) & "','" & Val(ProdCommssn) & "','" & Val(ProdCommssnAmt) & "','" & Val(OfferUID) & "','" & EscSql(UCase(IsKit)) & "','" & EscSql(UCase(ProdType)) & "','" & Val(OrdQty) & "','" & Val(RemQty) & "','" & Trim(UCase(IsPartyOrder)) & "',"
@@ -167,6 +172,7 @@ Partial Public Class FrmStockiestOrderRecv
             Sql = Sql & ";INSERT INTO " & TableNm & "(FSessId,SessId,UserSBillNo,UserBillNo,SBillNo,BillNo,RefNo,BillDate,CType,SoldBy,BillBy,FType,FCode,PartyName,SupplierId,ChDDNo,ChDate,ChAmt,BankCode,BankName,FormNo,TotalTaxAmount,TotalSTaxAmount,TotalDiscount,TotalKitBvValue,TotalBvValue,TotalCVValue,TotalPVValue,TotalRPValue,NetPayable,TotalAmount,RndOff,CardAmount,PayMode,BvTransfer,Remarks,DispatchStatus,LR,LRDate,TransporterName,DispatchTo,FreightType,FreightAmt,Series,Scratch,RefId,RefName,JType,Unit,BillTo,PSessId,BillFor,DcNo,IsReceive,IsCredit,BillType,TotalDiscountAmt,VDiscountAmt,ReceiverID,ReceiverName,ReceiverMNo,ReceiverIDProof,TotalFPoint,TotalQty,CommssnAmt,CashReward,RecvAmount,ReturnToCustAmt,UserId,UserName,Version,CashDiscPer,CashDiscAmount,PayPrefix,STNFormNo,InTransit,UID,OrderNo,OrderDate,ProductId,ProductName,BatchNo,Barcode,Qty,MRP,DP,Rate,BV,BVValue,CV,CVValue,PV,PVValue,RP,RPValue,IsKitBV,TaxType,Tax,TaxAmount,DiscountPer,Discount,NetAmount,DSeries,DImported,IMEINo,BNo,ItemType,VDiscount,VDiscountValue,FPoint,FPointValue,ProdCommssn,ProdCommssnAmt,OfferUID,IsKit,ProdType,OrdQty,RemQty,OrderType,CourierId,CourierName)"
             Sql = Sql & FirstQuery : Sql = Sql & Query_Update_OrderTbl(OrderNo)
             Sql = Add_SqlTransaction(Sql) : MyWs.FireQuery(Sql, DsnName, UserName, Passw)
+            BillSaved = True
             Dim Cmp As String
             '--------Generate Party Bill No---------
             Cmp = Get_LastBillNo(MAC_Address, "", False)
@@ -191,7 +197,12 @@ Partial Public Class FrmStockiestOrderRecv
             End If
             '----------------End Print--------------
             Call Clear() : Call LoadOrder() : Call Get_PartyWalletBalance(SoldBy, "A")
-        Catch ex As Exception : MsgBox(ex.Message) : MsgBox("Party Bill not saved!!!", MsgBoxStyle.Critical, "Not saved!!!") : GridDetail.Focus() : GridDetail.Cell(1, 6).SetFocus()
+        Catch ex As Exception : MsgBox(ex.Message)
+            If BillSaved Then
+                MsgBox("Party Bill saved, but a later step failed. Please check the bill before saving again.", MsgBoxStyle.Exclamation, "Saved!!!")
+            Else
+                MsgBox("Party Bill not saved!!!", MsgBoxStyle.Critical, "Not saved!!!") : GridDetail.Focus() : GridDetail.Cell(1, 6).SetFocus()
+            End If
         End Try
     End Sub
 #End Region
