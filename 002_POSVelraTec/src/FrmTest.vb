@@ -87,9 +87,16 @@ Public Class FrmTest
         str = "SELECT StateCode[St.Code],StateName[State Name] FROM M_StateDivMaster ORDER BY StateName"
         Da = New SqlDataAdapter
         Da = New SqlDataAdapter(str, Cnn)
-        Da.Fill(DsState, "a")
+        Try
+            Da.Fill(DsState, "a")
+        Finally
+            Cnn.Close()
+        End Try
         ' Only the first table of the DataSet is exported.
-        ExportToExcel("E:\DT_to_Excel.xls", DsState, "Export_From_Dt_to_Excel", "Sorry...")
+        Dim sErrMsg As String = String.Empty
+        If Not ExportToExcel("E:\DT_to_Excel.xls", DsState, "Export_From_Dt_to_Excel", sErrMsg) Then
+            MsgBox("Sorry... " & sErrMsg)
+        End If
 
 
     End Sub
