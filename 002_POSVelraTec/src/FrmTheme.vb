@@ -9,7 +9,7 @@ Public Class FrmTheme
         Grid8.Rows = 2
         Grid8.Cols = 4
 
-        Grid8.Cell(0, 1).Text = "S.No."
+        Grid8.Cell(0, 0).Text = "S.No."
         Grid8.Cell(0, 1).Text = "ID"
         Grid8.Cell(0, 2).Text = "Name"
         Grid8.Cell(0, 3).Text = "Description"
