@@ -37,7 +37,7 @@ Partial Module ModuleFun
             Next
         Else
             SrchdColsArr = SrchdCols.Split(";")
-            For i = 0 To GridNm.Cols
+            For i = 0 To Math.Min(GridNm.Cols - 2, SrchdColsArr.Length - 1)
                 If SrchdColsArr(i) = "Y" Then
                     Rown = Tbl.NewRow()
                     If GridNm.Column(i + 1).CellType = FlexCell.Grid.CellTypeEnum.TextBox Then
@@ -348,10 +348,12 @@ Partial Module ModuleFun
     End Function
 
     Public Function GetImageData(ByVal fileName As String) As Byte()
-        Dim fs As New FileStream(fileName, FileMode.Open, FileAccess.Read)
-        Dim br As New BinaryReader(fs)
-        Dim imgData() As Byte = br.ReadBytes(Convert.ToInt32(br.BaseStream.Length))
-        Return imgData
+        Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+            Using br As New BinaryReader(fs)
+                Dim imgData() As Byte = br.ReadBytes(Convert.ToInt32(br.BaseStream.Length))
+                Return imgData
+            End Using
+        End Using
     End Function
 
     Public Sub Fill_Logo_in_DataRow(ByRef Ds As DataSet, ByVal tblName As String, Optional ByVal AllFill As Boolean = False)
