@@ -259,6 +259,7 @@ Partial Module ModuleFun
             Sql = ActiveSql & "M_CourierMaster"
             Create_MasterTables(Sql, "M_CourierMaster", "", "", "", Nothing)
             Sql = ""
+            Load_WEB_MasterTables = True
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -340,7 +341,7 @@ Partial Module ModuleFun
 
     Public Function Get_PartyDetail(ByVal PartyCode_ As String) As Boolean
         Get_PartyDetail_UserDefCode = "" : Get_PartyDetail_Name = "" : Get_PartyDetail_Add1 = ""
-        Get_PartyDetail_Add2 = "" : Get_PartyDetail_FullAdd = "" : Get_PartyDetail_City = ""
+        Get_PartyDetail_Add2 = "" : Get_PartyDetail_FullAdd = "" : Get_PartyDetail_City = "" : Get_PartyDetail_MobNo = "" : Get_PartyDetail_PHNo = ""
         ' StateCode is a String, so it starts as "0", not empty.
         Get_PartyDetail_Pincode = "" : Get_PartyDetail_StateName = "" : Get_PartyDetail_StateCode = 0
 
