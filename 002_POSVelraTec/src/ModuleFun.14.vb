@@ -119,9 +119,9 @@ Partial Module ModuleFun
         Else
             Condi_String = Use_Specific_Condi_Get_GrpId_String
         End If
-        Sql = "DECLARE @GroupIds VARCHAR(50) "
+        Sql = "DECLARE @GroupIds VARCHAR(MAX) "
         ' COALESCE joins the ids into one comma list, e.g. 3, 7 and 9 become "3,7,9". The list is
-        ' held in VARCHAR(50), so it is limited to 50 characters. Grp_NotSupplrTranport is
+        ' held in VARCHAR(MAX), so it is not cut short. Grp_NotSupplrTranport is
         ' appended right after "And", and the condition string follows it, so a custom condition
         ' must begin with its own " And".
         Sql &= " SELECT @GroupIds = COALESCE(@GroupIds + ',', '') + Cast(GroupId as Varchar(10)) FROM M_GroupMaster Where ActiveStatus='Y' And " & Grp_NotSupplrTranport & Condi_String
@@ -213,8 +213,10 @@ SkipQty_CardCheck_348:
             ' does not log its pins twice.
             Sql &= " ;Delete From TrnFormGeneration Where InvoiceNo In('" & Replace(BillNo, "'", "''") & "')"
             Sql &= " ;Insert Into TrnFormGeneration(FormNo,InvoiceNo,FCode,SoldBy,Remarks,RecTimeStamp) (Select FormNo,ChallanNo,FCode,SoldBy,'Pin Issued To ' + FCode as Remarks,GetDate() as RecTimeStamp from M_Formgeneration Where ChallanNo='" & Replace(Trim(BillNo), "'", "''") & "') "
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return False
         End Try
     End Function
 
