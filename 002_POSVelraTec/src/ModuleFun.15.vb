@@ -10,24 +10,27 @@ Partial Module ModuleFun
         If Trim(UCase(ModuleFun.SendSMS)) = "Y" Then
             If Trim(Sms) = "" Then GoTo MyExitForLoop1
 
-            Dim cl As New System.Net.WebClient()
+            Using cl As New System.Net.WebClient()
 
-            baseurl = ModuleFun.TSMSUrl
-            ' TSMSUrl must contain the <rqmbl> and <rqsms> placeholders, otherwise the values are
-            ' dropped.
-            baseurl = Replace(baseurl, "<rqmbl>", MobileNo)
-            baseurl = Replace(baseurl, "<rqsms>", Sms)
+                baseurl = ModuleFun.TSMSUrl
+                ' TSMSUrl must contain the <rqmbl> and <rqsms> placeholders, otherwise the values are
+                ' dropped.
+                baseurl = Replace(baseurl, "<rqmbl>", Uri.EscapeDataString(If(MobileNo, "")))
+                baseurl = Replace(baseurl, "<rqsms>", Uri.EscapeDataString(Sms))
 
-            ' Fetch URL
+                ' Fetch URL
 
-            Dim st As System.IO.Stream = cl.OpenRead(baseurl)
-            Dim sr As New System.IO.StreamReader(st)
-            Dim z As String = sr.ReadToEnd
+                Using st As System.IO.Stream = cl.OpenRead(baseurl)
+                    Using sr As New System.IO.StreamReader(st)
+                        Dim z As String = sr.ReadToEnd
 
 
-            st.Close()
-            sr.Close()
-            Return z
+                        st.Close()
+                        sr.Close()
+                        Return z
+                    End Using
+                End Using
+            End Using
 
         Else
 
