@@ -102,6 +102,11 @@ Partial Module ModuleFun
             Exit Sub
         Else
             MyWs.RetrData(DS, "LoadSR", Sql, DsnName, UserName, Passw)
+            If DS.Tables("LoadSR").Rows.Count = 0 Then
+                MsgBox("Sale Return Bill Not Found!!!", MsgBoxStyle.Critical, "Sorry!!!")
+                Cursor.Current = Cursors.Default
+                Exit Sub
+            End If
             Dim _GroupID As Integer = 0
             ''------------------------------------
             Dim EnterByCode As Object = ""
