@@ -202,6 +202,9 @@ Partial Module ModuleFun
             ServerDate = CDate(Format(Get_ServerDate, "dd-MMM-yyyy"))
         Catch ex As Exception
             MsgBox(ex.Message)
+            Get_ServerDate = CDate(Format(Now, "dd-MMM-yyyy"))
+            ServerDate = Get_ServerDate
+            ServerDateNTime = Now
         End Try
     End Function
 
@@ -340,7 +343,7 @@ Partial Module ModuleFun
                     If str = "" Then
                     ElseIf Strr(i) = "" Then
                     Else
-                        .Column(i).MaxLength = Strr(i)
+                        .Column(i + 1).MaxLength = Strr(i)
                     End If
 
                     str = SetCharCasingPrprt : Strr = str.Split(";")
@@ -348,19 +351,19 @@ Partial Module ModuleFun
                     Else
                         Strr(i) = Strr(i).ToUpper()
                         If Strr(i) = "DGT" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.Digit
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.Digit
                         ElseIf Strr(i) = "LTR" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.Letter
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.Letter
                         ElseIf Strr(i) = "LWR" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.Lower
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.Lower
                         ElseIf Strr(i) = "NON" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.None
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.None
                         ElseIf Strr(i) = "NUM" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.Number
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.Number
                         ElseIf Strr(i) = "UPR" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.Upper
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.Upper
                         ElseIf Strr(i) = "" Then
-                            .Column(i).Mask = FlexCell.Grid.MaskEnum.DefaultMask
+                            .Column(i + 1).Mask = FlexCell.Grid.MaskEnum.DefaultMask
                         End If
                     End If
                 Next
