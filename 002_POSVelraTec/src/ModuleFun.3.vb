@@ -34,8 +34,8 @@ Partial Module ModuleFun
                 .Cell(0, 0).Text = "S.No."
                 For K = 0 To DS.Tables(TblName).Rows.Count - 1
                     For I = 0 To Flds1.Length - 1
-                        .Cell(1, I + 1).BackColor = Color.Transparent
-                        .Cell(1, I + 1).ForeColor = Color.Black
+                        .Cell(K + 1, I + 1).BackColor = Color.Transparent
+                        .Cell(K + 1, I + 1).ForeColor = Color.Black
 
                         FldVlu = FldName
                         Dim Flds() As String = FldVlu.Split(";")
@@ -198,9 +198,11 @@ Partial Module ModuleFun
                 Dim RptFrm As Object
                 RptFrm = ReportName
                 RptFrm.SetDataSource(DS.Tables(TblName))
-                For J = 0 To ParaNMs.Length - 1
-                    RptFrm.SetParameterValue(ParaNMs(J), ParaVlus(J))
-                Next
+                If ParaName <> "" Then
+                    For J = 0 To ParaNMs.Length - 1
+                        RptFrm.SetParameterValue(ParaNMs(J), ParaVlus(J))
+                    Next
+                End If
                 RptFrm = Nothing
                 Dim ObjFrmReportViewer As New FrmReportViewer(ReportName)
                 ObjFrmReportViewer.Show()
@@ -302,9 +304,9 @@ Partial Module ModuleFun
             If Val(ExportTo1Wrd2Excl3PDF) = 0 Then
                 If PrintType_IsDirectPrint Then
                     Dim CC As Object = ReportName
-                    ' Prints one copy, uncollated, from page 1 to page 1, so only the first page
-                    ' reaches the printer.
-                    CC.PrintToPrinter(1, False, 1, 1)
+                    ' Prints one copy, uncollated; start and end page 0 send every page to the
+                    ' printer.
+                    CC.PrintToPrinter(1, False, 0, 0)
                 Else
                     Dim ObjFrmReportViewer As New FrmReportViewer(ReportName)
                     ' The viewer opens as a child of FrmMDINew.
