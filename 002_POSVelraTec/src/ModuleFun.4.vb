@@ -40,14 +40,14 @@ Partial Module ModuleFun
             With GridCombo
                 If AddNewRw = True Then
                     dr = MyDs.Tables(TblNm).NewRow
-                    dr(ValFld) = RwString
+                    dr(RwFldName) = RwString
                     MyDs.Tables(TblNm).Rows.Add(dr)
                 End If
                 If ZeroRecordMsg = "" Then
                 ElseIf MyDs.Tables(TblNm).Rows.Count = 0 Then
                     dr = MyDs.Tables(TblNm).NewRow
                     dr(ValFld) = 0
-                    dr(ValFld) = ZeroRecordMsg
+                    dr(DisFld) = ZeroRecordMsg
                     MyDs.Tables(TblNm).Rows.Add(dr)
                 End If
                 .DataSource = MyDs.Tables(TblNm)
@@ -142,7 +142,7 @@ Partial Module ModuleFun
                         For ClmNo = 0 To MyDs.Tables("State").Columns.Count - 1
                             GrdName.Rows = MyDs.Tables("State").Rows.Count + 1
                             With GrdName
-                                .Cell(G_RwNo, ClmNo + 1).Text = MyRow(ClmNo)
+                                .Cell(G_RwNo, ClmNo + 1).Text = Convert.ToString(MyRow(ClmNo))
                             End With
                             If ClmNo = (MyDs.Tables("State").Columns.Count - 1) Then
                                 Exit For
@@ -154,6 +154,8 @@ Partial Module ModuleFun
                         Exit For
                     End If
                 Next RwNo
+            Else
+                GrdName.Rows = 1
             End If
             For RwNo = 1 To GrdName.Rows - 1
                 If GrdName.Cell(RwNo, DeletedColumn).Text = "Deleted" Then
