@@ -5,13 +5,14 @@ Partial Module ModuleFun
     ''===================================================================================
     Public Sub CheckNRemove_BlankGridRows(ByVal GridName As FlexCell.Grid, ByVal MaxClmNo As Integer)
         Dim RwCntr As Integer, ClmCntr As Integer
-        For RwCntr = 1 To GridName.Rows - 1
+        For RwCntr = GridName.Rows - 1 To 1 Step -1
             For ClmCntr = 1 To GridName.Cols - 1
                 If GridName.Cell(RwCntr, ClmCntr).Text = "" Then
                     ''---Handling blank rows in case of corrupted database
                     If GridName.Rows <= 2 Then
                     ElseIf ClmCntr = MaxClmNo Then
-                        GridName.Rows -= 1
+                        GridName.Row(RwCntr).Delete()
+                        Exit For
                     End If
                 End If
             Next
@@ -100,6 +101,11 @@ Partial Module ModuleFun
 
         Catch ex As Exception
 
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                xlApp = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
             Return False
         End Try
@@ -190,6 +196,11 @@ Partial Module ModuleFun
 
         Catch ex As Exception
 
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                xlApp = Nothing
+            End If
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
 
         End Try
@@ -264,7 +275,7 @@ Partial Module ModuleFun
         End If
 
         Dim TblDv As DataView, LoRw As DataRowView, NoRw As DataRowView
-        TblDv = New DataView(Mstr_DS.Tables(TblNm), Cond, SortBy, DataViewRowState.CurrentRows)
+        TblDv = New DataView(If(Add_NONE_Value, Mstr_DS.Tables(TblNm).Copy(), Mstr_DS.Tables(TblNm)), Cond, SortBy, DataViewRowState.CurrentRows)
         If TblDv.Count > 0 Then
             If AddRw = True Then
                 LoRw = TblDv.AddNew()
