@@ -18,6 +18,7 @@ Partial  Module ModuleFun
         Dim SpFldsArr() As String
         Dim UCnt As Integer
         Dim LenToCut_ As Short
+        Dim OrigText As String
         If Trim(RecordID_) <> "" Then RecordID_ = RecordID_ & ") "
         For Each Ctrl In PnlBorder.Controls
             If (TypeOf Ctrl Is Label) Or (TypeOf Ctrl Is Button) Then Continue For
@@ -25,15 +26,15 @@ Partial  Module ModuleFun
             ' AccessibleDescription holds the value loaded into the control, and both sides are
             ' trimmed before comparing.
             If Trim(Ctrl.Text) <> Trim(Ctrl.AccessibleDescription) Then
-                ' This writes "NIL" back into the control itself, so an empty original reads as
-                ' "NIL" afterwards.
-                If Ctrl.AccessibleDescription = "" Then Ctrl.AccessibleDescription = "NIL"
+                ' An empty original is shown as "NIL" in the report; the control itself is left as is.
+                OrigText = Ctrl.AccessibleDescription
+                If OrigText = "" Then OrigText = "NIL"
                 CtrlText = Ctrl.Text
                 If Trim(Spcl_FldsStr) = "" Then
                     If CtrlText = "" Then CtrlText = "NIL"
                     If Show_ClmNm_WidDtl Then
                         If Changes = "" Then Changes = RecordID_
-                        Changes = Changes & Ctrl.Tag & ": " & Ctrl.AccessibleDescription & " - " & CtrlText & ", "
+                        Changes = Changes & Ctrl.Tag & ": " & OrigText & " - " & CtrlText & ", "
                         LenToCut_ = 2
                     Else
                         Changes = Changes & Ctrl.Tag & ","
@@ -46,7 +47,7 @@ Partial  Module ModuleFun
                         If LCase(Ctrl.Tag) = LCase(SpFldsArr(UCnt)) Then
                             If Show_ClmNm_WidDtl Then
                                 If Changes = "" Then Changes = RecordID_
-                                Changes = Changes & Ctrl.Tag & ": " & Ctrl.AccessibleDescription & " - " & CtrlText & ", "
+                                Changes = Changes & Ctrl.Tag & ": " & OrigText & " - " & CtrlText & ", "
                                 LenToCut_ = 2
                             Else
                                 Changes = Changes & Ctrl.Tag & ","
@@ -81,7 +82,7 @@ Partial  Module ModuleFun
         If CheckStatus = Changes Then 'Only Deactivation or Only Activation.
             Changes = ""
         Else
-            Changes = "Status, "
+            Changes = "Status,"
         End If
 
         For Each ctrl In PnlBorder.Controls
@@ -143,6 +144,7 @@ Partial  Module ModuleFun
 
 
         Catch ex As Exception
+            If Sel_Rows IsNot Nothing AndAlso Sel_Rows.Length > 0 Then Sel_Rows(0).CancelEdit()
             MsgBox(ex.Message)
             IsSucess = False
         End Try
