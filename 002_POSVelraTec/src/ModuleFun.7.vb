@@ -80,7 +80,8 @@ Reload_:
                 Sql = "SELECT 'Kit Bill' as DisFld,'K' as ValFld "
             End If
             If True Then
-                Sql = Sql & "UNION ALL SELECT 'PV Bill' as DisFld,'P' as ValFld "
+                If Sql <> "" Then Sql = Sql & "UNION ALL "
+                Sql = Sql & "SELECT 'PV Bill' as DisFld,'P' as ValFld "
             End If
 
             Sql = Sql & "SELECT 'SGST' as DisFld,'CS' as ValFld UNION ALL SELECT 'IGST' as DisFld,'I' as ValFld UNION ALL SELECT 'EXEMPTED' as DisFld,'E' as ValFld "
@@ -337,8 +338,11 @@ Reload_:
     Public Sub CP_Tbl_OneToAnother_DS(ByVal CPFromDS As DataSet, ByVal CPToDS As DataSet, ByVal OneTblNm As String, ByVal AnotherTblNm As String)
         If CPToDS.Tables.Contains(AnotherTblNm) = True Then
             CPToDS.Tables(AnotherTblNm).Clear()
+            For Each CPRow As DataRow In CPFromDS.Tables(OneTblNm).Rows
+                CPToDS.Tables(AnotherTblNm).ImportRow(CPRow)
+            Next
         Else
-            Dim dtClone = CPFromDS.Tables(0).Copy() : dtClone.TableName = AnotherTblNm
+            Dim dtClone = CPFromDS.Tables(OneTblNm).Copy() : dtClone.TableName = AnotherTblNm
             CPToDS.Tables.Add(dtClone)
         End If
     End Sub
