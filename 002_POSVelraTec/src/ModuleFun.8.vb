@@ -10,18 +10,18 @@ Partial Module ModuleFun
 
     Public Sub Fill_Short_FastConditionalCombo(ByVal TblNm As String, ByVal Cond As String, ByVal CmbNm As ComboBox, ByVal SortBy As String, ByVal DisFld As String, ByVal ValFld As String, ByVal AddRw As Boolean, Optional ByVal RwStr As String = "", Optional ByVal NoRwStr As String = "")
         '       *******Add BlankRow In ComboBox*******
-        Dim tDv As New DataView(Mstr_DS.Tables(TblNm), Cond, SortBy, DataViewRowState.CurrentRows)
+        Dim tDv As New DataView(New DataView(Mstr_DS.Tables(TblNm), Cond, SortBy, DataViewRowState.CurrentRows).ToTable(), "", SortBy, DataViewRowState.CurrentRows)
         If tDv.Count > 0 Then
             If AddRw = True Then
                 Dim dr As DataRowView = tDv.AddNew()
                 dr(DisFld) = RwStr
-                tDv.EndInit()
+                dr.EndEdit()
             End If
         Else
             Dim dr As DataRowView = tDv.AddNew()
             dr(ValFld) = "-1"
             dr(DisFld) = NoRwStr
-            tDv.EndInit()
+            dr.EndEdit()
         End If
         CmbNm.DataSource = tDv
         CmbNm.DisplayMember = DisFld
@@ -130,6 +130,7 @@ Partial Module ModuleFun
         Dim RptCls As New CrystalDecisions.CrystalReports.Engine.ReportClass
         RptCls.FileName = fullPath
         RptCls.Load()
+        RptCls.Dispose()
         Dim RptQuery As String = "Select CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,CatDescription As Remarks From M_CatMaster Union All Select CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,CatDescription As Remarks From M_CatMaster Union All Select CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,CatDescription As Remarks From M_CatMaster Union All Select CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,CatDescription As Remarks From M_CatMaster union All Select CatName As Name, Case When ActiveStatus='Y' Then 'Active' Else 'Deactive' End As Status,CatDescription As Remarks From M_CatMaster"
         MyWs.RetrData(ReportDs, "d", RptQuery, DsnName, UserName, Passw)
         If ReportDs.Tables("d").Rows.Count > 0 Then
@@ -166,7 +167,7 @@ Partial Module ModuleFun
         CType(RptObj.ReportDefinition.Sections(1).ReportObjects("TxtRemarks"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = ClmStr(1)
         Dim RptParam As String = "CompName;CompAdd;ReportName;Info"
         Dim RptTitle As String = CompName & ";" & CompAdd & ";" & RptTopic & ";" & Rpt_Info
-        RptQuery = Query & Trim(CondStr)
+        RptQuery = Query & CondStr
         ReportDs.Clear()
         Print_Report(RptQuery, ReportDs, RptName, RptObj, RptParam, RptTitle, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
     End Sub
@@ -196,7 +197,7 @@ Partial Module ModuleFun
         CType(RptObj.ReportDefinition.Sections(1).ReportObjects("GrpName"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = ClmStr(3)
         Dim RptParam As String = "CompName;CompAdd;ReportName;Info"
         Dim RptTitle As String = CompName & ";" & CompAdd & ";" & RptTopic & ";" & Rpt_Info
-        RptQuery = Query & Trim(CondStr)
+        RptQuery = Query & CondStr
         ReportDs.Clear()
         Print_Report(RptQuery, ReportDs, RptName, RptObj, RptParam, RptTitle, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
     End Sub
@@ -226,7 +227,7 @@ Partial Module ModuleFun
         CType(RptObj.ReportDefinition.Sections(1).ReportObjects("Grp1"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = ClmStr(4)
         Dim RptParam As String = "CompName;CompAdd;ReportName;Info"
         Dim RptTitle As String = CompName & ";" & CompAdd & ";" & RptTopic & ";" & Rpt_Info
-        RptQuery = Query & Trim(CondStr)
+        RptQuery = Query & CondStr
         ReportDs.Clear()
         Print_Report(RptQuery, ReportDs, RptName, RptObj, RptParam, RptTitle, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
     End Sub
@@ -259,7 +260,7 @@ Partial Module ModuleFun
         CType(RptObj.ReportDefinition.Sections(1).ReportObjects("Grp1"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = ClmStr(7)
         Dim RptParam As String = "CompName;CompAdd;ReportName;Info"
         Dim RptTitle As String = CompName & ";" & CompAdd & ";" & RptTopic & ";" & Rpt_Info
-        RptQuery = Query & Trim(CondStr)
+        RptQuery = Query & CondStr
         ReportDs.Clear()
         Print_Report(RptQuery, ReportDs, RptName, RptObj, RptParam, RptTitle, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
     End Sub
@@ -293,7 +294,7 @@ Partial Module ModuleFun
         CType(RptObj.ReportDefinition.Sections(1).ReportObjects("Clm9"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = ClmStr(8)
         Dim RptParam As String = "CompName;CompAdd;ReportName;Info"
         Dim RptTitle As String = CompName & ";" & CompAdd & ";" & RptTopic & ";" & Rpt_Info
-        RptQuery = Query & Trim(CondStr)
+        RptQuery = Query & CondStr
         ReportDs.Clear()
         Print_Report(RptQuery, ReportDs, RptName, RptObj, RptParam, RptTitle, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
     End Sub
