@@ -64,7 +64,7 @@ Partial Module ModuleFun
         Rep_Str = CompName & ";" & CompAdd & ";" & ReportNameStr & ";" & Rpt_Info
         Dim fStr As String
 
-        fStr = Query & Trim(CondStr)
+        fStr = Query & CondStr
 
         RptDtSt.Clear()
         Call Print_Report(fStr, RptDtSt, RptName, RD, FormulaStr, Rep_Str, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
@@ -105,7 +105,7 @@ Partial Module ModuleFun
         FormulaStr = "CompName;CompAdd;ReportName;Info"
         Rep_Str = CompName & ";" & CompAdd & ";" & ReportNameStr & ";" & Rpt_Info
         Dim fStr As String
-        fStr = Query & Trim(CondStr)
+        fStr = Query & CondStr
 
         RptDtSt.Clear()
         Call Print_Report(fStr, RptDtSt, RptName, RD, FormulaStr, Rep_Str, DsnName, UserName, Passw, Val(ExportTo1Wrd2Excl3PDF), Trim(FileNameWithPath), False)
@@ -201,6 +201,8 @@ Partial Module ModuleFun
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            cn.Dispose()
         End Try
 
     End Function
