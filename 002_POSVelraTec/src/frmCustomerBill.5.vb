@@ -2,9 +2,9 @@ Partial Public Class FrmCustomerBill
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so the user can type a leading decimal point. Val(".") is 0, so
+        ' Text holding a "." is left alone so the user can type a decimal. Val(".") is 0, so
         ' without this check it would be reset to 0.
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then TxtDiscPer.Text = 0 : sender.SelectAll()
         End If
 
@@ -104,7 +104,8 @@ Partial Public Class FrmCustomerBill
 
         ''''''' Amount.
         TxtAmt.Text = Math.Round(Val(DP) * Val(Qty_), 2)
-        TxtDiscLessAmt.Text = Math.Round(Val(TxtAmt.Text), 2)
+        TxtDiscAmt.Text = Math.Round((Val(TxtAmt.Text) * Val(TDiscPer_)) / 100, 0)
+        TxtDiscLessAmt.Text = Math.Round(Val(TxtAmt.Text) - Val(TxtDiscAmt.Text), 2)
         ' The total adds the separately rounded parts, so it can differ slightly from the quantity
         ' times the tax-inclusive price.
         TxtTotalAmt.Text = Math.Round(Val(TxtTaxAmt.Text) + Val(TxtCGSTAmt.Text) + Val(TxtIGSTAmt.Text) + Val(TxtAmt.Text), 2)
