@@ -305,9 +305,9 @@ Partial Public Class frmSalesReturn
     Private Sub DtInward_LeaveRow(ByVal Sender As Object, ByVal e As FlexCell.Grid.LeaveRowEventArgs) Handles DtInward.LeaveRow
         rw = e.Row
         With DtInward
-            ' When the row being left has no product in column 4, the grid loses its last row.
-            ' This undoes the extra row that ChkOffer_New adds.
-            If .Cell(rw, 4).Text = "" Then
+            ' When the row being left is the grid's last row and has no product in column 4, it is
+            ' removed. This undoes the extra row that ChkOffer_New adds.
+            If .Cell(rw, 4).Text = "" AndAlso rw = .Rows - 1 Then
                 .Rows = .Rows - 1
             End If
         End With
