@@ -119,7 +119,7 @@ Partial Public Class frmSalesReturn
     ' Wraps the index back into the table, so 3 earlier rows against 2 registrations selects row
     ' 1.
     If CountRw >= Ds6.Tables("ChildProductRegistration").Rows.Count Then
-      CountRw = CountRw - Ds6.Tables("ChildProductRegistration").Rows.Count
+      CountRw = CountRw Mod Ds6.Tables("ChildProductRegistration").Rows.Count
     End If
     MngStock = Ds6.Tables("ChildProductRegistration").Rows(CountRw).Item("MngStock")
     IsSallable = Ds6.Tables("ChildProductRegistration").Rows(CountRw).Item("IsSallable")
@@ -147,7 +147,7 @@ Partial Public Class frmSalesReturn
     DiscPer = Ds6.Tables("ChildProductRegistration").Rows(CountRw).Item("DiscPer")
 
     If ProdOfferId = 2 Then
-      Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a where a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(DtInward.Cell(ActvRw_, 3).Text) & "' and b.ActiveStatus='Y' "
+      Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(DtInward.Cell(ActvRw_, 3).Text) & "' and b.ActiveStatus='Y' "
     ElseIf ProdOfferId = 1 Then
       Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(SubBatchNo) & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
     End If
@@ -340,8 +340,8 @@ Partial Public Class frmSalesReturn
       PrntRowCnt = Ds7.Tables("Qty").Rows.Count
       If Val(PrntRowCnt) > 1 Then
         PrntRowCnt = 0
-        For ShortCtr As Short = 1 To DtInward.Rows
-          If Trim(DtInward.Cell(ShortCtr, 2).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, 1).Text) = Trim(BatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
+        For ShortCtr As Short = 1 To DtInward.Rows - 1
+          If Trim(DtInward.Cell(ShortCtr, 4).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, 3).Text) = Trim(BatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
             PrntRowCnt += 1
           End If
         Next
@@ -352,7 +352,7 @@ Partial Public Class frmSalesReturn
       ' Same wrap as the count in GetSubProductDetail, so the same registration row is picked for
       ' the quantity as for the price.
       If PrntRowCnt >= Ds7.Tables("Qty").Rows.Count Then
-        PrntRowCnt = PrntRowCnt - Ds7.Tables("Qty").Rows.Count
+        PrntRowCnt = PrntRowCnt Mod Ds7.Tables("Qty").Rows.Count
       End If
 
       ParentQty = Ds7.Tables("Qty").Rows(PrntRowCnt).Item("ParentProdQty")
