@@ -38,6 +38,7 @@ Partial Public Class frmSalesReturn
                 ' LoadMemTax. The customer branch below is reached only for groups below 1.
                 If ModuleFun.OfferGroupId = 6 Or ModuleFun.OfferGroupId >= 2 Then
                     LoadMemTax(ActvRw_)
+                    VatTax = Val(Me.DtInward.Cell(ActvRw_, 9).Text)
                 Else
                     'Trying For Customer '
                     TotDs.Clear()
@@ -67,6 +68,7 @@ Partial Public Class frmSalesReturn
                                     ' Several matching rows each overwrite column 9, so the
                                     ' last one wins.
                                     Dim RowCst() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 4).Text) & "' and StateCode='" & ModuleFun.SoldByStateCode & "'")
+                                    K = 1
                                     For Each RwCst As System.Data.DataRow In RowCst
                                         K = 0
                                         VatTax = RwCst("CstTax")
@@ -86,7 +88,7 @@ Partial Public Class frmSalesReturn
                             ElseIf StateCode = ModuleFun.SoldByStateCode Then '************** VAT ******************'
                                 Try
                                     CstTbl = TotDs.Tables("M_TaxMaster").Clone()
-                                    Dim RowVat() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 1).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
+                                    Dim RowVat() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 4).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
                                     For Each RwVat As System.Data.DataRow In RowVat
                                         K = 0
                                         CstTax = 0
