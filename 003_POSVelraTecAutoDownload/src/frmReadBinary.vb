@@ -49,8 +49,11 @@ Public Class frmReadBinary
                     Bt = ws.DownloadFile(Arr(i).ToString, STS)
 
                     FS = File.Open(Target, FileMode.Create, FileAccess.Write)
-                    FS.Write(Bt, 0, Bt.Length)
-                    FS.Close()
+                    Try
+                        FS.Write(Bt, 0, Bt.Length)
+                    Finally
+                        FS.Close()
+                    End Try
                 Next
 
                 MsgBox("Software has been Updated Successfully.", vbInformation, "Updated!!!")
@@ -59,7 +62,9 @@ Public Class frmReadBinary
                 Exit Do
 
             Catch ex As Exception
-                MsgBox(ex.Message)
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel) = MsgBoxResult.Cancel Then
+                    Exit Do
+                End If
             End Try
         Loop
     End Sub
