@@ -82,14 +82,13 @@ Partial Public Class FrmCustomerBill
             LnkLblPayMode.Text = LnkLblPayMode.Tag
         End If
 
-        If Val(TxtCashAmt.Text) < 0 Then
-            ' Any overpayment zeroes the box that was just edited. That assignment runs this
-            ' handler again, so the check below sees the recomputed cash amount.
+        If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) <= 0 Then
+            ' With no positive total, an overpayment zeroes the box that was just edited. That
+            ' assignment runs this handler again, so cash is worked out afresh.
             sender.text = 0
         End If
 
-        ' The warning appears only if cash is still negative after the edited box is zeroed, and
-        ' only when there is a positive total.
+        ' With a positive total, an overpayment is warned of before the edited box is zeroed.
         If Val(TxtCashAmt.Text) < 0 And Val(TxtTotalAmount.Text) > 0 Then
             MsgBox("Warning :-" & vbCrLf & "Total Amount: " & Val(TxtTotalAmount.Text) & "." & vbCrLf & "Total Payment: " & Val(LineExtraDisc) & ".", MsgBoxStyle.Critical, "Payment Exceed!!!")
             sender.text = 0
