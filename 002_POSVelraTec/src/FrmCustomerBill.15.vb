@@ -57,7 +57,12 @@ Partial Public Class FrmCustomerBill
             GridData.Cell(R, 20).Text = "0"
             GridData.Cell(R, 23).Text = "0"
             GridData.Cell(R, 24).Text = "0"
-            GetSubProductDetail(R, Trim(GridData.Cell(R, 1).Text), Trim(GridData.Cell(R, 7).Text))
+            If Not GetSubProductDetail(R, Trim(GridData.Cell(R, 1).Text), Trim(GridData.Cell(R, 7).Text)) Then
+                ' The partly filled row is replaced by a fresh empty entry row.
+                GridData.Rows = R
+                GridData.Rows += 1
+                Continue For
+            End If
             GridData.Cell(R, ClmNo_HSNCode).Text = Ds.Tables("OfferDetail").Rows(K).Item("HSNCode")
             GridData.Cell(R, ClmNo_UOM).Text = Ds.Tables("OfferDetail").Rows(K).Item("UOM")
             If IsChildStockAvailable = False Then
@@ -128,7 +133,7 @@ Partial Public Class FrmCustomerBill
             End If
         End If
         If CountRow >= Ds.Tables("ChildProductRegistration").Rows.Count Then
-            CountRow = CountRow - Ds.Tables("ChildProductRegistration").Rows.Count
+            CountRow = CountRow Mod Ds.Tables("ChildProductRegistration").Rows.Count
         End If
 
         Validation = Ds.Tables("ChildProductRegistration").Rows(CountRow).Item("MngStock")
@@ -322,7 +327,7 @@ Partial Public Class FrmCustomerBill
                 CountRow = CountRow - 1
             End If
             If CountRow >= SmallDs.Tables("Qty").Rows.Count Then
-                CountRow = CountRow - SmallDs.Tables("Qty").Rows.Count
+                CountRow = CountRow Mod SmallDs.Tables("Qty").Rows.Count
             End If
 
             Parentqty = SmallDs.Tables("Qty").Rows(CountRow).Item("ParentProdQty")
