@@ -147,10 +147,10 @@ Partial Public Class FrmDiscountBill
             End If
         End If
 
-        ' This wraps the index back by a single cycle. For example, 2 registrations and 3 earlier
-        ' rows give index 1.
+        ' This wraps the index back into the table. For example, 2 registrations and 3 earlier
+        ' rows give index 1, and 4 earlier rows give index 0.
         If CardMxRow >= DsOffer.Tables("ChildProductRegistration").Rows.Count Then
-            CardMxRow = CardMxRow - DsOffer.Tables("ChildProductRegistration").Rows.Count
+            CardMxRow = CardMxRow Mod DsOffer.Tables("ChildProductRegistration").Rows.Count
         End If
 
         TempMngStk = DsOffer.Tables("ChildProductRegistration").Rows(CardMxRow).Item("MngStock")
@@ -382,7 +382,7 @@ Partial Public Class FrmDiscountBill
             End If
 
             If Cnt >= DsGetQ.Tables("Qty").Rows.Count Then
-                Cnt = Cnt - DsGetQ.Tables("Qty").Rows.Count
+                Cnt = Cnt Mod DsGetQ.Tables("Qty").Rows.Count
             End If
 
             ParentQty = CDbl(DsGetQ.Tables("Qty").Rows(Cnt).Item("ParentProdQty"))
