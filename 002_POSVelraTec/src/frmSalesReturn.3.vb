@@ -43,7 +43,12 @@ Partial Public Class frmSalesReturn
       DtInward.Cell(actvrow, 4).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubProdID")
       DtInward.Cell(actvrow, 5).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("MRP")
 
-      GetSubProductDetail(actvrow, Trim(DtInward.Cell(actvrow, 4).Text), Trim(DtInward.Cell(actvrow, 1).Text))
+      If Not GetSubProductDetail(actvrow, Trim(DtInward.Cell(actvrow, 4).Text), Trim(DtInward.Cell(actvrow, 1).Text)) Then
+        ' The partly filled row is replaced by a fresh empty entry row.
+        DtInward.Rows = actvrow
+        DtInward.Rows += 1
+        Continue For
+      End If
 
       DtInward.Rows += 1
 
