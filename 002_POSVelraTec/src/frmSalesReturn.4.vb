@@ -89,6 +89,7 @@ Partial Public Class frmSalesReturn
                                 Try
                                     CstTbl = TotDs.Tables("M_TaxMaster").Clone()
                                     Dim RowVat() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 4).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
+                                    K = 1
                                     For Each RwVat As System.Data.DataRow In RowVat
                                         K = 0
                                         CstTax = 0
