@@ -21,6 +21,11 @@ Public Class CustomerBillTests
     End Sub
 
     <Fact>
+    Public Sub A_cheque_part_keeps_its_date_and_an_overpayment_is_warned_of()
+        ProgramDomain.Pos.Run(AddressOf PayPartByCheque)
+    End Sub
+
+    <Fact>
     Public Sub A_member_s_mobile_number_left_with_a_click_opens_the_distributor_bill()
         ProgramDomain.Pos.Run(AddressOf ClickPastMemberMobile)
     End Sub
@@ -57,7 +62,7 @@ Public Class CustomerBillTests
     End Sub
 
     ''' <summary>A new customer with two lines, saved; the bill number of the saved bill.</summary>
-    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String, Optional soaps As Integer = 2) As String
+    Private Shared Function SaveBill(bill As FrmCustomerBill, name As String, mobile As String, printAnswer As String, Optional soaps As Integer = 2, Optional pay As Action = Nothing) As String
         ProgramDomain.Ui(Sub()
                              Usable(bill.TxtPartyCode).Text = name
                              Raise(bill.TxtPartyCode, "OnLostFocus", EventArgs.Empty)
@@ -69,6 +74,7 @@ Public Class CustomerBillTests
                          End Sub)
         AddLine(bill, "18B1", soaps)
         AddLine(bill, "18B2", 1)
+        If pay IsNot Nothing Then pay()
         Dim before = ProgramDomain.Messages.Count
         ProgramDomain.Answers.Enqueue("OK")
         ProgramDomain.Answers.Enqueue(printAnswer)
@@ -117,6 +123,38 @@ Public Class CustomerBillTests
                 Dim pay = Db.Table("SELECT Amount,BillAmt FROM TrnPayModeDetail WHERE BillNo=@p0", billNo)
                 Assert.Equal(1, pay.Rows.Count)
                 Assert.Equal(460D, CDec(pay.Rows(0)("Amount")))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' 100 of the 460 by a cheque dated ten days back; 500 typed first is more than the bill.
+    Private Shared Sub PayPartByCheque()
+        ProgramDomain.Check(
+            Sub()
+                Products()
+                Dim bill = CType(OpenFromMenu("FrmCustomerBill"), FrmCustomerBill)
+                Dim chqDate = Date.Today.AddDays(-10)
+                Dim billNo = SaveBill(bill, "Cust 18 E", "9818000005", "No", pay:=
+                    Sub()
+                        Dim before = ProgramDomain.Messages.Count
+                        ProgramDomain.Ui(Sub()
+                                             Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                             Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                             Usable(bill.ChkBxChq).Checked = True
+                                             Usable(bill.TxtChqAmt).Text = "500"
+                                         End Sub)
+                        ProgramDomain.Settle(500)
+                        Assert.Contains(ProgramDomain.Messages.Skip(before), Function(m) m.StartsWith("Warning :-"))
+                        ProgramDomain.Ui(Sub()
+                                             Usable(bill.TxtChqAmt).Text = "100"
+                                             Usable(bill.TxtChqNo).Text = "181818"
+                                             Usable(bill.DTPChq).Value = chqDate
+                                         End Sub)
+                    End Sub)
+                Dim line = Db.Table("SELECT ChDate,ChAmt,ReceiverName FROM TrnBillData WHERE BillNo=@p0", billNo).Rows(0)
+                Assert.Equal(chqDate, CDate(line("ChDate")).Date)
+                Assert.Equal(100D, CDec(line("ChAmt")))
+                Assert.Equal("Cust 18 E", CStr(line("ReceiverName")))
                 ProgramDomain.Ui(Sub() bill.Close())
             End Sub)
     End Sub
