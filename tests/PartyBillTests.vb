@@ -347,6 +347,8 @@ Public Class PartyBillTests
                 Try
                     AddLine(bill, "19B1", 2)
                     ProgramDomain.Ui(Sub() bill.ChkBxVoucher.Checked = True)
+                    ' Ticked, the voucher's amount can be typed in.
+                    Assert.True(ProgramDomain.Ui(Function() bill.TxtVoucherAmt.Enabled))
                     Assert.Equal({"Member Nineteen", "200", "50", "150"}, ProgramDomain.Ui(Function() {bill.TxtPartyName.Text, bill.TxtNetPayable.Text, bill.TxtVoucherAmt.Text, bill.TxtCashAmt.Text}))
                     ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = "200")
                     Dim shown = Viewers()
