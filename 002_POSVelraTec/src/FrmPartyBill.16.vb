@@ -77,7 +77,7 @@ Partial Public Class FrmPartyBill
             End If
         End If
         If POffer >= Ds.Tables("ChildProductRegistration").Rows.Count Then
-            POffer = POffer - Ds.Tables("ChildProductRegistration").Rows.Count
+            POffer = POffer Mod Ds.Tables("ChildProductRegistration").Rows.Count
         End If
 
         MngStock = Ds.Tables("ChildProductRegistration").Rows(POffer).Item("MngStock")

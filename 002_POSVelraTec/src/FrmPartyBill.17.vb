@@ -39,7 +39,7 @@ Partial Public Class FrmPartyBill
             ' message.
             If Val(TmpIdx) > 1 Then
                 TmpIdx = 0
-                For L As Short = 1 To GridData.Rows
+                For L As Short = 1 To GridData.Rows - 1
                     If Trim(GridData.Cell(L, 1).Text) = Trim(TmpProdCode) And Trim(GridData.Cell(L, 6).Text) = Trim(TmpBatchNo) And Val(GridData.Cell(L, 31).Text) = Offer_UID_ Then
                         TmpIdx = TmpIdx + 1
                     End If
