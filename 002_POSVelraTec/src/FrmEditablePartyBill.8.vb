@@ -320,8 +320,8 @@ Partial Public Class FrmEditablePartyBill
                     ExeStr = ExeStr & "SELECT " & Val(CFYear) & "," & Val(SessId) & "," _
                         & Cond_SBill & "," & Trim(UniqueSBillNo) & "," & Trim(SBillNo) & ",'" & Trim(RefNo) & "','" _
                         & Format(Me.DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(PayPrefix) & "','" _
-                        & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(PayPrefix) & "','" & Trim(PartyCode) & "','" _
-                        & Trim(PartyName_) & "','" & Val(ssessId_) & "','" & Val(ChqNo) & "','" _
+                        & Replace(Trim(SoldBy), "'", "''") & "','" & Replace(Trim(SoldBy), "'", "''") & "','" & Trim(PayPrefix) & "','" & Trim(PartyCode) & "','" _
+                        & Trim(PartyName_) & "','" & Val(ssessId_) & "','" & If(ChqNo = "", "0", Trim(ChqNo).Replace("'", "''")) & "','" _
                         & IIf(ChqDate = PType_Qry, Format(Get_ServerDate(), "dd-MMM-yyyy"), ChqDate) & "','" & Val(ChqAmount) & "','" _
                         & Trim(ChqBankCode) & "','" & Trim(ChqBankName) & "','" & Val(RatePerKGABCD) & "',"
                     ExeStr = ExeStr & "'" & Val(TotalTaxAmt) & "','" & Val(RatePerKGABCD) & "','" & Val(TotalSTaxAmt) & "','" & Val(RatePerKGABCD) & "','" _
@@ -336,7 +336,7 @@ Partial Public Class FrmEditablePartyBill
                         & Val(TotalDiscAmt) & "','" & Val(TotalDisc) & "','" & Val(RatePerKGABCD) & "','" & Trim(RatePerKGABCD) & "','" _
                         & Val(RatePerKGABCD) & "','" & Trim(RatePerKGABCD) & "',"
                     ExeStr = ExeStr & "'" & Val(TotalFPoint) & "','" & Val(TotalQty) & "','" & Val(TotalCommssn) & "','" & Val(RatePerKGABCD) & "','" _
-                        & Val(RecvAmt) & "','" & Val(RetToCustAmt) & "','" & Val(UserId) & "','" & Trim(LoginUserNm) & "','" _
+                        & Val(RecvAmt) & "','" & Val(RetToCustAmt) & "','" & Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" _
                         & Trim("v25.01.001") & "','" & Val(CashDiscPer) & "','" & Val(CashDiscAmt) & "','" & Trim(FDCode) & "','" _
                         & Trim(STNFormNo) & "','" & Trim(IsBVTrns) & "','" & Trim(MAC_Address) & "',"
                     ExeStr = ExeStr & "'" & Trim(TProduct) & "','" & Trim(TProductName) & "','" & Trim(TBatchNo) & "','" & Trim(TBarcode) & "','" _
