@@ -321,7 +321,7 @@ Partial Public Class FrmPartyBill
 
                     BillQuery = BillQuery & "'" & Val(BillTotalFPoint) & "','" & Val(Bill_TotalQty) & "','" & Val(BillCommssn) & _
                         "','" & Val(Blank_) & "','" & Val(RecvAmt_) & "','" & Val(ChangeAmt_) & "','" & Val(UserId) & "','" & _
-                        Trim(LoginUserNm) & "','" & Trim("v25.01.001") & "','" & Val(BillDiscPer) & "','" & Val(BillDiscAmt) & _
+                        Trim(LoginUserNm).Replace("'", "''") & "','" & Trim("v25.01.001") & "','" & Val(BillDiscPer) & "','" & Val(BillDiscAmt) & _
                         "','" & Trim(PayPrefix_) & "','" & Trim(FormNo) & "','" & Trim(InTransit_) & "','" & Trim(MAC_Address) & _
                         "',"
 
