@@ -34,6 +34,16 @@ Public Class PartyBillTests
         ProgramDomain.Pos.Run(AddressOf FindByName)
     End Sub
 
+    <Fact>
+    Public Sub A_party_bill_line_changed_by_F3_takes_the_quantity_typed()
+        ProgramDomain.Pos.Run(AddressOf EditLineQty)
+    End Sub
+
+    <Fact>
+    Public Sub A_party_bill_paid_by_cheque_keeps_its_number_and_date_and_an_overpayment_is_warned_of()
+        ProgramDomain.Pos.Run(AddressOf PayByCheque)
+    End Sub
+
     ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
     ' tax and stock, loaded into the program's master tables as it loads them at login.
     Friend Shared Sub Masters()
@@ -249,6 +259,63 @@ Public Class PartyBillTests
                 ProgramDomain.Settle()
                 Assert.Equal({"19P1", "1"}, ProgramDomain.Ui(Function() {bill.TxtProdCode.Text, bill.TxtQty.Text}))
                 ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' F3 on a line puts its quantity (2) into the box; the 3 typed over it replaces it, not adds to it.
+    Private Shared Sub EditLineQty()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                AddLine(bill, "19B1", 2)
+                ProgramDomain.Ui(Sub()
+                                     bill.GridData.Cell(1, 2).SetFocus()
+                                     Raise(bill.GridData, "OnKeyDown", New KeyEventArgs(Keys.F3))
+                                 End Sub)
+                Assert.Equal("2", ProgramDomain.Ui(Function() bill.TxtQty.Text))
+                ProgramDomain.Ui(Sub()
+                                     bill.TxtQty.Text = "3"
+                                     bill.BtnAdd.PerformClick()
+                                 End Sub)
+                Assert.Equal({"19P1", "3", ""}, ProgramDomain.Ui(Function() {bill.GridData.Cell(1, 1).Text, bill.GridData.Cell(1, 13).Text, bill.GridData.Cell(2, 1).Text}))
+                ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' A bank amount over the bill's 100 is warned of and cleared; the cheque's number (leading zeros)
+    ' and date (not today) are saved as typed.
+    Private Shared Sub PayByCheque()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                AddLine(bill, "19B1", 1)
+                ProgramDomain.Ui(Sub()
+                                     bill.CmbCourier.SelectedValue = 19
+                                     Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                     Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                 End Sub)
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     bill.ChkBxBank.Checked = True
+                                     bill.TxtBankAmt.Text = "150"
+                                 End Sub)
+                Assert.StartsWith("Warning :-", ProgramDomain.Messages.Skip(before).Single())
+                Assert.Equal({"0", "100"}, ProgramDomain.Ui(Function() {bill.TxtBankAmt.Text, bill.TxtCashAmt.Text}))
+                ProgramDomain.Ui(Sub()
+                                     bill.ChkBxBank.Checked = False
+                                     bill.ChkBxChq.Checked = True
+                                     bill.TxtChqNo.Text = "001234"
+                                     bill.DTPChq.Value = New Date(2026, 1, 15)
+                                     bill.TxtChqAmt.Text = "100"
+                                 End Sub)
+                SaveAndClose(bill)
+                Dim row = Db.Table("SELECT ChDDNo,ChDate FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
+                Assert.Equal("001234", CStr(row("ChDDNo")))
+                Assert.Equal(New Date(2026, 1, 15), CDate(row("ChDate")).Date)
             End Sub)
     End Sub
 
