@@ -181,7 +181,7 @@ Partial Public Class FrmEditableRepurchaseBill
                 i = i - 1
             End If
             If i >= OfferDs.Tables("Qty").Rows.Count Then
-                i = i - OfferDs.Tables("Qty").Rows.Count
+                i = i Mod OfferDs.Tables("Qty").Rows.Count
             End If
             TotParentProdQTY = OfferDs.Tables("Qty").Rows(i).Item("ParentProdQty")
             TotSubProdQty = OfferDs.Tables("Qty").Rows(i).Item("SubProdQty")
