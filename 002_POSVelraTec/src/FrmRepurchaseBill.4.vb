@@ -294,6 +294,7 @@ Partial Public Class FrmRepurchaseBill
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A nonzero value in column 32 ties the row to an offer, and Clear_OfferProduct
                 ' handles that group. Otherwise only the active row is deleted.
+                ActiveRw = GridData.ActiveCell.Row
                 If Trim(CStr(GridData.Cell(ActiveRw, 32).IntegerValue)) > 0 Then
                     Clear_OfferProduct(GridData.Cell(ActiveRw, 32).Text)
                 Else
