@@ -21,9 +21,9 @@ Partial Public Class FrmRepurchaseBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed. Empty or zero text becomes 0 and is
-        ' selected, so the next keystroke replaces it.
-        If TxtDiscPer.Text <> "." Then
+        ' Text holding a "." is left alone so a decimal can be typed. Empty or zero text becomes 0
+        ' and is selected, so the next keystroke replaces it.
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then
                 TxtDiscPer.Text = 0
                 sender.SelectAll()
