@@ -112,9 +112,7 @@ Partial Public Class FrmEditableRepurchaseBill
             If PayMode_Prefix <> "" Then PayMode_Prefix = PayMode_Prefix & ","
             PayMode_Str = PayMode_Str & "Cash"
             PayMode_Prefix = PayMode_Prefix & "C"
-            ' The leading space comes on top of the ", " separator. Bank 500 plus cash 200 gives
-            ' "<bank tag>:500,  Cash:200", and cash alone gives " Cash:200".
-            PaymentDetail_Str = PaymentDetail_Str & " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str = PaymentDetail_Str & "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 End Class
