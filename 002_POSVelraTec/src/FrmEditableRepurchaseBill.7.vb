@@ -135,10 +135,10 @@ Partial Public Class FrmEditableRepurchaseBill
         Else
             CashAmt = Val(TxtCashAmt.Text)
             ' The percentage is worked back from the amount over the cash amount, so 30 on 600
-            ' gives 5. In this handler net payable is cash amount minus discount.
+            ' gives 5.
             TxtCashDiscPer.Text = Math.Round(Val(sender.text) * 100 / Val(CashAmt), 2)
             TxtCashDiscPer.Text = Val(TxtCashDiscPer.Text)
-            TxtNetPayable.Text = Val(CashAmt) - Val(TxtCashDiscAmt.Text)
+            TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
         End If
         CashDis_Status = ""
     End Sub

@@ -80,7 +80,7 @@ Partial Public Class FrmEditableRepurchaseBill
                 ' The discount is rounded to whole units with Math.Round's default to-even rule.
                 ' Example: 1245 at 10% is 124.5, giving 124, so the net payable is 1121.
                 TxtCashDiscAmt.Text = Math.Round((Val(StkQty) * Val(sender.text)) / 100, 0)
-                TxtNetPayable.Text = Val(StkQty) - Val(TxtCashDiscAmt.Text)
+                TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
             End If
         End If
     End Sub

@@ -89,7 +89,7 @@ Partial Public Class FrmRepurchaseBill
                 ' Rounded to whole units with Math.Round's default to-even rule, e.g. cash 1255 at
                 ' 10% gives 125.5, rounded to 126, and net 1129.
                 TxtCashDiscAmt.Text = Math.Round((Val(CashAmt) * Val(sender.text)) / 100, 0)
-                TxtNetPayable.Text = Val(CashAmt) - Val(TxtCashDiscAmt.Text)
+                TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
             End If
         End If
     End Sub
