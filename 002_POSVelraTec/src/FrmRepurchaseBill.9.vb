@@ -163,10 +163,10 @@ Partial Public Class FrmRepurchaseBill
                     End If
                 End If
             Next
-            ' When billed quantity exceeds stock, the full stock is shown. Otherwise the remainder
-            ' is shown, e.g. stock 10, billed 4 gives 6.
+            ' When billed quantity exceeds stock, 0 is shown. Otherwise the remainder is shown,
+            ' e.g. stock 10, billed 4 gives 6.
             If Val(Grd_Prd_QTY) > Val(Org_Qty) Then
-                LblAvailQty.Text = Val(Org_Qty)
+                LblAvailQty.Text = 0
             Else
                 LblAvailQty.Text = Val(Org_Qty) - Val(Grd_Prd_QTY)
             End If
