@@ -220,4 +220,60 @@ Public Class RepurchaseBillTests
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
+
+    ' The cheque date the user picks is the one saved with the bill, and the editable bill keeps it.
+    <Fact>
+    Public Sub Distributor_bill_paid_by_cheque_saves_the_cheque_date()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf ChequeDate)
+    End Sub
+
+    Private Shared Sub ChequeDate()
+        ProgramDomain.Check(
+            Sub()
+                Dim f = OpenWithMember("FrmRepurchaseBill")
+                AddLines(f, "R17P1B1", "1")
+                ProgramDomain.Ui(Sub()
+                                     C(f, "ChkBxChq").Checked = True
+                                     C(f, "TxtChqNo").Text = "170517"
+                                     C(f, "DTPChq").Value = New Date(2026, 1, 5)
+                                     C(f, "TxtChqAmt").Text = "118"
+                                 End Sub)
+                Save(f, "No")
+                ProgramDomain.Ui(Sub() f.Close())
+                Dim saved = Db.Table("SELECT BillNo,UserSBillNo,ChDate FROM TrnBillData WHERE FCode='R17M1' ORDER BY BillId DESC").Rows(0)
+                Assert.Equal(New Date(2026, 1, 5), CDate(saved("ChDate")).Date)
+
+                Dim e = OpenFromMenu("FrmEditableRepurchaseBill")
+                ProgramDomain.Ui(Sub() Raise(e, "OnKeyDown", New KeyEventArgs(Keys.F2)))
+                ProgramDomain.Ui(Sub()
+                                     C(e, "TxtSearchBillNo").Text = CStr(saved("UserSBillNo"))
+                                     Raise(C(e, "TxtSearchBillNo"), "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 End Sub)
+                Assert.True(ProgramDomain.Ui(Function() CBool(C(e, "ChkBxChq").Checked)))
+                Save(e, "No")
+                Assert.Equal(New Date(2026, 1, 5), CDate(Db.Scalar("SELECT MAX(ChDate) FROM TrnEditBillData WHERE UserBillNo=@p0", CStr(saved("BillNo")))).Date)
+                ProgramDomain.Ui(Sub() e.Close())
+            End Sub)
+    End Sub
+
+    ' A second scan of a batch already billed is checked against the stock with the line's
+    ' quantity once: 50 and then 30 of the 100 in stock make one line of 80.
+    <Fact>
+    Public Sub Distributor_bill_takes_a_second_scan_of_a_batch_within_stock()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf SecondScan)
+    End Sub
+
+    Private Shared Sub SecondScan()
+        ProgramDomain.Check(
+            Sub()
+                Dim f = OpenWithMember("FrmRepurchaseBill")
+                Dim before = ProgramDomain.Messages.Count
+                AddLines(f, "R17P2B1", "50", "R17P2B1", "30")
+                Assert.Equal("", Messages(before))
+                Assert.Equal({"R17P2", "80"}, ProgramDomain.Ui(Function() {CStr(C(f, "GridData").Cell(1, 1).Text), CStr(C(f, "GridData").Cell(1, FrmRepurchaseBill.ClmNo_Qty).Text)}))
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
 End Class
