@@ -52,7 +52,7 @@ Partial Public Class FrmPI_Old
 
     Private Sub TxtCashDiscAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCashDiscAmt.TextChanged
         CashDis_Status = "Start..."
-        If Val(TxtCashDiscAmt.Text) = 0 Then
+        If Val(TxtCashDiscAmt.Text) = 0 And TxtCashDiscAmt.Text.IndexOf(".") = -1 Then
             TxtCashDiscAmt.Text = 0
             TxtCashDiscAmt.SelectAll()
         End If
@@ -63,7 +63,11 @@ Partial Public Class FrmPI_Old
             TxtCashDiscAmt.SelectAll()
             TxtCashDiscAmt.Focus()
         Else
-            Me.TxtCashDiscPer.Text = Round(Val(sender.text) * 100 / Val(TxtTotalAmount.Text), 2)
+            If Val(TxtTotalAmount.Text) <> 0 Then
+                Me.TxtCashDiscPer.Text = Round(Val(sender.text) * 100 / Val(TxtTotalAmount.Text), 2)
+            Else
+                Me.TxtCashDiscPer.Text = 0
+            End If
             Me.TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
         End If
         CashDis_Status = ""
