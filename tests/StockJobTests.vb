@@ -180,6 +180,13 @@ Public Class StockJobTests
                 Assert.Equal("Issue20 Oil", ProgramDomain.Ui(Function() f.TxtProdName.Text))
                 ProgramDomain.Ui(Sub() f.TxtQty.Text = "4")
                 ProgramDomain.Ui(Sub() f.BtnAdd.PerformClick())
+                ' A cash discount below one rupee, keyed in one character at a time as the box takes typed keys.
+                ProgramDomain.Ui(Sub()
+                                     For Each ch In "0.5"
+                                         f.TxtCashDiscAmt.SelectedText = ch
+                                     Next
+                                 End Sub)
+                Assert.Equal(0.5, Val(ProgramDomain.Ui(Function() f.TxtCashDiscAmt.Text)))
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 Assert.Contains("Purchase Invoice Generated Successfully.", ProgramDomain.Messages.Skip(before))
@@ -229,12 +236,14 @@ Public Class StockJobTests
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 ProgramDomain.Settle(2000)
                 Assert.Contains("Party Bill Generated Successfully.", ProgramDomain.Messages.Skip(before))
-                Dim bill = Db.Table("SELECT BillNo,FCode,ProductId,BatchNo,Qty,NetPayable FROM TrnBillData WHERE OrderNo='20ORD1'")
+                Dim bill = Db.Table("SELECT BillNo,FCode,ProductId,BatchNo,Qty,NetPayable,PSessId FROM TrnBillData WHERE OrderNo='20ORD1'")
                 Assert.Equal(1, bill.Rows.Count)
                 Assert.Equal("20P1", CStr(bill.Rows(0)("FCode")).Trim())
                 Assert.Equal("B20", CStr(bill.Rows(0)("BatchNo")).Trim())
                 Assert.Equal(3D, CDec(bill.Rows(0)("Qty")))
                 Assert.Equal(150D, CDec(bill.Rows(0)("NetPayable")))
+                ' The bill line keeps the session of the order it was billed from.
+                Assert.Equal(fs, CInt(bill.Rows(0)("PSessId")))
                 Dim order = Db.Table("SELECT BillNo,Status FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'")
                 Assert.Equal(CStr(bill.Rows(0)("BillNo")), CStr(order.Rows(0)("BillNo")))
                 Assert.Equal("C", CStr(order.Rows(0)("Status")).Trim())
