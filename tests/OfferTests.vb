@@ -107,6 +107,44 @@ Public Class OfferTests
     End Sub
 
     <Fact>
+    Public Sub A_challan_s_fixed_offer_adds_its_free_product_looked_up_by_batch()
+        ProgramDomain.Pos.Run(AddressOf FixedOfferByBatch)
+    End Sub
+
+    ''' <summary>Offer 2604: 26PRD3 bought 2 gives one 26FRE3 of batch F263, whose price lookup goes by its batch (ProductOfferId 2).</summary>
+    Private Shared Sub FixedOfferByBatch()
+        ProgramDomain.Check(
+            Sub()
+                SetUp()
+                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('26PRD3','26FRE3'); DELETE FROM M_BarcodeMaster WHERE ProdId IN ('26PRD3','26FRE3'); DELETE FROM Im_CurrentStock WHERE ProdId='26PRD3'; DELETE FROM M_NewOfferMaster WHERE UId=2604; DELETE FROM ChildProductRegistration WHERE UId=2604")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('26PRD3','Issue26 Oil',90,80,0,'N','N','P','Y'),('26FRE3','Issue26 Brush',12,10,0,'N','N','P','Y')")
+                Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('26PRD3','B263','26BC3',90,80,'Y'),('26FRE3','F263','26BCB',12,10,'Y')")
+                Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','26OPEN',GETDATE(),'WR','26PRD3','B263','26BC3',10,'I','OP','Y','P')")
+                Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(2604,2,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'26PRD3','B263',2,'S',1)")
+                Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ProductOfferId,ActiveStatus,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubBarcode,SubProdQty,TotalQty,TotalSubQty,Company,DP,BvApplied,TaxApplied,IsCardIssue,IsFlexible,IsSallable,IsDiscount,DiscPer,ProdType,Scheme) " &
+                        "VALUES(2604,2,2,'Y','26PRD3','B263',2,'S',1,'26FRE3','F263','26BCB',1,1,1,'F',0,'N','N','N','N','Y','N',0,'P','Free Brush')")
+                Dim f = CType(OpenFromMenu("FrmChallan"), FrmChallan)
+                Try
+                    ProgramDomain.Ui(Sub()
+                                         f.CmbChallanFor.SelectedValue = "P"
+                                         Raise(f.CmbChallanFor, "OnLostFocus", EventArgs.Empty)
+                                         f.CmbGroup.SelectedValue = 3
+                                         Raise(f.CmbGroup, "OnLostFocus", EventArgs.Empty)
+                                         f.cmbParty.SelectedValue = "26P1"
+                                         Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
+                                     End Sub)
+                    ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 1, "26BC3"))
+                    ProgramDomain.Ui(Sub() TypeCell(f.GridData, 1, 7, "2"))
+                    Assert.Equal({"26FRE3|C|2604"}, ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).
+                                     Where(Function(r) f.GridData.Cell(r, 2).Text = "26FRE3").
+                                     Select(Function(r) String.Join("|", {2, 12, 13}.Select(Function(c) f.GridData.Cell(r, c).Text))).ToArray()))
+                Finally
+                    ProgramDomain.Ui(Sub() f.Close())
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub A_discount_bill_s_flexible_offer_pick_comes_back_as_a_free_line_and_is_saved()
         ProgramDomain.Pos.Run(AddressOf DiscountBillPick)
     End Sub
