@@ -19,6 +19,22 @@ Public Class StartTests
                 Dim bill = OpenFromMenu("FrmCustomerBill")
                 Assert.Same(main, ProgramDomain.Ui(Function() bill.MdiParent))
                 ProgramDomain.Ui(Sub() bill.Dispose())
+
+                ' A branch's party row as the party master saves it, AllowBillType blank: the masters
+                ' load at its login too, with the PV bill only (else the error is answered No).
+                Dim loaded As Boolean, kinds As String
+                Try
+                    Grp_Allow_BillType = ""
+                    ProgramDomain.Answers.Enqueue("OK") : ProgramDomain.Answers.Enqueue("No")
+                    loaded = ProgramDomain.Ui(Function() Load_MasterTables())
+                    kinds = String.Join(",", Combo_DS.Tables(Tbl_BillType).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ValFld"))))
+                Finally
+                    ProgramDomain.Answers.Clear()
+                    Grp_Allow_BillType = "A"
+                    ProgramDomain.Ui(Sub() Load_MasterTables())
+                End Try
+                Assert.True(loaded, String.Join("|", ProgramDomain.Messages))
+                Assert.Equal("P", kinds)
             End Sub)
     End Sub
 
