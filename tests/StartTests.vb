@@ -62,4 +62,30 @@ Public Class StartTests
                 If ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmMDINew)().Any(Function(f) f.Visible)) Then ProgramDomain.Ui(Sub() login.Dispose())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub A_user_logging_in_after_a_wrong_admin_password_gets_no_admin_rights()
+        ProgramDomain.Pos.Run(AddressOf NoAdminAfterWrongPassword)
+    End Sub
+
+    Private Shared Sub NoAdminAfterWrongPassword()
+        ProgramDomain.Check(
+            Sub()
+                Mdi()
+                Db.Exec("INSERT INTO Inv_M_UserMaster(UserId,UserName,Passw,GroupID,BranchCode,IsAdmin,ActiveStatus) VALUES(52,'clerk52','clerk52',0,'WR','N','Y')")
+                Dim login = ProgramDomain.Ui(Function()
+                                                 Dim f As New FrmLoginWindow
+                                                 f.Show()
+                                                 Return f
+                                             End Function)
+                TypeLogin(login, "admin", "not-the-password")
+                TypeLogin(login, "clerk52", "clerk52")
+                Dim clerkIsAdmin = It_HasAdminRights
+                ' Back to the head-office user for the other tests.
+                ProgramDomain.Ui(Sub() login.Show())
+                TypeLogin(login, "admin", "admin123")
+                ProgramDomain.Ui(Sub() login.Dispose())
+                Assert.False(clerkIsAdmin)
+            End Sub)
+    End Sub
 End Class
