@@ -100,6 +100,19 @@ Public Class WalletTests
                 ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
                 Assert.Equal(0, count())
 
+                ' An amount within this wallet, then a wallet with less in it chosen: refused at save.
+                Dim lower = ProgramDomain.Ui(Function() Get_PartyWalletBalance("WR", "N"))
+                ProgramDomain.Ui(Sub()
+                                     f.TxtAmount.Focus()
+                                     f.TxtAmount.Text = CStr(lower + 1)
+                                     f.TxtNarration.Focus()
+                                     f.CmbWalletType.SelectedValue = "N"
+                                     f.BtnSave.PerformClick()
+                                     f.CmbWalletType.SelectedValue = "E"
+                                     f.CmbWalletType.Focus()
+                                 End Sub)
+                Assert.Equal(0, count())
+
                 ProgramDomain.Ui(Sub()
                                      f.TxtAmount.Text = "200"
                                      f.TxtNarration.Focus()
