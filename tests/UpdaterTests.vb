@@ -46,6 +46,34 @@ Public Class UpdaterTests
         Assert.Equal(before, Directory.GetFiles(app))
     End Sub
 
+    <Fact>
+    Public Sub A_failing_update_is_given_up_with_Cancel()
+        StartServer("UpdateFolder=" & Path.Combine(work, "missing"))
+        Dim updater As New ProgramDomain(Path.Combine(app, "POS_VelraTec_AutoDownload.exe"), False)
+        updater.Run(AddressOf CancelledAndClosed)
+        Assert.True(updater.WaitForExit(30), "the updater did not end")
+    End Sub
+
+    ' The error is answered with Cancel, then the user closes the window as when refused.
+    Private Shared Sub CancelledAndClosed()
+        ProgramDomain.Answers.Enqueue("Cancel")
+        For i = 1 To 600
+            ProgramDomain.AnswerMessageBoxes()
+            If ProgramDomain.Messages.Count > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        WaitForMessage(ProgramDomain.Messages.FirstOrDefault())
+        Dim frm = Application.OpenForms(0)
+        Dim shown = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For i = 1 To 100
+            If CBool(shown.GetValue(frm)) Then
+                frm.BeginInvoke(New Action(AddressOf frm.Close))
+                Exit For
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
     ' In the updater's domain: answers its message boxes until it has shown text (at most 60 s), which
     ' must be its only message; answering no more, a failing updater cannot loop on.
     Private Shared Sub WaitForMessage(text As String)
