@@ -24,6 +24,12 @@ Public Class BarcodeMasterTests
                                      For c = 1 To vals.Length
                                          f.GridData.Cell(1, c).Text = vals(c - 1)
                                      Next
+                                     ' A second product with its BV, CV and PV cells left blank.
+                                     f.GridData.Rows = 3
+                                     vals = {"H27P2", "H27 Blank Soap", "90", "60", "75", "", "", "", "H27Co", "H27B2", "31-Dec-2027", "01-Jan-2026", "1", "", "R1", "1"}
+                                     For c = 1 To vals.Length
+                                         f.GridData.Cell(2, c).Text = vals(c - 1)
+                                     Next
                                      f.BtnSave.PerformClick()
                                  End Sub)
                 Assert.Contains(ProgramDomain.Messages.Skip(before), Function(m) m.Contains("All Product(s) Uploaded"))
@@ -31,6 +37,7 @@ Public Class BarcodeMasterTests
                 Assert.Equal(1, p.Rows.Count)
                 Assert.Equal("H27 Upload Soap", CStr(p.Rows(0)("ProductName")).Trim())
                 Assert.Equal(120D, CDec(p.Rows(0)("MRP")))
+                Assert.Equal(90D, CDec(Db.Scalar("SELECT MRP FROM M_ProductMaster WHERE ProdId=@p0", "H27P2")))
                 Dim b = Db.Table("SELECT BatchNo, PRate, MRP FROM M_BarcodeMaster WHERE ProdId=@p0", "H27P1")
                 Assert.Equal(1, b.Rows.Count)
                 Assert.Equal("H27B1", CStr(b.Rows(0)("BatchNo")).Trim())
