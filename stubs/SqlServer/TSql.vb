@@ -240,6 +240,9 @@ Namespace SqlServerStandIn
                 If (x.IsW("dbo") OrElse (x.Kind = TK.Quoted AndAlso x.Text.ToLowerInvariant() = "dbo")) AndAlso i + 1 < src.Count AndAlso src(i + 1).IsOp(".") Then
                     i += 1 : Continue For
                 End If
+                If x.IsW("WITH") AndAlso i + 2 < src.Count AndAlso src(i + 1).IsOp("(") AndAlso src(i + 2).IsW("NOLOCK", "UPDLOCK", "HOLDLOCK", "ROWLOCK", "TABLOCK", "TABLOCKX", "XLOCK", "READPAST") Then
+                    i = CloseParen(src, i + 1) : Continue For ' a table hint (WITH (UPDLOCK, HOLDLOCK)...) has no PostgreSQL form: dropped
+                End If
                 If x.Kind = TK.Quoted Then
                     If IsPlainName(x.Text) AndAlso Not PgReserved.Contains(x.Text) Then
                         t.Add(New Tok(TK.Word, x.Text.ToLowerInvariant()))
