@@ -291,9 +291,9 @@ Partial Public Class FrmDiscountBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed. A zero is shown as 0 and selected so
+        ' Text holding a "." is left alone so a decimal can be typed. A zero is shown as 0 and selected so
         ' the next key replaces it.
-        If Not TxtDiscPer.Text = "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then TxtDiscPer.Text = 0 : sender.SelectAll()
         End If
         ' Exactly 100 is accepted; only values above 100 are refused.

@@ -150,9 +150,9 @@ Partial Public Class FrmEditablePartyBill
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.LostFocus, TxtDiscPer.TextChanged
         Dim MsgResp As Boolean
 
-        ' A lone "." is left alone so a decimal can be typed. Anything else that evaluates to zero
+        ' Text holding a "." is left alone so a decimal can be typed. Anything else that evaluates to zero
         ' is reset to "0".
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             MsgResp = Val(TxtDiscPer.Text) = 0
             If MsgResp = True Then
                 TxtDiscPer.Text = 0 : sender.SelectAll()

@@ -85,9 +85,9 @@ Partial Public Class FrmPartyBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed. A zero value is selected so the next
+        ' Text holding a "." is left alone so a decimal can be typed. A zero value is selected so the next
         ' keystroke replaces it.
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then
                 TxtDiscPer.Text = 0
                 sender.SelectAll()
