@@ -235,9 +235,7 @@ Partial Public Class FrmCustomerBill
             If PayMode_Prefix <> "" Then PayMode_Prefix = PayMode_Prefix + ","
             PayMode_Str = PayMode_Str + "Cash"
             PayMode_Prefix = PayMode_Prefix + "C"
-            ' The leading space here doubles the space after the separator. For example, card 600
-            ' plus cash 250 gives "<card tag>:600,  Cash:250".
-            PaymentDetail_Str = PaymentDetail_Str + " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str = PaymentDetail_Str + "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 End Class

@@ -186,9 +186,7 @@ Partial Public Class FrmDiscountBill
             If PayMode_Str <> "" Then PayMode_Str = PayMode_Str & ","
             If PayMode_Prefix <> "" Then PayMode_Prefix = PayMode_Prefix & ","
             PayMode_Str = PayMode_Str & "Cash" : PayMode_Prefix = PayMode_Prefix & "C"
-            ' The leading space means card 600 plus cash 250 gives "tag:600,  Cash:250" with two
-            ' spaces. Cash alone starts with a space.
-            PaymentDetail_Str = PaymentDetail_Str & " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str = PaymentDetail_Str & "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 

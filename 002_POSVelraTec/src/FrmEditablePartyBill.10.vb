@@ -244,7 +244,7 @@ Partial Public Class FrmEditablePartyBill
             If PayMode_Prefix <> "" Then PayMode_Prefix = PayMode_Prefix & ","
             PayMode_Str = PayMode_Str & "Cash"
             PayMode_Prefix = PayMode_Prefix & "C"
-            PaymentDetail_Str = PaymentDetail_Str & " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str = PaymentDetail_Str & "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 End Class

@@ -79,7 +79,7 @@ Partial Public Class FrmPartyBill
             PayMode_Prefix = PayMode_Prefix & "C"
             ' With bank at 500 and cash at 200, the prefix list becomes the bank AccessibleName
             ' followed by ",C".
-            PaymentDetail_Str = PaymentDetail_Str & " Cash:" & Val(TxtCashAmt.Text)
+            PaymentDetail_Str = PaymentDetail_Str & "Cash:" & Val(TxtCashAmt.Text)
         End If
     End Function
 End Class
