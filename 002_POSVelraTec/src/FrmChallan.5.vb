@@ -119,10 +119,10 @@ Partial Public Class FrmChallan
                 End If
             End If
 
-            ' Wraps the index back into range once. With 2 rows, 1 earlier match gives index 1,
-            ' and 2 earlier matches give 2 - 2 = 0.
+            ' Wraps the index into range. With 2 rows, 1 earlier match gives index 1,
+            ' and 2 earlier matches give 2 Mod 2 = 0.
             If CntChildRecord >= Dsr.Tables("ChildProductRegistration").Rows.Count Then
-                CntChildRecord = CntChildRecord - Dsr.Tables("ChildProductRegistration").Rows.Count
+                CntChildRecord = CntChildRecord Mod Dsr.Tables("ChildProductRegistration").Rows.Count
             End If
             StMngStock = Dsr.Tables("ChildProductRegistration").Rows(CntChildRecord).Item("MngStock")
             IsSallable = Dsr.Tables("ChildProductRegistration").Rows(CntChildRecord).Item("IsSallable")
@@ -343,7 +343,7 @@ Partial Public Class FrmChallan
                 j = j - 1
             End If
             If j >= dtrsa.Tables("Qty").Rows.Count Then
-                j = j - dtrsa.Tables("Qty").Rows.Count
+                j = j Mod dtrsa.Tables("Qty").Rows.Count
             End If
             BatchQty = dtrsa.Tables("Qty").Rows(j).Item("ParentProdQty")
             ChildQty = dtrsa.Tables("Qty").Rows(j).Item("SubProdQty")
