@@ -141,9 +141,9 @@ Partial Public Class FrmDiscountBill
                 End If
             Next
             ' The label shows the stock left after what is billed. If the bill already exceeds
-            ' stock, it shows the full stock so it never goes negative.
+            ' stock, it shows 0 so it never goes negative.
             If Val(TQty_) > Val(CurrStock_) Then
-                LblAvailQty.Text = Val(CurrStock_)
+                LblAvailQty.Text = 0
             Else : LblAvailQty.Text = Val(CurrStock_) - Val(TQty_)
             End If
             ' Tests the bill total instead of the single line. For example, 4 already billed plus
