@@ -69,7 +69,7 @@ Partial Public Class FrmDiscountBill
         If Val(sender.text) > 100 Then
             MsgBox(sender.mytext & " Can't be Greater than and Equal to 100(%).", MsgBoxStyle.Critical, "Incorrect!!!")
             ' Writing 0 fires this handler again, which recomputes the discount as 0 and net
-            ' payable as the full cash amount.
+            ' payable as the full total.
             sender.text = 0 : sender.text = 0
             sender.SelectAll() : sender.focus()
         Else
@@ -77,7 +77,7 @@ Partial Public Class FrmDiscountBill
             ' Example: 1250 at 7.5% gives 93.75, rounded to 94, so net payable is 1156. Math.Round
             ' sends midpoints to even, so 50 at 5% gives 2.5, which rounds to 2.
             TxtCashDiscAmt.Text = Math.Round(Val(SaleAmt_) * Val(sender.text) / 100, 0)
-            TxtNetPayable.Text = Val(SaleAmt_) - Val(TxtCashDiscAmt.Text)
+            TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
         End If
 
     End Sub

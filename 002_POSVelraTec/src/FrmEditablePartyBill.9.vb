@@ -91,7 +91,7 @@ Partial Public Class FrmEditablePartyBill
                 ' falls back to the total and the percentage is forced to 0. The re-entered call
                 ' ends because writing the same 0 raises no further change.
                 If Val(ft) > 0 Then
-                    TxtNetPayable.Text = Val(ft) - Val(TxtCashDiscAmt.Text)
+                    TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
                 Else
                     TxtNetPayable.Text = Val(TxtTotalAmount.Text)
                     sender.Text = 0

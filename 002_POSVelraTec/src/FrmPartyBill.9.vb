@@ -92,7 +92,7 @@ Partial Public Class FrmPartyBill
                 ' With no cash amount, net payable falls back to the full bill total and the
                 ' percentage is forced back to 0. Writing 0 to the box runs this handler again.
                 If Val(CashAmt) > 0 Then
-                    TxtNetPayable.Text = Val(CashAmt) - Val(TxtCashDiscAmt.Text)
+                    TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
                 Else
                     TxtNetPayable.Text = Val(TxtTotalAmount.Text)
                     sender.text = 0
