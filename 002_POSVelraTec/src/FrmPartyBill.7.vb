@@ -115,7 +115,7 @@ Partial Public Class FrmPartyBill
 
         ' The discount may not exceed the cash part, so on failure both the amount and the percent
         ' are reset and focus returns.
-        If Val(TxtCashDiscAmt.Text) > Val(TxtCashAmt.Text) Then
+        If Val(TxtCashDiscAmt.Text) > Math.Max(Val(TxtCashAmt.Text), 0) Then
             MsgBox("Cash Discount Can't be Greater than Cash Amount.", MsgBoxStyle.Critical, "Incorrect!!!")
             sender.text = 0
             TxtCashDiscPer.Text = 0
