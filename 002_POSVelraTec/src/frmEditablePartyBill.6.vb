@@ -267,9 +267,9 @@ Partial Public Class FrmEditablePartyBill
                                 Commssn_Amt_ = DP_
                                 If Val(Prod_Comsn_Perc_) > 0 Then
                                     ' For example, DP 450 at 20 percent gives a commission amount
-                                    ' of 90.00.
-                                    Commssn_Amt_ = Math.Round((Val(DP_) * Val(Prod_Comsn_Perc_)) / 100, 2)
-                                    TxtCommssnAmt.Text = Math.Round(Val(Commssn_Amt_), 2)
+                                    ' of 90.00 and a rate of 360, as Calculate_AmountQtyWise takes it.
+                                    TxtCommssnAmt.Text = Math.Round((Val(DP_) * Val(Prod_Comsn_Perc_)) / 100, 2)
+                                    Commssn_Amt_ = Val(DP_) - Val(TxtCommssnAmt.Text)
                                     TxtCommssn.Text = Val(Prod_Comsn_Perc_)
                                 Else
                                     TxtCommssn.Text = 0
@@ -277,8 +277,8 @@ Partial Public Class FrmEditablePartyBill
 
                                 ' Backs tax out of a tax-inclusive amount. For example, 118 at 9 +
                                 ' 9 percent gives 118 * 100 / 118 = 100. When the product
-                                ' commission percentage is above zero, this runs on the commission
-                                ' amount rather than on DP.
+                                ' commission percentage is above zero, this runs on DP less the
+                                ' commission amount.
                                 DP_Excld_TAX_ = (Val(Commssn_Amt_) * 100) / (100 + (Val(TaxPer_) + Val(CSTTaxPer_)))
                                 If Val(DP_Excld_TAX_) > 0 Then
                                     Dim Cmssn_DiscForm_ As String = ""
