@@ -158,7 +158,7 @@ Partial Public Class FrmCustomerBill
                     StUUsed = StUUsed & "SELECT " & Val(FSessId) & "," & Val(SessId) & "," & TInvoiceNo & "," & Trim(CheckUserBillNo_Str) & "," & _
                                Trim(CheckBillNo_Str) & ",'" & Trim(RefNo) & "','" & Format(DTPDate.Value, "dd-MMM-yyyy") & "','" & _
                                Trim(CTypeStr) & "','" & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(CTypeStr) & "','" & Trim(BillBy) & "','" & _
-                               Trim(CusNM) & "','" & Val(LoginGrp) & "','" & Val(FChq_DD_No_) & "','" & Format(CDate(FChq_DD_Date_), "dd-MMM-yyyy") & "','" & _
+                               Trim(CusNM) & "','" & Val(LoginGrp) & "','" & If(FChq_DD_No_ = "", "0", Trim(FChq_DD_No_).Replace("'", "''")) & "','" & Format(CDate(FChq_DD_Date_), "dd-MMM-yyyy") & "','" & _
                                Val(FChq_DD_Amt_) & "','" & Trim(FChq_DD_Bank_) & "','" & Trim(FChq_DD_Bank_name_) & "','" & Val(CustFormNo) & "',"
 
                     StUUsed = StUUsed & "'" & Val(TotTaxPer) & "','" & Val(BlankVal) & "','" & Val(DSchPer) & "','" & Val(BlankVal) & "','" & _

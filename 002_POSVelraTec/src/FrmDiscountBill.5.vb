@@ -288,7 +288,7 @@ Partial Public Class FrmDiscountBill
                     Trim(VFCode) & "','" &
                     Trim(VFName) & "','" &
                     Val(VGroupUser_Group_Id) & "','" &
-                    Val(VChqNo) & "','" &
+                    If(VChqNo = "", "0", Trim(VChqNo).Replace("'", "''")) & "','" &
                     If(VChqDate = VDate, Format(Get_ServerDate(), "dd-MMM-yyyy"), Format(CDate(VChqDate), "dd-MMM-yyyy")) & "','" &
                     Val(VChqAmt) & "','" &
                     Trim(VChqBankCode) & "','" &
