@@ -330,7 +330,7 @@ Partial Public Class FrmCustomerBill
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves to the main window grid's showing column, and only when that grid
             ' has rows.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 Call FrmMDINew.GridData.Focus()
                 Call FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else

@@ -81,7 +81,7 @@ Partial Public Class FrmEditablePartyBill
 
         MsgResp = e.KeyCode = Keys.Down
         If MsgResp = True Then
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else

@@ -5,7 +5,7 @@ Partial Public Class FrmEditableRepurchaseBill
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the lookup grid only when it has rows; otherwise focus stays
             ' here.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else

@@ -207,7 +207,7 @@ Public Class FrmManualWalletDeduction
   Private Sub TxtPartyName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
     If e.KeyCode = Keys.Down Then
       ' Down arrow moves into the shared search grid only when it has rows, starting at row 1.
-      If FrmMDINew.GridData.Rows > 0 Then
+      If FrmMDINew.GridData.Rows > 1 Then
         FrmMDINew.GridData.Focus()
         FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
       Else

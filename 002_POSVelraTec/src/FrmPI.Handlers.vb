@@ -105,7 +105,7 @@ Partial Public Class FrmPI
     Private Sub TxtSupplierName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSupplierName.KeyDown, TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down moves into the MDI's search grid only when it has rows.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else

@@ -60,7 +60,7 @@ Partial Public Class FrmPurchaseOrderRecv
     Private Sub TxtPartyName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If (e.KeyCode = Keys.Down) Then
             ' The Down key moves into the lookup grid on the MDI form only when it has rows.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else

@@ -5,7 +5,7 @@ Partial Public Class FrmRepurchaseBill
     Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         ' The Down arrow moves into the first row of the main grid only when it has rows.
         If e.KeyCode = Keys.Down Then
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else
