@@ -181,7 +181,7 @@ CheckData:
         If TxtNetPayable.Text = "" Then TxtNetPayable.Text = 0
         If CDbl(TxtTotalAmount.Text) <= CDbl(TxtWAvailBal.Text) Then
             TxtWalletAmt.Text = Val(TxtTotalAmount.Text)
-        Else : TxtWalletAmt.Text = TxtTotalAmount.Text - CDbl(TxtWAvailBal.Text)
+        Else : TxtWalletAmt.Text = Val(TxtWAvailBal.Text)
         End If
 
         If CDbl(TxtWRemBal.Text) < 0 Then TxtWRemBal.Text = 0
