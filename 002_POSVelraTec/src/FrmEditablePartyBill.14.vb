@@ -111,10 +111,13 @@ Partial Public Class FrmEditablePartyBill
             If 1 = 1 Then BatchString = Trim(GridData.Cell(RowsCount, 6).Text)
             GridData.Cell(RowsCount, ClmNo_HSNCode).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("HSNCode")
             GridData.Cell(RowsCount, ClmNo_UOM).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("UOM")
-            GetSubProductDetail(RowsCount, Trim(GridData.Cell(RowsCount, 1).Text), Trim(BatchString))
-            ' One child line without stock removes the whole offer, including the lines loaded
-            ' before it. The UID comes from column 31 of the current row, then the totals are
-            ' recalculated.
+            If Not GetSubProductDetail(RowsCount, Trim(GridData.Cell(RowsCount, 1).Text), Trim(BatchString)) Then
+                GridData.Cell(RowsCount, 31).Text = Offer_UID_
+                IsChildStockAvailable = False
+            End If
+            ' One child line without stock, or whose detail lookup fails, removes the whole offer,
+            ' including the lines loaded before it. The UID comes from column 31 of the current row,
+            ' then the totals are recalculated.
             If IsChildStockAvailable = False Then
                 Clear_OfferProduct(GridData.Cell(RowsCount, 31).Text)
                 Display_InvoiceAmount()

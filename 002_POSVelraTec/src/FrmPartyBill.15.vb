@@ -132,7 +132,10 @@ Partial Public Class FrmPartyBill
             GridData.Cell(k, ClmNo_HSNCode).Text = Ds1.Tables("OfferDetail").Rows(I).Item("HSNCode")
             GridData.Cell(k, ClmNo_UOM).Text = Ds1.Tables("OfferDetail").Rows(I).Item("UOM")
 
-            GetSubProductDetail(k, Trim(GridData.Cell(k, FlexGridClmNo.SubProdId).Text), Trim(SBatchNo))
+            If Not GetSubProductDetail(k, Trim(GridData.Cell(k, FlexGridClmNo.SubProdId).Text), Trim(SBatchNo)) Then
+                GridData.Cell(k, FlexGridClmNo.OfferUId).Text = Offer_UID_
+                IsChildStockAvailable = False
+            End If
 
             If IsChildStockAvailable = False Then
                 'Remove All Records Of That Product
