@@ -95,8 +95,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
             File.WriteAllText(fileName, ToText())
         End Sub
 
-        ' Prints pages startPageN to endPageN of the plain text on the default printer; with no
-        ' printer installed PrintDocument raises InvalidPrinterException.
+        ' Prints pages startPageN to endPageN (0 and 0: every page) of the plain text on the
+        ' default printer; with no printer installed PrintDocument raises InvalidPrinterException.
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
             Dim Lines() As String = Split(ToText(), vbCrLf)
             Dim Line As Integer = 0, Page As Integer = 0
@@ -114,7 +114,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
                                                       Line += 1
                                                   End While
                                               Loop While Page < startPageN AndAlso Line < Lines.Length
-                                              e.HasMorePages = Line < Lines.Length AndAlso Page < endPageN
+                                              e.HasMorePages = Line < Lines.Length AndAlso (endPageN = 0 OrElse Page < endPageN)
                                           End Sub
                 Doc.Print()
             End Using
