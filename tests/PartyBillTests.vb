@@ -417,6 +417,11 @@ Public Class PartyBillTests
                     ' Ticked, the voucher's amount can be typed in.
                     Assert.True(ProgramDomain.Ui(Function() bill.TxtVoucherAmt.Enabled))
                     Assert.Equal({"Member Nineteen", "200", "50", "150"}, ProgramDomain.Ui(Function() {bill.TxtPartyName.Text, bill.TxtNetPayable.Text, bill.TxtVoucherAmt.Text, bill.TxtCashAmt.Text}))
+                    ' A 10% cash discount on the cash part 150 is 15, taken off the whole 200 as the voucher's 50 is still owed.
+                    ProgramDomain.Ui(Sub() bill.TxtCashDiscPer.Text = "10")
+                    Assert.Equal({"15", "185"}, ProgramDomain.Ui(Function() {bill.TxtCashDiscAmt.Text, bill.TxtNetPayable.Text}))
+                    ProgramDomain.Ui(Sub() bill.TxtCashDiscPer.Text = "0")
+                    Assert.Equal("200", ProgramDomain.Ui(Function() bill.TxtNetPayable.Text))
                     ProgramDomain.Ui(Sub() bill.TxtRecvAmt.Text = "200")
                     Dim shown = Viewers()
                     Dim before = ProgramDomain.Messages.Count
