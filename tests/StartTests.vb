@@ -19,6 +19,22 @@ Public Class StartTests
                 Dim bill = OpenFromMenu("FrmCustomerBill")
                 Assert.Same(main, ProgramDomain.Ui(Function() bill.MdiParent))
                 ProgramDomain.Ui(Sub() bill.Dispose())
+
+                ' A branch's party row as the party master saves it, AllowBillType blank: the masters
+                ' load at its login too, with the PV bill only (else the error is answered No).
+                Dim loaded As Boolean, kinds As String
+                Try
+                    Grp_Allow_BillType = ""
+                    ProgramDomain.Answers.Enqueue("OK") : ProgramDomain.Answers.Enqueue("No")
+                    loaded = ProgramDomain.Ui(Function() Load_MasterTables())
+                    kinds = String.Join(",", Combo_DS.Tables(Tbl_BillType).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ValFld"))))
+                Finally
+                    ProgramDomain.Answers.Clear()
+                    Grp_Allow_BillType = "A"
+                    ProgramDomain.Ui(Sub() Load_MasterTables())
+                End Try
+                Assert.True(loaded, String.Join("|", ProgramDomain.Messages))
+                Assert.Equal("P", kinds)
             End Sub)
     End Sub
 
@@ -44,6 +60,32 @@ Public Class StartTests
                 Assert.Equal("Invalid Password.", ProgramDomain.Messages.Skip(before).Last())
                 Assert.True(ProgramDomain.Ui(Function() login.Visible))
                 If ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmMDINew)().Any(Function(f) f.Visible)) Then ProgramDomain.Ui(Sub() login.Dispose())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_user_logging_in_after_a_wrong_admin_password_gets_no_admin_rights()
+        ProgramDomain.Pos.Run(AddressOf NoAdminAfterWrongPassword)
+    End Sub
+
+    Private Shared Sub NoAdminAfterWrongPassword()
+        ProgramDomain.Check(
+            Sub()
+                Mdi()
+                Db.Exec("INSERT INTO Inv_M_UserMaster(UserId,UserName,Passw,GroupID,BranchCode,IsAdmin,ActiveStatus) VALUES(52,'clerk52','clerk52',0,'WR','N','Y')")
+                Dim login = ProgramDomain.Ui(Function()
+                                                 Dim f As New FrmLoginWindow
+                                                 f.Show()
+                                                 Return f
+                                             End Function)
+                TypeLogin(login, "admin", "not-the-password")
+                TypeLogin(login, "clerk52", "clerk52")
+                Dim clerkIsAdmin = It_HasAdminRights
+                ' Back to the head-office user for the other tests.
+                ProgramDomain.Ui(Sub() login.Show())
+                TypeLogin(login, "admin", "admin123")
+                ProgramDomain.Ui(Sub() login.Dispose())
+                Assert.False(clerkIsAdmin)
             End Sub)
     End Sub
 End Class

@@ -288,8 +288,8 @@ Partial Public Class FrmDiscountBill
                     Trim(VFCode) & "','" &
                     Trim(VFName) & "','" &
                     Val(VGroupUser_Group_Id) & "','" &
-                    Val(VChqNo) & "','" &
-                    Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" &
+                    If(VChqNo = "", "0", Trim(VChqNo).Replace("'", "''")) & "','" &
+                    If(VChqDate = VDate, Format(Get_ServerDate(), "dd-MMM-yyyy"), Format(CDate(VChqDate), "dd-MMM-yyyy")) & "','" &
                     Val(VChqAmt) & "','" &
                     Trim(VChqBankCode) & "','" &
                     Trim(VChqBankName) & "','" &

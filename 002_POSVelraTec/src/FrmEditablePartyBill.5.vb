@@ -81,7 +81,7 @@ Partial Public Class FrmEditablePartyBill
 
         MsgResp = e.KeyCode = Keys.Down
         If MsgResp = True Then
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else
@@ -150,9 +150,9 @@ Partial Public Class FrmEditablePartyBill
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.LostFocus, TxtDiscPer.TextChanged
         Dim MsgResp As Boolean
 
-        ' A lone "." is left alone so a decimal can be typed. Anything else that evaluates to zero
+        ' Text holding a "." is left alone so a decimal can be typed. Anything else that evaluates to zero
         ' is reset to "0".
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             MsgResp = Val(TxtDiscPer.Text) = 0
             If MsgResp = True Then
                 TxtDiscPer.Text = 0 : sender.SelectAll()
@@ -179,7 +179,9 @@ Partial Public Class FrmEditablePartyBill
         Else
             ' The percentage is derived back from the amount to 3 decimals, e.g. 18 off 250 gives
             ' 7.2.
+            Dim DiscAmt As String = sender.Text
             TxtDiscPer.Text = Math.Round((Val(sender.Text) * 100) / Val(TxtAmt.Text), 3)
+            TxtDiscAmt.Text = DiscAmt
             TxtDiscLessAmt.Text = Val(TxtAmt.Text) - Val(TxtDiscAmt.Text)
             Call Calculate_ProdWiseTaxAmt()
         End If
@@ -208,7 +210,7 @@ Partial Public Class FrmEditablePartyBill
 
         TxtCGSTAmt.Text = 0 : TxtIGSTAmt.Text = 0 : TxtTtlTaxAmt.Text = 0
         TxtCommssnAmt.Text = 0 : TxtDiscAmt.Text = 0 : TxtTaxAmt.Text = 0
-        TxtQty.Text = Val(Qty_)
+        If Val(TxtQty.Text) <> Val(Qty_) Then TxtQty.Text = Val(Qty_)
         DP = Val(DP_)
         If 1 And Val(CmmssnPer_) > 0 Then
             ' The commission is worked out per unit at 2 decimals, e.g. DP 118 at 10% gives 11.8

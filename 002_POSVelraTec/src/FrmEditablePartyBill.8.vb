@@ -52,13 +52,13 @@ Partial Public Class FrmEditablePartyBill
 
         If ChkBxChq.Checked Then
             ChqNo = Trim(TxtChqNo.Text)
-            ChqDate = Me.DTPChq.Value
+            ChqDate = Format(Me.DTPChq.Value, "dd-MMM-yyyy")
             ChqAmount = Val(TxtChqAmt.Text)
             ChqBankName = Trim(CmbChqBank.Text).Replace("'", "''")
             ChqBankCode = Val(CmbChqBank.SelectedValue)
         ElseIf ChkBxDD.Checked Then
             ChqNo = Trim(TxtDDNo.Text)
-            ChqDate = Me.DTPDD.Value
+            ChqDate = Format(Me.DTPDD.Value, "dd-MMM-yyyy")
             ChqAmount = Val(TxtDDAmt.Text)
             ChqBankName = Trim(CmbDDBank.Text).Replace("'", "''")
             ChqBankCode = Val(CmbDDBank.SelectedValue)
@@ -320,9 +320,9 @@ Partial Public Class FrmEditablePartyBill
                     ExeStr = ExeStr & "SELECT " & Val(CFYear) & "," & Val(SessId) & "," _
                         & Cond_SBill & "," & Trim(UniqueSBillNo) & "," & Trim(SBillNo) & ",'" & Trim(RefNo) & "','" _
                         & Format(Me.DTPDate.Value, "dd-MMM-yyyy") & "','" & Trim(PayPrefix) & "','" _
-                        & Trim(SoldBy) & "','" & Trim(SoldBy) & "','" & Trim(PayPrefix) & "','" & Trim(PartyCode) & "','" _
-                        & Trim(PartyName_) & "','" & Val(ssessId_) & "','" & Val(ChqNo) & "','" _
-                        & Format(Get_ServerDate(), "dd-MMM-yyyy") & "','" & Val(ChqAmount) & "','" _
+                        & Replace(Trim(SoldBy), "'", "''") & "','" & Replace(Trim(SoldBy), "'", "''") & "','" & Trim(PayPrefix) & "','" & Trim(PartyCode) & "','" _
+                        & Trim(PartyName_) & "','" & Val(ssessId_) & "','" & If(ChqNo = "", "0", Trim(ChqNo).Replace("'", "''")) & "','" _
+                        & IIf(ChqDate = PType_Qry, Format(Get_ServerDate(), "dd-MMM-yyyy"), ChqDate) & "','" & Val(ChqAmount) & "','" _
                         & Trim(ChqBankCode) & "','" & Trim(ChqBankName) & "','" & Val(RatePerKGABCD) & "',"
                     ExeStr = ExeStr & "'" & Val(TotalTaxAmt) & "','" & Val(RatePerKGABCD) & "','" & Val(TotalSTaxAmt) & "','" & Val(RatePerKGABCD) & "','" _
                         & Val(TotalBV) & "','" & Val(TotalCV) & "','" & Val(TotalPV) & "','" & Val(TotalRP) & "','" _
@@ -336,7 +336,7 @@ Partial Public Class FrmEditablePartyBill
                         & Val(TotalDiscAmt) & "','" & Val(TotalDisc) & "','" & Val(RatePerKGABCD) & "','" & Trim(RatePerKGABCD) & "','" _
                         & Val(RatePerKGABCD) & "','" & Trim(RatePerKGABCD) & "',"
                     ExeStr = ExeStr & "'" & Val(TotalFPoint) & "','" & Val(TotalQty) & "','" & Val(TotalCommssn) & "','" & Val(RatePerKGABCD) & "','" _
-                        & Val(RecvAmt) & "','" & Val(RetToCustAmt) & "','" & Val(UserId) & "','" & Trim(LoginUserNm) & "','" _
+                        & Val(RecvAmt) & "','" & Val(RetToCustAmt) & "','" & Val(UserId) & "','" & Replace(Trim(LoginUserNm), "'", "''") & "','" _
                         & Trim("v25.01.001") & "','" & Val(CashDiscPer) & "','" & Val(CashDiscAmt) & "','" & Trim(FDCode) & "','" _
                         & Trim(STNFormNo) & "','" & Trim(IsBVTrns) & "','" & Trim(MAC_Address) & "',"
                     ExeStr = ExeStr & "'" & Trim(TProduct) & "','" & Trim(TProductName) & "','" & Trim(TBatchNo) & "','" & Trim(TBarcode) & "','" _

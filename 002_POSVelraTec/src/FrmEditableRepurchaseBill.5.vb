@@ -5,7 +5,7 @@ Partial Public Class FrmEditableRepurchaseBill
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the lookup grid only when it has rows; otherwise focus stays
             ' here.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else
@@ -21,9 +21,9 @@ Partial Public Class FrmEditableRepurchaseBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed; any other zero value is reset to 0
+        ' Text holding a "." is left alone so a decimal can be typed; any other zero value is reset to 0
         ' and selected so the next key replaces it.
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then
                 TxtDiscPer.Text = 0
                 sender.SelectAll()

@@ -11,7 +11,7 @@ Partial Public Class FrmPartyBill
     Private Sub TxtParty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPartyName.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Down arrow moves into the search results only when there are rows.
-            If FrmMDINew.GridData.Rows > 0 Then
+            If FrmMDINew.GridData.Rows > 1 Then
                 FrmMDINew.GridData.Focus()
                 FrmMDINew.GridData.Cell(1, Grid_ActvShwngClm).SetFocus()
             Else
@@ -85,9 +85,9 @@ Partial Public Class FrmPartyBill
     End Sub
 
     Private Sub TxtDiscPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscPer.TextChanged
-        ' A lone "." is left alone so a decimal can be typed. A zero value is selected so the next
+        ' Text holding a "." is left alone so a decimal can be typed. A zero value is selected so the next
         ' keystroke replaces it.
-        If TxtDiscPer.Text <> "." Then
+        If Not TxtDiscPer.Text.Contains(".") Then
             If Val(TxtDiscPer.Text) = 0 Then
                 TxtDiscPer.Text = 0
                 sender.SelectAll()

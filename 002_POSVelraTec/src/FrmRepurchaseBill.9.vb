@@ -89,7 +89,7 @@ Partial Public Class FrmRepurchaseBill
                 ' Rounded to whole units with Math.Round's default to-even rule, e.g. cash 1255 at
                 ' 10% gives 125.5, rounded to 126, and net 1129.
                 TxtCashDiscAmt.Text = Math.Round((Val(CashAmt) * Val(sender.text)) / 100, 0)
-                TxtNetPayable.Text = Val(CashAmt) - Val(TxtCashDiscAmt.Text)
+                TxtNetPayable.Text = Val(TxtTotalAmount.Text) - Val(TxtCashDiscAmt.Text)
             End If
         End If
     End Sub
@@ -163,10 +163,10 @@ Partial Public Class FrmRepurchaseBill
                     End If
                 End If
             Next
-            ' When billed quantity exceeds stock, the full stock is shown. Otherwise the remainder
-            ' is shown, e.g. stock 10, billed 4 gives 6.
+            ' When billed quantity exceeds stock, 0 is shown. Otherwise the remainder is shown,
+            ' e.g. stock 10, billed 4 gives 6.
             If Val(Grd_Prd_QTY) > Val(Org_Qty) Then
-                LblAvailQty.Text = Val(Org_Qty)
+                LblAvailQty.Text = 0
             Else
                 LblAvailQty.Text = Val(Org_Qty) - Val(Grd_Prd_QTY)
             End If
