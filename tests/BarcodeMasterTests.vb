@@ -1,5 +1,5 @@
-' The barcode master (issue 22): products of a CSV upload saved through USP_SaveMultiProduct; a
-' product saved by the product master found by its search in the same session (H32); a product's
+' The barcode master: products of a CSV upload saved through USP_SaveMultiProduct; a
+' product saved by the product master found by its search in the same session; a product's
 ' barcodes found by the MDI's search, changed, a batch added and saved.
 Imports POS_VelraTec
 

@@ -1,5 +1,5 @@
-' Issue 18: the customer bill (FrmCustomerBill) from the database menu to the saved rows and the
-' printed bill. Setup rows carry codes of their own (18...). Issue 27: boxes are typed into and
+' The customer bill (FrmCustomerBill) from the database menu to the saved rows and the
+' printed bill. Setup rows carry codes of their own (18...). Boxes are typed into and
 ' buttons clicked only where a user can reach them (Usable).
 Imports POS_VelraTec
 
@@ -187,7 +187,7 @@ Public Class CustomerBillTests
         ProgramDomain.Settle(1000)
     End Sub
 
-    ' Issue 38: the click moves the focus before the clicked box handles it, and the Yes closes the bill.
+    ' The click moves the focus before the clicked box handles it, and the Yes closes the bill.
     Private Shared Sub ClickPastMemberMobile()
         ProgramDomain.Check(
             Sub()

@@ -1,4 +1,4 @@
-' Issue 23, Esc on the main window: it closes the open child form, and once none is left asks
+' Esc on the main window: it closes the open child form, and once none is left asks
 ' whether to exit (answered No here, as Yes ends the program).
 Imports POS_VelraTec
 
@@ -48,7 +48,7 @@ Public Class MainWindowEscTests
         ProgramDomain.Pos.Run(AddressOf EscAfterAChildClosedItselfAsksToExitBody)
     End Sub
 
-    ''' <summary>Issue 29: Wallet > Payment Request (its party box shows the search panel) closed by
+    ''' <summary>Wallet > Payment Request (its party box shows the search panel) closed by
     ''' its Cancel: the first Esc hides the search panel, the next asks whether to exit.</summary>
     Private Shared Sub EscAfterAChildClosedItselfAsksToExitBody()
         ProgramDomain.Check(Sub()

@@ -211,7 +211,7 @@ Public Class MasterTests
         ProgramDomain.Pos.Run(AddressOf SearchAfterClose)
     End Sub
 
-    ''' <summary>Issue 29: the state master open, the category master opened and closed by its
+    ''' <summary>The state master open, the category master opened and closed by its
     ''' Cancel: F3 searches the states and loads the row into the state master.</summary>
     Private Shared Sub SearchAfterClose()
         ProgramDomain.Check(

@@ -1,9 +1,9 @@
-' Issue 15: a challan line on a product with a flexible offer opens FrmOffer from the challan's own
-' offer branch; the free product picked there comes back into the challan's grid. Issue 22: an offer
-' loaded into FrmModifyOffer, its parent and free products changed and saved. Issue 28: the offer is
+' A challan line on a product with a flexible offer opens FrmOffer from the challan's own
+' offer branch; the free product picked there comes back into the challan's grid. An offer
+' loaded into FrmModifyOffer, its parent and free products changed and saved. The offer is
 ' picked through the main window's F3 search; the discount bill's pick comes back as a free line.
-' Issue 36: a free product deleted from Modify Offer's grid (Ctrl + Del) leaves the offer.
-' Issue 41: Enter in the picker's Free Qty moves down the column; a parent row copied into Modify Offer's
+' A free product deleted from Modify Offer's grid (Ctrl + Del) leaves the offer.
+' Enter in the picker's Free Qty moves down the column; a parent row copied into Modify Offer's
 ' entry line keeps the offer's free quantity.
 ' Setup rows carry the prefix 26.
 Imports POS_VelraTec
@@ -83,7 +83,7 @@ Public Class OfferTests
                     Assert.NotNull(offer)
                     Assert.Equal("26FRE1", ProgramDomain.Ui(Function() offer.GridDataDT.Cell(2, 2).Text))
                     Assert.StartsWith("Free Qty Allowed: 4", ProgramDomain.Ui(Function() offer.LblFreeQty.Text))
-                    ' A click on the Comb's Free Qty, then 3, Enter (issue 41: down to the Towel's Free Qty), 1, Enter.
+                    ' A click on the Comb's Free Qty, then 3, Enter (down to the Towel's Free Qty), 1, Enter.
                     Dim at = ProgramDomain.Ui(Function() offer.GridDataDT.PointToScreen(New Drawing.Point(offer.GridDataDT.Column(0).Width + 5, offer.GridDataDT.Row(0).Height + offer.GridDataDT.Row(1).Height + 5)))
                     For Each k In {"mousemove " & at.X & " " & at.Y & " click 1", "type 3", "key Return", "type 1", "key Return"}
                         Xdotool(k)
@@ -201,7 +201,7 @@ Public Class OfferTests
                     Assert.Equal("26PRD1", ProgramDomain.Ui(Function() f.GrdParentProd.Cell(1, 1).Text))
                     Dim free = Function() Enumerable.Range(1, f.dtInward.Rows - 1).Select(Function(r) f.dtInward.Cell(r, 1).Text).ToArray()
                     Assert.Equal({"26FRE1", "26FRE2"}, ProgramDomain.Ui(Function() free().OrderBy(Function(x) x).ToArray()))
-                    ' Ctrl + Del on 26FRE2's row, answering Yes (issue 36), from the X server.
+                    ' Ctrl + Del on 26FRE2's row, answering Yes, from the X server.
                     ProgramDomain.Answers.Enqueue("Yes")
                     ProgramDomain.Ui(Sub()
                                          Usable(f.dtInward).Focus()
@@ -221,7 +221,7 @@ Public Class OfferTests
                                          f.BtnAdd.PerformClick()
                                      End Sub)
                     ProgramDomain.Ui(Sub() TypeEdit(f.dtInward, 1, 10, "2"))
-                    ' Enter on 26PRD1's row copies it into the entry line (issue 41: it keeps the offer's free quantity).
+                    ' Enter on 26PRD1's row copies it into the entry line (it keeps the offer's free quantity).
                     ProgramDomain.Ui(Sub()
                                          Usable(f.GrdParentProd).Focus()
                                          f.GrdParentProd.Cell(1, 1).SetFocus()

@@ -1,4 +1,4 @@
-' Issue 19: the party bill, the editable party bill and the discount bill from the database menu
+' The party bill, the editable party bill and the discount bill from the database menu
 ' to the saved rows and the printed bill. Setup rows carry codes of their own (19...).
 Imports POS_VelraTec
 
@@ -68,7 +68,7 @@ Public Class PartyBillTests
 
     ''' <summary>Types the party's name, presses Down (into the main window's search grid) and Enter
     ''' on its row, and leaves the box. The Enter goes, as the user's key, to the control that has the
-    ''' focus then (issue 29: the Tab the box sends for Down had moved it into the bill).</summary>
+    ''' focus then (the Tab the box sends for Down had moved it into the bill).</summary>
     Private Shared Sub PickParty(bill As FrmPartyBill, name As String)
         ProgramDomain.Ui(Sub()
                              bill.TxtPartyName.Focus()
@@ -191,7 +191,7 @@ Public Class PartyBillTests
             End Sub)
     End Sub
 
-    ' Issue 31: the wallet a party bill pays from (the depot's, type E, 500 set up) loses what it paid.
+    ' The wallet a party bill pays from (the depot's, type E, 500 set up) loses what it paid.
     Private Shared Sub PayFromWallet()
         ProgramDomain.Check(
             Sub()
@@ -239,7 +239,7 @@ Public Class PartyBillTests
             End Sub)
     End Sub
 
-    ' Issue 46: typing in the name box lists the products holding the text (none for no match); Down
+    ' Typing in the name box lists the products holding the text (none for no match); Down
     ' enters the list and Enter takes the product into the entry line.
     Private Shared Sub FindByName()
         ProgramDomain.Check(
@@ -333,7 +333,7 @@ Public Class PartyBillTests
                                      Raise(bill.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  End Sub)
                 Assert.Equal({"19D1", billNo, "100.00"}, ProgramDomain.Ui(Function() {bill.TxtPartyCode.Text, bill.TxtBillNo.Text, bill.TxtNetPayable.Text}))
-                ' Issue 37: the second product picked by its name, with Down into the list and Enter
+                ' The second product picked by its name, with Down into the list and Enter
                 ' on its row (the Tab the box sends for Down had moved the focus on to Courier).
                 ProgramDomain.Ui(Sub()
                                      Usable(bill.TxtProdName).Focus()
@@ -365,7 +365,7 @@ Public Class PartyBillTests
                 Assert.Equal(300D, CDec(pay.Rows(0)("Amount")))
                 ' The bill itself is left as it was saved.
                 Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM TrnBillData WHERE BillNo=@p0", billNo)))
-                ' Issue 31: the edit replaces the bill, so the stock has given out its lines once (1 + 1).
+                ' The edit replaces the bill, so the stock has given out its lines once (1 + 1).
                 Assert.Equal({stockBefore(0) - 1, stockBefore(1) - 1}, stock())
 
                 Dim printed = PrintedText(shown)

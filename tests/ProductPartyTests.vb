@@ -1,5 +1,5 @@
-' The product and party masters (issue 22) beyond their round trips in MasterTests: a product's
-' picture, its PV written into all its batches, a modify that keeps one opening-stock entry (H32),
+' The product and party masters beyond their round trips in MasterTests: a product's
+' picture, its PV written into all its batches, a modify that keeps one opening-stock entry,
 ' and a party's member ID. Its rows carry H34 or 34.
 Imports POS_VelraTec
 

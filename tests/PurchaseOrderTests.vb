@@ -1,5 +1,5 @@
-' Issue 20: the purchase order receive, from its menu item to its saved inward rows and stock; a
-' line without a batch is refused. Issue 45: a receipt leaves the order what remains of it. Setup rows
+' The purchase order receive, from its menu item to its saved inward rows and stock; a
+' line without a batch is refused. A receipt leaves the order what remains of it. Setup rows
 ' carry the prefix 24PO.
 Imports POS_VelraTec
 
@@ -83,7 +83,7 @@ Public Class PurchaseOrderTests
             Sub()
                 Dim f = FillReceive("B24")
                 Assert.Equal("220", ProgramDomain.Ui(Function() f.TxtNetPayable.Text))
-                ' Issue 42: letters typed into Short Qty and Mfg.Date of a line are not taken.
+                ' Letters typed into Short Qty and Mfg.Date of a line are not taken.
                 Dim mfg = ProgramDomain.Ui(Function() f.GridDetail.Cell(1, 7).Text)
                 SendCell(f.GridDetail, 1, 18, "sr")
                 SendCell(f.GridDetail, 1, 7, "W1bad")
@@ -108,7 +108,7 @@ Public Class PurchaseOrderTests
                 Assert.Equal(3D, CDec(rows.Rows(1)("Qty")))
                 Assert.Equal(4.0, StockOf("24PRD1"))
                 Assert.Equal(3.0, StockOf("24PRD2"))
-                ' Issue 45: the rice's 1 is left (P), the dal is closed (C); opened again, the order
+                ' The rice's 1 is left (P), the dal is closed (C); opened again, the order
                 ' shows 7 received and 1 left and offers only the rice's 1, whose receipt closes it.
                 Assert.Equal("1.00 P|0.00 C", String.Join("|", Db.Table("SELECT RemQty,Status FROM TrnPurchaseOrderDetail WHERE OrderNo='24PO1' ORDER BY ProdId").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0)).ToString("0.00") & " " & CStr(r(1)))))
                 ProgramDomain.Ui(Sub() f.Close())

@@ -1,4 +1,4 @@
-' Issue 17: the distributor bill and the editable distributor bill (FrmRepurchaseBill,
+' The distributor bill and the editable distributor bill (FrmRepurchaseBill,
 ' FrmEditableRepurchaseBill), from the menu to the saved rows and the printed bill.
 Imports POS_VelraTec
 
@@ -168,7 +168,7 @@ Public Class RepurchaseBillTests
                 CheckRows("TrnEditBillData", "TrnEditPayModeDetail", "UserBillNo", CStr(saved("BillNo")),
                           {"R17P1 3 x 100.00: SGST 9% 27.00 CGST 9% 27.00 IGST 0.00 net 300.00",
                            "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {1062D, 81D, 81D, 1701D})
-                ' Issue 37: the edit keeps the bill's member, printed with the ID and address.
+                ' The edit keeps the bill's member, printed with the ID and address.
                 CheckPrinted(f, CStr(saved("BillNo")), "R17 Member(IBC  ID: R17M1)", "Street 17, Mumbai", "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
@@ -193,7 +193,7 @@ Public Class RepurchaseBillTests
             End Sub)
     End Sub
 
-    ' Issue 13: Get_WalletBalance, at the save, refuses a wallet payment above the member's
+    ' Get_WalletBalance, at the save, refuses a wallet payment above the member's
     ' balance (here spent elsewhere after the form showed it), and the bill is not saved.
     <Fact>
     Public Sub Distributor_bill_refuses_a_wallet_payment_above_the_balance()

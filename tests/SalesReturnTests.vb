@@ -1,4 +1,4 @@
-' Issue 20 (sales return): a return against a party's bill, from its menu item to its saved rows,
+' Sales return: a return against a party's bill, from its menu item to its saved rows,
 ' the stock put back and its print; a returned quantity above the billed one is refused.
 ' Setup rows carry the prefix 23.
 Imports POS_VelraTec

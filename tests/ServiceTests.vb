@@ -1,6 +1,6 @@
-' The program's shared service paths as its jobs use them: the connection lookup (issue 9), MyWs's
-' RetrData/FireQuery (issue 9), a Class_Funs combo fill and Add_SqlTransaction (issue 11), and the
-' main window's wallet header (issue 23). Setup rows carry 21.
+' The program's shared service paths as its jobs use them: the connection lookup, MyWs's
+' RetrData/FireQuery, a Class_Funs combo fill and Add_SqlTransaction, and the
+' main window's wallet header. Setup rows carry 21.
 Imports POS_VelraTec
 
 Public Class ServiceTests

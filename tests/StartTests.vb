@@ -1,4 +1,4 @@
-' The start (issue 16): the program's own Main, the login window, the main window and its menus.
+' The start: the program's own Main, the login window, the main window and its menus.
 Imports POS_VelraTec
 
 Public Class StartTests

@@ -1,4 +1,4 @@
-' Issue 20: challan, purchase invoice and stockist-order receive, each from its menu item to its
+' Challan, purchase invoice and stockist-order receive, each from its menu item to its
 ' saved rows, stock and print; a challan quantity above stock is refused. Setup rows carry the prefix 20.
 Imports POS_VelraTec
 
@@ -70,7 +70,7 @@ Public Class StockJobTests
                              f.cmbParty.SelectedValue = "20P1"
                              Raise(f.cmbParty, "OnLostFocus", EventArgs.Empty)
                          End Sub)
-        ' A barcode with letters (issue 35): they land in the cell, and its first Enter fills the line.
+        ' A barcode with letters: they land in the cell, and its first Enter fills the line.
         TypeCell(f.GridData, 1, 1, "V20BC1")
         Assert.Equal("V20BC1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 1).Text))
         Assert.Equal("20PRD1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 2).Text))
@@ -171,7 +171,7 @@ Public Class StockJobTests
                 ProgramDomain.Ui(Sub() Raise(f.TxtPartyName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
                 ProgramDomain.Ui(Sub() Enter(main.GridData))
                 Assert.Equal("WR", ProgramDomain.Ui(Function() f.TxtPartyCode.Text))
-                ' Issue 49: the product is the second of those found by part of its name (Ghee, Oil),
+                ' The product is the second of those found by part of its name (Ghee, Oil),
                 ' taken with Down, Down and Enter typed in the name box.
                 CustomerBillTests.Click(f.TxtProdName)
                 Xdotool("type issue20")

@@ -1,4 +1,4 @@
-' Issue 21: the payment request, the manual wallet deduction and the order-dispatch report, each
+' The payment request, the manual wallet deduction and the order-dispatch report, each
 ' opened from the database menu and run through its own controls and handlers. Setup rows carry 21.
 Imports POS_VelraTec
 
