@@ -1,7 +1,7 @@
 Partial Public Class FrmChallan
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub frmSalesReturn_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChallan_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' While PnlBorder is shown, Enter does nothing here and Escape asks before closing.
         If PnlBorder.Visible = True Then
             If e.KeyCode = Keys.Enter Then '13

@@ -63,7 +63,7 @@ Partial Public Class FrmEditableRepurchaseBill
         CmbNm.DataSource = DT : CmbNm.DisplayMember = "DisFld" : CmbNm.ValueMember = "ValFld"
     End Sub
 
-    Private Sub FrmPartyBill_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub FrmEditableRepurchaseBill_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim Val As Boolean
         Val = (e.KeyChar = "'") Or (e.KeyChar = "=") Or (e.KeyChar = "-") Or (e.KeyChar = ";") Or (e.KeyChar = "%") Or (e.KeyChar = "\")
         If Val = True Then e.Handled = True
@@ -71,11 +71,11 @@ Partial Public Class FrmEditableRepurchaseBill
         If Val = True Then TxtBarcode.Focus()
     End Sub
 
-    Private Sub FrmPartyBill_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub FrmEditableRepurchaseBill_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         TxtProdName.SelectAll() : TxtProdName.Focus()
     End Sub
 
-    Private Sub FrmPartyBill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmEditableRepurchaseBill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Val As Boolean
         Val = (e.KeyCode = Keys.Enter)
         If Val = True Then SendKeys.Send("{Tab}")

@@ -1,7 +1,7 @@
 Partial Public Class FrmModifyOffer
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub frmNewOfferMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmModifyOffer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.AccessibleDescription = Me.Name & ":" & Me.Text
         ' The MDI's search (F3) lists the offers' rows of Mstr_DS; the row picked fills TxtUID (Tag UId).
         Create_MasterTables("Select a.UId,IsNull(b.ProductName,'') as ProductName,a.ParentProdId FROM M_NewOfferMaster as a LEFT JOIN M_ProductMaster as b ON a.ParentProdId=b.ProdId", "M_NewOfferMaster")

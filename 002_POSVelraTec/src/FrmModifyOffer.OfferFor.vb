@@ -395,7 +395,7 @@ Partial Public Class FrmModifyOffer
         End If
     End Sub
 
-    Private Sub FrmNewMultiOfferMaster_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmModifyOffer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Windows.Forms.Keys.F6 Then
             txtProdId.Focus()
         End If

@@ -41,7 +41,7 @@ Partial Public Class FrmPartyMaster
         CmbState.SelectAll() : CmbState.Focus()
     End Sub
 
-    Private Sub FrmCityMaster_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmPartyMaster_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Enter acts as Tab so the user can move through the fields from the keyboard.
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{Tab}")
         If e.KeyCode = Keys.Escape Then Me.Close()

@@ -146,18 +146,18 @@ Partial Public Class FrmRepurchaseBill
         CmbNm.DisplayMember = "DisFld"
         CmbNm.ValueMember = "ValFld"
     End Sub
-    Private Sub FrmPartyBill_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub FrmRepurchaseBill_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Blocks quote, equals, hyphen, semicolon, percent and backslash. Keys typed into child
         ' controls reach this form handler only when KeyPreview is on.
         If (e.KeyChar = "'" Or e.KeyChar = "=" Or e.KeyChar = "-" Or e.KeyChar = ";" Or e.KeyChar = "%" Or e.KeyChar = "\") Then e.Handled = True
         ' In barcode mode ("B"), any keypress pulls focus back to the barcode box.
         If TxtBarcode.Focused = False And Trim(TxtSType.Text) = "B" Then TxtBarcode.Focus()
     End Sub
-    Private Sub FrmPartyBill_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub FrmRepurchaseBill_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         TxtProdName.SelectAll()
         TxtProdName.Focus()
     End Sub
-    Private Sub FrmPartyBill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmRepurchaseBill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Enter moves focus to the next control as Tab would. The Escape, F5 and F6 checks below
         ' still run.
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{Tab}")

@@ -58,7 +58,7 @@ Partial Public Class FrmStockiestOrderRecv
     ''' LoadGridProperty must run before LoadOrder, because it sets GrdClm_FSessId to 12. Until then
     ''' the field is 0, and LoadOrder would write FSessId into the row-header column.
     ''' </summary>
-    Private Sub FrmPurchaseOrderRecv_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmStockiestOrderRecv_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.KeyPreview = True
         GridData.Width = MDI_Width - 10
         LoadGridProperty()
@@ -267,7 +267,7 @@ Partial Public Class FrmStockiestOrderRecv
 
     End Sub
 
-    Private Sub FrmPurchaseOrderRecv_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmStockiestOrderRecv_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' A row and column of 0 means no cell has been active yet, so focus goes to the first data
         ' cell.
         rw = GridDetail.ActiveCell.Row
