@@ -174,8 +174,8 @@ Partial Public Class FrmEditableRepurchaseBill
         Dim lst_aryTextBox() As String
         Dim Search As String
         Dim Replace As String
-        Search = CStr(TxtPartyName.Name + ";" + TxtPartyCode.Name)
-        Replace = CStr("Enter Name;Enter ID No.")
+        Search = TxtPartyName.Name + ";" + TxtPartyCode.Name
+        Replace = "Enter Name;Enter ID No."
         aryTextBox = Search.Split(";")
         lst_aryTextBox = Replace.Split(";")
         ' Totals are recalculated first, so the amount checks see the current grid.

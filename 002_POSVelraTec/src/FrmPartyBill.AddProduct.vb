@@ -91,8 +91,7 @@ Partial Public Class FrmPartyBill
             Else
                 ' For any other commission basis, tax is backed out of the rate before the auto
                 ' discount. The result stays unrounded until the tax amounts are worked out.
-                Dim NetDP As Double = Val(DiplayRowAmount_Disc) * 100 / (100 + (Val(TaxPer_) + Val(CGSTPer_) + Val(IGSTPer_)))
-                NetDPAmt_ = NetDP
+                NetDPAmt_ = Val(DiplayRowAmount_Disc) * 100 / (100 + (Val(TaxPer_) + Val(CGSTPer_) + Val(IGSTPer_)))
             End If
             ' The per-unit auto discount is turned into the row total.
             GetAutoProdTDiscAmt = Round(Val(GetAutoProdTDiscAmt) * Val(Qty_), 2)

@@ -105,8 +105,7 @@ Partial Module ModuleFun
     End Sub
 
     Public Function Get_GroupLevel(ByVal GroupId As Short) As String
-        Dim Values As String = Get_FastSingleData(Tbl_GroupMstr, "GroupId='" & Val(GroupId) & "'", "", "GLevel", "0")
-        Return Values
+        Return Get_FastSingleData(Tbl_GroupMstr, "GroupId='" & Val(GroupId) & "'", "", "GLevel", "0")
     End Function
 
     Public Function Get_GroupIdString(ByVal GroupId As Short, Optional ByVal GLevel_ As String = "<", Optional ByVal Use_Specific_Condi_Get_GrpId_String As String = "") As String

@@ -271,8 +271,7 @@ Partial Module ModuleFun
         Dim TblName As String = "TrnBillMain"
         If Print_EditableBill = True Then TblName = "TrnEditBillMain"
         ' Callers trim and upper-case the result before comparing it with "V" or "S".
-        Dim RVal As String = Get_SingleValue("SELECT InvoiceType FROM " & TblName & " WHERE BillNo='" & Replace(InvoiceNo, "'", "''") & "'", "GetData", "InvoiceType", False)
-        Return RVal
+        Return Get_SingleValue("SELECT InvoiceType FROM " & TblName & " WHERE BillNo='" & Replace(InvoiceNo, "'", "''") & "'", "GetData", "InvoiceType", False)
     End Function
 
     Public Function Print_GST_Invoice(ByVal InvoiceNo As String, Optional ByVal Print_EditableBill As Boolean = False) As Boolean
