@@ -100,7 +100,7 @@ Partial Public Class FrmCustomerBill
             ' A row with the same product code and barcode, not flagged "C" in column 32, is
             ' merged: its quantity joins the new one. The row is updated in place. If several rows
             ' match, the last one is used.
-            If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text) And _
+            If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, ClmNo_ProdId).Text) And _
                 Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And _
                 UCase(Trim(GridData.Cell(i, 32).Text)) <> "C" _
                 Then
@@ -166,13 +166,13 @@ Partial Public Class FrmCustomerBill
         Else
             i = i1
         End If
-        GridData.Cell(i, 1).Text = Trim(TxtProdCode.Text)
-        PProdId = GridData.Cell(i, 1).Text
+        GridData.Cell(i, ClmNo_ProdId).Text = Trim(TxtProdCode.Text)
+        PProdId = GridData.Cell(i, ClmNo_ProdId).Text
         GridData.Cell(i, 2).Text = Trim(TxtProdName.Text)
         GridData.Cell(i, 3).Text = Val(TxtMRP.Text)
         GridData.Cell(i, 4).Text = Val(TxtDP.Text)
         GridData.Cell(i, 5).Text = Val(DP_BefTax)
-        If True Then GridData.Cell(i, 6).Text = Trim(CmbBatchNo.Text) Else GridData.Cell(i, 6).Text = Trim(TxtBarcode.Text)
+        If True Then GridData.Cell(i, ClmNo_BatchNo).Text = Trim(CmbBatchNo.Text) Else GridData.Cell(i, ClmNo_BatchNo).Text = Trim(TxtBarcode.Text)
         GridData.Cell(i, 7).Text = Trim(TxtBarcode.Text)
         GridData.Cell(i, 8).Text = Val(BV)
         GridData.Cell(i, 9).Text = Val(CV)
@@ -231,7 +231,7 @@ Partial Public Class FrmCustomerBill
             ObjGeneralBill = Me
             ' Batch and quantity come from the row just written, so a merged total or edited value
             ' is what the offer sees.
-            Dim AMCPBatch_ As String = GridData.Cell(i, 6).Text
+            Dim AMCPBatch_ As String = GridData.Cell(i, ClmNo_BatchNo).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
             OfferPartyCode = TxtPartyCode.Text
             If ChkOffer_New(PProdId, AMCPBatch_, i) = True Then
@@ -267,7 +267,7 @@ Partial Public Class FrmCustomerBill
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         Me.ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & _
-                Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & vbCrLf & "     Product Name: " & _
+                Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & vbCrLf & "     Product Name: " & _
                 Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbCrLf & "     Quantity(s): " & _
                 Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
@@ -277,8 +277,8 @@ Partial Public Class FrmCustomerBill
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A value above 0 in column 31 ties the row to an offer. The whole offer group is
                 ' cleared, not just this row.
-                If Trim(GridData.Cell(ActiveRw, 31).IntegerValue) > 0 Then
-                    Clear_OfferProduct(GridData.Cell(ActiveRw, 31).Text)
+                If Trim(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue) > 0 Then
+                    Clear_OfferProduct(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text)
                 Else
                     GridData.Row(GridData.ActiveCell.Row).Delete()
                 End If
@@ -314,7 +314,7 @@ Partial Public Class FrmCustomerBill
         ' whatever the lookup filled in.
         Get_ProductDetail(True, True)
 
-        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, 6).Text)
+        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, ClmNo_BatchNo).Text)
         TxtQty.Text = GridData.Cell(ActiveRw, ClmNo_Qty).DoubleValue
 
         TxtQty.SelectAll()

@@ -36,7 +36,7 @@ Partial Public Class FrmCustomerBill
             GridData.Cell(Rw, ClmNo_IGST).Text = 0
             Return True
         End If
-        sSql = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, 1).Text), "'", "''") & "'" 'Show Only Specific Product Taxes
+        sSql = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, ClmNo_ProdId).Text), "'", "''") & "'" 'Show Only Specific Product Taxes
         MyWs.RetrData(dsTax, "M_TaxMaster", sSql, DsnName, UserName, Passw)
         If dsTax.Tables("M_TaxMaster").Rows.Count > 0 Then
             Dim SoldToStateCode, SoldByStateCode As Integer

@@ -88,10 +88,10 @@ Partial Public Class FrmCustomerBill
                 ' rows against this column. The M-type UId is used first; otherwise the last non-M
                 ' UId is used.
                 If Val(SubPrdUID) > 0 Then
-                    GridData.Cell(Rw, 31).Text = Val(SubPrdUID)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(SubPrdUID)
                     OffParentUID = Val(SubPrdUID)
                 Else
-                    GridData.Cell(Rw, 31).Text = Val(OfferMSubPrd)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(OfferMSubPrd)
                 End If
                 StrQ = "SELECT Distinct ParentType,ParentProdId,ParentProdQty,UId FROM ChildProductRegistration AS b WHERE b.ActiveStatus='Y' AND b.[UId]='" & Val(SubPrdUID) & "'"
                 If ObjDs.Tables.Contains("LoadMultiOfferPrds") Then ObjDs.Tables("LoadMultiOfferPrds").Clear()
@@ -101,8 +101,8 @@ Partial Public Class FrmCustomerBill
                     For J = 1 To GridData.Rows - 1
                         ' A grid row counts only when it holds at least ParentProdQty of the
                         ' parent product.
-                        If Val(GridData.Cell(J, ClmNo_Qty).Text) >= RowSorce.Item("ParentProdQty") And Trim(GridData.Cell(J, 1).Text) = Trim(RowSorce.Item("ParentProdId")) Then
-                            If Val(SubPrdUID) = GridData.Cell(J, 31).DoubleValue Then
+                        If Val(GridData.Cell(J, ClmNo_Qty).Text) >= RowSorce.Item("ParentProdQty") And Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(RowSorce.Item("ParentProdId")) Then
+                            If Val(SubPrdUID) = GridData.Cell(J, ClmNo_OfferUID).DoubleValue Then
                                 ' Number of whole parent bundles in this grid row, rounded down.
                                 ' For example, a quantity of 7 with ParentProdQty 3 gives 2.33,
                                 ' which becomes 2.
@@ -239,8 +239,8 @@ Partial Public Class FrmCustomerBill
                 ' Redraw is paused while row 1 of the offer grid is filled, so the grid is not
                 ' repainted after each cell.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, 1).Text
-                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, 6).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, ClmNo_ProdId).Text
+                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, ClmNo_BatchNo).Text
                 ObjOffer.GridDataDT.Cell(1, 4).Text = GridData.Cell(Rw, 2).Text
                 ObjOffer.GridDataDT.Cell(1, 5).Text = GridData.Cell(Rw, ClmNo_Qty).Text
                 ObjOffer.GridDataDT.Cell(1, 6).Text = GridData.Cell(Rw, 3).Text
@@ -250,7 +250,7 @@ Partial Public Class FrmCustomerBill
                 ' These fields carry the chosen product and offer UIds to the offer handling after
                 ' this check.
                 OfferGroupId = 6
-                OfferProdId = GridData.Cell(Rw, 1).Text
+                OfferProdId = GridData.Cell(Rw, ClmNo_ProdId).Text
                 OfferUniqueID = Val(OffParentUID)
                 Offer_UID_ = SubPrdUID
 
@@ -285,7 +285,7 @@ Partial Public Class FrmCustomerBill
 
         RCount = 1
         Do While RCount <= GridData.Rows - 1
-            If Trim(GridData.Cell(RCount, 31).IntegerValue) = OfferUId_ Then
+            If Trim(GridData.Cell(RCount, ClmNo_OfferUID).IntegerValue) = OfferUId_ Then
                 GridData.Row(RCount).Delete()
                 ' Deleting a row shifts the next row up into this index. Stepping back makes the
                 ' loop check that row too.

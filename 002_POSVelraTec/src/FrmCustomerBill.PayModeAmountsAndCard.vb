@@ -190,8 +190,8 @@ Partial Public Class FrmCustomerBill
 
         ' The tooltip is shown only for rows with a product code. Column 1 holds the code and
         ' column 2 the name.
-        If Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) <> "" Then
-            ToolTip1.SetToolTip(Sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & vbCrLf & "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbCrLf & "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
+        If Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) <> "" Then
+            ToolTip1.SetToolTip(Sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & vbCrLf & "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbCrLf & "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
         End If
     End Sub
 

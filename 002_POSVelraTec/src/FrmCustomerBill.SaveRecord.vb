@@ -114,7 +114,7 @@ Partial Public Class FrmCustomerBill
             STotCGSTAmt = Val(TxtTotalCGSTAmt.Text) : STotIGSTAmt = Val(TxtTotalIGSTAmt.Text)
 
             For i = 1 To GridData.Rows - 1
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
                     Dim ProdCd As String = "" : Dim ProdNm As String = "" : Dim ProdRate As String = "0" : Dim MRP As String = "0"
                     Dim ProdDP As String = "0" : Dim Barcode_ As String = "" : Dim BatchNo_ As String = "" : Dim ProdQty As String = "0"
                     Dim ProdDiscPer As String = "0" : Dim ProdDisc As String = "0" : Dim ProdDiscVal As String = "0"
@@ -124,11 +124,11 @@ Partial Public Class FrmCustomerBill
                     Dim ProdCommssn As String = "0" : Dim ProdCommssnAmt As String = "0" : TaxType_ = ""
                     Dim ProdFPoint As String = "0" : Dim ProdVDisc As String = "0" : Dim ProdVDiscValue As String = "0"
                     Dim ProdFPValue, ProdCAmt As String
-                    ProdCd = Replace(Trim(GridData.Cell(i, 1).Text), "'", "''")
+                    ProdCd = Replace(Trim(GridData.Cell(i, ClmNo_ProdId).Text), "'", "''")
                     ProdNm = Replace(Trim(GridData.Cell(i, 2).Text), "'", "''")
                     MRP = Trim(GridData.Cell(i, 3).DoubleValue) : ProdDP = Trim(GridData.Cell(i, 4).DoubleValue)
                     ProdRate = Trim(GridData.Cell(i, 5).DoubleValue)
-                    BatchNo_ = Replace(Trim(GridData.Cell(i, 6).Text), "'", "''") : Barcode_ = Replace(Trim(GridData.Cell(i, 7).Text), "'", "''")
+                    BatchNo_ = Replace(Trim(GridData.Cell(i, ClmNo_BatchNo).Text), "'", "''") : Barcode_ = Replace(Trim(GridData.Cell(i, 7).Text), "'", "''")
                     ProdBV = Trim(GridData.Cell(i, 8).DoubleValue) : ProdCV = Trim(GridData.Cell(i, 9).DoubleValue)
                     ProdPV = Trim(GridData.Cell(i, 10).DoubleValue) : ProdRP = Trim(GridData.Cell(i, 11).DoubleValue)
                     ProdFPoint = Trim(GridData.Cell(i, 12).DoubleValue) : ProdQty = Trim(GridData.Cell(i, ClmNo_Qty).DoubleValue)
@@ -143,7 +143,7 @@ Partial Public Class FrmCustomerBill
                     ProdTax = Trim(GridData.Cell(i, 28).DoubleValue) : ProdTaxAmt = Trim(GridData.Cell(i, 29).DoubleValue)
                     ProdCAmt = Trim(GridData.Cell(i, 30).DoubleValue)
                     ProdDiscVal = Val(ProdDisc)
-                    OfferUID = Trim(GridData.Cell(i, 31).Text)
+                    OfferUID = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text))
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text))
                     IsKitBV_ = IsKit_

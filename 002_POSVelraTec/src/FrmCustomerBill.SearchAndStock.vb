@@ -147,7 +147,7 @@ Partial Public Class FrmCustomerBill
             ' 4 in the grid shows 6.
             Dim G_Qty As Double = 0
             For row As Int16 = 1 To GridData.Rows
-                If Trim(GridData.Cell(row, 1).Text) = Trim(ProdId) And Trim(GridData.Cell(row, 6).Text) = Trim(Barcode) Then
+                If Trim(GridData.Cell(row, ClmNo_ProdId).Text) = Trim(ProdId) And Trim(GridData.Cell(row, ClmNo_BatchNo).Text) = Trim(Barcode) Then
                     G_Qty = G_Qty + GridData.Cell(row, ClmNo_Qty).DoubleValue
                 End If
             Next

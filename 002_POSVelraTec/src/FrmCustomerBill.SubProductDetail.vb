@@ -38,10 +38,10 @@ Partial Public Class FrmCustomerBill
             Next
             '-------------------------Assigned value in cell------------'
 
-            GridData.Cell(R, 1).Text = Ds.Tables("OfferDetail").Rows(K).Item("SubProdID")
+            GridData.Cell(R, ClmNo_ProdId).Text = Ds.Tables("OfferDetail").Rows(K).Item("SubProdID")
             GridData.Cell(R, 2).Text = Ds.Tables("OfferDetail").Rows(K).Item("ProductName")
             GridData.Cell(R, 3).Text = Ds.Tables("OfferDetail").Rows(K).Item("MRP")
-            GridData.Cell(R, 6).Text = Ds.Tables("OfferDetail").Rows(K).Item("SubBatchNo")
+            GridData.Cell(R, ClmNo_BatchNo).Text = Ds.Tables("OfferDetail").Rows(K).Item("SubBatchNo")
             GridData.Cell(R, 7).Text = Ds.Tables("OfferDetail").Rows(K).Item("SubBatchNo")
             GridData.Cell(R, 8).Text = "0"
             GridData.Cell(R, 9).Text = "0"
@@ -57,7 +57,7 @@ Partial Public Class FrmCustomerBill
             GridData.Cell(R, 20).Text = "0"
             GridData.Cell(R, 23).Text = "0"
             GridData.Cell(R, 24).Text = "0"
-            If Not GetSubProductDetail(R, Trim(GridData.Cell(R, 1).Text), Trim(GridData.Cell(R, 7).Text)) Then
+            If Not GetSubProductDetail(R, Trim(GridData.Cell(R, ClmNo_ProdId).Text), Trim(GridData.Cell(R, 7).Text)) Then
                 ' The partly filled row is replaced by a fresh empty entry row.
                 GridData.Rows = R
                 GridData.Rows += 1
@@ -66,7 +66,7 @@ Partial Public Class FrmCustomerBill
             GridData.Cell(R, ClmNo_HSNCode).Text = Ds.Tables("OfferDetail").Rows(K).Item("HSNCode")
             GridData.Cell(R, ClmNo_UOM).Text = Ds.Tables("OfferDetail").Rows(K).Item("UOM")
             If IsChildStockAvailable = False Then
-                Clear_OfferProduct(GridData.Cell(R, 31).Text)
+                Clear_OfferProduct(GridData.Cell(R, ClmNo_OfferUID).Text)
                 Display_InvoiceAmount()
                 Exit Sub
             Else
@@ -123,7 +123,7 @@ Partial Public Class FrmCustomerBill
             If Val(CountRow) > 1 Then
                 CountRow = 0
                 For K = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(K, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(K, 6).Text) = Trim(SubBatchNoOfMainBatch) And Val(GridData.Cell(K, 31).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(K, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(K, ClmNo_BatchNo).Text) = Trim(SubBatchNoOfMainBatch) And Val(GridData.Cell(K, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         CountRow = CountRow + 1
                     End If
                 Next
@@ -157,11 +157,11 @@ Partial Public Class FrmCustomerBill
             Disc_Per = Ds.Tables("ChildProductRegistration").Rows(CountRow).Item("DiscPer")
             If OfiD = 2 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & _
-                   SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, 6).Text & "' and b.ActiveStatus='Y' "
+                   SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, ClmNo_BatchNo).Text & "' and b.ActiveStatus='Y' "
             ElseIf OfiD = 1 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a," & _
                     "M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId " & _
-                       " and a.ProdId='" & SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, 6).Text & "'" & _
+                       " and a.ProdId='" & SubProdId & "' and b.BatchNo='" & GridData.Cell(Rw, ClmNo_BatchNo).Text & "'" & _
                        " And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
             End If
             MyWs.RetrData(Ds, "M_ProductMaster", Sql, DsnName, UserName, Passw)
@@ -286,7 +286,7 @@ Partial Public Class FrmCustomerBill
                 GridData.Cell(Rw, Me.ClmNo_IGSTAmt).Text = Format(IgstAmt, ".00")
 
                 GridData.Cell(Rw, 30).Text = Format(DisamtAfteraddingcess, ".00")
-                GridData.Cell(Rw, 31).Text = Me.Offer_UID_
+                GridData.Cell(Rw, ClmNo_OfferUID).Text = Me.Offer_UID_
                 GridData.Cell(Rw, 32).Text = "C"
                 GridData.Cell(Rw, Me.ClmNo_IsKit).Text = Trim(UCase("N"))
                 GridData.Cell(Rw, Me.ClmNo_ProdTye).Text = ProdType
@@ -303,8 +303,8 @@ Partial Public Class FrmCustomerBill
         Dim SmallDs As New DataSet
         Dim CountRow As Short = 0
         Dim Sql As String
-        Dim SubBatchNo As String = Trim(GridData.Cell(Rw, 6).Text)
-        Dim subprodid As String = Trim(GridData.Cell(Rw, 1).Text)
+        Dim SubBatchNo As String = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        Dim subprodid As String = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Dim Parentqty, tqty, FinalSubProdQty As Double
         Dim J As Short
         Sql = "Select d.ParentProdQty,SubProdQty,TotalQty From " _
@@ -319,7 +319,7 @@ Partial Public Class FrmCustomerBill
             If Val(CountRow) > 1 Then
                 CountRow = 0
                 For J = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(J, 1).Text) = Trim(subprodid) And Trim(GridData.Cell(J, 6).Text) = Trim(SubBatchNo) And Val(GridData.Cell(J, 31).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(subprodid) And Trim(GridData.Cell(J, ClmNo_BatchNo).Text) = Trim(SubBatchNo) And Val(GridData.Cell(J, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         CountRow = CountRow + 1
                     End If
                 Next

@@ -102,7 +102,7 @@ Partial Public Class FrmDiscountBill
         ' flagged "C". The last match wins. RowIndex stays 0 when nothing matches, which means a
         ' new row is added.
         For i = 1 To GridData.Rows - 1
-            If (Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text)) And Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And Trim(UCase(GridData.Cell(i, 33).Text)) <> "C" Then
+            If (Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, ClmNo_ProdId).Text)) And Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And Trim(UCase(GridData.Cell(i, 33).Text)) <> "C" Then
                 i = i
                 RowIndex = i
             End If
@@ -144,15 +144,15 @@ Partial Public Class FrmDiscountBill
             i = RowIndex
         End If
 
-        GridData.Cell(i, 1).Text = Trim(TxtProdCode.Text)
-        PProdId = GridData.Cell(i, 1).Text
+        GridData.Cell(i, ClmNo_ProdId).Text = Trim(TxtProdCode.Text)
+        PProdId = GridData.Cell(i, ClmNo_ProdId).Text
         GridData.Cell(i, 2).Text = Trim(TxtProdName.Text)
         GridData.Cell(i, 3).Text = Val(TxtMRP.Text)
         GridData.Cell(i, 4).Text = Val(TxtDP.Text)
         GridData.Cell(i, 5).Text = Val(UnitAmt)
         ' Both columns hold the barcode. Column 7 is the key for matching and editing, and column
         ' 6 is what is passed to the offer check.
-        GridData.Cell(i, 6).Text = Trim(TxtBarcode.Text)
+        GridData.Cell(i, ClmNo_BatchNo).Text = Trim(TxtBarcode.Text)
         GridData.Cell(i, 7).Text = Trim(TxtBarcode.Text)
         GridData.Cell(i, 8).Text = Val(BvP)
         GridData.Cell(i, 9).Text = Val(CvP)
@@ -191,7 +191,7 @@ Partial Public Class FrmDiscountBill
 
             ObjOffer = New FrmOffer
             ObjDiscountBill = Me
-            BakedProdcode = GridData.Cell(i, 6).Text
+            BakedProdcode = GridData.Cell(i, ClmNo_BatchNo).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
             OfferPartyCode = TxtPartyCode.Text
 
@@ -226,7 +226,7 @@ Partial Public Class FrmDiscountBill
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(sender, "Active Row Status:- " & Chr(13) & Chr(10) & _
-                        "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & Chr(13) & Chr(10) & _
+                        "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & Chr(13) & Chr(10) & _
                         "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & Chr(13) & Chr(10) & _
                         "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
@@ -236,8 +236,8 @@ Partial Public Class FrmDiscountBill
             If MsgBox("Do you want to delete row?", MsgBoxStyle.YesNo, "Delete Row!!!") = MsgBoxResult.Yes Then
                 ' A value in column 32 marks a row tied to an offer. The whole offer is cleared
                 ' through that value instead of deleting just this row.
-                If Trim(GridData.Cell(ActiveRw, 32).IntegerValue) > 0 Then
-                    Clear_OfferProduct(GridData.Cell(ActiveRw, 32).Text)
+                If Trim(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue) > 0 Then
+                    Clear_OfferProduct(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text)
                 Else 
                     GridData.Row(GridData.ActiveCell.Row).Delete()
                 End If

@@ -15,7 +15,7 @@ Partial Public Class FrmDiscountBill
         Dim SoldBy_StateCode As Integer
         ' Single quotes in the product code are doubled so they stay inside the SQL literal.
         Qry = "Select a.ProdCode,a.ProdName,a.VatTax,a.CSTTax,Case When b.TaxType is Null then 'V' else b.TaxType end as TaxType,a.STax,a.AValue " & _
-            "from M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim((GridData.Cell(Rw, 1)).Text), "'", "''") & "' and a.StateCode='" & ModuleFun.SoldByStateCode & "' "
+            "from M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim((GridData.Cell(Rw, ClmNo_ProdId)).Text), "'", "''") & "' and a.StateCode='" & ModuleFun.SoldByStateCode & "' "
 
         MyWs.RetrData(Ds, "M_TaxMaster", Qry, DsnName, UserName, Passw)
         If (Ds.Tables("M_TaxMaster").Rows.Count > 0) Then

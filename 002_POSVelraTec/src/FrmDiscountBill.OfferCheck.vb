@@ -90,10 +90,10 @@ Partial Public Class FrmDiscountBill
                 End If
                 'FOR COMPLETE OFFER
                 If (Val(UId) > 0) Then
-                    GridData.Cell(Rw, 32).Text = Val(UId)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(UId)
                     CheckMultiOffer = Val(UId)
                 Else
-                    GridData.Cell(Rw, 32).Text = Val(LUId)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(LUId)
                 End If
                 QueryStr = "SELECT Distinct ParentType,ParentProdId,ParentProdQty,UId " & _
                            "FROM ChildProductRegistration AS b WHERE b.ActiveStatus='Y' AND " & _
@@ -109,8 +109,8 @@ Partial Public Class FrmDiscountBill
                     ' A grid row counts toward a parent product only if its quantity is at least
                     ' ParentProdQty, its code matches, and column 32 carries this offer's UId.
                     For J As Integer = 1 To GridData.Rows - 1 Step 1
-                        If (Val(GridData.Cell(J, ClmNo_Qty).Text) >= DR1.Item("ParentProdQty")) And (Trim(GridData.Cell(J, 1).Text) = Trim(DR1.Item("ParentProdId"))) Then
-                            If (Val(UId) = GridData.Cell(J, 32).DoubleValue) Then
+                        If (Val(GridData.Cell(J, ClmNo_Qty).Text) >= DR1.Item("ParentProdQty")) And (Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(DR1.Item("ParentProdId"))) Then
+                            If (Val(UId) = GridData.Cell(J, ClmNo_OfferUID).DoubleValue) Then
                                 ' This is the number of whole offer sets on the row. For example,
                                 ' a quantity of 7 with ParentProdQty 3 gives 2.33, which floors to
                                 ' 2.
@@ -263,15 +263,15 @@ Partial Public Class FrmDiscountBill
 
                 ' Redraw stays off while row 1 of the offer grid is filled cell by cell.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, 1).Text
-                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, 6).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, ClmNo_ProdId).Text
+                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, ClmNo_BatchNo).Text
                 ObjOffer.GridDataDT.Cell(1, 4).Text = GridData.Cell(Rw, 2).Text
                 ObjOffer.GridDataDT.Cell(1, 5).Text = GridData.Cell(Rw, ClmNo_Qty).Text
                 ObjOffer.GridDataDT.Cell(1, 6).Text = GridData.Cell(Rw, 3).Text
                 BillQty = GridData.Cell(Rw, ClmNo_Qty).DoubleValue
                 ObjOffer.GridDataDT.AutoRedraw = True
                 OfferGroupId = 6
-                OfferProdId = Val(GridData.Cell(Rw, 1).Text)
+                OfferProdId = Val(GridData.Cell(Rw, ClmNo_ProdId).Text)
                 OfferUniqueID = Val(CheckMultiOffer)
                 Offer_UID_ = UId
             Else
@@ -299,7 +299,7 @@ Partial Public Class FrmDiscountBill
     Private Sub Clear_OfferProduct(ByVal OfferUId_ As Integer)
         Dim i As Int16 = 1
         Do While i < GridData.Rows
-            If Trim(GridData.Cell(i, 32).IntegerValue) = OfferUId_ Then
+            If Trim(GridData.Cell(i, ClmNo_OfferUID).IntegerValue) = OfferUId_ Then
                 GridData.Row(i).Delete()
                 ' Stepping back one row means the row that moves up into this index after the
                 ' delete is also checked.

@@ -195,7 +195,7 @@ Partial Public Class FrmDiscountBill
 
             'Insert From Detail
             For i = 1 To GridData.Rows - 1
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
                     Dim VProdId As String = ""
                     Dim VProductName As String = ""
                     Dim VRate As String = "0"
@@ -232,12 +232,12 @@ Partial Public Class FrmDiscountBill
                     Dim VPrepProdCommssn As String
                     Dim VUserBillNoStr As String
 
-                    VProdId = Replace(Trim(GridData.Cell(i, 1).Text), "'", "''")
+                    VProdId = Replace(Trim(GridData.Cell(i, ClmNo_ProdId).Text), "'", "''")
                     VProductName = Replace(Trim(GridData.Cell(i, 2).Text), "'", "''")
                     VMRP = Trim(GridData.Cell(i, 3).DoubleValue)
                     VDP = Trim(GridData.Cell(i, 4).DoubleValue)
                     VRate = Trim(GridData.Cell(i, 5).DoubleValue)
-                    VBatchNo = Replace(Trim(GridData.Cell(i, 6).Text), "'", "''")
+                    VBatchNo = Replace(Trim(GridData.Cell(i, ClmNo_BatchNo).Text), "'", "''")
                     VBarCode = Replace(Trim(GridData.Cell(i, 7).Text), "'", "''")
                     VBV = Trim(GridData.Cell(i, 8).DoubleValue)
                     VCV = Trim(GridData.Cell(i, 9).DoubleValue)
@@ -264,7 +264,7 @@ Partial Public Class FrmDiscountBill
                     VPrepProdCommssn = Trim(GridData.Cell(i, 30).DoubleValue)
                     VDP1 = Trim(GridData.Cell(i, 31).DoubleValue)
                     VDiscValue = Val(VDiscAmt)
-                    VOfferUID = Trim(GridData.Cell(i, 32).Text)
+                    VOfferUID = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text))
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text))
                     VIsKitBV = IsKit_

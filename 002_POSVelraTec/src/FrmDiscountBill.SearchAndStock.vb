@@ -130,7 +130,7 @@ Partial Public Class FrmDiscountBill
             ' Adds up every grid row with the same product and batch, so the check covers the
             ' whole bill and not just this line.
             For Ir_ = 1 To GridData.Rows
-                If (Trim(GridData.Cell(Ir_, 1).Text) = Trim(ProdId)) And (Trim(GridData.Cell(Ir_, 6).Text) = Trim(Barcode)) Then
+                If (Trim(GridData.Cell(Ir_, ClmNo_ProdId).Text) = Trim(ProdId)) And (Trim(GridData.Cell(Ir_, ClmNo_BatchNo).Text) = Trim(Barcode)) Then
                     ' The row being edited (its index kept in BtnAdd.AccessibleDescription) counts
                     ' with the new Sale_Qty rather than its old grid quantity, so an edit is not
                     ' counted twice.

@@ -30,10 +30,10 @@ Partial Public Class FrmDiscountBill
                 GridData.Cell(CurrentRowCount, C).BackColor = Color.Red
             Next
 
-            GridData.Cell(CurrentRowCount, 1).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("SubProdID")
+            GridData.Cell(CurrentRowCount, ClmNo_ProdId).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("SubProdID")
             GridData.Cell(CurrentRowCount, 2).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("ProductName")
             GridData.Cell(CurrentRowCount, 3).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("MRP")
-            GridData.Cell(CurrentRowCount, 6).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("SubBatchNo")
+            GridData.Cell(CurrentRowCount, ClmNo_BatchNo).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("SubBatchNo")
             GridData.Cell(CurrentRowCount, 7).Text = Dsoffr.Tables("OfferDetail").Rows(J).Item("SubBatchNo")
             GridData.Cell(CurrentRowCount, 8).Text = "0"
             GridData.Cell(CurrentRowCount, 9).Text = "0"
@@ -51,7 +51,7 @@ Partial Public Class FrmDiscountBill
             GridData.Cell(CurrentRowCount, 24).Text = "0"
             ' Column 7 carries the batch passed in, while column 6 is the batch used by the
             ' product lookups and row matching.
-            If Not GetSubProductDetail(CurrentRowCount, Trim(GridData.Cell(CurrentRowCount, 1).Text), Trim(GridData.Cell(CurrentRowCount, 7).Text)) Then
+            If Not GetSubProductDetail(CurrentRowCount, Trim(GridData.Cell(CurrentRowCount, ClmNo_ProdId).Text), Trim(GridData.Cell(CurrentRowCount, 7).Text)) Then
                 ' The partly filled row is replaced by a fresh empty entry row.
                 GridData.Rows = CurrentRowCount
                 GridData.Rows += 1
@@ -61,7 +61,7 @@ Partial Public Class FrmDiscountBill
             ' The first sub-product short of stock removes every row of this offer, recalculates
             ' the invoice and stops adding the rest.
             If IsChildStockAvailable = False Then
-                Clear_OfferProduct(GridData.Cell(CurrentRowCount, 32).Text)
+                Clear_OfferProduct(GridData.Cell(CurrentRowCount, ClmNo_OfferUID).Text)
 
                 Display_InvoiceAmount()
 
@@ -137,7 +137,7 @@ Partial Public Class FrmDiscountBill
             If Val(CardMxRow) > 1 Then
                 CardMxRow = 0
                 For I = 1 To GridData.Rows - 1 Step 1
-                    If Trim(GridData.Cell(I, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(I, 6).Text) = Trim(VoMngStk) And Val(GridData.Cell(I, 32).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(I, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(I, ClmNo_BatchNo).Text) = Trim(VoMngStk) And Val(GridData.Cell(I, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         CardMxRow = CardMxRow + 1
                     End If
                 Next
@@ -174,9 +174,9 @@ Partial Public Class FrmDiscountBill
 
         DiscPer = CDbl(DsOffer.Tables("ChildProductRegistration").Rows(CardMxRow).Item("DiscPer"))
         If ProductOfferId = 2 Then
-            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
-            Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
+            Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
         End If
 
         MyWs.RetrData(DsOffer, "M_ProductMaster", Sql, DsnName, UserName, Passw)
@@ -332,7 +332,7 @@ Partial Public Class FrmDiscountBill
 
         ' Column 32 ties the row to its offer. Clear_OfferProduct and the row counting above both
         ' match on it.
-        GridData.Cell(Rw, 32).Text = CStr(Offer_UID_)
+        GridData.Cell(Rw, ClmNo_OfferUID).Text = CStr(Offer_UID_)
         GridData.Cell(Rw, 33).Text = "C"
         ' The type from column 34 is moved to column 35, and column 34 always ends as "N".
         GridData.Cell(Rw, ClmNo_IsKit).Text = Trim(UCase("N"))
@@ -358,8 +358,8 @@ Partial Public Class FrmDiscountBill
         Dim FreeQty As Double = Nothing
         Cnt = 0
 
-        VoMngStk = Trim(GridData.Cell(Rw, 6).Text)
-        Dim TmpSubProd As String = Trim(GridData.Cell(Rw, 1).Text)
+        VoMngStk = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        Dim TmpSubProd As String = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Sql = "Select d.ParentProdQty,SubProdQty,TotalQty From " & Trim("ChildProductRegistration") & " as a," & Trim("M_NewOfferMaster") & " as d Where a.UId=d.UId And a.ActiveStatus=d.ActiveStatus And d.ActiveStatus='Y' And a.ParentProdId='" & Replace(PProdId, "'", "''") & "' and SubprodId='" & Replace(Trim(TmpSubProd), "'", "''") & "' AND d.UID='" & Offer_UID_ & "'"
         Try
             If DsGetQ.Tables.Contains("Qty") Then DsGetQ.Tables("Qty").Clear()
@@ -371,7 +371,7 @@ Partial Public Class FrmDiscountBill
             If Val(Cnt) > 1 Then
                 Cnt = 0
                 For I As Short = 1 To GridData.Rows - 1 Step 1
-                    If Trim(GridData.Cell(I, 1).Text) = Trim(TmpSubProd) And Trim(GridData.Cell(I, 6).Text) = Trim(VoMngStk) And Val(GridData.Cell(I, 32).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(I, ClmNo_ProdId).Text) = Trim(TmpSubProd) And Trim(GridData.Cell(I, ClmNo_BatchNo).Text) = Trim(VoMngStk) And Val(GridData.Cell(I, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         Cnt = Cnt + 1
                     End If
                 Next

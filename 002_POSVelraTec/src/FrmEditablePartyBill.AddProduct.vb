@@ -170,7 +170,7 @@ Partial Public Class FrmEditablePartyBill
                 ' The last matching row wins because the loop keeps going. Rows marked "C" in
                 ' column 32 never merge, so a repeated combo entry gets its own row. r stays 0
                 ' when nothing matches, and 0 means a new row.
-                If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text) And _
+                If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, ClmNo_ProdId).Text) And _
                            Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And _
                            Not (Trim(UCase(GridData.Cell(i, 32).Text)) = "C") Then
                     i = i
@@ -300,7 +300,7 @@ Partial Public Class FrmEditablePartyBill
             'Set Prod Amt After Deduct TDisc
             ProdNetAmt = Math.Round(ProdNetAmt, 2)
 
-            GridData.Cell(i, 1).Text = Trim(TxtProdCode.Text)           'fProdCode
+            GridData.Cell(i, ClmNo_ProdId).Text = Trim(TxtProdCode.Text)           'fProdCode
             GridData.Cell(i, 2).Text = Trim(TxtProdName.Text)           'fProdName
             GridData.Cell(i, 3).Text = Val(TxtMRP.Text)                 'fpMRP
             GridData.Cell(i, 4).Text = Val(TxtDP.Text)                  'fpDP
@@ -309,9 +309,9 @@ Partial Public Class FrmEditablePartyBill
 
 
             If True = True Then
-                GridData.Cell(i, 6).Text = Trim(CmbBatchNo.Text)
+                GridData.Cell(i, ClmNo_BatchNo).Text = Trim(CmbBatchNo.Text)
             Else
-                GridData.Cell(i, 6).Text = Trim(TxtBarcode.Text)        'fBarcode
+                GridData.Cell(i, ClmNo_BatchNo).Text = Trim(TxtBarcode.Text)        'fBarcode
             End If
 
             GridData.Cell(i, 7).Text = Trim(TxtBarcode.Text)            'fBarcode
@@ -392,8 +392,8 @@ Partial Public Class FrmEditablePartyBill
 
                 '--------Set Global var for FrmOffer
                 ObjOffer = New FrmOffer
-                Dim OfferBatchNo As String = GridData.Cell(i, 6).Text
-                PProdId = GridData.Cell(i, 1).Text
+                Dim OfferBatchNo As String = GridData.Cell(i, ClmNo_BatchNo).Text
+                PProdId = GridData.Cell(i, ClmNo_ProdId).Text
                 ' CInt rounds a fractional qty to the nearest whole number, with halves going to
                 ' the even number.
                 PQty = CInt(GridData.Cell(i, ClmNo_Qty).DoubleValue)

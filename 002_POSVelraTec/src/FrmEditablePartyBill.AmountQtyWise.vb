@@ -9,7 +9,7 @@ Partial Public Class FrmEditablePartyBill
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(CType(sender, Control), "Active Row Status:- " + vbCrLf + _
-                            "     Product Code: " + Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) + vbCrLf + _
+                            "     Product Code: " + Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) + vbCrLf + _
                             "     Product Name: " + Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) + vbCrLf + _
                             "     Quantity(s): " + CStr(Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text)))
     End Sub
@@ -23,9 +23,9 @@ Partial Public Class FrmEditablePartyBill
                 Is_ProductDeleting = True
                 ' A non-zero column 31 marks the row as part of an offer, so the whole offer group
                 ' is cleared instead of this single row.
-                MsgResp = Trim(GridData.Cell(ActiveRw, 31).IntegerValue) > 0
+                MsgResp = Trim(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue) > 0
                 If MsgResp = True Then
-                    Call Clear_OfferProduct(CInt(GridData.Cell(ActiveRw, 31).Text))
+                    Call Clear_OfferProduct(CInt(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text))
                 Else
                     GridData.Row(GridData.ActiveCell.Row).Delete()
                 End If
@@ -67,7 +67,7 @@ Partial Public Class FrmEditablePartyBill
         ' Quantity and batch come from the grid row after the product lookup, so the edit starts
         ' from the row's own values.
         TxtQty.Text = GridData.Cell(ActiveRw, ClmNo_Qty).DoubleValue
-        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, 6).Text)
+        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, ClmNo_BatchNo).Text)
         TxtQty.SelectAll() : TxtQty.Focus()
         BtnAdd.Text = "  A&DD"
     End Sub

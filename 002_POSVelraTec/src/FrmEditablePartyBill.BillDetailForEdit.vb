@@ -123,12 +123,12 @@ Partial Public Class FrmEditablePartyBill
         For i = 0 To DsBillDetail.Tables(1).Rows.Count - 1
             ' The row is added before its cells are written.
             GridData.Rows = GridData.Rows + 1
-            GridData.Cell(i + 1, 1).Text = Trim(DsBillDetail.Tables(1).Rows(i)("ProductId"))
+            GridData.Cell(i + 1, ClmNo_ProdId).Text = Trim(DsBillDetail.Tables(1).Rows(i)("ProductId"))
             GridData.Cell(i + 1, 2).Text = Trim(DsBillDetail.Tables(1).Rows(i)("ProductName"))
             GridData.Cell(i + 1, 3).Text = Val(DsBillDetail.Tables(1).Rows(i)("MRP"))
             GridData.Cell(i + 1, 4).Text = Val(DsBillDetail.Tables(1).Rows(i)("DP"))
             GridData.Cell(i + 1, 5).Text = Val(DsBillDetail.Tables(1).Rows(i)("Rate"))
-            GridData.Cell(i + 1, 6).Text = Trim(DsBillDetail.Tables(1).Rows(i)("BatchNo"))
+            GridData.Cell(i + 1, ClmNo_BatchNo).Text = Trim(DsBillDetail.Tables(1).Rows(i)("BatchNo"))
             GridData.Cell(i + 1, 7).Text = Trim(DsBillDetail.Tables(1).Rows(i)("Barcode"))
             GridData.Cell(i + 1, 8).Text = Val(DsBillDetail.Tables(1).Rows(i)("BV"))
             GridData.Cell(i + 1, 9).Text = Val(DsBillDetail.Tables(1).Rows(i)("CV"))
@@ -167,7 +167,7 @@ Partial Public Class FrmEditablePartyBill
             ' Line total is the sum of net amount and all tax amounts, e.g. 1000 + 50 + 25 + 0 =
             ' 1075.
             GridData.Cell(i + 1, 30).Text = Val(DsBillDetail.Tables(1).Rows(i)("NetAmount")) + Val(DsBillDetail.Tables(1).Rows(i)("TaxAmount")) + Val(DsBillDetail.Tables(1).Rows(i)("CGSTAmount")) + Val(DsBillDetail.Tables(1).Rows(i)("IGSTAmount"))
-            GridData.Cell(i + 1, 31).Text = Val(DsBillDetail.Tables(1).Rows(i)("OfferUID"))
+            GridData.Cell(i + 1, ClmNo_OfferUID).Text = Val(DsBillDetail.Tables(1).Rows(i)("OfferUID"))
             GridData.Cell(i + 1, ClmNo_IsKit).Text = Trim(DsBillDetail.Tables(1).Rows(i)("IsKit"))
             GridData.Cell(i + 1, ClmNo_ProdTye).Text = Trim(DsBillDetail.Tables(1).Rows(i)("ProdType"))
             GridData.Cell(i + 1, 35).Text = Trim(DsBillDetail.Tables(1).Rows(i)("IsCommssnAsTDisc"))

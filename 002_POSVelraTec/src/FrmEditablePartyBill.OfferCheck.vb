@@ -72,10 +72,10 @@ Partial Public Class FrmEditablePartyBill
                 ' Column 31 records which offer UId the bill line belongs to. The lines above
                 ' compare against it.
                 If Val(UIdForVisibility) > 0 Then
-                    GridData.Cell(Rw, 31).Text = Val(UIdForVisibility)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(UIdForVisibility)
                     InitId_ProdRefBill = Val(UIdForVisibility)
                 Else
-                    GridData.Cell(Rw, 31).Text = Val(UId_)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(UId_)
                 End If
 
                 ' The UId from the M row decides which product conditions are loaded.
@@ -84,9 +84,9 @@ Partial Public Class FrmEditablePartyBill
                 MyWs.RetrData(ds, "LoadMultiOfferPrds", CmdText, DsnName, UserName, Passw)
                 For Each dr In ds.Tables("LoadMultiOfferPrds").Select("UId='" & Val(UIdForVisibility) & "'")
                     For CntChk = 1 To GridData.Rows - 1
-                        If Val(GridData.Cell(CntChk, ClmNo_Qty).Text) >= dr("ParentProdQty") And Trim(GridData.Cell(CntChk, 1).Text) = Trim(dr("ParentProdId")) Then
+                        If Val(GridData.Cell(CntChk, ClmNo_Qty).Text) >= dr("ParentProdQty") And Trim(GridData.Cell(CntChk, ClmNo_ProdId).Text) = Trim(dr("ParentProdId")) Then
                             ' A line counts only if column 31 already holds this offer's UId.
-                            If Val(UIdForVisibility) = GridData.Cell(CntChk, 31).DoubleValue Then
+                            If Val(UIdForVisibility) = GridData.Cell(CntChk, ClmNo_OfferUID).DoubleValue Then
                                 ' The number of whole multiples of the required quantity on
                                 ' this line. Example: 7 / 3 = 2.33, floored to 2.
                                 Qty = Val(GridData.Cell(CntChk, ClmNo_Qty).Text) / dr("ParentProdQty")
@@ -241,8 +241,8 @@ Partial Public Class FrmEditablePartyBill
                 ' Redraw is turned off so the grid is not repainted after each of the five
                 ' cell writes.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, 1).Text
-                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, 6).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, ClmNo_ProdId).Text
+                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, ClmNo_BatchNo).Text
                 ObjOffer.GridDataDT.Cell(1, 4).Text = GridData.Cell(Rw, 2).Text
                 ObjOffer.GridDataDT.Cell(1, 5).Text = GridData.Cell(Rw, ClmNo_Qty).Text
                 ObjOffer.GridDataDT.Cell(1, 6).Text = GridData.Cell(Rw, 3).Text
@@ -250,7 +250,7 @@ Partial Public Class FrmEditablePartyBill
                 BillQty = GridData.Cell(Rw, ClmNo_Qty).DoubleValue
                 ObjOffer.GridDataDT.AutoRedraw = True
                 OfferGroupId = LoginGroupId
-                OfferProdId = GridData.Cell(Rw, 1).Text
+                OfferProdId = GridData.Cell(Rw, ClmNo_ProdId).Text
                 OfferUniqueID = Val(InitId_ProdRefBill)
                 Offer_UID_ = UIdForVisibility
             Else

@@ -19,8 +19,8 @@ Partial Public Class FrmEditablePartyBill
         Dim OfferDs As New DataSet
         Dim TempInd As Int16 = 0
         Dim OfferQtyStr As String
-        Dim OfferProdstr As String = Trim(GridData.Cell(Rw, 6).Text)
-        Dim ProdCode As String = Trim(GridData.Cell(Rw, 1).Text)
+        Dim OfferProdstr As String = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        Dim ProdCode As String = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Dim MinQty, ProdQty, SubProdFreeQty, SubProdQty As Double
         Dim i As Int16
         ' Single quotes are doubled so that codes containing an apostrophe still form valid SQL
@@ -41,7 +41,7 @@ Partial Public Class FrmEditablePartyBill
             If Val(TempInd) > 1 Then
                 TempInd = 0
                 For i = 1 To GridData.Rows - 1
-                    If ((Trim(GridData.Cell(i, 1).Text) = Trim(ProdCode)) And (Trim(GridData.Cell(i, 6).Text) = Trim(OfferProdstr)) And (Val(GridData.Cell(i, 31).Text) = Offer_UID_)) Then
+                    If ((Trim(GridData.Cell(i, ClmNo_ProdId).Text) = Trim(ProdCode)) And (Trim(GridData.Cell(i, ClmNo_BatchNo).Text) = Trim(OfferProdstr)) And (Val(GridData.Cell(i, ClmNo_OfferUID).Text) = Offer_UID_)) Then
                         TempInd = TempInd + 1
                     End If
                 Next
@@ -120,7 +120,7 @@ Partial Public Class FrmEditablePartyBill
             Else
                 If TmpDs.Tables("M_LedgerMaster").Rows.Count > 0 Then
                     Try
-                        Dim TmpRowsPreFix() As DataRow = TmpDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, 1).Text) & "'")
+                        Dim TmpRowsPreFix() As DataRow = TmpDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, ClmNo_ProdId).Text) & "'")
                         ' If several tax rows match the product, the last one decides the rate.
                         For Each Tmprw In TmpRowsPreFix
                             Per_Sgst = 0

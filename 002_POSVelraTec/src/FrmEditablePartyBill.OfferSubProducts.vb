@@ -55,7 +55,7 @@ Partial Public Class FrmEditablePartyBill
         For I = GridData.Rows - 1 To 1 Step -1
             ' Column 31 holds the offer UID. Every row with a matching UID is removed, wherever it
             ' sits in the grid.
-            If Trim(GridData.Cell(I, 31).IntegerValue) = OfferUId_ Then
+            If Trim(GridData.Cell(I, ClmNo_OfferUID).IntegerValue) = OfferUId_ Then
                 GridData.Row(I).Delete()
             End If
         Next
@@ -87,39 +87,39 @@ Partial Public Class FrmEditablePartyBill
                 GridData.Cell(RowsCount, Col).BackColor = Color.Red
             Next
 
-            GridData.Cell(RowsCount, 1).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubProdID")
-            GridData.Cell(RowsCount, 2).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("ProductName")
-            GridData.Cell(RowsCount, 3).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("MRP")
-            GridData.Cell(RowsCount, 6).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBatchNo")
-            GridData.Cell(RowsCount, 7).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBarcode")
-            GridData.Cell(RowsCount, 9).Text = "0"
-            GridData.Cell(RowsCount, 10).Text = "0"
-            GridData.Cell(RowsCount, 11).Text = "0"
-            GridData.Cell(RowsCount, 12).Text = "0"
-            GridData.Cell(RowsCount, 15).Text = "0"
-            GridData.Cell(RowsCount, 16).Text = "0"
-            GridData.Cell(RowsCount, 17).Text = "0"
-            GridData.Cell(RowsCount, 18).Text = "0"
-            GridData.Cell(RowsCount, 19).Text = "0"
-            GridData.Cell(RowsCount, 20).Text = "0"
-            GridData.Cell(RowsCount, 23).Text = "0"
-            GridData.Cell(RowsCount, 24).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdId).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubProdID")
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdName).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("ProductName")
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdMRP).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("MRP")
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdBatchNo).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBatchNo")
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdBarcode).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("SubBarcode")
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdAvl).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubPVQty).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.StockFree).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.StockReplace).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdBV).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdCV).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdPV).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdFPnt).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdRP).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdVDisc).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubProdAmt).Text = "0"
+            GridData.Cell(RowsCount, FlexGridClmNo.SubDiscAmt).Text = "0"
 
-            BatchString = Trim(GridData.Cell(RowsCount, 7).Text)
+            BatchString = Trim(GridData.Cell(RowsCount, FlexGridClmNo.SubProdBarcode).Text)
             ' The condition is always true, so the batch number replaces the barcode as the lookup
             ' key.
-            If 1 = 1 Then BatchString = Trim(GridData.Cell(RowsCount, 6).Text)
+            If 1 = 1 Then BatchString = Trim(GridData.Cell(RowsCount, FlexGridClmNo.SubProdBatchNo).Text)
             GridData.Cell(RowsCount, ClmNo_HSNCode).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("HSNCode")
             GridData.Cell(RowsCount, ClmNo_UOM).Text = DsOffDetail.Tables("OfferDetail").Rows(MRow)("UOM")
-            If Not GetSubProductDetail(RowsCount, Trim(GridData.Cell(RowsCount, 1).Text), Trim(BatchString)) Then
-                GridData.Cell(RowsCount, 31).Text = Offer_UID_
+            If Not GetSubProductDetail(RowsCount, Trim(GridData.Cell(RowsCount, FlexGridClmNo.SubProdId).Text), Trim(BatchString)) Then
+                GridData.Cell(RowsCount, FlexGridClmNo.OfferUId).Text = Offer_UID_
                 IsChildStockAvailable = False
             End If
             ' One child line without stock, or whose detail lookup fails, removes the whole offer,
             ' including the lines loaded before it. The UID comes from column 31 of the current row,
             ' then the totals are recalculated.
             If IsChildStockAvailable = False Then
-                Clear_OfferProduct(GridData.Cell(RowsCount, 31).Text)
+                Clear_OfferProduct(GridData.Cell(RowsCount, FlexGridClmNo.OfferUId).Text)
                 Display_InvoiceAmount()
                 Exit Sub
             End If

@@ -211,7 +211,7 @@ Partial Public Class FrmEditablePartyBill
 
             Dim RowCnt As Integer = 0
             For i = 1 To GridData.Rows - 1
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
                     Dim TProduct As String = ""
                     Dim TProductName As String = ""
                     Dim TSRate As String = "0"
@@ -257,13 +257,13 @@ Partial Public Class FrmEditablePartyBill
                         ShipToAdrs_ = Trim(TxtShipToAdrs.Text).Replace("'", "''")
                     End If
 
-                    TProduct = Trim(GridData.Cell(i, 1).Text).Replace("'", "''")
+                    TProduct = Trim(GridData.Cell(i, ClmNo_ProdId).Text).Replace("'", "''")
                     TProductName = Trim(GridData.Cell(i, 2).Text).Replace("'", "''")
                     TMRP = Trim(GridData.Cell(i, 3).DoubleValue)
                     TSDP = Trim(GridData.Cell(i, 4).DoubleValue)
                     TSRate = Trim(GridData.Cell(i, 5).DoubleValue)
 
-                    TBatchNo = Trim(GridData.Cell(i, 6).Text).Replace("'", "''")
+                    TBatchNo = Trim(GridData.Cell(i, ClmNo_BatchNo).Text).Replace("'", "''")
                     TBarcode = Trim(GridData.Cell(i, 7).Text).Replace("'", "''")
 
                     TBv = Trim(GridData.Cell(i, 8).DoubleValue)
@@ -271,7 +271,7 @@ Partial Public Class FrmEditablePartyBill
                     TPv = Trim(GridData.Cell(i, 10).DoubleValue)
                     TRp = Trim(GridData.Cell(i, 11).DoubleValue)
                     TFPoint = Trim(GridData.Cell(i, 12).DoubleValue)
-                    TQty = Trim(GridData.Cell(i, 13).DoubleValue)
+                    TQty = Trim(GridData.Cell(i, ClmNo_Qty).DoubleValue)
                     TBVValue = Trim(GridData.Cell(i, 14).DoubleValue)
                     TCVValue = Trim(GridData.Cell(i, 15).DoubleValue)
                     TPVValue = Trim(GridData.Cell(i, 16).DoubleValue)
@@ -296,7 +296,7 @@ Partial Public Class FrmEditablePartyBill
                     TIGSTRate = Trim(GridData.Cell(i, 30).DoubleValue)
                     TDiscAmt = Val(TDisc)
 
-                    TOfferUID = Trim(GridData.Cell(i, 31).Text)
+                    TOfferUID = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text))
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text))
                     IsKitBV = IsKit_

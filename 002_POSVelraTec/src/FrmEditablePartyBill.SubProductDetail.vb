@@ -77,7 +77,7 @@ Partial Public Class FrmEditablePartyBill
                 If Val(RowIndex) > 1 Then
                     RowIndex = 0
                     For I = 1 To GridData.Rows - 1
-                        If Trim(GridData.Cell(I, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(I, 6).Text) = Trim(BatchNo) And Val(GridData.Cell(I, 31).Text) = Offer_UID_ Then RowIndex += 1
+                        If Trim(GridData.Cell(I, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(I, ClmNo_BatchNo).Text) = Trim(BatchNo) And Val(GridData.Cell(I, ClmNo_OfferUID).Text) = Offer_UID_ Then RowIndex += 1
                     Next
                 Else
                     RowIndex -= 1
@@ -106,9 +106,9 @@ Partial Public Class FrmEditablePartyBill
                 If Trim(UCase(MngStock)) = "B" And Trim(UCase(IsSallable)) = "N" And Trim(UCase(ProdType)) = "N" Then ProdType = "K"
                 DiscPer = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("DiscPer")
                 If ProductOfferId = 2 Then
-                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' and b.ActiveStatus='Y' "
                 ElseIf ProductOfferId = 1 Then
-                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
+                    ModuleFun.Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
                 End If
                 ModuleFun.MyWs.RetrData(Ds, "M_ProductMaster", ModuleFun.Sql, ModuleFun.DsnName, ModuleFun.UserName, ModuleFun.Passw)
                 If Ds.Tables("M_ProductMaster").Rows.Count = 0 Then
@@ -204,7 +204,7 @@ Partial Public Class FrmEditablePartyBill
                             ' carried-over discount is pending, and that row belongs to the same
                             ' offer.
                             If GridData.Cell(Rw - 1, ClmNo_IsKit).Text = "Y" Or CanCalc_Disc_For_NextChildProd_ Then
-                                If Val(GridData.Cell(Rw - 1, 31).Text) = Val(Offer_UID_) Then
+                                If Val(GridData.Cell(Rw - 1, ClmNo_OfferUID).Text) = Val(Offer_UID_) Then
                                     If Val(Rate) > 0 Then
                                         CommResult = ""
                                         CommValue = 0
@@ -281,7 +281,7 @@ Partial Public Class FrmEditablePartyBill
                     GridData.Cell(Rw, 30).Text = Format(NetAmt, ".00")
                     ' The offer UID in column 31 is what the duplicate count and the previous-row
                     ' offer check compare against.
-                    GridData.Cell(Rw, 31).Text = CStr(Offer_UID_)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = CStr(Offer_UID_)
                     ' "C" marks a child row, and IsKit "N" keeps it from being treated as a kit
                     ' row.
                     GridData.Cell(Rw, 32).Text = "C"

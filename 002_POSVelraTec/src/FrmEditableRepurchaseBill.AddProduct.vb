@@ -71,7 +71,7 @@ Partial Public Class FrmEditableRepurchaseBill
         For i = 1 To GridData.Rows - 1
             ' A line matches on product code and barcode, skipping rows marked "C" in column 33.
             ' If several match, the last one wins, and Rw = 0 means no match.
-            If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text) And Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And Trim(UCase(GridData.Cell(i, 33).Text)) <> "C" Then
+            If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, ClmNo_ProdId).Text) And Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And Trim(UCase(GridData.Cell(i, 33).Text)) <> "C" Then
                 Rw = i
             End If
         Next
@@ -226,7 +226,7 @@ Partial Public Class FrmEditableRepurchaseBill
         If 1 = 1 And Rw = 0 Then
             ObjOffer = New FrmOffer
             ' Passes the batch number from column 6.
-            OfferPartyCode_ = GridData.Cell(i, 6).Text
+            OfferPartyCode_ = GridData.Cell(i, ClmNo_BatchNo).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
             OfferPartyCode = TxtPartyCode.Text
             '---------------------------->> Major OR Same Prod(S)
@@ -261,7 +261,7 @@ Partial Public Class FrmEditableRepurchaseBill
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbNewLine & _
-                            "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & vbNewLine & _
+                            "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & vbNewLine & _
                             "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbNewLine & _
                             "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
         Exit Sub
@@ -276,9 +276,9 @@ Partial Public Class FrmEditableRepurchaseBill
                 ' A positive column 32 marks a row as part of an offer group, so the whole group
                 ' is cleared instead of this row alone.
                 ActiveRw = GridData.ActiveCell.Row
-                Flg = Trim(GridData.Cell(ActiveRw, 32).IntegerValue) > 0
+                Flg = Trim(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue) > 0
                 If Flg = True Then
-                    Clear_OfferProduct(GridData.Cell(ActiveRw, 32).Text)
+                    Clear_OfferProduct(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text)
                 Else
                     GridData.Row(GridData.ActiveCell.Row).Delete()
                 End If
@@ -311,7 +311,7 @@ Partial Public Class FrmEditableRepurchaseBill
         Call Get_ProductDetail(True, True)
         ' Batch and quantity are set after the product lookup, so the row's own values are what
         ' show.
-        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, 6).Text)
+        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, ClmNo_BatchNo).Text)
         TxtQty.Text = GridData.Cell(ActiveRw, ClmNo_Qty).DoubleValue
         TxtQty.SelectAll()
         TxtQty.Focus()

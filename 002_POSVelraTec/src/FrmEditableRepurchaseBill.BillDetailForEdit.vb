@@ -157,8 +157,8 @@ Partial Public Class FrmEditableRepurchaseBill
         Dim OfferDs As New DataSet
         Dim i As Int16 = 0
         Dim SQ As String
-        Dim SlabMRP As String = Trim(GridData.Cell(Rw, 6).Text)
-        Dim ProdId As String = Trim(GridData.Cell(Rw, 1).Text)
+        Dim SlabMRP As String = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        Dim ProdId As String = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Dim TotParentProdQTY, TotSubProdQty, TotalTotQty, Y As Double
         Dim J As Int16
 
@@ -173,7 +173,7 @@ Partial Public Class FrmEditableRepurchaseBill
             If Val(i) > 1 Then
                 i = 0
                 For J = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(J, 1).Text) = Trim(ProdId) And Trim(GridData.Cell(J, 6).Text) = Trim(SlabMRP) And Val(GridData.Cell(J, ClmNo_OfferUID).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(ProdId) And Trim(GridData.Cell(J, ClmNo_BatchNo).Text) = Trim(SlabMRP) And Val(GridData.Cell(J, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         i = i + 1
                     End If
                 Next
@@ -219,7 +219,7 @@ Partial Public Class FrmEditableRepurchaseBill
             GridData.Cell(Rw, ClmNo_IGST).Text = 0
             Return True
         End If
-        SQ = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, 1).Text), "'", "''") & "'"
+        SQ = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, ClmNo_ProdId).Text), "'", "''") & "'"
         MyWs.RetrData(TaxDs, "M_TaxMaster", SQ, DsnName, UserName, Passw)
         If TaxDs.Tables("M_TaxMaster").Rows.Count > 0 Then
             partyStateCode = Val(TxtPartyStateCode.Text)
@@ -432,7 +432,7 @@ Partial Public Class FrmEditableRepurchaseBill
         For i = 0 To DsBillDetail.Tables(1).Rows.Count - 1
             GridData.Rows = GridData.Rows + 1
             With DsBillDetail.Tables(1).Rows(i)
-                GridData.Cell(i + 1, 1).Text = Trim(.Item("ProductId"))
+                GridData.Cell(i + 1, ClmNo_ProdId).Text = Trim(.Item("ProductId"))
                 GridData.Cell(i + 1, 2).Text = Trim(.Item("ProductName"))
                 GridData.Cell(i + 1, 3).Text = Val(.Item("MRP"))
                 GridData.Cell(i + 1, 4).Text = Val(.Item("DP"))

@@ -68,10 +68,10 @@ Partial Public Class FrmEditableRepurchaseBill
                 End If
                 ' Column 32 gets the main UId when there is one, otherwise the child UId.
                 If Val(H) > 0 Then
-                    Me.GridData.Cell(Rw, 32).Text = Val(H)
+                    Me.GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(H)
                     I_Val = Val(H)
                 Else
-                    Me.GridData.Cell(Rw, 32).Text = Val(JJ)
+                    Me.GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(JJ)
                 End If
                 QRY = "SELECT Distinct ParentType,ParentProdId,ParentProdQty,UId FROM ChildProductRegistration AS b WHERE b.ActiveStatus='Y' AND b.[UId]='" & Val(H) & "'"
                 If Ds.Tables.Contains("LoadMultiOfferPrds") Then Ds.Tables("LoadMultiOfferPrds").Clear()
@@ -83,10 +83,10 @@ Partial Public Class FrmEditableRepurchaseBill
                     For J As Integer = 1 To Me.GridData.Rows - 1
                         ' Grid rows start at 1. A row matches when it holds the parent product and
                         ' its quantity reaches ParentProdQty.
-                        If Val(Me.GridData.Cell(J, ClmNo_Qty).Text) >= KM_("ParentProdQty") And Trim(Me.GridData.Cell(J, 1).Text) = Trim(KM_("ParentProdId")) Then
+                        If Val(Me.GridData.Cell(J, ClmNo_Qty).Text) >= KM_("ParentProdQty") And Trim(Me.GridData.Cell(J, ClmNo_ProdId).Text) = Trim(KM_("ParentProdId")) Then
                             ' Only rows already tagged with this offer UId in column 32 count
                             ' toward the set totals.
-                            If Val(H) = Me.GridData.Cell(J, 32).DoubleValue Then
+                            If Val(H) = Me.GridData.Cell(J, ClmNo_OfferUID).DoubleValue Then
                                 ' Counts the whole parent sets on this row. For example, a
                                 ' quantity of 7 with ParentProdQty 3 gives 7/3 = 2.33, which is
                                 ' floored to 2 sets.
@@ -219,8 +219,8 @@ Partial Public Class FrmEditableRepurchaseBill
                 ' Redraw is turned off while row 1 of the offer grid is filled, so the grid
                 ' repaints once at the end rather than after each cell.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = Me.GridData.Cell(Rw, 1).Text
-                ObjOffer.GridDataDT.Cell(1, 3).Text = Me.GridData.Cell(Rw, 6).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = Me.GridData.Cell(Rw, ClmNo_ProdId).Text
+                ObjOffer.GridDataDT.Cell(1, 3).Text = Me.GridData.Cell(Rw, ClmNo_BatchNo).Text
                 ObjOffer.GridDataDT.Cell(1, 4).Text = Me.GridData.Cell(Rw, 2).Text
                 ObjOffer.GridDataDT.Cell(1, 5).Text = Me.GridData.Cell(Rw, ClmNo_Qty).Text
                 ObjOffer.GridDataDT.Cell(1, 6).Text = Me.GridData.Cell(Rw, 3).Text
@@ -228,7 +228,7 @@ Partial Public Class FrmEditableRepurchaseBill
                 ObjOffer.GridDataDT.AutoRedraw = True
                 OfferGroupId = 6
                 ' Me. is needed here because the local OfferProdId declared above hides the field.
-                Me.OfferProdId = Val(Me.GridData.Cell(Rw, 1).Text)
+                Me.OfferProdId = Val(Me.GridData.Cell(Rw, ClmNo_ProdId).Text)
                 OfferUniqueID = Val(I_Val)
                 Offer_UID_ = H
             Else
@@ -251,7 +251,7 @@ Partial Public Class FrmEditableRepurchaseBill
         Dim I As Short = 1
         Do While I <= GridData.Rows - 1
             ' Column 32 holds the offer UId that ChkOffer_New writes for each row.
-            If Trim(GridData.Cell(I, 32).IntegerValue) = OfferUId_ Then
+            If Trim(GridData.Cell(I, ClmNo_OfferUID).IntegerValue) = OfferUId_ Then
                 GridData.Row(I).Delete()
                 I = I - 1
             End If

@@ -235,7 +235,7 @@ Partial Public Class FrmEditableRepurchaseBill
             BillAdrs_ShipTo = ""
             iRows = 0
             For i = 1 To GridData.Rows - 1
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
                     Tbl1_ProductId = ""
                     ProductNm = ""
                     Rate = "0"
@@ -276,19 +276,19 @@ Partial Public Class FrmEditableRepurchaseBill
                         BillAdrs_ShipTo = Trim(TxtShipToAdrs.Text).Replace("'", "''")
                     End If
 
-                    Tbl1_ProductId = Trim(GridData.Cell(i, 1).Text).Replace("'", "''")
+                    Tbl1_ProductId = Trim(GridData.Cell(i, ClmNo_ProdId).Text).Replace("'", "''")
                     ProductNm = Trim(GridData.Cell(i, 2).Text).Replace("'", "''")
                     MRP = Trim(GridData.Cell(i, 3).DoubleValue)
                     DP = Trim(GridData.Cell(i, 4).DoubleValue)
                     Rate = Trim(GridData.Cell(i, 5).DoubleValue)
-                    Tbl1_BatchNo = Trim(GridData.Cell(i, 6).Text).Replace("'", "''")
+                    Tbl1_BatchNo = Trim(GridData.Cell(i, ClmNo_BatchNo).Text).Replace("'", "''")
                     Tbl1_BarCode = Trim(GridData.Cell(i, 7).Text).Replace("'", "''")
                     BV = Trim(GridData.Cell(i, 8).DoubleValue)
                     CV = Trim(GridData.Cell(i, 9).DoubleValue)
                     PV = Trim(GridData.Cell(i, 10).DoubleValue)
                     RP = Trim(GridData.Cell(i, 11).DoubleValue)
                     FPoint = Trim(GridData.Cell(i, 12).DoubleValue)
-                    Qty = Trim(GridData.Cell(i, 13).DoubleValue)
+                    Qty = Trim(GridData.Cell(i, ClmNo_Qty).DoubleValue)
                     BVAmount = Trim(GridData.Cell(i, 14).DoubleValue)
                     CVAmt = Trim(GridData.Cell(i, 15).DoubleValue)
                     PVAmt = Trim(GridData.Cell(i, 16).DoubleValue)
@@ -308,7 +308,7 @@ Partial Public Class FrmEditableRepurchaseBill
                     Tbl1_IsExtraProd = Trim(GridData.Cell(i, 30).DoubleValue)
                     DP1 = Trim(GridData.Cell(i, 31).DoubleValue)
                     DiscountVal = Val(DiscAmt)
-                    OfferUID = Trim(GridData.Cell(i, 32).Text)
+                    OfferUID = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
 
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text)).Replace("'", "''")
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text)).Replace("'", "''")

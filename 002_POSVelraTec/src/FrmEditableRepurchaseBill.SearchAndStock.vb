@@ -122,7 +122,7 @@ Partial Public Class FrmEditableRepurchaseBill
             ' Totals the quantity already in the grid for the same product (column 1) and batch
             ' (column 6).
             For CntRw = 1 To GridData.Rows
-                If Trim(GridData.Cell(CntRw, 1).Text) = Trim(ProdId) And Trim(GridData.Cell(CntRw, 6).Text) = Trim(Barcode) Then
+                If Trim(GridData.Cell(CntRw, ClmNo_ProdId).Text) = Trim(ProdId) And Trim(GridData.Cell(CntRw, ClmNo_BatchNo).Text) = Trim(Barcode) Then
                     ' The grid row whose index is held in BtnAdd.AccessibleDescription is the one
                     ' being edited, so the new quantity is counted in place of its old cell value.
                     If Val(BtnAdd.AccessibleDescription) = CntRw Then

@@ -37,10 +37,10 @@ Partial Public Class FrmEditableRepurchaseBill
                 GridData.Cell(KitProdRow, Loopcnt).BackColor = Color.Red
             Next
 
-            GridData.Cell(KitProdRow, 1).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("SubProdID")
+            GridData.Cell(KitProdRow, ClmNo_ProdId).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("SubProdID")
             GridData.Cell(KitProdRow, 2).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("ProductName")
             GridData.Cell(KitProdRow, 3).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("MRP")
-            GridData.Cell(KitProdRow, 6).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("SubBatchNo")
+            GridData.Cell(KitProdRow, ClmNo_BatchNo).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("SubBatchNo")
             ' Column 6 is the batch used for the price lookup and the duplicate count. Column 7 is
             ' the batch passed to the stock check.
             GridData.Cell(KitProdRow, 7).Text = OfferSubProdDs.Tables("OfferDetail").Rows(Loopcnt1)("SubBatchNo")
@@ -59,9 +59,9 @@ Partial Public Class FrmEditableRepurchaseBill
             GridData.Cell(KitProdRow, 23).Text = "0"
             GridData.Cell(KitProdRow, 24).Text = "0"
             ' A False result, like a stock shortage, removes that offer's rows and ends the load.
-            If Not GetSubProductDetail(KitProdRow, Trim(GridData.Cell(KitProdRow, 1).Text), Trim(GridData.Cell(KitProdRow, 7).Text)) Then
-                GridData.Cell(KitProdRow, 32).Text = Offer_UID_
-                Call Clear_OfferProduct(CInt(GridData.Cell(KitProdRow, 32).Text))
+            If Not GetSubProductDetail(KitProdRow, Trim(GridData.Cell(KitProdRow, ClmNo_ProdId).Text), Trim(GridData.Cell(KitProdRow, 7).Text)) Then
+                GridData.Cell(KitProdRow, ClmNo_OfferUID).Text = Offer_UID_
+                Call Clear_OfferProduct(CInt(GridData.Cell(KitProdRow, ClmNo_OfferUID).Text))
                 Call Display_InvoiceAmount()
                 Exit Sub
             End If
@@ -70,7 +70,7 @@ Partial Public Class FrmEditableRepurchaseBill
             If IsChildStockAvailable = False Then
                 ' Column 32 already holds the offer UID here, because a stock shortage still lets
                 ' GetSubProductDetail run to its end, where the UID is written.
-                Call Clear_OfferProduct(CInt(GridData.Cell(KitProdRow, 32).Text))
+                Call Clear_OfferProduct(CInt(GridData.Cell(KitProdRow, ClmNo_OfferUID).Text))
                 Call Display_InvoiceAmount()
                 Exit Sub
             Else
@@ -138,7 +138,7 @@ Partial Public Class FrmEditableRepurchaseBill
             If Val(ChildLoopBreak) > 1 Then
                 ChildLoopBreak = 0
                 For ProdRemain = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(ProdRemain, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(ProdRemain, 6).Text) = Trim(OriSubBatchNo) And Val(GridData.Cell(ProdRemain, 32).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(ProdRemain, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(ProdRemain, ClmNo_BatchNo).Text) = Trim(OriSubBatchNo) And Val(GridData.Cell(ProdRemain, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         ChildLoopBreak = ChildLoopBreak + 1
                     End If
                 Next
@@ -177,14 +177,14 @@ Partial Public Class FrmEditableRepurchaseBill
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount" & _
                  " from M_ProductMaster as a,M_BarcodeMaster as b" & _
                  " where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "'" & _
-                 " and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "'" & _
+                 " and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "'" & _
                  " and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
 
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount" & _
                   " from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c" & _
                   " where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "'" & _
-                  " and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "'" & _
+                  " and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "'" & _
                   " And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
         End If
 
@@ -288,7 +288,7 @@ Partial Public Class FrmEditableRepurchaseBill
                 ' child after the kit row is checked directly, and later children rely on the
                 ' carry flag.
                 If GridData.Cell(Rw - 1, ClmNo_IsKit).Text = "Y" Or CanCalc_Disc_For_NextChildProd_ = True Then
-                    If Val(GridData.Cell(Rw - 1, 32).Text) = Val(Offer_UID_) Then
+                    If Val(GridData.Cell(Rw - 1, ClmNo_OfferUID).Text) = Val(Offer_UID_) Then
                         If Val(ChildNetRate) > 0 Then
                             Dim Str_CTDI As String : Str_CTDI = ""
                             Str_CTDI = Calc_ProdCommssnAsTDisc_OR_TDisc("P", Trim(PProdId), CInt(Val(TxtPartyGroupId.Text)), Val(ChildNetRate), Val(0), Trim("Y"))
@@ -370,7 +370,7 @@ Partial Public Class FrmEditableRepurchaseBill
         GridData.Cell(Rw, 30).Text = Format(SGSTAmt, ".00")
         ' The offer UID written here is what the duplicate count and the previous-row discount
         ' check compare against.
-        GridData.Cell(Rw, 32).Text = Offer_UID_
+        GridData.Cell(Rw, ClmNo_OfferUID).Text = Offer_UID_
         GridData.Cell(Rw, 33).Text = "C"
         GridData.Cell(Rw, ClmNo_IsKit).Text = Trim(UCase("N"))
         GridData.Cell(Rw, ClmNo_ProdTye).Text = ProdType

@@ -33,7 +33,7 @@ Partial Public Class FrmPartyBill
             ' quantity, so the stock checks below see the combined amount. EditRow ends on the
             ' last such row.
             For i = 1 To GridData.Rows - 1
-                If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, 1).Text) And _
+                If Trim(TxtProdCode.Text) = Trim(GridData.Cell(i, ClmNo_ProdId).Text) And _
                  Trim(TxtBarcode.Text) = Trim(GridData.Cell(i, 7).Text) And _
                  Trim(UCase(GridData.Cell(i, 32).Text)) <> "C" Then
                     EditRow = i : If BtnAdd.Text <> "  A&DD" Then Qty_ += GridData.Cell(i, ClmNo_Qty).DoubleValue
@@ -118,10 +118,10 @@ Partial Public Class FrmPartyBill
             ' value.
             NetDPAmt_ = Round(NetDPAmt_, 2)
 
-            GridData.Cell(i, 1).Text = Trim(TxtProdCode.Text) : GridData.Cell(i, 2).Text = Trim(TxtProdName.Text)
+            GridData.Cell(i, ClmNo_ProdId).Text = Trim(TxtProdCode.Text) : GridData.Cell(i, 2).Text = Trim(TxtProdName.Text)
             GridData.Cell(i, 3).Text = Val(TxtMRP.Text) : GridData.Cell(i, 4).Text = Val(TxtDP.Text)
             GridData.Cell(i, 5).Text = Val(NetDPAmt_)
-            GridData.Cell(i, 6).Text = Trim(CmbBatchNo.Text)
+            GridData.Cell(i, ClmNo_BatchNo).Text = Trim(CmbBatchNo.Text)
             GridData.Cell(i, 7).Text = Trim(TxtBarcode.Text) : GridData.Cell(i, 8).Text = Val(BV_)
             GridData.Cell(i, 9).Text = Val(CV_) : GridData.Cell(i, 10).Text = Val(PV_)
             GridData.Cell(i, 11).Text = Val(RP_) : GridData.Cell(i, 12).Text = Val(FPoint_)
@@ -160,8 +160,8 @@ Partial Public Class FrmPartyBill
             If EditRow = 0 Then
                 ObjOffer = New FrmOffer
                 ObjBilling = Me
-                Dim OfferBatchNo As String = GridData.Cell(i, 6).Text
-                PProdId = GridData.Cell(i, 1).Text
+                Dim OfferBatchNo As String = GridData.Cell(i, ClmNo_BatchNo).Text
+                PProdId = GridData.Cell(i, ClmNo_ProdId).Text
                 PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
                 OfferPartyCode = TxtPartyCode.Text
                 If ChkOffer_New(PProdId, OfferBatchNo, i) Then
@@ -190,7 +190,7 @@ Partial Public Class FrmPartyBill
         ' The cached row is what Ctrl+Delete uses to decide between an offer and a single row.
         ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
         ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & _
-                            "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & vbCrLf & _
+                            "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & vbCrLf & _
                             "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbCrLf & _
                             "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class FrmPartyBill
                 Is_ProductDeleting = True
                 ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
                 ' A positive value in column 31 marks an offer group, which is cleared as a whole.
-                If Trim(GridData.Cell(ActiveRw, 31).IntegerValue) > 0 Then Clear_OfferProduct(GridData.Cell(ActiveRw, 31).Text) Else : GridData.Row(GridData.ActiveCell.Row).Delete()
+                If Trim(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue) > 0 Then Clear_OfferProduct(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text) Else : GridData.Row(GridData.ActiveCell.Row).Delete()
             End If
             ' The totals are recomputed even when the deletion is declined.
             Display_InvoiceAmount()
@@ -222,7 +222,7 @@ Partial Public Class FrmPartyBill
         End If
         Get_ProductDetail(True, True)
         TxtQty.Text = GridData.Cell(ActiveRw, ClmNo_Qty).DoubleValue
-        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, 6).Text)
+        CmbBatchNo.Text = Trim(GridData.Cell(ActiveRw, ClmNo_BatchNo).Text)
         TxtQty.SelectAll() : TxtQty.Focus()
         ' The ampersand makes Alt+D the shortcut key.
         BtnAdd.Text = "  A&DD"

@@ -18,8 +18,8 @@ Partial Public Class FrmPartyBill
         TmpDs = New DataSet
         TmpIdx = 0
 
-        TmpBatchNo = Trim(GridData.Cell(Rw, 6).Text)
-        TmpProdCode = Trim(GridData.Cell(Rw, 1).Text)
+        TmpBatchNo = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        TmpProdCode = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Tmpstr = "Select d.ParentProdQty,SubProdQty,TotalQty From " & Trim("ChildProductRegistration") & " as a," & Trim("M_NewOfferMaster") & " as d " & _
             "Where a.UId=d.UId And a.ActiveStatus=d.ActiveStatus " & _
             "And d.ActiveStatus='Y' And a.ParentProdId='" & Replace(PProdId, "'", "''") & "'" & _
@@ -40,7 +40,7 @@ Partial Public Class FrmPartyBill
             If Val(TmpIdx) > 1 Then
                 TmpIdx = 0
                 For L As Short = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(L, 1).Text) = Trim(TmpProdCode) And Trim(GridData.Cell(L, 6).Text) = Trim(TmpBatchNo) And Val(GridData.Cell(L, 31).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(L, ClmNo_ProdId).Text) = Trim(TmpProdCode) And Trim(GridData.Cell(L, ClmNo_BatchNo).Text) = Trim(TmpBatchNo) And Val(GridData.Cell(L, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         TmpIdx = TmpIdx + 1
                     End If
                 Next
@@ -127,7 +127,7 @@ Partial Public Class FrmPartyBill
                 If TmpDs.Tables("M_LedgerMaster").Rows.Count > 0 Then
                     Dim DR() As DataRow
                     Try
-                        DR = TmpDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, 1).Text) & "'")
+                        DR = TmpDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(GridData.Cell(Rw, ClmNo_ProdId).Text) & "'")
                         ' Only the last matching tax row's rates survive the loop. A party in the
                         ' seller's state gets the CS split, and any other state gets IGST from
                         ' VATTax.

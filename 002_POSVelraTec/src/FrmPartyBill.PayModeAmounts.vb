@@ -157,8 +157,8 @@ Partial Public Class FrmPartyBill
         ActiveRw = GridData.ActiveCell.Row : ActiveCls = GridData.ActiveCell.Col
         ' A tooltip is set only for rows with a product code in column 1. Column 2 is read as the
         ' name and ClmNo_Qty as the quantity.
-        If Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) <> "" Then
-            ToolTip1.SetToolTip(Sender, "Active Row Status:- " & vbNewLine & "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, 1).Text)) & _
+        If Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) <> "" Then
+            ToolTip1.SetToolTip(Sender, "Active Row Status:- " & vbNewLine & "     Product Code: " & Trim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text)) & _
                  vbNewLine & "     Product Name: " & Trim(UCase(GridData.Cell(ActiveRw, 2).Text)) & vbNewLine & "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
         End If
     End Sub

@@ -214,7 +214,7 @@ Partial Public Class FrmPartyBill
 
             For i = 1 To GridData.Rows - 1
 
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
 
                     Dim ProdId_ As String = ""
                     Dim ProdName_ As String = ""
@@ -248,12 +248,12 @@ Partial Public Class FrmPartyBill
                     Dim VDisc_ As String = "0"
                     Dim VDiscValue_ As String = "0"
 
-                    ProdId_ = Trim(GridData.Cell(i, 1).Text).Replace("'", "''")
+                    ProdId_ = Trim(GridData.Cell(i, ClmNo_ProdId).Text).Replace("'", "''")
                     ProdName_ = Trim(GridData.Cell(i, 2).Text).Replace("'", "''")
                     MRP_ = Trim(GridData.Cell(i, 3).DoubleValue)
                     DP_ = Trim(GridData.Cell(i, 4).DoubleValue)
                     Rate_ = Trim(GridData.Cell(i, 5).DoubleValue)
-                    BatchNo_ = Trim(GridData.Cell(i, 6).Text).Replace("'", "''")
+                    BatchNo_ = Trim(GridData.Cell(i, ClmNo_BatchNo).Text).Replace("'", "''")
                     Barcode_ = Trim(GridData.Cell(i, 7).Text).Replace("'", "''")
                     BV_ = Trim(GridData.Cell(i, 8).DoubleValue)
                     CV_ = Trim(GridData.Cell(i, 9).DoubleValue)
@@ -279,7 +279,7 @@ Partial Public Class FrmPartyBill
                     TaxAmt_ = Trim(GridData.Cell(i, 29).DoubleValue)
                     Dim TotalAmt As String = Trim(GridData.Cell(i, 30).DoubleValue)
                     DiscAmt_ = Val(DiscountValue_)
-                    Dim OfferUID_ As String = Trim(GridData.Cell(i, 31).Text)
+                    Dim OfferUID_ As String = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text))
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text))
 

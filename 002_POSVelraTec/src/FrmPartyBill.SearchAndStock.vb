@@ -169,8 +169,8 @@ Partial Public Class FrmPartyBill
             ' Adds up what is already on the bill for the same product (column 1) and batch
             ' (column 6). For example, a stock of 10 with 4 already on the grid shows 6 available.
             For i = 1 To GridData.Rows
-                If Trim(GridData.Cell(i, 1).Text) = Trim(ProdId) And _
-                 Trim(GridData.Cell(i, 6).Text) = Trim(Barcode) Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) = Trim(ProdId) And _
+                 Trim(GridData.Cell(i, ClmNo_BatchNo).Text) = Trim(Barcode) Then
 
                     CurrSaleQty = CurrSaleQty + GridData.Cell(i, ClmNo_Qty).DoubleValue
                 End If

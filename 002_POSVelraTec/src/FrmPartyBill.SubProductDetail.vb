@@ -68,7 +68,7 @@ Partial Public Class FrmPartyBill
             If Val(POffer) > 1 Then
                 POffer = 0
                 For RowNo As Short = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(RowNo, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(RowNo, 6).Text) = Trim(Child_ScanBatch) And Val(GridData.Cell(RowNo, 31).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(RowNo, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(RowNo, ClmNo_BatchNo).Text) = Trim(Child_ScanBatch) And Val(GridData.Cell(RowNo, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         POffer += 1
                     End If
                 Next
@@ -100,10 +100,10 @@ Partial Public Class FrmPartyBill
         Comm = Ds.Tables("ChildProductRegistration").Rows(POffer).Item("DiscPer")
 
         If ProductOfferId = 2 Then
-            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+            Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' and b.ActiveStatus='Y' "
         ElseIf ProductOfferId = 1 Then
             Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId " & _
-                   " and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
+                   " and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
         End If
         MyWs.RetrData(Ds, "M_ProductMaster", Sql, DsnName, UserName, Passw)
         If Ds.Tables("M_ProductMaster").Rows.Count = 0 Then
@@ -187,7 +187,7 @@ Partial Public Class FrmPartyBill
                     End If
                     PartyState_TaxPer_ = 0
                     If GridData.Cell(Rw - 1, ClmNo_IsKit).Text = "Y" Or CanCalc_Disc_For_NextChildProd_ Then
-                        If Val(GridData.Cell(Rw - 1, 31).Text) = Val(Offer_UID_) Then
+                        If Val(GridData.Cell(Rw - 1, ClmNo_OfferUID).Text) = Val(Offer_UID_) Then
                             If Val(OfferQTY) > 0 Then
                                 Dim STest As String = "" : Dim TDisc As Double = 0
                                 STest = Calc_ProdCommssnAsTDisc_OR_TDisc("P", Trim(PProdId), Val(TxtPartyGroupId.Text), Val(OfferQTY), Val(0), Trim("Y"))
@@ -257,7 +257,7 @@ Partial Public Class FrmPartyBill
             GridData.Cell(Rw, ClmNo_IGSTAmt).Text = Format(IGSTAmt, ".00")
             GridData.Cell(Rw, 30).Text = Format(TotAmt, ".00")
 
-            GridData.Cell(Rw, 31).Text = Offer_UID_
+            GridData.Cell(Rw, ClmNo_OfferUID).Text = Offer_UID_
             GridData.Cell(Rw, 32).Text = "C"
             GridData.Cell(Rw, ClmNo_IsKit).Text = Trim(UCase("N")) ' IsKit
             GridData.Cell(Rw, ClmNo_ProdTye).Text = ProdType

@@ -67,7 +67,7 @@ Partial Public Class FrmRepurchaseBill
         ' column 33. Every match adds its quantity, and the last match is the row rewritten below.
         ' The stock checks therefore see the combined quantity.
         For i = 1 To GridData.Rows - 1
-            If LTrim(RTrim(TxtProdCode.Text)) = LTrim(RTrim(GridData.Cell(i, 1).Text)) And LTrim(RTrim(TxtBarcode.Text)) = LTrim(RTrim(GridData.Cell(i, 7).Text)) And Not LTrim(RTrim(UCase(GridData.Cell(i, 33).Text))) = "C" Then
+            If LTrim(RTrim(TxtProdCode.Text)) = LTrim(RTrim(GridData.Cell(i, ClmNo_ProdId).Text)) And LTrim(RTrim(TxtBarcode.Text)) = LTrim(RTrim(GridData.Cell(i, 7).Text)) And Not LTrim(RTrim(UCase(GridData.Cell(i, 33).Text))) = "C" Then
                 i = i
                 ClmIdx = i
                 NetAmt = NetAmt + GridData.Cell(i, ClmNo_Qty).DoubleValue
@@ -163,16 +163,16 @@ Partial Public Class FrmRepurchaseBill
             i = ClmIdx
         End If
 
-        GridData.Cell(i, 1).Text = LTrim(RTrim(TxtProdCode.Text))
-        PProdId = GridData.Cell(i, 1).Text
+        GridData.Cell(i, ClmNo_ProdId).Text = LTrim(RTrim(TxtProdCode.Text))
+        PProdId = GridData.Cell(i, ClmNo_ProdId).Text
         GridData.Cell(i, 2).Text = LTrim(RTrim(TxtProdName.Text))
         GridData.Cell(i, 3).Text = Val(TxtMRP.Text)
         GridData.Cell(i, 4).Text = Val(TxtDP.Text)
         GridData.Cell(i, 5).Text = Val(TDBVal1)
         If True Then
-            GridData.Cell(i, 6).Text = LTrim(RTrim(CmbBatchNo.Text))
+            GridData.Cell(i, ClmNo_BatchNo).Text = LTrim(RTrim(CmbBatchNo.Text))
         Else
-            GridData.Cell(i, 6).Text = LTrim(RTrim(TxtBarcode.Text))
+            GridData.Cell(i, ClmNo_BatchNo).Text = LTrim(RTrim(TxtBarcode.Text))
         End If
         GridData.Cell(i, 7).Text = LTrim(RTrim(TxtBarcode.Text))
         GridData.Cell(i, 8).Text = Val(BV)
@@ -246,7 +246,7 @@ Partial Public Class FrmRepurchaseBill
             ObjOffer = New FrmOffer
             ObjFrmNewRepurchBilling = Me
 
-            Dim PScheme_Name As String = GridData.Cell(i, 6).Text
+            Dim PScheme_Name As String = GridData.Cell(i, ClmNo_BatchNo).Text
             PQty = GridData.Cell(i, ClmNo_Qty).DoubleValue
 
             OfferPartyCode = TxtPartyCode.Text
@@ -285,7 +285,7 @@ Partial Public Class FrmRepurchaseBill
         ActiveRw = GridData.ActiveCell.Row
         ActiveCls = GridData.ActiveCell.Col
 
-        ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & LTrim(RTrim(UCase(GridData.Cell(ActiveRw, 1).Text))) & vbCrLf & "     Product Name: " & LTrim(RTrim(UCase(GridData.Cell(ActiveRw, 2).Text))) & vbCrLf & "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
+        ToolTip1.SetToolTip(sender, "Active Row Status:- " & vbCrLf & "     Product Code: " & LTrim(RTrim(UCase(GridData.Cell(ActiveRw, ClmNo_ProdId).Text))) & vbCrLf & "     Product Name: " & LTrim(RTrim(UCase(GridData.Cell(ActiveRw, 2).Text))) & vbCrLf & "     Quantity(s): " & Val(GridData.Cell(ActiveRw, ClmNo_Qty).Text))
 
     End Sub
 
@@ -295,8 +295,8 @@ Partial Public Class FrmRepurchaseBill
                 ' A nonzero value in column 32 ties the row to an offer, and Clear_OfferProduct
                 ' handles that group. Otherwise only the active row is deleted.
                 ActiveRw = GridData.ActiveCell.Row
-                If Trim(CStr(GridData.Cell(ActiveRw, 32).IntegerValue)) > 0 Then
-                    Clear_OfferProduct(GridData.Cell(ActiveRw, 32).Text)
+                If Trim(CStr(GridData.Cell(ActiveRw, ClmNo_OfferUID).IntegerValue)) > 0 Then
+                    Clear_OfferProduct(GridData.Cell(ActiveRw, ClmNo_OfferUID).Text)
                 Else
                     GridData.Row(GridData.ActiveCell.Row).Delete()
                 End If
@@ -335,7 +335,7 @@ Partial Public Class FrmRepurchaseBill
             ' Batch and quantity are set after Get_ProductDetail, so the row's values replace
             ' whatever it loads.
             Get_ProductDetail(True, True)
-            CmbBatchNo.Text = LTrim(RTrim(GridData.Cell(ActiveRw, 6).Text))
+            CmbBatchNo.Text = LTrim(RTrim(GridData.Cell(ActiveRw, ClmNo_BatchNo).Text))
             TxtQty.Text = GridData.Cell(ActiveRw, ClmNo_Qty).DoubleValue
 
             TxtQty.SelectAll()

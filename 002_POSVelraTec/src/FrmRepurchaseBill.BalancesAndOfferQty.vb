@@ -22,8 +22,8 @@ Partial Public Class FrmRepurchaseBill
         Dim SQ As String
         i = 0
 
-        Dim SlabMRP As String = Trim(GridData.Cell(Rw, 6).Text)
-        Dim ProdId As String = Trim(GridData.Cell(Rw, 1).Text)
+        Dim SlabMRP As String = Trim(GridData.Cell(Rw, ClmNo_BatchNo).Text)
+        Dim ProdId As String = Trim(GridData.Cell(Rw, ClmNo_ProdId).Text)
         Dim TotParentProdQTY, TotSubProdQty, TotalTotQty, Y As Double
         Dim J As Int16
         Dim ex As Exception
@@ -42,7 +42,7 @@ Partial Public Class FrmRepurchaseBill
             If Val(i) > 1 Then
                 i = 0
                 For J = 1 To GridData.Rows
-                    If Trim(GridData.Cell(J, 1).Text) = Trim(ProdId) And Trim(GridData.Cell(J, 6).Text) = Trim(SlabMRP) And Val(GridData.Cell(J, 32).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(ProdId) And Trim(GridData.Cell(J, ClmNo_BatchNo).Text) = Trim(SlabMRP) And Val(GridData.Cell(J, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         i = i + 1
                     End If
                 Next
@@ -98,7 +98,7 @@ Partial Public Class FrmRepurchaseBill
             GridData.Cell(Rw, ClmNo_IGST).Text = 0
             Return True
         End If
-        SQ = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, 1).Text), "'", "''") & "'"
+        SQ = "Select a.ProdCode,a.VatTax,a.CSTTax,a.STax From M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(GridData.Cell(Rw, ClmNo_ProdId).Text), "'", "''") & "'"
         MyWs.RetrData(TaxDs, "M_TaxMaster", SQ, DsnName, UserName, Passw)
         If TaxDs.Tables("M_TaxMaster").Rows.Count > 0 Then
             partyStateCode = Val(TxtPartyStateCode.Text)

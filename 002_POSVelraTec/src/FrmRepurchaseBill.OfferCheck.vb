@@ -95,10 +95,10 @@ Partial Public Class FrmRepurchaseBill
                 If Val(UId) > 0 Then
                     ' Column 32 keeps the offer UId on the billed row. The parent scan below and
                     ' Clear_OfferProduct both match rows by this column.
-                    GridData.Cell(Rw, 32).Text = Val(UId)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(UId)
                     ApplyUId = Val(UId)
                 Else
-                    GridData.Cell(Rw, 32).Text = Val(UnUsedBQty)
+                    GridData.Cell(Rw, ClmNo_OfferUID).Text = Val(UnUsedBQty)
                 End If
 
 
@@ -112,8 +112,8 @@ Partial Public Class FrmRepurchaseBill
                 For Each drw As DataRow In arx
                     '*********************** Check Offer are Child Products Open for ***********************************************
                     For Rw_Lp = 1 To GridData.Rows - 1
-                        If Val(GridData.Cell(Rw_Lp, ClmNo_Qty).Text) >= drw("ParentProdQty") And Trim(GridData.Cell(Rw_Lp, 1).Text) = Trim(drw("ParentProdId")) Then
-                            If Val(UId) = GridData.Cell(Rw_Lp, 32).DoubleValue Then
+                        If Val(GridData.Cell(Rw_Lp, ClmNo_Qty).Text) >= drw("ParentProdQty") And Trim(GridData.Cell(Rw_Lp, ClmNo_ProdId).Text) = Trim(drw("ParentProdId")) Then
+                            If Val(UId) = GridData.Cell(Rw_Lp, ClmNo_OfferUID).DoubleValue Then
                                 ' FOH is how many whole times the billed quantity covers the
                                 ' parent quantity. For example, qty 7 with ParentProdQty 3 gives
                                 ' 7/3 = 2.33, floored to 2.
@@ -252,15 +252,15 @@ Partial Public Class FrmRepurchaseBill
                 ' Redraw stays off while row 1 of the offer grid is filled, so it repaints once at
                 ' the end.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, 1).Text
-                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, 6).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = GridData.Cell(Rw, ClmNo_ProdId).Text
+                ObjOffer.GridDataDT.Cell(1, 3).Text = GridData.Cell(Rw, ClmNo_BatchNo).Text
                 ObjOffer.GridDataDT.Cell(1, 4).Text = GridData.Cell(Rw, 2).Text
                 ObjOffer.GridDataDT.Cell(1, 5).Text = GridData.Cell(Rw, ClmNo_Qty).Text
                 ObjOffer.GridDataDT.Cell(1, 6).Text = GridData.Cell(Rw, 3).Text
                 BillQty = GridData.Cell(Rw, ClmNo_Qty).DoubleValue()
                 ObjOffer.GridDataDT.AutoRedraw = True
                 OfferGroupId = 6
-                OfferProdId = Val(GridData.Cell(Rw, 1).Text)
+                OfferProdId = Val(GridData.Cell(Rw, ClmNo_ProdId).Text)
                 OfferUniqueID = Val(ApplyUId)
                 ' Offer_UID_ takes UId, while OfferUniqueID takes ApplyUId. These differ when the
                 ' simple fallback was chosen.
@@ -297,7 +297,7 @@ Partial Public Class FrmRepurchaseBill
         Do While Rw_Lp <= GridData.Rows - 1
             ' Deleting a row moves the next row up into the same index, so the index steps back
             ' one to check that row too. Row 0 is skipped as the header row.
-            If Trim(GridData.Cell(Rw_Lp, 32).IntegerValue) = OfferUId_ Then
+            If Trim(GridData.Cell(Rw_Lp, ClmNo_OfferUID).IntegerValue) = OfferUId_ Then
                 GridData.Row(Rw_Lp).Delete()
                 Rw_Lp = Rw_Lp - 1
             End If

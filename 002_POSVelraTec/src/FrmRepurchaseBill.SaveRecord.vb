@@ -177,7 +177,7 @@ Partial Public Class FrmRepurchaseBill
             FTotalIGSTAmt = Val(TxtTotalIGSTAmt.Text)
 
             For i = 1 To GridData.Rows - 1
-                If Trim(GridData.Cell(i, 1).Text) <> "" Then
+                If Trim(GridData.Cell(i, ClmNo_ProdId).Text) <> "" Then
                     Dim ProdId_ As String = "", ProdNm_ As String = "", ProdRate_ As String = "0", ProdMRP_ As String = "0", ProdDP_ As String = "0"
                     Dim ProductBarcode_ As String = "", ProdBatchNo_ As String = "", ProdQty_ As String = "0"
                     Dim ProdDiscPer_ As String = "0", ProdDiscAmt_ As String = "0", ProdDiscVal_ As String = "0", ProdNetAmt_ As String = "0", ProdExtraAmt_ As String = "0"
@@ -190,12 +190,12 @@ Partial Public Class FrmRepurchaseBill
                     ProdDP1 = "0"
                     Dim ProdFPointValue_ As String, OneClickTrnId_ As String, OfferUID As String
 
-                    ProdId_ = Trim(GridData.Cell(i, 1).Text).Replace("'", "''")
+                    ProdId_ = Trim(GridData.Cell(i, ClmNo_ProdId).Text).Replace("'", "''")
                     ProdNm_ = Trim(GridData.Cell(i, 2).Text).Replace("'", "''")
                     ProdMRP_ = Trim(GridData.Cell(i, 3).DoubleValue)
                     ProdDP_ = Trim(GridData.Cell(i, 4).DoubleValue)
                     ProdRate_ = Trim(GridData.Cell(i, 5).DoubleValue)
-                    ProdBatchNo_ = Trim(GridData.Cell(i, 6).Text).Replace("'", "''")
+                    ProdBatchNo_ = Trim(GridData.Cell(i, ClmNo_BatchNo).Text).Replace("'", "''")
                     ProductBarcode_ = Trim(GridData.Cell(i, 7).Text).Replace("'", "''")
                     ProdBV_ = Trim(GridData.Cell(i, 8).DoubleValue)
                     ProdCV_ = Trim(GridData.Cell(i, 9).DoubleValue)
@@ -222,7 +222,7 @@ Partial Public Class FrmRepurchaseBill
                     OneClickTrnId_ = Trim(GridData.Cell(i, 30).DoubleValue)
                     ProdDP1 = Trim(GridData.Cell(i, 31).DoubleValue)
                     ProdDiscVal_ = Val(ProdDiscAmt_)
-                    OfferUID = Trim(GridData.Cell(i, 32).Text)
+                    OfferUID = Trim(GridData.Cell(i, ClmNo_OfferUID).Text)
                     IsKit_ = Trim(UCase(GridData.Cell(i, ClmNo_IsKit).Text)).Replace("'", "''")
                     ProdType_ = Trim(UCase(GridData.Cell(i, ClmNo_ProdTye).Text)).Replace("'", "''")
                     IsVoucherProd = IsKit_

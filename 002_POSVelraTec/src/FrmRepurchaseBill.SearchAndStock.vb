@@ -155,7 +155,7 @@ Partial Public Class FrmRepurchaseBill
             ' The row whose index is held in BtnAdd.AccessibleDescription is the one being edited,
             ' so the new Sale_Qty replaces its old grid quantity rather than being added on top.
             For J = 1 To GridData.Rows
-                If Trim(GridData.Cell(J, 1).Text) = Trim(ProdId) And Trim(GridData.Cell(J, 6).Text) = Trim(Barcode) Then
+                If Trim(GridData.Cell(J, ClmNo_ProdId).Text) = Trim(ProdId) And Trim(GridData.Cell(J, ClmNo_BatchNo).Text) = Trim(Barcode) Then
                     If Val(BtnAdd.AccessibleDescription) = J Then
                         Grd_Prd_QTY += Val(Sale_Qty)
                     Else

@@ -31,10 +31,10 @@ Partial Public Class FrmRepurchaseBill
                 GridData.Cell(Rw, Cl).BackColor = Color.Red
             Next Cl
 
-            GridData.Cell(Rw, 1).Text = Ds.Tables("OfferDetail").Rows(R).Item("SubProdID")
+            GridData.Cell(Rw, ClmNo_ProdId).Text = Ds.Tables("OfferDetail").Rows(R).Item("SubProdID")
             GridData.Cell(Rw, 2).Text = Ds.Tables("OfferDetail").Rows(R).Item("ProductName")
             GridData.Cell(Rw, 3).Text = Ds.Tables("OfferDetail").Rows(R).Item("MRP")
-            GridData.Cell(Rw, 6).Text = Ds.Tables("OfferDetail").Rows(R).Item("SubBatchNo")
+            GridData.Cell(Rw, ClmNo_BatchNo).Text = Ds.Tables("OfferDetail").Rows(R).Item("SubBatchNo")
             ' The batch goes into both columns. Column 6 is the one matched in the batch lookups
             ' and the duplicate count.
             GridData.Cell(Rw, 7).Text = Ds.Tables("OfferDetail").Rows(R).Item("SubBatchNo")
@@ -57,8 +57,8 @@ Partial Public Class FrmRepurchaseBill
 
             ' This must follow the cells above, since GetSubProductDetail reads columns 1, 4 and 6
             ' of this row and the previous row.
-            If Not GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, 1).Text), Trim(GridData.Cell(Rw, 7).Text)) Then
-                GridData.Cell(Rw, 32).Text = Offer_UID_
+            If Not GetSubProductDetail(Rw, Trim(GridData.Cell(Rw, ClmNo_ProdId).Text), Trim(GridData.Cell(Rw, 7).Text)) Then
+                GridData.Cell(Rw, ClmNo_OfferUID).Text = Offer_UID_
                 IsChildStockAvailable = False
             End If
 
@@ -69,7 +69,7 @@ Partial Public Class FrmRepurchaseBill
             If IsChildStockAvailable = False Then
                 ' The first child without stock, or whose detail lookup fails, removes every row
                 ' tagged with this offer's UID and stops, so later children are not loaded.
-                Clear_OfferProduct(GridData.Cell(Rw, 32).Text)
+                Clear_OfferProduct(GridData.Cell(Rw, ClmNo_OfferUID).Text)
 
                 Call Display_InvoiceAmount()
                 Exit Sub
@@ -111,7 +111,7 @@ Partial Public Class FrmRepurchaseBill
             If Val(TotArg_) > 1 Then
                 TotArg_ = 0
                 For Iterator_Prod As Int16 = 1 To GridData.Rows - 1
-                    If Trim(GridData.Cell(Iterator_Prod, 1).Text) = Trim(SubProdId) And Trim(GridData.Cell(Iterator_Prod, 6).Text) = Trim(SubBatch) And Val(GridData.Cell(Iterator_Prod, 32).Text) = Offer_UID_ Then
+                    If Trim(GridData.Cell(Iterator_Prod, ClmNo_ProdId).Text) = Trim(SubProdId) And Trim(GridData.Cell(Iterator_Prod, ClmNo_BatchNo).Text) = Trim(SubBatch) And Val(GridData.Cell(Iterator_Prod, ClmNo_OfferUID).Text) = Offer_UID_ Then
                         TotArg_ = TotArg_ + 1
                     End If
                 Next
@@ -148,11 +148,11 @@ Partial Public Class FrmRepurchaseBill
             If PromoID = 2 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from " _
                 & "M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" _
-                & Replace(GridData.Cell(Rw, 6).Text, "'", "''") & "' and b.ActiveStatus='Y' "
+                & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") & "' and b.ActiveStatus='Y' "
 
             ElseIf PromoID = 1 Then
                 Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b" _
-                & ",M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, 6).Text, "'", "''") _
+                & ",M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & Replace(SubProdId, "'", "''") & "' and b.BatchNo='" & Replace(GridData.Cell(Rw, ClmNo_BatchNo).Text, "'", "''") _
                 & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
             End If
         End If
@@ -254,7 +254,7 @@ Partial Public Class FrmRepurchaseBill
                 End If
 
                 If GridData.Cell(Rw - 1, ClmNo_IsKit).Text = "Y" Or CanCalc_Disc_For_NextChildProd_ Then
-                    If Val(GridData.Cell(Rw - 1, 32).Text) = Val(Offer_UID_) Then
+                    If Val(GridData.Cell(Rw - 1, ClmNo_OfferUID).Text) = Val(Offer_UID_) Then
                         If Val(FinalQty) > 0 Then
                             TmpArg = ""
                             CommssnPer = 0
@@ -353,7 +353,7 @@ Partial Public Class FrmRepurchaseBill
         GridData.Cell(Rw, 30).Text = Format(TotValue, ".00")
         ' The offer UID tag is what the duplicate count, the previous-row test and
         ' Clear_OfferProduct match on.
-        GridData.Cell(Rw, 32).Text = Offer_UID_
+        GridData.Cell(Rw, ClmNo_OfferUID).Text = Offer_UID_
         GridData.Cell(Rw, 33).Text = "C"
         ' Replaces the ProdType written earlier. When the next child runs, the previous-row kit
         ' test on this row fails, so only the carried flag can start the commission step.

@@ -67,7 +67,7 @@ Partial Public Class frmSalesReturn
                                     CstTbl = TotDs.Tables("M_TaxMaster").Clone
                                     ' Several matching rows each overwrite column 9, so the
                                     ' last one wins.
-                                    Dim RowCst() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 4).Text) & "' and StateCode='" & ModuleFun.SoldByStateCode & "'")
+                                    Dim RowCst() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, ClmNoProdId_).Text) & "' and StateCode='" & ModuleFun.SoldByStateCode & "'")
                                     K = 1
                                     For Each RwCst As System.Data.DataRow In RowCst
                                         K = 0
@@ -88,7 +88,7 @@ Partial Public Class frmSalesReturn
                             ElseIf StateCode = ModuleFun.SoldByStateCode Then '************** VAT ******************'
                                 Try
                                     CstTbl = TotDs.Tables("M_TaxMaster").Clone()
-                                    Dim RowVat() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, 4).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
+                                    Dim RowVat() As DataRow = TotDs.Tables("M_TaxMaster").Select("ProdCode='" & Trim(Me.DtInward.Cell(ActvRw_, ClmNoProdId_).Text) & "'and StateCode='" & ModuleFun.SoldByStateCode & "'")
                                     K = 1
                                     For Each RwVat As System.Data.DataRow In RowVat
                                         K = 0
@@ -131,7 +131,7 @@ Partial Public Class frmSalesReturn
         Dim Det As New DataSet
 
         ' A product with no TaxType is treated as VAT ('V').
-        Sql = "Select a.ProdCode,a.ProdName,a.VatTax,Case When b.TaxType is Null then 'V' else b.TaxType end as TaxType,a.STax,a.AValue from M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(DtInward.Cell(ActvRw_, 4).Text), "'", "''") & "'"
+        Sql = "Select a.ProdCode,a.ProdName,a.VatTax,Case When b.TaxType is Null then 'V' else b.TaxType end as TaxType,a.STax,a.AValue from M_TaxMaster as a,M_ProductMaster as b where a.ProdCode=b.ProdId and b.ProdId='" & Replace(Trim(DtInward.Cell(ActvRw_, ClmNoProdId_).Text), "'", "''") & "'"
         ModuleFun.MyWs.RetrData(VatDs, "M_TaxMaster", Sql, ModuleFun.DsnName, ModuleFun.UserName, ModuleFun.Passw)
         ' With no tax row, column 9 is left unchanged and False is returned.
         If VatDs.Tables("M_TaxMaster").Rows.Count > 0 Then

@@ -30,7 +30,7 @@ Partial Public Class frmSalesReturn
         Try
             ' When the current row already holds an item in column 2, a blank row is appended so
             ' the grid keeps a trailing entry row. DtInward_LeaveRow removes such a row again.
-            If DtInward.Cell(Rw, 2).Text <> "" Then
+            If DtInward.Cell(Rw, ClmNoProdNm_).Text <> "" Then
                 DtInward.Rows = DtInward.Rows + 1
             End If
             Dim CmpQry As String = "SELECT b.*,a.ProdId,a.ProductName,b.TotalSubQty,b.ParentProdId,b.SubProdId,b.SubBatchNo as 'Batch No',c.[ProductName] AS 'Product Name',b.SCHEME"
@@ -104,12 +104,12 @@ Partial Public Class frmSalesReturn
                     ' Row 0 is the header, so lines start at 1. Column 7 holds the quantity and
                     ' column 4 the product id.
                     For RowNo As Integer = 1 To DtInward.Rows - 1
-                        If Val(DtInward.Cell(RowNo, 7).Text) >= gd2("ParentProdQty") And Trim(DtInward.Cell(RowNo, 4).Text) = Trim(gd2("ParentProdId")) Then
+                        If Val(DtInward.Cell(RowNo, ClmNoQty_).Text) >= gd2("ParentProdQty") And Trim(DtInward.Cell(RowNo, ClmNoProdId_).Text) = Trim(gd2("ParentProdId")) Then
                             ' Only lines already tagged with this offer's UId count toward the
                             ' bill totals.
                             If Val(OfferPrdId) = DtInward.Cell(RowNo, ClmNoOffer_).DoubleValue Then
                                 '--------------------
-                                CompInitQty = (Val(DtInward.Cell(RowNo, 7).Text) / gd2("ParentProdQty"))
+                                CompInitQty = (Val(DtInward.Cell(RowNo, ClmNoQty_).Text) / gd2("ParentProdQty"))
                                 CompInitQty = Math.Floor(CompInitQty)
                                 ' A line holding exactly one set is not counted here. Only lines
                                 ' with more than one whole set count toward CntCompl_OfferPrds.
@@ -275,18 +275,18 @@ Partial Public Class frmSalesReturn
                 ' Redraw is switched off while the offer grid's first row is filled, then switched
                 ' back on.
                 ObjOffer.GridDataDT.AutoRedraw = False
-                ObjOffer.GridDataDT.Cell(1, 2).Text = DtInward.Cell(Rw, 4).Text
+                ObjOffer.GridDataDT.Cell(1, 2).Text = DtInward.Cell(Rw, ClmNoProdId_).Text
                 ObjOffer.GridDataDT.Cell(1, 3).Text = ""
-                ObjOffer.GridDataDT.Cell(1, 4).Text = DtInward.Cell(Rw, 2).Text
-                ObjOffer.GridDataDT.Cell(1, 5).Text = DtInward.Cell(Rw, 7).Text
-                ObjOffer.GridDataDT.Cell(1, 6).Text = DtInward.Cell(Rw, 5).Text
+                ObjOffer.GridDataDT.Cell(1, 4).Text = DtInward.Cell(Rw, ClmNoProdNm_).Text
+                ObjOffer.GridDataDT.Cell(1, 5).Text = DtInward.Cell(Rw, ClmNoQty_).Text
+                ObjOffer.GridDataDT.Cell(1, 6).Text = DtInward.Cell(Rw, ClmNoMRP_).Text
                 ' BillQty, OfferGroupId, OfferProdId, OfferUniqueID and Offer_UID_ carry this
                 ' return line's offer to code outside this method.
-                BillQty = DtInward.Cell(Rw, 7).DoubleValue
+                BillQty = DtInward.Cell(Rw, ClmNoQty_).DoubleValue
                 ObjOffer.GridDataDT.AutoRedraw = True
 
                 OfferGroupId = LoginGroupId
-                OfferProdId = DtInward.Cell(Rw, 4).Text
+                OfferProdId = DtInward.Cell(Rw, ClmNoProdId_).Text
                 OfferUniqueID = Val(UidVal)
                 Offer_UID_ = OfferPrdId
                 ' The result is whatever ChkOffer_New was set to above. It can still be False even
@@ -315,7 +315,7 @@ Partial Public Class frmSalesReturn
 
     Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label22.Click
         '--------------- SubProdId.
-        DtInward.Cell(rw, 2).Text = DtInward.ComboBox(2).GetItemText(DtInward.ComboBox(2).GetItemValue("1002"))
-        DtInward.Cell(rw, 4).Text = DtInward.ComboBox(2).GetItemText(DtInward.ComboBox(2).GetItemValue("1002"))
+        DtInward.Cell(rw, ClmNoProdNm_).Text = DtInward.ComboBox(2).GetItemText(DtInward.ComboBox(2).GetItemValue("1002"))
+        DtInward.Cell(rw, ClmNoProdId_).Text = DtInward.ComboBox(2).GetItemText(DtInward.ComboBox(2).GetItemValue("1002"))
     End Sub
 End Class

@@ -38,12 +38,12 @@ Partial Public Class frmSalesReturn
         DtInward.Cell(actvrow, ctr).Locked = True
       Next
       DtInward.Cell(actvrow, 1).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubBatchNo")
-      DtInward.Cell(actvrow, 2).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("ProductName")
-      DtInward.Cell(actvrow, 3).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubBatchNo")
-      DtInward.Cell(actvrow, 4).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubProdID")
-      DtInward.Cell(actvrow, 5).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("MRP")
+      DtInward.Cell(actvrow, ClmNoProdNm_).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("ProductName")
+      DtInward.Cell(actvrow, ClmNoBatchNo_).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubBatchNo")
+      DtInward.Cell(actvrow, ClmNoProdId_).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("SubProdID")
+      DtInward.Cell(actvrow, ClmNoMRP_).Text = Ds19.Tables("OfferDetail").Rows(ctr1).Item("MRP")
 
-      If Not GetSubProductDetail(actvrow, Trim(DtInward.Cell(actvrow, 4).Text), Trim(DtInward.Cell(actvrow, 1).Text)) Then
+      If Not GetSubProductDetail(actvrow, Trim(DtInward.Cell(actvrow, ClmNoProdId_).Text), Trim(DtInward.Cell(actvrow, 1).Text)) Then
         ' The partly filled row is replaced by a fresh empty entry row.
         DtInward.Rows = actvrow
         DtInward.Rows += 1
@@ -110,7 +110,7 @@ Partial Public Class frmSalesReturn
           ' Counts earlier grid rows with the same product, batch and offer. The current row's
           ' offer column is still blank at this point, so it is not counted, and the count becomes
           ' the zero-based index of the registration this row uses.
-          If Trim(DtInward.Cell(ShortCtr, 4).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, 3).Text) = Trim(SubBatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
+          If Trim(DtInward.Cell(ShortCtr, ClmNoProdId_).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, ClmNoBatchNo_).Text) = Trim(SubBatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
             CountRw = CountRw + 1
           End If
         Next
@@ -152,7 +152,7 @@ Partial Public Class frmSalesReturn
     DiscPer = Ds6.Tables("ChildProductRegistration").Rows(CountRw).Item("DiscPer")
 
     If ProdOfferId = 2 Then
-      Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(DtInward.Cell(ActvRw_, 3).Text) & "' and b.ActiveStatus='Y' "
+      Sql = "Select a.ProdId,a.ProductName,a.Mrp,a.DP,a.Bv as CV,a.IsCardIssue,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b where a.ProdId=b.ProdId and a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(DtInward.Cell(ActvRw_, ClmNoBatchNo_).Text) & "' and b.ActiveStatus='Y' "
     ElseIf ProdOfferId = 1 Then
       Sql = "Select a.ProdId,a.ProductName,a.Mrp,b.BatchNo,a.DP,b.Val1 as Cv,a.IsCardIssue,c.CatId,a.IsDiscount from M_ProductMaster as a,M_BarcodeMaster as b,M_CatMaster as c where a.ProdId=b.ProdId  and a.ProdId='" & SqlQuote(SubProdId) & "' and b.BatchNo='" & SqlQuote(SubBatchNo) & "' And a.ActiveStatus=b.ActiveStatus and b.ActiveStatus='Y' and a.CatId=c.CatId "
     End If
@@ -247,7 +247,7 @@ Partial Public Class frmSalesReturn
         CgstAmt = 0
         TaxableAmt = 0
         ' Column 7 holds the free quantity, which GetOfferQty has just written for this row.
-        IsFree = Val(DtInward.Cell(ActvRw_, 7).Text)
+        IsFree = Val(DtInward.Cell(ActvRw_, ClmNoQty_).Text)
         GstPercent = Val(DtInward.Cell(ActvRw_, 9).Text)
         CgstPercent = DiscPer
 
@@ -290,7 +290,7 @@ Partial Public Class frmSalesReturn
       End If
     End If
 
-    DtInward.Cell(ActvRw_, 6).Text = Format(DpVal, ".00")
+    DtInward.Cell(ActvRw_, ClmNoRate_).Text = Format(DpVal, ".00")
     DtInward.Cell(ActvRw_, 8).Text = "0"
 
     ' When the offer type is not 1, NetAmount and GstAmt keep their zero defaults, so the row
@@ -327,8 +327,8 @@ Partial Public Class frmSalesReturn
     Dim Sql As String
     Dim PrntRowCnt As Short = 0
 
-    Dim BatchNo As String = Trim(DtInward.Cell(ActvRw_, 3).Text)
-    Dim SubProdId As String = Trim(DtInward.Cell(ActvRw_, 4).Text)
+    Dim BatchNo As String = Trim(DtInward.Cell(ActvRw_, ClmNoBatchNo_).Text)
+    Dim SubProdId As String = Trim(DtInward.Cell(ActvRw_, ClmNoProdId_).Text)
 
 
     Sql = "Select d.ParentProdQty,SubProdQty,TotalQty From " & Trim("ChildProductRegistration") & " as a," & Trim("M_NewOfferMaster") & " as d Where a.UId=d.UId And a.ActiveStatus=d.ActiveStatus And d.ActiveStatus='Y' And a.ParentProdId='" & SqlQuote(PProdId) & "' and SubprodId='" & SqlQuote(Trim(SubProdId)) & "' AND d.UID='" & Offer_UID_ & "'"
@@ -346,7 +346,7 @@ Partial Public Class frmSalesReturn
       If Val(PrntRowCnt) > 1 Then
         PrntRowCnt = 0
         For ShortCtr As Short = 1 To DtInward.Rows - 1
-          If Trim(DtInward.Cell(ShortCtr, 4).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, 3).Text) = Trim(BatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
+          If Trim(DtInward.Cell(ShortCtr, ClmNoProdId_).Text) = Trim(SubProdId) And Trim(DtInward.Cell(ShortCtr, ClmNoBatchNo_).Text) = Trim(BatchNo) And Val(DtInward.Cell(ShortCtr, ClmNoOffer_).Text) = Offer_UID_ Then
             PrntRowCnt += 1
           End If
         Next
@@ -385,7 +385,7 @@ Partial Public Class frmSalesReturn
         SubTotalQty = BuyQty * SubTotalQty
       End If
 
-      DtInward.Cell(ActvRw_, 7).Text = dQty
+      DtInward.Cell(ActvRw_, ClmNoQty_).Text = dQty
     Catch ex As Exception
       ' On any error, column 7 keeps its previous value and the message is shown to the user.
       MsgBox(ex.Message & " getoffrqty")
