@@ -237,7 +237,6 @@ Partial Public Class FrmMDINew
                 SaveFilePath = SaveFileDilog.FileName
                 ' Drops the extension, e.g. "C:\out\list.xlsx" becomes
                 ' "C:\out\list".
-                StrArr = SaveFilePath.Split("."c)
                 SaveFilePath = System.IO.Path.ChangeExtension(SaveFilePath, Nothing)
             Else
                 Exit Sub

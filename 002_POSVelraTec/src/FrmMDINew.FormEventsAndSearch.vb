@@ -155,7 +155,6 @@ Partial Public Class FrmMDINew
                 SaveFilePath = SaveFileDilog.FileName
                 ' Only the file extension is removed. For example, "C:\Reports\Sales.xlsx"
                 ' gives "C:\Reports\Sales", and Generate_Report receives that base path.
-                StrArr = SaveFilePath.Split(".")
                 SaveFilePath = System.IO.Path.ChangeExtension(SaveFilePath, Nothing)
                 If e.Modifiers = Keys.Control And e.KeyCode = Keys.W Then
                     Generate_Report(1, SaveFilePath, "", "")

@@ -68,7 +68,6 @@ Partial Public Class FrmMDINew
     ''' VB bounds are inclusive, so this holds six slots, indices 0 to 5. Writing index 6 throws
     ''' IndexOutOfRangeException.
     ''' </summary>
-    Dim StrArr(5) As String
     Dim LoadCmb As String 'Use for load cmb
     ''' <summary>
     ''' This stays Nothing until assigned, so members must not be called on it before then.
