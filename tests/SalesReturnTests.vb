@@ -8,10 +8,10 @@ Public Class SalesReturnTests
     ''' <summary>A product with stock 10 at the head office (WR), a party, and a bill of 5 to the party (stock 5).</summary>
     Private Shared Sub SetUpBill()
         Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='23PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='23PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='23P1'; DELETE FROM TrnBillData WHERE FCode='23P1'; DELETE FROM TrnSalesReturnDetail WHERE ProdId='23PRD1'; DELETE FROM TrnSalesReturnMain WHERE ReturnBy='23P1'")
-        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('23PRD1','Issue23 Soap',60,50,0,'N','N','P','Y')")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('23PRD1','Setup23 Soap',60,50,0,'N','N','P','Y')")
         Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','23OPEN',GETDATE(),'WR','23PRD1','B23','23BC1',10,'I','OP','Y','P')")
-        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('23P1','Issue23 Stockist',3,1,'Market Road','9000000023','Y')")
-        Db.Exec("INSERT INTO TrnBillData(FSessId,UserBillNo,BillNo,BillDate,SoldBy,FCode,PartyName,ProductId,ProductName,BatchNo,Barcode,Qty,MRP,DP,Rate,BV,RP,Tax,TaxType,IsKit,ProdType,OfferUID) VALUES(1,'23INV1','23INV1',GETDATE(),'WR','23P1','Issue23 Stockist','23PRD1','Issue23 Soap','B23','23BC1',5,60,50,50,0,0,0,'V','N','P',0)")
+        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('23P1','Setup23 Stockist',3,1,'Market Road','9000000023','Y')")
+        Db.Exec("INSERT INTO TrnBillData(FSessId,UserBillNo,BillNo,BillDate,SoldBy,FCode,PartyName,ProductId,ProductName,BatchNo,Barcode,Qty,MRP,DP,Rate,BV,RP,Tax,TaxType,IsKit,ProdType,OfferUID) VALUES(1,'23INV1','23INV1',GETDATE(),'WR','23P1','Setup23 Stockist','23PRD1','Setup23 Soap','B23','23BC1',5,60,50,50,0,0,0,'V','N','P',0)")
     End Sub
 
     ''' <summary>Types text into a grid cell through the grid's editor; moving on commits it (CellChange).</summary>

@@ -7,10 +7,10 @@ Public Class StockJobTests
     ''' <summary>A product with a barcode and stock at the head office (SoldBy WR), and a stockist party.</summary>
     Private Shared Sub SetUpProduct(stock As Integer)
         Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId='20PRD1'; DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD1'; DELETE FROM M_LedgerMaster WHERE PartyCode='20P1'; DELETE FROM TrnChallanDetail WHERE ChallanTo='20P1'; DELETE FROM TrnChallanMain WHERE ChallanTo='20P1'")
-        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('20PRD1','Issue20 Soap',60,50,0,'N','N','P','Y')")
+        Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,BV,IsCardIssue,IsDiscount,ProductType,ActiveStatus) VALUES('20PRD1','Setup20 Soap',60,50,0,'N','N','P','Y')")
         Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,MRP,DP,ActiveStatus) VALUES('20PRD1','B20','V20BC1',60,50,'Y')")
         Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD1','B20','V20BC1',@p0,'I','OP','Y','P')", stock)
-        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Issue20 Stockist',3,1,'Market Road','9000000020','Y')")
+        Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,Address1,MobileNo,ActiveStatus) VALUES('20P1','Setup20 Stockist',3,1,'Market Road','9000000020','Y')")
     End Sub
 
     Private Shared Sub Enter(ctrl As Control)
@@ -153,17 +153,17 @@ Public Class StockJobTests
                 Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('20PRD2','20PRD3'); DELETE FROM M_BarcodeMaster WHERE ProdId='20PRD2'; DELETE FROM M_TaxMaster WHERE ProdCode='20PRD2'; DELETE FROM M_LedgerMaster WHERE PartyCode='20S1'; DELETE FROM M_InwardData WHERE SupplierCode='20S1'; DELETE FROM Im_CurrentStock WHERE ProdId='20PRD2'")
                 ' A product already in stock (the batch list offers batches with stock), bought again.
                 Db.Exec("INSERT INTO Im_CurrentStock(FSessId,SupplierCode,RefNo,StockDate,FCode,ProdId,BatchCode,Barcode,Qty,SType,BType,ActiveStatus,ProdType) VALUES(1,'WR','20OPEN',GETDATE(),'WR','20PRD2','B20P','20BC2',2,'I','OP','Y','P')")
-                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD2','Issue20 Oil',60,50,40,0,'N','N','P','P','Y')")
-                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD3','Issue20 Ghee',90,80,70,0,'N','N','P','P','Y')")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD2','Setup20 Oil',60,50,40,0,'N','N','P','P','Y')")
+                Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,MRP,DP,PurchaseRate,BV,IsCardIssue,IsDiscount,ProductType,ItemType,ActiveStatus) VALUES('20PRD3','Setup20 Ghee',90,80,70,0,'N','N','P','P','Y')")
                 Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,PRate,MRP,DP,ActiveStatus) VALUES('20PRD2','B20P','20BC2',40,60,50,'Y')")
-                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ProdName,VatTax,CSTTax,ActiveStatus) VALUES('20PRD2',1,'Issue20 Oil',5,2,'Y')")
-                Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('20S1','Issue20 Supplier',5,1,'Y')")
+                Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ProdName,VatTax,CSTTax,ActiveStatus) VALUES('20PRD2',1,'Setup20 Oil',5,2,'Y')")
+                Db.Exec("INSERT INTO M_LedgerMaster(PartyCode,PartyName,GroupId,StateCode,ActiveStatus) VALUES('20S1','Setup20 Supplier',5,1,'Y')")
                 ReloadMasters()
                 Dim f = CType(OpenFromMenu("FrmPI"), FrmPI)
                 Dim main = Mdi()
                 ' The user clicks into the new window, should another window hold the focus.
                 ProgramDomain.Ui(Sub() f.Activate())
-                ProgramDomain.Ui(Sub() f.TxtSupplierName.Text = "Issue20 Supplier")
+                ProgramDomain.Ui(Sub() f.TxtSupplierName.Text = "Setup20 Supplier")
                 ProgramDomain.Ui(Sub() Raise(f.TxtSupplierName, "OnKeyDown", New KeyEventArgs(Keys.Down)))
                 ProgramDomain.Ui(Sub() Enter(main.GridData))
                 Assert.Equal("20S1", ProgramDomain.Ui(Function() f.TxtSuppCode.Text))
@@ -174,10 +174,10 @@ Public Class StockJobTests
                 ' The product is the second of those found by part of its name (Ghee, Oil),
                 ' taken with Down, Down and Enter typed in the name box.
                 CustomerBillTests.Click(f.TxtProdName)
-                Xdotool("type issue20")
+                Xdotool("type setup20")
                 Xdotool("key Down Down Return")
                 ProgramDomain.Settle()
-                Assert.Equal("Issue20 Oil", ProgramDomain.Ui(Function() f.TxtProdName.Text))
+                Assert.Equal("Setup20 Oil", ProgramDomain.Ui(Function() f.TxtProdName.Text))
                 ProgramDomain.Ui(Sub() f.TxtQty.Text = "4")
                 ProgramDomain.Ui(Sub() f.BtnAdd.PerformClick())
                 ' A cash discount below one rupee, keyed in one character at a time as the box takes typed keys.
@@ -216,9 +216,9 @@ Public Class StockJobTests
                 SetUpProduct(10)
                 Dim fs = CInt(Db.Scalar("SELECT TOP 1 FSessId FROM M_FiscalMaster ORDER BY FSessId DESC"))
                 Db.Exec("DELETE FROM M_CourierMaster WHERE CourierId=2020; DELETE FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'; DELETE FROM TrnPartyOrderDetail WHERE OrderNo='20ORD1'; DELETE FROM TrnBillData WHERE OrderNo='20ORD1'")
-                Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) VALUES(2020,'Issue20 Courier','Y')")
-                Db.Exec("INSERT INTO TrnPartyOrderMain(OrderNo,SOrderNo,OrderBy,OrderTo,OrderDate,FSessId,GroupId,IsConfirm,Status,TotalAmount,ChNo,ChDate,ChAmt,BankName,PartyName,StateCode) VALUES('20ORD1','1','20P1','WR',GETDATE(),@p0,3,'Y','P',150,'',GETDATE(),0,'','Issue20 Stockist',1)", fs)
-                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Issue20 Soap',3,0,50,0,'V','N',60,50,0,'N','P',0,'P')")
+                Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) VALUES(2020,'Setup20 Courier','Y')")
+                Db.Exec("INSERT INTO TrnPartyOrderMain(OrderNo,SOrderNo,OrderBy,OrderTo,OrderDate,FSessId,GroupId,IsConfirm,Status,TotalAmount,ChNo,ChDate,ChAmt,BankName,PartyName,StateCode) VALUES('20ORD1','1','20P1','WR',GETDATE(),@p0,3,'Y','P',150,'',GETDATE(),0,'','Setup20 Stockist',1)", fs)
+                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Setup20 Soap',3,0,50,0,'V','N',60,50,0,'N','P',0,'P')")
                 ReloadMasters()
                 Dim f = CType(OpenFromMenu("FrmStockiestOrderRecv"), FrmStockiestOrderRecv)
                 Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "20ORD1"))
