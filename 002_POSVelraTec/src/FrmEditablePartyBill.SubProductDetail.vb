@@ -85,7 +85,7 @@ Partial Public Class FrmEditablePartyBill
             End If
             ' Wraps the index into the table length. Example: 3 registration rows and a count
             ' of 3 gives index 0.
-            If RowIndex >= Ds.Tables("ChildProductRegistration").Rows.Count Then RowIndex = RowIndex Mod Ds.Tables("ChildProductRegistration").Rows.Count
+            RowIndex = RowIndex Mod Ds.Tables("ChildProductRegistration").Rows.Count
             MngStock = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("MngStock")
             IsSallable = Ds.Tables("ChildProductRegistration").Rows(RowIndex)("IsSallable")
             ' Stock mode "I" combined with IsSallable "N" blocks the sale.

@@ -149,7 +149,7 @@ Partial Public Class FrmEditableRepurchaseBill
 
         ' The count wraps around the row count. Example: 3 registration rows and 4
         ' earlier matches give index 1.
-        If ChildLoopBreak >= SubProdMDs.Tables("ChildProductRegistration").Rows.Count Then ChildLoopBreak = ChildLoopBreak Mod SubProdMDs.Tables("ChildProductRegistration").Rows.Count
+        ChildLoopBreak = ChildLoopBreak Mod SubProdMDs.Tables("ChildProductRegistration").Rows.Count
         MngStock = SubProdMDs.Tables("ChildProductRegistration").Rows(ChildLoopBreak).Item("MngStock")
         CardIssueVal = SubProdMDs.Tables("ChildProductRegistration").Rows(ChildLoopBreak).Item("IsSallable")
         If Trim(UCase(MngStock)) = "I" And Trim(UCase(CardIssueVal)) = "N" Then
