@@ -1,6 +1,6 @@
 ' The barcode master: products of a CSV upload saved through USP_SaveMultiProduct; a
 ' product saved by the product master found by its search in the same session; a product's
-' barcodes found by the MDI's search, changed, a batch added and saved.
+' barcodes found by the MDI's search, saved unchanged, changed, a batch added and saved.
 Imports POS_VelraTec
 
 Public Class BarcodeMasterTests
@@ -96,7 +96,11 @@ Public Class BarcodeMasterTests
                 MasterTests.SearchAndLoad("ProductName", "H33 Barcode Oil")
                 Assert.Equal(2, ProgramDomain.Ui(Function() f.GridData.Rows))
                 Assert.Equal("H33BC1", ProgramDomain.Ui(Function() f.GridData.Cell(1, 10).Text))
+                ' Saved as loaded: nothing changed.
                 Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub() f.BtnSave.PerformClick())
+                Assert.Equal("No Detail Found.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub()
                                      f.GridData.Cell(1, 5).Text = "130"
                                      f.BtnAdd.PerformClick()

@@ -7,7 +7,7 @@ Partial Public Class FrmBarcodeMaster
     Private ReadOnly UploadClms() As String = {"ProdId", "ProductName", "MRP", "PurchaseRate", "DP", "BV", "CV", "PV", "Company", "BatchNo", _
                                                "ExpDate", "RecvDate", "ProductType", "TaxType", "RackNo", "Conversion"}
     ' The barcode grid's columns, in the order the MDI's search writes a product's rows (1 to 23);
-    ' each is followed, 16 columns to the right, by its loaded value (Org...).
+    ' each is followed, 22 columns to the right, by its loaded value (Org...).
     Private ReadOnly BarcodeClms() As String = {"Zero", "ProdId", "ProductName", "PRate", "MRP", "DP", "BType", "BarcodeType", "BCode", "Barcode", "Remarks", _
                                                 "ActiveStatus", "AStatus", "IsExpired", "MfgDate", "ExpDate", "BID", "DP1", "BatchNo", "BV", "CV", "PV", "RP"}
 

@@ -53,7 +53,7 @@ Partial Public Class FrmBarcodeMaster
 
     ''' <summary>
     ''' The loaded product's barcode rows written back. A row whose cells differ from their copies
-    ''' 16 columns to the right is updated in M_BarcodeMaster (found by its product and its loaded
+    ''' 22 columns to the right is updated in M_BarcodeMaster (found by its product and its loaded
     ''' barcode and batch) and its batch in M_BatchMaster; a row added with Add (nothing loaded) is
     ''' inserted as a new batch/barcode of the product under the next BID and, when none is typed,
     ''' the next barcode number and its "BRC" barcode, as the product master gives them. Mstr_DS,

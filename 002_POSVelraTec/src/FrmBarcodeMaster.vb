@@ -26,7 +26,7 @@ Partial Public Class FrmBarcodeMaster
     Const GrdClm_BID As Integer = 17
     Const GrdClm_BatchNo As Integer = 19
     ' A loaded cell's value is kept this many columns to its right.
-    Const GrdClm_Org As Integer = 16
+    Const GrdClm_Org As Integer = 22
 
     Private Sub Upload_ProductData()
         Dim VdName As String

@@ -28,10 +28,10 @@ Partial Public Class FrmMDINew
         If LCase(Trim(ActiveFrmName)) = "frmbarcodemaster" Then
             Grid_ActvRw = GridData.ActiveCell.Row
             Dim j As Integer
-            ' Each value is also written 16 columns to the right of its own column. The rightmost
-            ' write is RP at column 23 plus 16, which is column 39, so the grid needs at least 40
-            ' columns.
-            j = 16
+            ' Each value is also written 22 columns to the right of its own column (its loaded copy,
+            ' clear of columns 2 to 23). The rightmost write is RP at column 23 plus 22, which is
+            ' column 45, so the grid needs at least 46 columns.
+            j = 22
 
             ' Row 0 is the header, so row 0 is treated as the first data row.
             If Grid_ActvRw = 0 Then Grid_ActvRw = 1
