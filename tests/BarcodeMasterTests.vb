@@ -1,6 +1,7 @@
 ' The barcode master: products of a CSV upload saved through USP_SaveMultiProduct; a
 ' product saved by the product master found by its search in the same session; a product's
-' barcodes found by the MDI's search, saved unchanged, changed, a batch added and saved.
+' barcodes found by the MDI's search, saved unchanged, changed (a remark with a ";"), a batch added
+' and saved.
 Imports POS_VelraTec
 
 Public Class BarcodeMasterTests
@@ -103,15 +104,17 @@ Public Class BarcodeMasterTests
                 before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub()
                                      f.GridData.Cell(1, 5).Text = "130"
+                                     f.GridData.Cell(1, 11).Text = "H33 shelf; top"
                                      f.BtnAdd.PerformClick()
                                      f.GridData.Cell(2, 19).Text = "H33B2"
                                      f.BtnSave.PerformClick()
                                  End Sub)
                 Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
-                Dim b = Db.Table("SELECT BatchNo, Barcode, MRP, Val1 FROM M_BarcodeMaster WHERE ProdId=@p0 ORDER BY BatchNo", "H33P1")
+                Dim b = Db.Table("SELECT BatchNo, Barcode, MRP, Val1, Remarks FROM M_BarcodeMaster WHERE ProdId=@p0 ORDER BY BatchNo", "H33P1")
                 Assert.Equal(2, b.Rows.Count)
                 Assert.Equal("H33BC1", CStr(b.Rows(0)("Barcode")).Trim())
                 Assert.Equal(130D, CDec(b.Rows(0)("MRP")))
+                Assert.Equal("H33 shelf; top", CStr(b.Rows(0)("Remarks")))
                 Assert.Equal("H33B2", CStr(b.Rows(1)("BatchNo")).Trim())
                 Assert.StartsWith("BRC", CStr(b.Rows(1)("Barcode")))
                 Assert.Equal(5D, CDec(b.Rows(1)("Val1")))

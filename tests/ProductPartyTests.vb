@@ -1,6 +1,7 @@
 ' The product and party masters beyond their round trips in MasterTests: a product's
 ' picture, its PV written into all its batches, a modify that keeps one opening-stock entry,
-' and a party's member ID. Its rows carry H34 or 34.
+' a pasted ";" left out of the values saved in their columns, and a party's member ID. Its rows
+' carry H34 or 34.
 Imports POS_VelraTec
 
 Public Class ProductPartyTests
@@ -86,6 +87,33 @@ Public Class ProductPartyTests
                                  End Sub)
                 Assert.Equal("Record Modified Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
                 Assert.Equal({7D}, Db.Table("SELECT Qty FROM TrnStockJV WHERE ProdId=@p0 AND JType='O'", code).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+                ProgramDomain.Ui(Sub() f.Close())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub A_pasted_semicolon_is_left_out_and_the_values_stay_in_their_columns()
+        ProgramDomain.Pos.Run(AddressOf PastedSemicolon)
+    End Sub
+
+    ''' <summary>A description pasted with a ";" (a typed one is swallowed): the row holds the
+    ''' description without the ";" and its rates in their columns.</summary>
+    Private Shared Sub PastedSemicolon()
+        ProgramDomain.Check(
+            Sub()
+                Dim m = MasterTests.Masters("FrmProductMaster")
+                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
+                ProgramDomain.Ui(Sub() m.Fill(f))
+                Dim before = ProgramDomain.Messages.Count
+                ProgramDomain.Ui(Sub()
+                                     f.TxtProdName.Text = "H34 Semicolon Soap"
+                                     f.TxtDesc.Text = "For hands; and face"
+                                     f.BtnSave.PerformClick()
+                                 End Sub)
+                Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
+                Dim p = Db.Table("SELECT ProductDesc, MRP, DP FROM M_ProductMaster WHERE ProductName=@p0", "H34 Semicolon Soap")
+                Assert.Equal("For hands and face", CStr(p.Rows(0)("ProductDesc")).Trim())
+                Assert.Equal({120D, 100D}, {CDec(p.Rows(0)("MRP")), CDec(p.Rows(0)("DP"))})
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

@@ -81,12 +81,13 @@ Partial Public Class FrmBarcodeMaster
                           "Remarks=@Remarks,ActiveStatus=@ActiveStatus,UserId=@UserId,Val1=@BV,Val2=@PV,CV=@CV,RP=@RP WHERE ProdId=@ProdId AND Barcode=@OrgBarcode AND BatchNo=@OrgBatchNo;" & _
                           "UPDATE M_BatchMaster SET BatchNo=@BatchNo WHERE ProdId=@ProdId AND BatchNo=@OrgBatchNo"
                 End If
-                ' Each column goes in under its header's name, to the command and to Mstr_DS alike.
+                ' Each column goes in under its header's name, to the command and to Mstr_DS alike (there
+                ' without a typed ";", which separates the values).
                 Dim Cmd As New SqlCommand(Sql, Cnn)
                 For C = 2 To GrdClm_RP
                     Cmd.Parameters.AddWithValue("@" & GridData.Cell(0, C).Text, If(Trim(GridData.Cell(SI, C).Text) = "", DBNull.Value, Trim(GridData.Cell(SI, C).Text)))
                     Flds = IIf(C = 2, "", Flds & ";") & GridData.Cell(0, C).Text
-                    Vals = IIf(C = 2, "", Vals & ";") & Trim(GridData.Cell(SI, C).Text)
+                    Vals = IIf(C = 2, "", Vals & ";") & Replace(Trim(GridData.Cell(SI, C).Text), ";", "")
                 Next
                 Cmd.Parameters.AddWithValue("@GenerateBy", Trim(SoldBy))
                 Cmd.Parameters.AddWithValue("@UserId", Val(UserId))

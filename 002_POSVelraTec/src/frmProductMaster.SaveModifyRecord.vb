@@ -50,9 +50,10 @@ Partial Public Class FrmProductMaster
             Dim PNo As Integer = Get_NumValue_FromString(Trim(TxtProdCode.Text))
 
             FldName = "GenerateBy;CatId;SubCatId;UserProdId;ProductCode;ProdId;ProductName;ProductDesc;PurchaseRate;MRP;DP;OtherStateDP;BV;CV;PV;RP;IsCardIssue;IsDiscount;OnWebSite;PurchaseFrom;PurchaseStore;Discount;VDiscount;BId;BarcodeType;BCode;Barcode;IsExpired;MfgDate;ExpDate;OpStockQty;Remarks;ActiveStatus;UserId;LastModified;IMEINo;BNo;TaxType;ProdCommssn;DP1;DiscInRs;SpclOffer;HotSell;IsForPC;IsFlexible;CalcKitRate;MsgText;MsgStatus;IsVProd;PinIssue;KitId;FundPoint;ProductType;BatchNo;HSNCode;UOM;ItemType"
+            ' The values are separated by ";", so a pasted or loaded ";" is left out of the typed texts.
             FldValue = Trim(ModuleFun.SoldBy) & ";" & Val(CmbCategory.SelectedValue) & ";" & Val(CmbSubCat.SelectedValue) & ";"
-            FldValue = FldValue & Trim(TxtUserProdCode.Text) & ";" & Val(PNo) & ";" & Trim(TxtProdCode.Text) & ";"
-            FldValue = FldValue & Trim(TxtProdName.Text) & ";" & Trim(TxtDesc.Text) & ";" & Val(TxtPurRate.Text) & ";"
+            FldValue = FldValue & Replace(Trim(TxtUserProdCode.Text), ";", "") & ";" & Val(PNo) & ";" & Trim(TxtProdCode.Text) & ";"
+            FldValue = FldValue & Replace(Trim(TxtProdName.Text), ";", "") & ";" & Replace(Trim(TxtDesc.Text), ";", "") & ";" & Val(TxtPurRate.Text) & ";"
             FldValue = FldValue & Val(TxtMRP.Text) & ";"
 
             FldValue = FldValue & Val(TxtDP.Text) & ";" & Val(TxtOthrSttDP.Text) & ";" & Val(TxtBV.Text) & ";"
@@ -61,18 +62,18 @@ Partial Public Class FrmProductMaster
 
             FldValue = FldValue & Trim(ModuleFun.SoldBy) & ";" & Trim(ModuleFun.SoldBy) & ";" & Val(TxtDiscPer.Text) & ";"
             FldValue = FldValue & Val(TxtVDisc.Text) & ";" & Val(TxtBID.Text) & ";" & Trim(CmbBarType.SelectedValue) & ";"
-            FldValue = FldValue & Trim(TxtBCode.Text) & ";" & Trim(TxtBarcode.Text) & ";"
+            FldValue = FldValue & Replace(Trim(TxtBCode.Text), ";", "") & ";" & Replace(Trim(TxtBarcode.Text), ";", "") & ";"
 
             FldValue = FldValue & Trim(CmbIsExpirable.SelectedValue) & ";" & Format(DTPMfgDate.Value, "dd-MMM-yyyy") & ";" & Format(DTPExpDate.Value, "dd-MMM-yyyy") & ";"
 
-            FldValue = FldValue & Val(TxtOpStkQty.Text) & ";" & Trim(TxtRemarks.Text) & ";" & Trim(CmbStatus.SelectedValue) & ";"
+            FldValue = FldValue & Val(TxtOpStkQty.Text) & ";" & Replace(Trim(TxtRemarks.Text), ";", "") & ";" & Trim(CmbStatus.SelectedValue) & ";"
             FldValue = FldValue & Val(UserId) & ";" & Trim(ChangedFlds) & ";" & Val(0) & ";" & Val(0) & ";" & "V" & ";" & Val(TxtProdCommssn.Text) & ";" & Val(TxtDP1.Text) & ";" & Val(TxtDiscInRs.Text) & ";"
 
             FldValue = FldValue & Trim(CmbSpclOffer.SelectedValue) & ";" & Trim(UCase(CmbHotSell.SelectedValue)) & ";" & Trim(UCase(CmbIsForPC.SelectedValue)) & ";"
             FldValue = FldValue & Trim(CmbIsFlexible.SelectedValue) & ";" & Trim(CmbKitRate.SelectedValue) & ";"
 
-            FldValue = FldValue & Trim(TxtMsgText.Text) & ";" & Trim(UCase(CmbMsgStatus.SelectedValue)) & ";" & Trim(UCase(CmbVoucherProd.SelectedValue)) & ";"
-            FldValue = FldValue & Trim(UCase(CmbIssuePin.SelectedValue)) & ";" & Trim(Ky_Cd) & ";0;P;" & Trim(Bch) & ";" & Trim(TxtHSNCode.Text) & ";" & Trim(TxtUOM.Text) & ";" & Trim(UCase(CmbItemType.SelectedValue))
+            FldValue = FldValue & Replace(Trim(TxtMsgText.Text), ";", "") & ";" & Trim(UCase(CmbMsgStatus.SelectedValue)) & ";" & Trim(UCase(CmbVoucherProd.SelectedValue)) & ";"
+            FldValue = FldValue & Trim(UCase(CmbIssuePin.SelectedValue)) & ";" & Trim(Ky_Cd) & ";0;P;" & Replace(Trim(Bch), ";", "") & ";" & Replace(Trim(TxtHSNCode.Text), ";", "") & ";" & Replace(Trim(TxtUOM.Text), ";", "") & ";" & Trim(UCase(CmbItemType.SelectedValue))
 
             Def_Rate = Val(CmbGST.SelectedValue)
 
@@ -87,7 +88,7 @@ Partial Public Class FrmProductMaster
             FldValue_2 = FldValue_2 & Def_Rate & ";" & Tax_Per & ";" & T_Def_Rate & ";"
             FldValue_2 = FldValue_2 & Val(0) & ";" & Val(0) & ";"
 
-            FldValue_2 = FldValue_2 & Trim(TxtRemarks.Text) & ";" & Trim(CmbStatus.SelectedValue) & ";" & Val(UserId) & ";" & Trim(ChangedFlds_2)
+            FldValue_2 = FldValue_2 & Replace(Trim(TxtRemarks.Text), ";", "") & ";" & Trim(CmbStatus.SelectedValue) & ";" & Val(UserId) & ";" & Trim(ChangedFlds_2)
             '======== Update MstrTbl_2 ============'
             If ModuleFun.Upd_Ins_RcrdInMstr_DS(FldName_2 & ";AStatus", FldValue_2 & ";" & Trim(CmbStatus.Text), IsMJV_Bool, ProdCd_Whr_2, Mstr_DS, Sv_TblNm_2) = False Then
                 GoTo Err_Lab
@@ -98,8 +99,8 @@ Partial Public Class FrmProductMaster
 
             FldName_3 = "BId;GenerateBy;GenerateDate;SupplierCode;ProdId;ProductName;BatchNo;BType;BarcodeType;BCode;Barcode;IsExpired;MfgDate;ExpDate;PRate;MRP;DP;Remarks;ActiveStatus;DP1;BV;PV;CV;RP"
             FldValue_3 = Val(TxtBID.Text) & ";" & Trim(ModuleFun.SoldBy) & ";" & Format(Get_ServerDate(), "dd-MMM-yyyy") & ";" & Val(0) & ";" & Trim(TxtProdCode.Text) & ";"
-            FldValue_3 = FldValue_3 & Trim(TxtProdName.Text) & ";" & Trim(Bch)
-            FldValue_3 = FldValue_3 & ";" & Trim(CmbBarType.SelectedValue) & ";" & Trim(CmbBarType.Text) & ";" & Trim(TxtBCode.Text) & ";" & Trim(TxtBarcode.Text)
+            FldValue_3 = FldValue_3 & Replace(Trim(TxtProdName.Text), ";", "") & ";" & Replace(Trim(Bch), ";", "")
+            FldValue_3 = FldValue_3 & ";" & Trim(CmbBarType.SelectedValue) & ";" & Trim(CmbBarType.Text) & ";" & Replace(Trim(TxtBCode.Text), ";", "") & ";" & Replace(Trim(TxtBarcode.Text), ";", "")
             FldValue_3 = FldValue_3 & ";" & Trim(CmbIsExpirable.SelectedValue) & ";" & Format(DTPMfgDate.Value, "dd-MMM-yyyy") & ";" & Format(DTPExpDate.Value, "dd-MMM-yyyy")
             FldValue_3 = FldValue_3 & ";" & Val(TxtPurRate.Text) & ";" & Val(TxtMRP.Text) & ";" & Val(TxtDP.Text)
             FldValue_3 = FldValue_3 & ";" & Trim(Msg_Txt) & ";" & Trim(CmbStatus.SelectedValue) & ";" & Val(TxtDP1.Text) & ";" & Val(TxtBV.Text) & ";" & Val(TxtPV.Text) & ";" & Val(TxtCV.Text) & ";" & Val(TxtRP.Text)
