@@ -1,7 +1,7 @@
 ' The product and party masters beyond their round trips in MasterTests: a product's
 ' picture, its PV written into all its batches, a modify that keeps one opening-stock entry,
-' a pasted ";" left out of the values saved in their columns, and a party's member ID. Its rows
-' carry H34 or 34.
+' a pasted ";" left out of the values saved in their columns, IsDiscount N with no discount, and a
+' party's member ID. Its rows carry H34 or 34.
 Imports POS_VelraTec
 
 Public Class ProductPartyTests
@@ -96,8 +96,8 @@ Public Class ProductPartyTests
         ProgramDomain.Pos.Run(AddressOf PastedSemicolon)
     End Sub
 
-    ''' <summary>A description pasted with a ";" (a typed one is swallowed): the row holds the
-    ''' description without the ";" and its rates in their columns.</summary>
+    ''' <summary>A description pasted with a ";" (a typed one is swallowed) and no discount: the row
+    ''' holds the description without the ";", its rates in their columns and IsDiscount N.</summary>
     Private Shared Sub PastedSemicolon()
         ProgramDomain.Check(
             Sub()
@@ -111,9 +111,10 @@ Public Class ProductPartyTests
                                      f.BtnSave.PerformClick()
                                  End Sub)
                 Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
-                Dim p = Db.Table("SELECT ProductDesc, MRP, DP FROM M_ProductMaster WHERE ProductName=@p0", "H34 Semicolon Soap")
+                Dim p = Db.Table("SELECT ProductDesc, MRP, DP, IsDiscount FROM M_ProductMaster WHERE ProductName=@p0", "H34 Semicolon Soap")
                 Assert.Equal("For hands and face", CStr(p.Rows(0)("ProductDesc")).Trim())
                 Assert.Equal({120D, 100D}, {CDec(p.Rows(0)("MRP")), CDec(p.Rows(0)("DP"))})
+                Assert.Equal("N", CStr(p.Rows(0)("IsDiscount")))
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

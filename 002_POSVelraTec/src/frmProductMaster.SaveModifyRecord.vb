@@ -12,7 +12,7 @@ Partial Public Class FrmProductMaster
         Dim Img_Up_CC As System.Data.SqlClient.SqlCommand, FlInf_L1_Img As System.IO.FileInfo, ByteDataImg_L1() As Byte, FlSm_L1_Img As System.IO.Stream
         Dim Dr_Dp As DataRow = Nothing, Ky_Cd As Short
         Def_Rate = 0.0
-        Blk_Photo = "Y"
+        Blk_Photo = "N"
         IsMJV_Bool = False
         ProdCd_Whr_1 = "ProdId='" & Replace(TxtProdCode.Text, "'", "''") & "'"
         ProdCd_Whr_2 = "ProdCode='" & Replace(TxtProdCode.Text, "'", "''") & "'"
