@@ -44,6 +44,11 @@ Public Class PartyBillTests
         ProgramDomain.Pos.Run(AddressOf PayByCheque)
     End Sub
 
+    <Fact>
+    Public Sub A_party_bill_paid_by_card_shows_the_card_s_number_in_the_card_box_when_edited()
+        ProgramDomain.Pos.Run(AddressOf EditCardBill)
+    End Sub
+
     ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
     ' tax and stock, loaded into the program's master tables as it loads them at login.
     Friend Shared Sub Masters()
@@ -373,6 +378,36 @@ Public Class PartyBillTests
                 Assert.Contains("Tea 19", printed)
                 Assert.Contains("Rice 19", printed)
                 ProgramDomain.Ui(Sub() bill.Close())
+            End Sub)
+    End Sub
+
+    ' The card's number (4111) of a bill paid by card comes back into the card box, not the DD's.
+    Private Shared Sub EditCardBill()
+        ProgramDomain.Check(
+            Sub()
+                Masters()
+                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+                PickParty(bill, "Depot Nineteen")
+                AddLine(bill, "19B1", 1)
+                ProgramDomain.Ui(Sub()
+                                     bill.CmbCourier.SelectedValue = 19
+                                     Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                     Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                 End Sub)
+                ProgramDomain.Ui(Sub()
+                                     bill.ChkBxDrCrCard.Checked = True
+                                     bill.TxtDrCrCardNo.Text = "4111"
+                                     bill.TxtCrDrAmt.Text = "100"
+                                 End Sub)
+                SaveAndClose(bill)
+                Dim saved = Db.Table("SELECT UserSBillNo FROM TrnBillData WHERE FCode='19D1' ORDER BY SBillNo DESC").Rows(0)
+                Dim edit = CType(OpenFresh("FrmEditablePartyBill"), FrmEditablePartyBill)
+                ProgramDomain.Ui(Sub()
+                                     edit.TxtSearchBillNo.Text = CStr(saved("UserSBillNo"))
+                                     Raise(edit.TxtSearchBillNo, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 End Sub)
+                Assert.Equal({"True", "4111", "0"}, ProgramDomain.Ui(Function() {CStr(edit.ChkBxDrCrCard.Checked), edit.TxtDrCrCardNo.Text, edit.TxtDDNo.Text}))
+                ProgramDomain.Ui(Sub() edit.Close())
             End Sub)
     End Sub
 

@@ -217,7 +217,7 @@ Partial Public Class FrmEditablePartyBill
                 CmbCard.SelectedValue = LsPayPrefix
                 ChkBxDrCrCard.AccessibleName = LsPayPrefix
                 ChkBxDrCrCard.Tag = Trim(DsBillDetail.Tables(2).Rows(j)("PayMode"))
-                TxtDDNo.Text = Trim(DsBillDetail.Tables(2).Rows(j)("CardNo"))
+                TxtDrCrCardNo.Text = Trim(DsBillDetail.Tables(2).Rows(j)("CardNo"))
                 TxtCrDrAmt.Text = Val(LnAmount)
             ElseIf LsPayPrefix = "V" And Val(LnAmount) > 0 Then
                 ChkBxVoucher.Checked = True
