@@ -49,6 +49,11 @@ Public Class PartyBillTests
         ProgramDomain.Pos.Run(AddressOf EditCardBill)
     End Sub
 
+    <Fact>
+    Public Sub A_discount_bill_s_offer_line_is_billed_less_the_group_s_commission_and_extra_discount()
+        ProgramDomain.Pos.Run(AddressOf OfferLineDiscount)
+    End Sub
+
     ' A depot in another state (2) and two products of the head office (WR, state 1) with batches,
     ' tax and stock, loaded into the program's master tables as it loads them at login.
     Friend Shared Sub Masters()
@@ -408,6 +413,43 @@ Public Class PartyBillTests
                                  End Sub)
                 Assert.Equal({"True", "4111", "0"}, ProgramDomain.Ui(Function() {CStr(edit.ChkBxDrCrCard.Checked), edit.TxtDrCrCardNo.Text, edit.TxtDDNo.Text}))
                 ProgramDomain.Ui(Sub() edit.Close())
+            End Sub)
+    End Sub
+
+    ' Oil 19 (19P3) bought 2 gives one Soap 19 (19P4, offer DP 105 at 5%, discountable): offer 1902.
+    ' The members' group (6) has 10% commission and 3.15 extra discount on the Soap, so it is billed
+    ' at 105 - 10.50 - 3.15 = 91.35 with tax, 87.00 without.
+    Private Shared Sub OfferLineDiscount()
+        ProgramDomain.Check(
+            Sub()
+                Db.Exec("DELETE FROM M_ProductMaster WHERE ProdId IN ('19P3','19P4'); DELETE FROM M_BarcodeMaster WHERE ProdId IN ('19P3','19P4'); DELETE FROM M_TaxMaster WHERE ProdCode IN ('19P3','19P4'); DELETE FROM Im_CurrentStock WHERE ProdId IN ('19P3','19P4'); DELETE FROM M_NewOfferMaster WHERE UId=1902; DELETE FROM ChildProductRegistration WHERE UId=1902; DELETE FROM M_PartyDiscount WHERE GroupId=6; DELETE FROM M_ExtraDiscount WHERE ProdId='19P4'")
+                Db.Exec("INSERT INTO M_CatMaster(CatId,CatName) SELECT 19,'Category 19' WHERE NOT EXISTS(SELECT 1 FROM M_CatMaster WHERE CatId=19)")
+                For Each p In {New Object() {"19P3", "Oil 19", "19B3", 112D, 100D, 12D, 6D, "N"},
+                               New Object() {"19P4", "Soap 19", "19B4", 120D, 105D, 5D, 2.5D, "Y"}}
+                    Db.Exec("INSERT INTO M_ProductMaster(ProdId,ProductName,ActiveStatus,ItemType,ProductType,IsCardIssue,CalcKitRate,PinIssue,HSNCode,UOM,TaxType,MRP,DP,BV,CV,PV,RP,ProdCommssn,Discount,IsDiscount,VDiscount,FundPoint,BatchNo,IsExpired,IsVProd,CatId) " &
+                            "VALUES(@p0,@p1,'Y','E','P','N','Y','N','0902','PCS','CS',@p3,@p4,0,0,0,0,0,0,@p6,0,0,@p2,'N','Y',19)", p(0), p(1), p(2), p(3), p(4), p(5), p(7))
+                    Db.Exec("INSERT INTO M_BarcodeMaster(ProdId,BatchNo,Barcode,IsExpired,MfgDate,ExpDate,PRate,MRP,DP,DP1,ActiveStatus,Val1,Val2,CV,RP) " &
+                            "VALUES(@p0,@p1,@p1,'N','2026-01-01','2030-01-01',50,@p2,@p3,@p3,'Y',0,0,0,0)", p(0), p(2), p(3), p(4))
+                    Db.Exec("INSERT INTO M_TaxMaster(ProdCode,StateCode,ActiveStatus,STax,CSTTax,VatTax,ProdName,AValue) VALUES(@p0,1,'Y',@p1,@p1,@p2,@p3,0)", p(0), p(6), p(5), p(1))
+                    Db.Exec("INSERT INTO Im_CurrentStock(FSessId,FCode,ProdId,BatchCode,Barcode,Qty,SType,ActiveStatus,ProdType) VALUES(1,'WR',@p0,@p1,@p1,10,'I','Y','P')", p(0), p(2))
+                Next
+                Db.Exec("INSERT INTO M_NewOfferMaster(UId,OfferId,ProductOfferId,ActiveStatus,MngStock,OfferFor,CodeDtl,FromDate,ToDate,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent) VALUES(1902,2,1,'Y','N','A','',DATEADD(day,-1,GETDATE()),DATEADD(day,30,GETDATE()),'19P3','19B3',2,'S',1)")
+                Db.Exec("INSERT INTO ChildProductRegistration(UId,OfferId,ProductOfferId,ActiveStatus,ParentProdId,ParentBatchNo,ParentProdQty,ParentType,MaxParent,SubProdId,SubBatchNo,SubBarcode,SubProdQty,TotalQty,TotalSubQty,Company,DP,BvApplied,TaxApplied,IsCardIssue,IsFlexible,IsSallable,IsDiscount,DiscPer,ProdType,Scheme) " &
+                        "VALUES(1902,2,1,'Y','19P3','19B3',2,'S',1,'19P4','19B4','19B4',1,1,1,'F',105,'N','Y','N','N','Y','Y',0,'P','Free Soap')")
+                Db.Exec("INSERT INTO M_PartyDiscount(GroupId,Commission) VALUES(6,10); INSERT INTO M_ExtraDiscount(GroupId,ProdId,ExtraDiscount) VALUES(6,'19P4',3.15)")
+                Masters()
+                Member()
+                Dim bill = OpenDiscountBill("19M1")
+                Try
+                    AddLine(bill, "19B3", 2)
+                    ' Rate, taxable amount, tax and total of the Soap's line.
+                    Assert.Equal({"87.00|87.00|4.35|91.35"}, ProgramDomain.Ui(Function() Enumerable.Range(1, bill.GridData.Rows - 1).
+                                     Where(Function(r) bill.GridData.Cell(r, 1).Text = "19P4").
+                                     Select(Function(r) String.Join("|", {5, 25, 29, 30}.Select(Function(c) bill.GridData.Cell(r, c).Text))).ToArray()))
+                Finally
+                    CloseDiscountBill(bill)
+                    Db.Exec("DELETE FROM M_PartyDiscount WHERE GroupId=6; DELETE FROM M_NewOfferMaster WHERE UId=1902; DELETE FROM ChildProductRegistration WHERE UId=1902")
+                End Try
             End Sub)
     End Sub
 

@@ -244,6 +244,7 @@ Partial Public Class FrmDiscountBill
                     TmpAdd = (TmpDp * DElQty / 100)
                     TmpDp = TmpDp - TmpAdd
                     ExtraDiscount = GetExtraDiscount(SubProdId)
+                    GridData.Cell(Rw, 4).Text = CStr(TmpDp - ExtraDiscount)
                     If ExtraDiscount > 0 Then
                         TmpDp = TmpDp - ExtraDiscount
                         TmpDp = (TmpDp / ((100 + FreeTaxApplied))) * 100
@@ -258,8 +259,8 @@ Partial Public Class FrmDiscountBill
                 VatRate = 0
                 ExtraDiscRate = 0
                 NetRate = 0
-                ' Quantity and rate are reread from the grid after GetOfferQty and the stock check
-                ' have updated them.
+                ' Quantity and rate are reread from the grid after GetOfferQty, the stock check and
+                ' the discounts above have updated them.
                 ProdQty = Val(GridData.Cell(Rw, ClmNo_Qty).Text)
                 PcsPerQty = Val(GridData.Cell(Rw, 4).Text)
                 FreeTaxApplied = Val(GridData.Cell(Rw, 28).Text)

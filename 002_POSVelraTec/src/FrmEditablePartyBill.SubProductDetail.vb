@@ -176,6 +176,7 @@ Partial Public Class FrmEditablePartyBill
                                 PartyDiscAmt = Dp * Commission / 100
                                 Dp -= PartyDiscAmt
                                 ExtraDisc = GetExtraDiscount(SubProdId)
+                                GridData.Cell(Rw, 4).Text = CStr(Dp - ExtraDisc)
                                 If ExtraDisc > 0 Then
                                     Dp -= ExtraDisc
                                     Dp = Dp / (100 + TaxPer) * 100
@@ -255,8 +256,8 @@ Partial Public Class FrmEditablePartyBill
                             IGSTAmt = CDbl(Format(NetRate * Qty * Val(IGSTPer) / 100, ".00"))
                             ' Column 22 holds the discount per unit times quantity.
                             DiscAmt = UnitDisc * Qty
-                            ' Dp is overwritten with the net rate, which replaces any commission
-                            ' adjustment made above.
+                            ' Dp is overwritten with the net rate, which carries the commission
+                            ' and extra discount taken into column 4 above.
                             Dp = NetRate
                             NetAmt = Val(Amount) + Val(TaxAmt) + Val(CGSTAmt) + Val(IGSTAmt)
                             GridData.Cell(Rw, 22).Text = CStr(DiscAmt)

@@ -155,6 +155,7 @@ Partial Public Class FrmPartyBill
                         Dp = Dp - DiscAmt
                         'Extra Discount
                         Dim ExtraDiscAmt As Double = GetExtraDiscount(SubProdId)
+                        GridData.Cell(Rw, 4).Text = Dp - ExtraDiscAmt
                         If ExtraDiscAmt > 0 Then
                             Dp = Dp - ExtraDiscAmt
                             Dp = Dp / (100 + STButton) * 100
