@@ -209,7 +209,21 @@ Public Class StockJobTests
         ProgramDomain.Pos.Run(AddressOf StockistOrder)
     End Sub
 
+    ' A line the party ordered at a full discount (a free item) is billed at nothing and printed too.
+    <Fact>
+    Public Sub Stockist_order_with_a_fully_discounted_line_is_billed_and_printed()
+        ProgramDomain.Pos.Run(AddressOf StockistOrderFree)
+    End Sub
+
     Private Shared Sub StockistOrder()
+        BillStockistOrder(0, 150D)
+    End Sub
+
+    Private Shared Sub StockistOrderFree()
+        BillStockistOrder(100, 0D)
+    End Sub
+
+    Private Shared Sub BillStockistOrder(discPer As Integer, netPayable As Decimal)
         ProgramDomain.Check(
             Sub()
                 CloseLeftovers()
@@ -218,7 +232,7 @@ Public Class StockJobTests
                 Db.Exec("DELETE FROM M_CourierMaster WHERE CourierId=2020; DELETE FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'; DELETE FROM TrnPartyOrderDetail WHERE OrderNo='20ORD1'; DELETE FROM TrnBillData WHERE OrderNo='20ORD1'")
                 Db.Exec("INSERT INTO M_CourierMaster(CourierId,CourierName,ActiveStatus) VALUES(2020,'Setup20 Courier','Y')")
                 Db.Exec("INSERT INTO TrnPartyOrderMain(OrderNo,SOrderNo,OrderBy,OrderTo,OrderDate,FSessId,GroupId,IsConfirm,Status,TotalAmount,ChNo,ChDate,ChAmt,BankName,PartyName,StateCode) VALUES('20ORD1','1','20P1','WR',GETDATE(),@p0,3,'Y','P',150,'',GETDATE(),0,'','Setup20 Stockist',1)", fs)
-                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Setup20 Soap',3,0,50,0,'V','N',60,50,0,'N','P',0,'P')")
+                Db.Exec("INSERT INTO TrnPartyOrderDetail(OrderNo,OrderBy,ProductCode,ProductName,Qty,RemQty,Rate,Tax,TaxType,CardStatus,MRP,DP,DiscPer,IsKit,ProdType,OfferUID,Status) VALUES('20ORD1','20P1','20PRD1','Setup20 Soap',3,0,50,0,'V','N',60,50,@p0,'N','P',0,'P')", discPer)
                 ReloadMasters()
                 Dim f = CType(OpenFromMenu("FrmStockiestOrderRecv"), FrmStockiestOrderRecv)
                 Dim row = ProgramDomain.Ui(Function() Enumerable.Range(1, f.GridData.Rows - 1).First(Function(r) f.GridData.Cell(r, 2).Text = "20ORD1"))
@@ -241,7 +255,7 @@ Public Class StockJobTests
                 Assert.Equal("20P1", CStr(bill.Rows(0)("FCode")).Trim())
                 Assert.Equal("B20", CStr(bill.Rows(0)("BatchNo")).Trim())
                 Assert.Equal(3D, CDec(bill.Rows(0)("Qty")))
-                Assert.Equal(150D, CDec(bill.Rows(0)("NetPayable")))
+                Assert.Equal(netPayable, CDec(bill.Rows(0)("NetPayable")))
                 ' The bill line keeps the session of the order it was billed from.
                 Assert.Equal(fs, CInt(bill.Rows(0)("PSessId")))
                 Dim order = Db.Table("SELECT BillNo,Status FROM TrnPartyOrderMain WHERE OrderNo='20ORD1'")
@@ -249,7 +263,7 @@ Public Class StockJobTests
                 Assert.Equal("C", CStr(order.Rows(0)("Status")).Trim())
                 Assert.Equal(7.0, StockOf("20PRD1"))
                 Dim viewer = ProgramDomain.Ui(Function() Application.OpenForms.OfType(Of FrmReportViewer)().FirstOrDefault())
-                Assert.NotNull(viewer)
+                Assert.True(viewer IsNot Nothing, String.Join(" | ", ProgramDomain.Messages.Skip(before)))
                 ProgramDomain.Ui(Sub()
                                      viewer.Close()
                                      f.Close()
