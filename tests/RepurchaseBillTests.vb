@@ -94,12 +94,12 @@ Public Class RepurchaseBillTests
         Assert.Equal({"C", totals(0).ToString("0.00")}, {CStr(pay.Rows(0)(0)), CDec(pay.Rows(0)(1)).ToString("0.00")})
     End Sub
 
-    ' Prints the A4 bill from the print panel the save showed; the report viewer shows texts.
-    Private Shared Sub CheckPrinted(f As Form, ParamArray texts() As String)
+    ' Prints the bill on paper (RbA4Bill or RbPOSBill) from the print panel the save showed; the report viewer shows texts.
+    Private Shared Sub CheckPrinted(f As Form, paper As String, ParamArray texts() As String)
         Dim before = ProgramDomain.Messages.Count
         Assert.True(ProgramDomain.Ui(Function() CBool(C(f, "PnlPrint").Visible)))
         ProgramDomain.Ui(Sub()
-                             C(f, "RbA4Bill").Checked = True
+                             C(f, paper).Checked = True
                              C(f, "BtnPrint").PerformClick()
                          End Sub)
         ProgramDomain.Settle(1000)
@@ -131,7 +131,7 @@ Public Class RepurchaseBillTests
                 CheckRows("TrnBillData", "TrnPayModeDetail", "BillNo", billNo,
                           {"R17P1 2 x 100.00: SGST 9% 18.00 CGST 9% 18.00 IGST 0.00 net 200.00",
                            "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {944D, 72D, 72D, 1701D})
-                CheckPrinted(f, billNo, "R17 Member", "Street 17", "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944")
+                CheckPrinted(f, "RbA4Bill", billNo, "R17 Member", "Street 17", "R17 Soap", "R17 Oil", "CGST Amt.  72", "SGST Amt.  72", "Amount  800", "Total Amt  944")
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub
@@ -142,7 +142,22 @@ Public Class RepurchaseBillTests
         ProgramDomain.Pos.Run(AddressOf EditableBill)
     End Sub
 
+    ' On receipt paper too, the edited bill prints its own tax.
+    <Fact>
+    Public Sub Editable_distributor_bill_prints_its_changed_tax_on_receipt_paper()
+        SetUp()
+        ProgramDomain.Pos.Run(AddressOf EditableBillOnReceipt)
+    End Sub
+
     Private Shared Sub EditableBill()
+        EditAndPrint("RbA4Bill", "R17 Member(IBC  ID: R17M1)", "Street 17, Mumbai", "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
+    End Sub
+
+    Private Shared Sub EditableBillOnReceipt()
+        EditAndPrint("RbPOSBill", "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
+    End Sub
+
+    Private Shared Sub EditAndPrint(paper As String, ParamArray texts() As String)
         ProgramDomain.Check(
             Sub()
                 ' A distributor bill to edit, saved as a user saves it.
@@ -168,8 +183,8 @@ Public Class RepurchaseBillTests
                 CheckRows("TrnEditBillData", "TrnEditPayModeDetail", "UserBillNo", CStr(saved("BillNo")),
                           {"R17P1 3 x 100.00: SGST 9% 27.00 CGST 9% 27.00 IGST 0.00 net 300.00",
                            "R17P2 3 x 200.00: SGST 9% 54.00 CGST 9% 54.00 IGST 0.00 net 600.00"}, {1062D, 81D, 81D, 1701D})
-                ' The edit keeps the bill's member, printed with the ID and address.
-                CheckPrinted(f, CStr(saved("BillNo")), "R17 Member(IBC  ID: R17M1)", "Street 17, Mumbai", "R17 Soap", "R17 Oil", "CGST Amt.  81", "SGST Amt.  81", "Amount  900", "Total Amt  1062")
+                ' The edit keeps the bill's member and number (on A4; the receipt shows the edit's own number).
+                CheckPrinted(f, paper, If(paper = "RbA4Bill", texts.Append(CStr(saved("BillNo"))), texts).ToArray())
                 ProgramDomain.Ui(Sub() f.Close())
             End Sub)
     End Sub

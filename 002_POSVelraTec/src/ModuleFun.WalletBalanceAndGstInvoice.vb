@@ -196,7 +196,7 @@ Partial Module ModuleFun
             MemAdd = MyDS.Tables(DocHeadKey).Rows(0)("MemAdd") : MobNo = MyDS.Tables(DocHeadKey).Rows(0)("MobNo")
 
             '======Fill Tax Percentage & Tax Amount & Bill Amount
-            Get_TaxDetail(Trim(BillNo_), False, False, False)
+            Get_TaxDetail(Trim(BillNo_), False, False, Print_EditableBill)
             If Trim(UCase(InvoiceType)) = "V" Then InvKey = InvKey & ";" & CGSTAmt_Str & ";" & SGSTAmt_Str & ";" & IGSTAmt_Str
             ' A head-office seller prints CompJurisdiction as its state.
             SoldByState = SoldBy_StateName : If SoldByIsHO = True Then SoldByState = CompJurisdiction
