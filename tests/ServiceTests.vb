@@ -1,6 +1,6 @@
 ' The program's shared service paths as its jobs use them: the connection lookup, MyWs's
-' RetrData/FireQuery, a Class_Funs combo fill and Add_SqlTransaction, and the
-' main window's wallet header. Setup rows carry 21.
+' RetrData/FireQuery, a Class_Funs combo fill, Add_SqlTransaction and Generate_Insert_Query,
+' and the main window's wallet header. Setup rows carry 21.
 Imports POS_VelraTec
 
 Public Class ServiceTests
@@ -63,6 +63,25 @@ Public Class ServiceTests
                 Assert.Equal(0, count())
                 Assert.True(MyWs.FireQuery(Add_SqlTransaction("INSERT INTO M_BankMaster(BankCode,BankName) VALUES(2192,'Tx 21'); INSERT INTO M_BankMaster(BankCode,BankName) VALUES(2193,'Tx 21 b');"), DsnName, UserName, Passw))
                 Assert.Equal(2, count())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Generate_Insert_Query_keeps_text_values_as_typed()
+        ProgramDomain.Pos.Run(AddressOf InsertQuery)
+    End Sub
+
+    Private Shared Sub InsertQuery()
+        ProgramDomain.Check(
+            Sub()
+                Mdi()
+                ' Text goes in quoted as it is, even when it reads as a number or a boolean; a number as a number.
+                Assert.True(MyWs.FireQuery(Generate_Insert_Query("M_BankMaster", New Object() {"BankCode", "BankName", "Remarks"}, New Object() {"2194", "00123", "1,234"}), DsnName, UserName, Passw))
+                Assert.True(MyWs.FireQuery(Generate_Insert_Query("M_BankMaster", New Object() {"BankCode", "BankName"}, New Object() {2195, "True"}), DsnName, UserName, Passw))
+                Dim rows = Db.Table("SELECT BankName,Remarks FROM M_BankMaster WHERE BankCode IN (2194,2195) ORDER BY BankCode").Rows
+                Assert.Equal("00123", CStr(rows(0)("BankName")))
+                Assert.Equal("1,234", CStr(rows(0)("Remarks")))
+                Assert.Equal("True", CStr(rows(1)("BankName")))
             End Sub)
     End Sub
 

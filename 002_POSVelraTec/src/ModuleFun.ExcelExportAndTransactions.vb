@@ -434,7 +434,7 @@ Partial Module ModuleFun
         Next
         InsrtQuery = InsrtQuery & ") Values("
         For Icntr = 0 To ColVal.Length - 1
-            If IsNumeric(ColVal(Icntr)) Or ColVal(Icntr) = "True" Or ColVal(Icntr) = "False" Then
+            If IsNumeric(ColVal(Icntr)) And TypeOf ColVal(Icntr) IsNot String And TypeOf ColVal(Icntr) IsNot Boolean Then
                 InsrtQuery = InsrtQuery & ColVal(Icntr) & ""
             Else
                 InsrtQuery = InsrtQuery & "'" & Replace(ColVal(Icntr) & "", "'", "''") & "'"
