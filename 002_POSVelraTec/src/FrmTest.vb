@@ -80,8 +80,7 @@ Public Class FrmTest
     Private Sub BtnExportDStoExcel_Click(sender As Object, e As EventArgs) Handles BtnExportDStoExcel.Click
         Dim Da As SqlDataAdapter
         Dim DsState As New DataSet
-        Cnn = New SqlConnection("user id='sa';data source='.';persist security info=True;initial catalog='test';password='<password>'")
-        Cnn.Open()
+        MyConnnection()
         Dim str As String
         ' The bracketed aliases become the column headers written to the sheet.
         str = "SELECT StateCode[St.Code],StateName[State Name] FROM M_StateDivMaster ORDER BY StateName"
