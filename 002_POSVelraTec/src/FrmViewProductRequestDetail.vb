@@ -196,10 +196,10 @@ Public Class FrmViewProductRequestDetail
             WhereCondition = WhereCondition & " AND A.SoldBy ='" & Trim(SoldBy) & "'"
         End If
         Try
-            ' With PrintReport True, Sql is not rebuilt, so the grid reloads with whatever query
-            ' Sql last held.
+            ' With PrintReport True, the grid is printed as it is shown and is not reloaded.
             If PrintReport = True Then
-
+                Print_GridData_AsAReport(GridData)
+                Exit Sub
             Else
                 ' B has one row per FSessId, BillNo, UserBillNo, ProductId and TaxType, so a bill
                 ' line repeats once per matching group. Tax codes map C to CST, S to S.Tax and
