@@ -294,20 +294,26 @@ Public Class PartyBillTests
             End Sub)
     End Sub
 
+    ' A party bill of one Tea 19 to the depot, its pay modes opened as a click on their link opens them.
+    Private Shared Function BillAtPayMode() As FrmPartyBill
+        Masters()
+        Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
+        PickParty(bill, "Depot Nineteen")
+        AddLine(bill, "19B1", 1)
+        ProgramDomain.Ui(Sub()
+                             bill.CmbCourier.SelectedValue = 19
+                             Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                             Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                         End Sub)
+        Return bill
+    End Function
+
     ' A bank amount over the bill's 100 is warned of and cleared; the cheque's number (leading zeros)
     ' and date (not today) are saved as typed.
     Private Shared Sub PayByCheque()
         ProgramDomain.Check(
             Sub()
-                Masters()
-                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
-                PickParty(bill, "Depot Nineteen")
-                AddLine(bill, "19B1", 1)
-                ProgramDomain.Ui(Sub()
-                                     bill.CmbCourier.SelectedValue = 19
-                                     Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                                     Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                                 End Sub)
+                Dim bill = BillAtPayMode()
                 Dim before = ProgramDomain.Messages.Count
                 ProgramDomain.Ui(Sub()
                                      bill.ChkBxBank.Checked = True
@@ -390,15 +396,7 @@ Public Class PartyBillTests
     Private Shared Sub EditCardBill()
         ProgramDomain.Check(
             Sub()
-                Masters()
-                Dim bill = CType(OpenFresh("FrmPartyBill"), FrmPartyBill)
-                PickParty(bill, "Depot Nineteen")
-                AddLine(bill, "19B1", 1)
-                ProgramDomain.Ui(Sub()
-                                     bill.CmbCourier.SelectedValue = 19
-                                     Raise(bill.LnkLblPayMode, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                                     Raise(bill.LnkLblPayMode, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-                                 End Sub)
+                Dim bill = BillAtPayMode()
                 ProgramDomain.Ui(Sub()
                                      bill.ChkBxDrCrCard.Checked = True
                                      bill.TxtDrCrCardNo.Text = "4111"
