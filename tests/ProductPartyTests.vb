@@ -101,15 +101,8 @@ Public Class ProductPartyTests
     Private Shared Sub PastedSemicolon()
         ProgramDomain.Check(
             Sub()
-                Dim m = MasterTests.Masters("FrmProductMaster")
-                Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
-                ProgramDomain.Ui(Sub() m.Fill(f))
                 Dim before = ProgramDomain.Messages.Count
-                ProgramDomain.Ui(Sub()
-                                     f.TxtProdName.Text = "H34 Semicolon Soap"
-                                     f.TxtDesc.Text = "For hands; and face"
-                                     f.BtnSave.PerformClick()
-                                 End Sub)
+                Dim f = SaveProduct("H34 Semicolon Soap", "For hands; and face")
                 Assert.Equal("Record Saved Successfully.", String.Join("|", ProgramDomain.Messages.Skip(before)))
                 Dim p = Db.Table("SELECT ProductDesc, MRP, DP, IsDiscount FROM M_ProductMaster WHERE ProductName=@p0", "H34 Semicolon Soap")
                 Assert.Equal("For hands and face", CStr(p.Rows(0)("ProductDesc")).Trim())
@@ -121,12 +114,13 @@ Public Class ProductPartyTests
 
     ''' <summary>The product master opened from its menu, its required boxes filled, named and saved; the
     ''' form stays open.</summary>
-    Friend Shared Function SaveProduct(name As String) As FrmProductMaster
+    Friend Shared Function SaveProduct(name As String, Optional description As String = Nothing) As FrmProductMaster
         Dim m = MasterTests.Masters("FrmProductMaster")
         Dim f = CType(MasterTests.OpenStatic(m.Item, "FrmProductMaster"), FrmProductMaster)
         ProgramDomain.Ui(Sub() m.Fill(f))
         ProgramDomain.Ui(Sub()
                              f.TxtProdName.Text = name
+                             If description IsNot Nothing Then f.TxtDesc.Text = description
                              f.BtnSave.PerformClick()
                          End Sub)
         Return f
