@@ -265,7 +265,11 @@ Public Class PartyBillTests
                 Xdotool("type zz")
                 ProgramDomain.Settle()
                 Assert.False(ProgramDomain.Ui(Function() bill.LVItem.Visible))
-                Xdotool("key BackSpace BackSpace Down Return")
+                ' The user waits for the list to come back before going down into it.
+                Xdotool("key BackSpace BackSpace")
+                ProgramDomain.Settle()
+                Assert.True(ProgramDomain.Ui(Function() bill.LVItem.Visible))
+                Xdotool("key Down Return")
                 ProgramDomain.Settle()
                 Assert.Equal({"19P1", "1"}, ProgramDomain.Ui(Function() {bill.TxtProdCode.Text, bill.TxtQty.Text}))
                 ProgramDomain.Ui(Sub() bill.Close())
